@@ -1,0 +1,33 @@
+Option Strict Off
+Option Explicit On
+Imports VB = Microsoft.VisualBasic
+
+Module SetColor_
+    '***************************************************************************
+    '* 機能 : スプレッドに属性値をｾｯﾄする（Normal,Reverse,Edit)
+    '*      : ※使用時はすべてSetColor_ってつける
+    '* 入力 : itype (0:Normal,1:Reverse,2:Edit)
+    '* 出力 : obj
+    '* 備考 :
+    '***************************************************************************
+    Public Sub SetCOLOR(ByRef itype As Short, ByRef obj As Object)
+        '通常
+        If itype = 0 Then
+            ' Codes with the high bit set (&H8000xxxx) are OLE system-colour codes, so normal and
+            ' edit colours follow the Windows theme. Any itype other than 0, 1 or 2 leaves obj
+            ' unchanged.
+            obj.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            obj.ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+        ElseIf itype = 1 Then
+            'ハンぅんテン
+            obj.BackColor = System.Drawing.Color.FromArgb(255, 255, 0)
+            ' Highlight uses fixed colours, red text on yellow, whatever the theme.
+            obj.ForeColor = System.Drawing.Color.FromArgb(255, 0, 0)
+        ElseIf itype = 2 Then
+            '編集中
+            obj.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            obj.ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+        End If
+    End Sub
+
+End Module

@@ -1,0 +1,67 @@
+Partial Class frmMACPHp
+	Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナで生成されたコード "
+	
+	Public WithEvents txtVeQ As System.Windows.Forms.TextBox
+	Public WithEvents Label11 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_1 As System.Windows.Forms.Label
+	Public WithEvents Label10 As System.Windows.Forms.Label
+	Public WithEvents Label19 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_15 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_14 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_13 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_0 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_2 As System.Windows.Forms.Label
+	Public WithEvents Picture1 As System.Windows.Forms.Panel
+	Public WithEvents lblkataban As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_9 As System.Windows.Forms.Label
+	Public WithEvents Picture8 As System.Windows.Forms.Panel
+	Public WithEvents lblHh As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_7 As System.Windows.Forms.Label
+	Public WithEvents Picture6 As System.Windows.Forms.Panel
+	Public WithEvents cboHeater As System.Windows.Forms.ComboBox
+	Public WithEvents _imnHeater_2 As System.Windows.Forms.TextBox
+	Public WithEvents _imnHeater_1 As System.Windows.Forms.TextBox
+	Public WithEvents _lblPlan_19 As System.Windows.Forms.Label
+	Public WithEvents lblHeater As System.Windows.Forms.Label
+	Public WithEvents _Image1_1 As System.Windows.Forms.PictureBox
+	Public WithEvents _lblPlan_20 As System.Windows.Forms.Label
+	Public WithEvents _picHeterP_0 As System.Windows.Forms.Panel
+	Public WithEvents _imnHeater_4 As System.Windows.Forms.TextBox
+	Public WithEvents _lblPlan_22 As System.Windows.Forms.Label
+	Public WithEvents _picHeterP_1 As System.Windows.Forms.Panel
+	Public WithEvents _imnHeater_3 As System.Windows.Forms.TextBox
+	Public WithEvents _lblPlan_21 As System.Windows.Forms.Label
+	Public WithEvents _picHeterP_2 As System.Windows.Forms.Panel
+	Public WithEvents lblHeater2 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_18 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_17 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_4 As System.Windows.Forms.Label
+	Public WithEvents Label12 As System.Windows.Forms.Label
+	Public WithEvents Picture3 As System.Windows.Forms.Panel
+	Public WithEvents _imnKasitsuki_1 As System.Windows.Forms.TextBox
+	Public WithEvents _imnKasitsuki_0 As System.Windows.Forms.TextBox
+	Public WithEvents cboKasitsuki As System.Windows.Forms.ComboBox
+	Public WithEvents _lblPlan_5 As System.Windows.Forms.Label
+	Public WithEvents Label13 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_24 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_25 As System.Windows.Forms.Label
+	Public WithEvents _lblPlan_26 As System.Windows.Forms.Label
+	Public WithEvents Picture4 As System.Windows.Forms.Panel
+	Public WithEvents _pnlMACP_4 As System.Windows.Forms.Panel
+	Public WithEvents _tabMACP_TabPage4 As System.Windows.Forms.TabPage
+	Public WithEvents tabMACP As System.Windows.Forms.TabControl
+	Public WithEvents _stbHeading_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _stbHeading_Panel2 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _stbHeading_Panel3 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _stbHeading_Panel4 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _stbHeading_Panel5 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _stbHeading_Panel6 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _stbHeading_Panel7 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _stbHeading_Panel8 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _stbHeading_Panel9 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _stbHeading_Panel10 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents stbHeading As System.Windows.Forms.StatusStrip
+	Public WithEvents lblErrMessage As System.Windows.Forms.Label
+#End Region 
+End Class

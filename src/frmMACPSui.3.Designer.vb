@@ -1,0 +1,67 @@
+Partial Class frmMACPSui
+    Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナで生成されたコード "
+    Public WithEvents _Line1_0 As System.Windows.Forms.Label
+    Public WithEvents _Line1_1 As System.Windows.Forms.Label
+    Public WithEvents _lblrHc_5 As System.Windows.Forms.Label
+    Public WithEvents _lblrHc_2 As System.Windows.Forms.Label
+    Public WithEvents _lblrHc_3 As System.Windows.Forms.Label
+    Public WithEvents _lblrHc_0 As System.Windows.Forms.Label
+    Public WithEvents _lblrHc_4 As System.Windows.Forms.Label
+    Public WithEvents _lblrHc_1 As System.Windows.Forms.Label
+    Public WithEvents Picture2 As System.Windows.Forms.Panel
+    Public WithEvents cmdSantei As System.Windows.Forms.Button
+    Public WithEvents cboKatashiki As System.Windows.Forms.ComboBox
+    Public WithEvents _Line1_5 As System.Windows.Forms.Label
+    Public WithEvents _Line1_4 As System.Windows.Forms.Label
+    Public WithEvents _lblPlan_27 As System.Windows.Forms.Label
+    Public WithEvents _lblPlan_23 As System.Windows.Forms.Label
+    Public WithEvents lblHz As System.Windows.Forms.Label
+    Public WithEvents _lblPlan_16 As System.Windows.Forms.Label
+    Public WithEvents lblkataban As System.Windows.Forms.Label
+    Public WithEvents _Line1_2 As System.Windows.Forms.Label
+    Public WithEvents _Line1_3 As System.Windows.Forms.Label
+    Public WithEvents _Line1_6 As System.Windows.Forms.Label
+    Public WithEvents _Line1_7 As System.Windows.Forms.Label
+    Public WithEvents _lblPlan_31 As System.Windows.Forms.Label
+    Public WithEvents Picture7 As System.Windows.Forms.Panel
+    Public WithEvents _pnlMACP_1 As System.Windows.Forms.Panel
+    Public WithEvents _tabMACP_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents Label25 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_14 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_12 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_13 As System.Windows.Forms.Label
+    Public WithEvents Label24 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_16 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_23 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_24 As System.Windows.Forms.Label
+    Public WithEvents _lblCalcOndo_6 As System.Windows.Forms.Label
+    Public WithEvents _lblCalcOndo_7 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_15 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_21 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_22 As System.Windows.Forms.Label
+    Public WithEvents _lblCalcOndo_4 As System.Windows.Forms.Label
+    Public WithEvents _lblCalcOndo_5 As System.Windows.Forms.Label
+    Public WithEvents Picture16 As System.Windows.Forms.Panel
+    Public WithEvents cboOAHour As System.Windows.Forms.ComboBox
+    Public WithEvents Label23 As System.Windows.Forms.Label
+    Public WithEvents Label22 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_0 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_1 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_9 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_11 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_19 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_20 As System.Windows.Forms.Label
+    Public WithEvents _lblCalcOndo_2 As System.Windows.Forms.Label
+    Public WithEvents _lblCalcOndo_3 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_17 As System.Windows.Forms.Label
+    Public WithEvents _lblCalc_18 As System.Windows.Forms.Label
+    Public WithEvents _lblCalcOndo_0 As System.Windows.Forms.Label
+    Public WithEvents _lblCalcOndo_1 As System.Windows.Forms.Label
+    Public WithEvents Picture15 As System.Windows.Forms.Panel
+    Public WithEvents _pnlMACP_2 As System.Windows.Forms.Panel
+    Public WithEvents _tabMACP_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents tabMACP As System.Windows.Forms.TabControl
+    Public WithEvents lblErrMessage As System.Windows.Forms.Label
+#End Region 
+End Class
