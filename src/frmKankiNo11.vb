@@ -455,6 +455,7 @@ ERR_Renamed:
 	End Sub
 	
     '2022-10-17 UIChanged対応　一時的にスプレッドリセットのため、実装
+    Public Event UIChanged As EventHandler
     Private Sub frmKankiNo11_UIChangedEvent(sender As Object, e As EventArgs) Handles Me.UIChanged
         Call setSPDInpStructLock(spdTable_Sheet1, SC_HS)
         Call setSPDInpStructLock(spdTable_Sheet1, SC_HE)

@@ -8,10 +8,6 @@ Imports System.Drawing.Text
 Partial Friend Class frmKankiNo6
     Inherits System.Windows.Forms.Form
 
-	<DllImport("user32.dll", EntryPoint:="GetWindowLongW", CharSet:=CharSet.Auto)> Public Shared Function GetWindowLongW(ByVal hWnd As IntPtr, ByVal nIndex As Integer) As Integer
-	End Function
-	<DllImport("user32.dll", EntryPoint:="SetWindowLongW", CharSet:=CharSet.Auto)> Public Shared Function SetWindowLongW(ByVal hWnd As IntPtr, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
-	End Function
 	''' <summary>
 	''' On window creation (WM_CREATE), the caption bit is cleared from the window style (GWL_STYLE)
 	''' so the form shows without a title bar. The message is still passed on to the base handler

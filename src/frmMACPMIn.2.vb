@@ -16,8 +16,6 @@ Partial Class frmMACPMIn
 #Region "最大化・最小化アイコン表示対応"
     '最大化・最小化アイコン表示対応(DesignModeプロパティを使用するより原因が明確な対応方法に変えました)
 
-    Declare Auto Function GetWindowLongW Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal nIndex As Integer) As Integer
-    Declare Auto Function SetWindowLongW Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
 
     Const WS_CAPTION As Integer = &HC00000
     Const GWL_STYLE As Integer = (-16)

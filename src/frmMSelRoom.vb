@@ -79,8 +79,6 @@ Partial Friend Class frmMSelRoom
 
 #End Region
 #Region "Win32APIの宣言"
-    Declare Auto Function GetWindowLongW Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal nIndex As Integer) As Integer
-    Declare Auto Function SetWindowLongW Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
 #End Region
 
     Private IsInitializing As Boolean
