@@ -71,6 +71,19 @@ Class DebugTrace
     End Sub
 
     ''' <summary>
+    ''' ユーザー用　経過時間付きメッセージ登録処理
+    ''' </summary>
+    ''' <param name="mode">区分（未使用）</param>
+    ''' <param name="msg">メッセージ</param>
+    ''' <remarks>
+    ''' 午前0時からの経過秒数を付けてトレースする
+    ''' </remarks>
+    Sub ZZTimerMsg(ByRef mode As Integer, ByRef msg As String)
+        PVTmoduleName(PVTstackPoint) = Trim$(msg) & " " & Format(Timer, "0.000")
+        ShiftPoint()
+    End Sub
+
+    ''' <summary>
     ''' スタックトレース最終出力処理
     ''' </summary>
     ''' <remarks>

@@ -48,6 +48,13 @@ ErrorHandler:
 		GBLDebugTrace.TraceBack()
 	End Sub
 
+	'機能：ポイントをトゥイップに換算する（1 ポイント = 20 トゥイップ）
+	'引数：points ポイント
+	'戻値：トゥイップ
+	Private Function PointsToTwips(ByVal points As Single) As Single
+		PointsToTwips = points * 20
+	End Function
+
 
 	Public Sub GetArg(ByRef qe As Integer, ByRef aLastCond As Boolean)
 		' lblQE holds the result of the last txtPS_Leave and is the only store of the output.

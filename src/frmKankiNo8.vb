@@ -635,6 +635,35 @@ EXE_ERR:
 
     End Sub
 
+    '-------------------------------------------------------------------
+    '   PROC            DeleteKiki
+    '   機能            選択行の冷凍機を削除して再計算・再表示する
+    '   返り値          なし
+    '   引数            sheet : 冷凍機の表
+    '-------------------------------------------------------------------
+    Private Sub DeleteKiki(ByRef sheet As FarPoint.Win.Spread.SheetView)
+        On Error GoTo ErrorHandler
+        Dim ANS As Short
+        Dim PT As Short
+
+        Me.Enabled = False
+        PT = sheet.ActiveRowIndex + 1
+        ' 合計行は削除しない
+        If PT <= KIKIMAX Then
+            ANS = MsgBox("No." & PT & " の冷凍機を削除します。よろしいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "換気量計算［冷凍機室］")
+            If ANS = MsgBoxResult.Ok Then
+                Call KIKIDEL(PT, wkKEISANREC, KIKISU, KIKIMAX)
+                Call Calc()
+                Call Disp()
+            End If
+        End If
+        Me.Enabled = True
+        Exit Sub
+ErrorHandler:
+        AppMain.GBLDebugTrace.TraceBack()
+        Me.Enabled = True
+    End Sub
+
     ''' <summary>
     ''' 単一行表示する
     ''' </summary>
