@@ -87,15 +87,15 @@ Friend Class COReportClass
     ''*                                                                            *
     ''*  令和元年12月5日対応                                                       *
     ''*******************************************************************************
-    Public Function RALDAVAN_CoSetPrinterDriver(ByVal lngOrientation As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoSetPrinterDriver(ByVal lngOrientation As Integer, ByRef wrk As Integer) As Integer
         ' Sets only the orientation on the stored printer info that COINIT hands to new jobs. Any
         ' value other than ConPortrait means landscape. Nothing changes when CnDraw or the printer
         ' info is missing.
         Dim chkCoSetPrinterDriver As Short
-        Const FunctionName As String = "RALDAVAN_CoSetPrinterDriver"
+        Const FunctionName As String = "ISEC_CoSetPrinterDriver"
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoSetPrinterDriver")
-        RALDAVAN_CoSetPrinterDriver = False
+        GBLDebugTrace.ZZEnt("ISEC_CoSetPrinterDriver")
+        ISEC_CoSetPrinterDriver = False
 
         If PVTCnDraw IsNot Nothing Then
             If PVTPrinterInfo IsNot Nothing Then
@@ -111,7 +111,7 @@ Friend Class COReportClass
         Dim Printer As String = ""
 
         If chkCoSetPrinterDriver = 0 Then
-            RALDAVAN_CoSetPrinterDriver = False
+            ISEC_CoSetPrinterDriver = False
         ElseIf chkCoSetPrinterDriver = -1 Then
             Printer = "CoInit関数コール済み"
         ElseIf chkCoSetPrinterDriver = -4 Then
@@ -119,11 +119,11 @@ Friend Class COReportClass
         End If
 
         If chkCoSetPrinterDriver >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoSetPrinterDriver")
+            GBLDebugTrace.ZZExit("ISEC_CoSetPrinterDriver")
             Return 0
         End If
 
-        RALDAVAN_CoSetPrinterDriver = 8
+        ISEC_CoSetPrinterDriver = 8
 
         Err.Number = 1022       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -155,7 +155,7 @@ Friend Class COReportClass
             PVTFrame = True
             PVTCnDraw.ManagedMode = True
             ' This needs PVTCnDraw, so it must stay after the instance is created.
-            Call RALDAVAN_InitActivePrinterInfo()
+            Call ISEC_InitActivePrinterInfo()
         End If
         Exit Sub
 
@@ -188,7 +188,7 @@ ErrorHandler:
     ''*             : C/Oファイルにハンドル情報を付与します。                      *
     ''*   注      意: hasp対応でハンドル不要                                        *
     ''*******************************************************************************
-    Public Function RALDAVAN_COINIT(hwnd As Integer,
+    Public Function ISEC_COINIT(hwnd As Integer,
                                 ByVal hdc As Integer,
                                 ByVal outdev As Integer,
                                 ByVal scl As Integer,
@@ -209,9 +209,9 @@ ErrorHandler:
         Dim ErrDispMsg As String
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_COINIT")
+        GBLDebugTrace.ZZEnt("ISEC_COINIT")
 
-        RALDAVAN_COINIT = 0
+        ISEC_COINIT = 0
 
         ' All five output cases repeat the same steps after creating their job. A change to one
         ' case must be made in all of them, here and in COINITNAME.
@@ -389,13 +389,13 @@ ErrorHandler:
 
         '正常終了ならば帰る
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_COINIT")
+            GBLDebugTrace.ZZExit("ISEC_COINIT")
             Return 0
         End If
 
         ' Err.Raise below throws, so callers see the raised error and never this 8 as a return
         ' value. The same holds in every method that sets 8 before raising.
-        RALDAVAN_COINIT = 8
+        ISEC_COINIT = 8
 
         Err.Number = 1001       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -427,7 +427,7 @@ ErrorHandler:
     ''*             : C/Oファイルにハンドル情報を付与します。                      *
     ''*   注      意: hasp対応でハンドル不要                                        *
     ''*******************************************************************************
-    Public Function RALDAVAN_COINITNAME(ByVal hwnd As Integer,
+    Public Function ISEC_COINITNAME(ByVal hwnd As Integer,
                                     ByVal hdc As Integer,
                                     ByVal outdev As Integer,
                                     ByVal scl As Integer,
@@ -446,9 +446,9 @@ ErrorHandler:
         Dim ErrDispMsg As String
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_COINITNAME")
+        GBLDebugTrace.ZZEnt("ISEC_COINITNAME")
 
-        RALDAVAN_COINITNAME = 0
+        ISEC_COINITNAME = 0
 
         Select Case outdev
             Case 2  '画面
@@ -610,11 +610,11 @@ ErrorHandler:
 
         '正常終了ならば帰る
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_COINITNAME")
+            GBLDebugTrace.ZZExit("ISEC_COINITNAME")
             Return 0
         End If
 
-        RALDAVAN_COINITNAME = 8
+        ISEC_COINITNAME = 8
 
         Err.Number = 1001       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -631,16 +631,16 @@ ErrorHandler:
     ''*   機能説明  : 処理を実行します。                                             *
     ''*   注      意:                                                              *
     ''*******************************************************************************
-    Public Function RALDAVAN_COSetLong(ByVal kubun As Integer, ByVal param As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_COSetLong(ByVal kubun As Integer, ByVal param As Integer, Optional ByRef wrk As Integer = 0) As Integer
         ' kubun selects the setting. Kinds 3 (transparent) and 4 (frame) accept only 0 or 1 for
         ' param; any other param is -3. Kinds 8 and 9 move the form offset. Kinds 1, 2, 5, 7, 10,
         ' 11 and 12 are accepted and change nothing. Other kinds are -2. An open form is required,
         ' and all failures raise 1009.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_COSetLong")
+        GBLDebugTrace.ZZEnt("ISEC_COSetLong")
 
-        RALDAVAN_COSetLong = 0
+        ISEC_COSetLong = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -727,11 +727,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_COSetLong")
+            GBLDebugTrace.ZZExit("ISEC_COSetLong")
             Return 0
         End If
 
-        RALDAVAN_COSetLong = 8
+        ISEC_COSetLong = 8
 
         Err.Number = 1009       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -750,16 +750,16 @@ ErrorHandler:
     ''*             : データフィールドへの印字処理です。                           *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintDataField(ByVal datafield As String, ByVal tx As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintDataField(ByVal datafield As String, ByVal tx As String, Optional ByRef wrk As Integer = 0) As Integer
         ' Sets the text of a named data field on the open form. A CnException while looking up the
         ' name gives -3, and the message carries the name. A CnException while assigning the text
         ' gives -4. Both raise 1033. An object found under that name that is not a CnDataField
         ' makes CType throw, which is not caught.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintDataField")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintDataField")
 
-        RALDAVAN_CoPrintDataField = 0
+        ISEC_CoPrintDataField = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -794,11 +794,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintDataField")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintDataField")
             Return 0
         End If
 
-        RALDAVAN_CoPrintDataField = 8
+        ISEC_CoPrintDataField = 8
 
         Err.Number = 1033
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -817,13 +817,13 @@ ErrorHandler:
     ''*             : データフィールドへの印字処理です。                           *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintTextField(ByVal textfield As String, ByVal tx As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintTextField(ByVal textfield As String, ByVal tx As String, Optional ByRef wrk As Integer = 0) As Integer
         ' Same as CoPrintDataField for a CnTextField. It raises the same error number, 1033.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintTextField")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintTextField")
 
-        RALDAVAN_CoPrintTextField = 0
+        ISEC_CoPrintTextField = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -858,11 +858,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintDataField")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintDataField")
             Return 0
         End If
 
-        RALDAVAN_CoPrintTextField = 8
+        ISEC_CoPrintTextField = 8
 
         Err.Number = 1033
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -879,13 +879,13 @@ ErrorHandler:
     ''*             : 設定処理の前に最低１回必要です。                             *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoAllocListBuffer(ByVal fieldname As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoAllocListBuffer(ByVal fieldname As String, ByRef wrk As Integer) As Integer
         ' Selects the list field that CoSetListData writes into. It must run before the first
         ' CoSetListData and again after each CoPrintListBuffer. An unknown name raises 1037.
         Dim rtn As Short
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoAllocListBuffer")
+        GBLDebugTrace.ZZEnt("ISEC_CoAllocListBuffer")
 
-        RALDAVAN_CoAllocListBuffer = 0
+        ISEC_CoAllocListBuffer = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -917,11 +917,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoAllocListBuffer")
+            GBLDebugTrace.ZZExit("ISEC_CoAllocListBuffer")
             Return 0
         End If
 
-        RALDAVAN_CoAllocListBuffer = 8
+        ISEC_CoAllocListBuffer = 8
 
         Err.Number = 1037
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -943,14 +943,14 @@ ErrorHandler:
     ''*             : ブロック単位にＣ／Ｏレポートにデータの設定を行います。       *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoSetListData(ByVal ix As Short, ByVal iy As Short, ByVal ilen As Short, ByVal txt As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoSetListData(ByVal ix As Short, ByVal iy As Short, ByVal ilen As Short, ByVal txt As String, ByRef wrk As Integer) As Integer
         ' Writes one cell of the list field selected by CoAllocListBuffer. -2 means no list field
         ' is selected. -3 means an index out of range or a failed write. Both raise 1038.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoSetListData")
+        GBLDebugTrace.ZZEnt("ISEC_CoSetListData")
 
-        RALDAVAN_CoSetListData = 0
+        ISEC_CoSetListData = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -998,7 +998,7 @@ ErrorHandler:
             Return 0
         End If
 
-        RALDAVAN_CoSetListData = 8
+        ISEC_CoSetListData = 8
 
         Err.Number = 1038
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1015,14 +1015,14 @@ ErrorHandler:
     ''*             : リスト印字処理を行います。                                   *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintListBuffer(ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintListBuffer(ByRef wrk As Integer) As Integer
         ' Only releases the selected list field; the cell texts were already written by
         ' CoSetListData. Without a prior CoAllocListBuffer it raises 1039.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintListBuffer")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintListBuffer")
 
-        RALDAVAN_CoPrintListBuffer = 0
+        ISEC_CoPrintListBuffer = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1054,11 +1054,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintListBuffer")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintListBuffer")
             Return 0
         End If
 
-        RALDAVAN_CoPrintListBuffer = 8
+        ISEC_CoPrintListBuffer = 8
 
         Err.Number = 1039
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1079,14 +1079,14 @@ ErrorHandler:
     ''*             : 場合は、結果コードを返します。                               *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_COPrintForm(ByVal fname As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_COPrintForm(ByVal fname As String, Optional ByRef wrk As Integer = 0) As Integer
         ' Prepares the next page on the form that is already open; no form is reopened. With no
         ' open form it returns -2, which raises 1004.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_COPrintForm")
+        GBLDebugTrace.ZZEnt("ISEC_COPrintForm")
 
-        RALDAVAN_COPrintForm = 0
+        ISEC_COPrintForm = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1122,11 +1122,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_COPrintForm")
+            GBLDebugTrace.ZZExit("ISEC_COPrintForm")
             Return 0
         End If
 
-        RALDAVAN_COPrintForm = 8
+        ISEC_COPrintForm = 8
 
         Err.Number = 1004
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1149,15 +1149,15 @@ ErrorHandler:
     ''*                                                                           *
     ''*令和　１　　　５月２３日　プリンタ制御エラー　追加                       *
     ''******************************************************************************
-    Public Function RALDAVAN_COChangeForm(ByVal fname As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_COChangeForm(ByVal fname As String, ByRef wrk As Integer) As Integer
         ' Replaces the open form with fname inside the same job, for example to switch between the
         ' two sides of a duplex sheet. It also works when no form is open yet. A failed open gives
         ' -5, which raises 1005.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_COChangeForm")
+        GBLDebugTrace.ZZEnt("ISEC_COChangeForm")
 
-        RALDAVAN_COChangeForm = 0
+        ISEC_COChangeForm = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1196,11 +1196,11 @@ ErrorHandler:
 
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_COChangeForm")
+            GBLDebugTrace.ZZExit("ISEC_COChangeForm")
             Return 0
         End If
 
-        RALDAVAN_COChangeForm = 8
+        ISEC_COChangeForm = 8
 
         Err.Number = 1005       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1216,14 +1216,14 @@ ErrorHandler:
     ''*   注      意: このＤＬＬでは使用しない。                                   *
     ''*令和　１　　　５月２３日　プリンタ制御エラー　追加                       *
     ''******************************************************************************
-    Public Function RALDAVAN_CoOverlappedPrintOut(ByVal PageBreak As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoOverlappedPrintOut(ByVal PageBreak As Integer, ByRef wrk As Integer) As Integer
         ' PageBreak is passed as a Boolean: 0 is False and any other value is True. Any
         ' CnException becomes -7 and raises 1005, the same number COChangeForm uses.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoOverlappedPrintOut")
+        GBLDebugTrace.ZZEnt("ISEC_CoOverlappedPrintOut")
 
-        RALDAVAN_CoOverlappedPrintOut = 0
+        ISEC_CoOverlappedPrintOut = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1257,11 +1257,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoOverlappedPrintOut")
+            GBLDebugTrace.ZZExit("ISEC_CoOverlappedPrintOut")
             Return 0
         End If
 
-        RALDAVAN_CoOverlappedPrintOut = 8
+        ISEC_CoOverlappedPrintOut = 8
 
         Err.Number = 1005       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1276,15 +1276,15 @@ ErrorHandler:
     ''*                                                                            *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoAbort(ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoAbort(ByRef wrk As Integer) As Integer
 
         ' With this handler active, any runtime error in the method jumps to ErrorHandler. That
         ' includes the Err.Raise after the result check, so every failure leaves the method as
         ' error 1001.
         On Error GoTo ErrorHandler
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoAbort")
+        GBLDebugTrace.ZZEnt("ISEC_CoAbort")
 
-        RALDAVAN_CoAbort = 0
+        ISEC_CoAbort = 0
 
         Dim ErrDispMsg As String
         Dim rtn As Short
@@ -1327,11 +1327,11 @@ chk:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoAbort")
+            GBLDebugTrace.ZZExit("ISEC_CoAbort")
             Return 0
         End If
 
-        RALDAVAN_CoAbort = 8
+        ISEC_CoAbort = 8
 
         Err.Number = 1001       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1342,7 +1342,7 @@ chk:
 ' This is reached for errors from CloseForm or AbortJob and for the raise above. It raises 1001
 ' again, this time out to the caller.
 ErrorHandler:
-        RALDAVAN_CoAbort = 8
+        ISEC_CoAbort = 8
 
         Err.Number = 1001       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1357,13 +1357,13 @@ ErrorHandler:
     ''*   注      意:スプール処理を行わせます。（印刷を開始させます）             *
     ''*                                                                             *
     ''*******************************************************************************
-    Public Function RALDAVAN_COTerm(ByRef wrk As Integer) As Integer
+    Public Function ISEC_COTerm(Optional ByRef wrk As Integer = 0) As Integer
         ' Closes the form and ends the job. Without a CnDraw or a job it raises 1007.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_COTerm")
+        GBLDebugTrace.ZZEnt("ISEC_COTerm")
 
-        RALDAVAN_COTerm = 0
+        ISEC_COTerm = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1403,11 +1403,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_COTerm")
+            GBLDebugTrace.ZZExit("ISEC_COTerm")
             Return 0
         End If
 
-        RALDAVAN_COTerm = 8
+        ISEC_COTerm = 8
 
         Err.Number = 1007       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1429,12 +1429,12 @@ ErrorHandler:
     ''*             : です。                                                       *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoSetLine(ByVal ltype As Integer, ByVal lwidth As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoSetLine(ByVal ltype As Integer, ByVal lwidth As Integer, Optional ByRef wrk As Integer = 0) As Integer
         ' Stores the line style and width used by later lines and shapes. It needs a job but not
         ' an open form. Errors raise 1011.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoSetLine")
+        GBLDebugTrace.ZZEnt("ISEC_CoSetLine")
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1465,7 +1465,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoSetLine = 0
+            ISEC_CoSetLine = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then        ' 線形状指定エラー
@@ -1475,12 +1475,12 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            RALDAVAN_CoSetLine = 0
-            GBLDebugTrace.ZZExit("RALDAVAN_CoSetLine")
+            ISEC_CoSetLine = 0
+            GBLDebugTrace.ZZExit("ISEC_CoSetLine")
             Return 0
         End If
 
-        RALDAVAN_CoSetLine = 8
+        ISEC_CoSetLine = 8
 
         Err.Number = 1011
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1505,14 +1505,14 @@ ErrorHandler:
     ''*                                                                            *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintLineWithArrowExtent(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintLineWithArrowExtent(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByRef wrk As Integer) As Integer
         ' Draws a line like CoPrintLine with the current style, width and transparency, and adds
         ' the end-arrow settings below. Errors raise 1020, the same number as CoPrintLine.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintLine")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintLine")
 
-        RALDAVAN_CoPrintLineWithArrowExtent = 0
+        ISEC_CoPrintLineWithArrowExtent = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1543,7 +1543,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintLineWithArrowExtent = 0
+            ISEC_CoPrintLineWithArrowExtent = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -3 Then
@@ -1551,11 +1551,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintLine")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintLine")
             Return 0
         End If
 
-        RALDAVAN_CoPrintLineWithArrowExtent = 8
+        ISEC_CoPrintLineWithArrowExtent = 8
 
         Err.Number = 1020
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1581,13 +1581,13 @@ ErrorHandler:
     ''*             : デフォルトの状態は四角の塗り潰し機能は抑止されています。     *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoSetPattern(ByVal fpattern As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoSetPattern(ByVal fpattern As Integer, Optional ByRef wrk As Integer = 0) As Integer
         ' Stores the fill used by later boxes, circles, arcs and polygons. 0 is solid and 1
         ' transparent, the reverse of the enum's own order. 11 gives ConLightDiagonalCross, and 12
         ' and 13 give the narrow lines. Values outside 0 to 13 raise 1014.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoSetPattern")
+        GBLDebugTrace.ZZEnt("ISEC_CoSetPattern")
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1633,7 +1633,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoSetPattern = 0
+            ISEC_CoSetPattern = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -3 Then        ' 設定エラー
@@ -1641,12 +1641,12 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            RALDAVAN_CoSetPattern = 0
-            GBLDebugTrace.ZZExit("RALDAVAN_CoSetPattern")
+            ISEC_CoSetPattern = 0
+            GBLDebugTrace.ZZExit("ISEC_CoSetPattern")
             Return 0
         End If
 
-        RALDAVAN_CoSetPattern = 8
+        ISEC_CoSetPattern = 8
 
         Err.Number = 1014
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1679,14 +1679,14 @@ ErrorHandler:
     ''*   注      意:   文字幅　立体プロポーショナル表示                             * 
     ''*                文字高　１　５　６　９　　立体プロポーショナル表示        * 
     ''******************************************************************************
-    Public Function RALDAVAN_CoSetFont(ByVal fw As Integer, ByVal fh As Integer, ByVal mincho As Integer, ByVal italic As Integer, ByVal bold As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoSetFont(ByVal fw As Integer, ByVal fh As Integer, ByVal mincho As Integer, ByVal italic As Integer, ByVal bold As Integer, ByRef wrk As Integer) As Integer
         ' Changes the shared font template for later text calls; nothing already drawn changes.
         ' mincho 1 selects MS Mincho and 2 selects MS Gothic for both half- and full-width text.
         ' italic and bold are on only when exactly 1. A job is required but not a form. Errors
         ' raise 1015.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoSetFont")
+        GBLDebugTrace.ZZEnt("ISEC_CoSetFont")
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1740,7 +1740,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoSetFont = 0
+            ISEC_CoSetFont = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then        ' パラメータエラー
@@ -1750,12 +1750,12 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            RALDAVAN_CoSetFont = 0
-            GBLDebugTrace.ZZExit("RALDAVAN_CoSetFont")
+            ISEC_CoSetFont = 0
+            GBLDebugTrace.ZZExit("ISEC_CoSetFont")
             Return 0
         End If
 
-        RALDAVAN_CoSetFont = 8
+        ISEC_CoSetFont = 8
 
         Err.Number = 1015
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1785,13 +1785,13 @@ ErrorHandler:
     ''*             :                                                             　*
     ''*   注      意:                                                             　*
     ''******************************************************************************
-    Public Function RALDAVAN_CoCreateFont(ByVal fw As Integer, ByVal fh As Integer, ByVal fangle As Integer, ByVal bold As Integer, ByVal italic As Integer, ByVal charset As Integer, ByVal pitch As Integer, ByVal family As Integer, ByVal fname As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoCreateFont(ByVal fw As Integer, ByVal fh As Integer, ByVal fangle As Integer, ByVal bold As Integer, ByVal italic As Integer, ByVal charset As Integer, ByVal pitch As Integer, ByVal family As Integer, ByVal fname As String, ByRef wrk As Integer) As Integer
         ' Like CoSetFont, but fname is used directly as both the half- and full-width font name,
         ' and an angle is stored. Errors raise 1016.
         Dim rtn As Short
         Dim angle As Integer
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoCreateFont")
+        GBLDebugTrace.ZZEnt("ISEC_CoCreateFont")
 
         ' One negative turn is folded into 0 to 359, so -90 becomes 270.
         angle = fangle
@@ -1799,7 +1799,7 @@ ErrorHandler:
 
         If angle < 0 Then angle += 360
 
-        RALDAVAN_CoCreateFont = 0
+        ISEC_CoCreateFont = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1852,7 +1852,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoCreateFont = 0
+            ISEC_CoCreateFont = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then        ' パラメータエラー
@@ -1862,11 +1862,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoCreateFont")
+            GBLDebugTrace.ZZExit("ISEC_CoCreateFont")
             Return 0
         End If
 
-        RALDAVAN_CoCreateFont = 8
+        ISEC_CoCreateFont = 8
 
         Err.Number = 1016
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1889,14 +1889,14 @@ ErrorHandler:
     ''*   注      意: フィールドID廃止に伴う、フィールド区分パラメータ、           *
     ''*             :                          フィールド名パラメータ追加　ar#5id *
     ''******************************************************************************
-    Public Function RALDAVAN_CoGetFieldInfo(ByVal findex As Integer, ByVal fieldname As String, ByRef info() As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoGetFieldInfo(ByVal findex As Integer, ByVal fieldname As String, ByRef info() As Integer, ByRef wrk As Integer) As Integer
         ' info receives start X, start Y, end X and end Y of the named object on the open form, so
         ' it needs at least four elements. The end is start plus size: StartX 100 with Width 50
         ' gives 150. Returns 0 on success. A failed lookup raises 1017.
         Dim rtn As Short
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoGetFieldInfo")
+        GBLDebugTrace.ZZEnt("ISEC_CoGetFieldInfo")
 
-        RALDAVAN_CoGetFieldInfo = False
+        ISEC_CoGetFieldInfo = False
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1923,7 +1923,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoGetFieldInfo = False
+            ISEC_CoGetFieldInfo = False
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then        ' フィールド区分エラー
@@ -1933,11 +1933,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoGetFieldInfo")
+            GBLDebugTrace.ZZExit("ISEC_CoGetFieldInfo")
             Return 0
         End If
 
-        RALDAVAN_CoGetFieldInfo = 8
+        ISEC_CoGetFieldInfo = 8
 
         Err.Number = 1017
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -1961,12 +1961,12 @@ ErrorHandler:
     ''*   注      意: フィールドID廃止に伴う、フィールド区分パラメータ、           *
     ''*             :                          フィールド名パラメータ追加　ar#5id *
     ''******************************************************************************
-    Public Function RALDAVAN_CoGetFieldPtr(ByVal findex As Integer, ByVal fieldname As String, ByRef sx As Integer, ByRef sy As Integer, ByRef ex As Integer, ByRef ey As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoGetFieldPtr(ByVal findex As Integer, ByVal fieldname As String, ByRef sx As Integer, ByRef sy As Integer, ByRef ex As Integer, ByRef ey As Integer, ByRef wrk As Integer) As Integer
         ' Gives the same four values as CoGetFieldInfo through ByRef arguments. Errors raise 1018.
         Dim rtn As Short
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoGetFieldPtr")
+        GBLDebugTrace.ZZEnt("ISEC_CoGetFieldPtr")
 
-        RALDAVAN_CoGetFieldPtr = 0
+        ISEC_CoGetFieldPtr = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -1994,7 +1994,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoGetFieldPtr = 0
+            ISEC_CoGetFieldPtr = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then        ' フィールド区分エラー
@@ -2004,11 +2004,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoGetFieldPtr")
+            GBLDebugTrace.ZZExit("ISEC_CoGetFieldPtr")
             Return 0
         End If
 
-        RALDAVAN_CoGetFieldPtr = 8
+        ISEC_CoGetFieldPtr = 8
 
         Err.Number = 1018
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2031,15 +2031,15 @@ ErrorHandler:
     ''*             : 向かって開始場所から文字列の印字を行います。                *
     ''*   注      意:                                                            　*
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintText(ByVal sx As Integer, ByVal sy As Integer, ByVal Length As Integer, ByVal land As Integer, ByVal place As Integer, ByVal text As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintText(ByVal sx As Integer, ByVal sy As Integer, ByVal Length As Integer, ByVal land As Integer, ByVal place As Integer, ByVal text As String, Optional ByRef wrk As Integer = 0) As Integer
         ' Draws one line of text from (sx, sy), Length wide, using the font template. land 1 to 4
         ' sets the direction and place 1 to 4 the alignment; other values keep CnText's defaults.
         ' Any CnException raises 1019 as a parameter error.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintText")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintText")
 
-        RALDAVAN_CoPrintText = 0
+        ISEC_CoPrintText = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2103,7 +2103,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintText = 0
+            ISEC_CoPrintText = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then        ' パラメータエラー
@@ -2111,11 +2111,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintText")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintText")
             Return 0
         End If
 
-        RALDAVAN_CoPrintText = 8
+        ISEC_CoPrintText = 8
 
         Err.Number = 1019
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2139,14 +2139,14 @@ ErrorHandler:
     ''*             : 向かって開始場所から文字列の印字を行います。                *
     ''*   注      意:                                                            　*
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintTextBox(ByVal sx As Integer, ByVal sy As Integer, ByVal Length As Integer, ByVal Height As Integer, ByVal land As Integer, ByVal place As Integer, ByVal placeV As Integer, ByVal text As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintTextBox(ByVal sx As Integer, ByVal sy As Integer, ByVal Length As Integer, ByVal Height As Integer, ByVal land As Integer, ByVal place As Integer, ByVal placeV As Integer, ByVal text As String, ByRef wrk As Integer) As Integer
         ' Like CoPrintText, but the text wraps inside an explicit Length by Height box. placeV 1
         ' is top, 2 centre and 3 bottom; other values keep the default. Errors raise 1019.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintTextBox")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintTextBox")
 
-        RALDAVAN_CoPrintTextBox = 0
+        ISEC_CoPrintTextBox = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2212,7 +2212,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintTextBox = 0
+            ISEC_CoPrintTextBox = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then        ' パラメータエラー
@@ -2220,11 +2220,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintText")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintText")
             Return 0
         End If
 
-        RALDAVAN_CoPrintTextBox = 8
+        ISEC_CoPrintTextBox = 8
 
         Err.Number = 1019
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2246,14 +2246,14 @@ ErrorHandler:
     ''*             : 向かって開始場所から文字列の印字を行います。                *
     ''*   注      意: テキスト枠幅に収まるよう縮小します。                           *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintText(ByVal sx As Integer, ByVal sy As Integer, ByVal Length As Integer, ByVal land As Integer, ByVal place As Integer, ByVal text As String, shrinkToFit As Boolean, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintText(ByVal sx As Integer, ByVal sy As Integer, ByVal Length As Integer, ByVal land As Integer, ByVal place As Integer, ByVal text As String, shrinkToFit As Boolean, ByRef wrk As Integer) As Integer
         ' Identical to the first CoPrintText except for ShrinkToFit, so any change to one must be
         ' made in both.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintText")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintText")
 
-        RALDAVAN_CoPrintText = 0
+        ISEC_CoPrintText = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2314,7 +2314,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintText = 0
+            ISEC_CoPrintText = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then        ' パラメータエラー
@@ -2322,11 +2322,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintText")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintText")
             Return 0
         End If
 
-        RALDAVAN_CoPrintText = 8
+        ISEC_CoPrintText = 8
 
         Err.Number = 1019
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2350,14 +2350,14 @@ ErrorHandler:
     ''*                                                                          　*
     ''*   注      意:                                                             　*
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintLine(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintLine(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, Optional ByRef wrk As Integer = 0) As Integer
         ' Draws from (fx, fy) to (tx, ty) with the stored style, width and transparency. Fill
         ' pattern and frame do not apply. Errors raise 1020.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintLine")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintLine")
 
-        RALDAVAN_CoPrintLine = 0
+        ISEC_CoPrintLine = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2384,7 +2384,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintLine = 0
+            ISEC_CoPrintLine = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -3 Then
@@ -2392,11 +2392,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintLine")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintLine")
             Return 0
         End If
 
-        RALDAVAN_CoPrintLine = 8
+        ISEC_CoPrintLine = 8
 
         Err.Number = 1020
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2423,14 +2423,14 @@ ErrorHandler:
     ''*             : 印刷指示属性（直線の太さ、色、塗りつぶしパターン）に従い      *
     ''*             : （印刷機能中なし）四角を描画します。                         *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintBox(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByVal round As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintBox(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByVal round As Integer, ByRef wrk As Integer) As Integer
         ' round is passed to CnBox unchanged as the corner size. The box uses every stored
         ' attribute: pattern, style, width, transparency and frame. Errors raise 1021.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintBox")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintBox")
 
-        RALDAVAN_CoPrintBox = 0
+        ISEC_CoPrintBox = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2462,7 +2462,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintBox = 0
+            ISEC_CoPrintBox = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -3 Then
@@ -2470,11 +2470,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintBox")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintBox")
             Return 0
         End If
 
-        RALDAVAN_CoPrintBox = 8
+        ISEC_CoPrintBox = 8
 
         Err.Number = 1021
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2498,14 +2498,14 @@ ErrorHandler:
     ''*             : トウＹ座標が対角となる長方形を作成し長方形内部にフィットす  *
     ''*             : る楕円を描画します。                                         *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintCircle(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintCircle(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByRef wrk As Integer) As Integer
         ' Draws the ellipse that fits the box (fx,fy)-(tx,ty) with every stored attribute. Errors
         ' raise 1022, the same number as the printer methods.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintCircle")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintCircle")
 
-        RALDAVAN_CoPrintCircle = 0
+        ISEC_CoPrintCircle = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2537,7 +2537,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintCircle = 0
+            ISEC_CoPrintCircle = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -3 Then
@@ -2545,11 +2545,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintCircle")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintCircle")
             Return 0
         End If
 
-        RALDAVAN_CoPrintCircle = 8
+        ISEC_CoPrintCircle = 8
 
         Err.Number = 1022
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2578,14 +2578,14 @@ ErrorHandler:
     ''*             : 標を含む長方形の内側に楕円を作図します。作図された楕円周上の*
     ''*             : 円弧が作図されます。                                         *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintArc(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByVal sx As Integer, ByVal sy As Integer, ByVal ex As Integer, ByVal ey As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintArc(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByVal sx As Integer, ByVal sy As Integer, ByVal ex As Integer, ByVal ey As Integer, ByRef wrk As Integer) As Integer
         ' Fits an ellipse to the box (fx,fy)-(tx,ty). (sx,sy) and (ex,ey) only give the directions
         ' of the arc's start and end from the centre. Errors raise 1023.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintArc")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintArc")
 
-        RALDAVAN_CoPrintArc = 0
+        ISEC_CoPrintArc = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2671,7 +2671,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintArc = 0
+            ISEC_CoPrintArc = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -3 Then
@@ -2679,11 +2679,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintArc")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintArc")
             Return 0
         End If
 
-        RALDAVAN_CoPrintArc = 8
+        ISEC_CoPrintArc = 8
 
         Err.Number = 1023
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2708,14 +2708,14 @@ ErrorHandler:
     ''*             : 作成される、2つの座標を直線で結びその間の領域を塗りつぶし *
     ''*             : 図形を描画します。                                         * 
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintChord(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByVal sx As Integer, ByVal sy As Integer, ByVal ex As Integer, ByVal ey As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintChord(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByVal sx As Integer, ByVal sy As Integer, ByVal ex As Integer, ByVal ey As Integer, ByRef wrk As Integer) As Integer
         ' Uses the same geometry and angle rules as CoPrintArc, drawn as a chord. Errors raise
         ' 1024.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintChord")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintChord")
 
-        RALDAVAN_CoPrintChord = 0
+        ISEC_CoPrintChord = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2783,7 +2783,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintChord = 0
+            ISEC_CoPrintChord = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -3 Then
@@ -2791,11 +2791,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintChord")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintChord")
             Return 0
         End If
 
-        RALDAVAN_CoPrintChord = 8
+        ISEC_CoPrintChord = 8
 
         Err.Number = 1024
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2820,13 +2820,13 @@ ErrorHandler:
     ''*             : 作成される、2つの座標を直線で結びその間の領域を塗りつぶし *
     ''*             : 図形を描画します。                                         * 
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintPie(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByVal sx As Integer, ByVal sy As Integer, ByVal ex As Integer, ByVal ey As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintPie(ByVal fx As Integer, ByVal fy As Integer, ByVal tx As Integer, ByVal ty As Integer, ByVal sx As Integer, ByVal sy As Integer, ByVal ex As Integer, ByVal ey As Integer, ByRef wrk As Integer) As Integer
         ' Uses the same geometry and angle rules as CoPrintArc, drawn as a pie. Errors raise 1025.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintPie")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintPie")
 
-        RALDAVAN_CoPrintPie = 0
+        ISEC_CoPrintPie = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2892,7 +2892,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintPie = 0
+            ISEC_CoPrintPie = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -3 Then
@@ -2900,11 +2900,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintPie")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintPie")
             Return 0
         End If
 
-        RALDAVAN_CoPrintPie = 8
+        ISEC_CoPrintPie = 8
 
         Err.Number = 1025
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -2924,14 +2924,14 @@ ErrorHandler:
     ''*             : 図形を描画します。                                         * 
     ''*   注意      : 座標列のポインタはカウント値を含む形にします。               *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintPolygon(ByVal pcount As Integer, ByRef XYPTR() As Integer, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintPolygon(ByVal pcount As Integer, ByRef XYPTR() As Integer, ByRef wrk As Integer) As Integer
         ' Draws pcount + 1 points taken from XYPTR, using the stored fill pattern, line style and
         ' line width. Errors raise 1026.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintPolygon")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintPolygon")
 
-        RALDAVAN_CoPrintPolygon = 0
+        ISEC_CoPrintPolygon = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -2971,7 +2971,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintPolygon = 0
+            ISEC_CoPrintPolygon = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then
@@ -2981,11 +2981,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintPolygon")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintPolygon")
             Return 0
         End If
 
-        RALDAVAN_CoPrintPolygon = 8
+        ISEC_CoPrintPolygon = 8
 
         Err.Number = 1026
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3000,14 +3000,14 @@ ErrorHandler:
     ''*               ビットマップ名          ：    LPTSTR : in                   *
     ''*               結果コード              ：    cowork : in                   *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintImage(ByVal imgDpi As Integer, ByVal sx As Integer, ByVal sy As Integer, ByVal fname As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintImage(ByVal imgDpi As Integer, ByVal sx As Integer, ByVal sy As Integer, ByVal fname As String, ByRef wrk As Integer) As Integer
         ' Draws an image file at (sx, sy), sized from its pixel count and imgDpi. Errors raise
         ' 1027.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintImage")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintImage")
 
-        RALDAVAN_CoPrintImage = 0
+        ISEC_CoPrintImage = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -3046,7 +3046,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintImage = 0
+            ISEC_CoPrintImage = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then
@@ -3062,11 +3062,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintImage")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintImage")
             Return 0
         End If
 
-        RALDAVAN_CoPrintImage = 8
+        ISEC_CoPrintImage = 8
 
         Err.Number = 1027
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3080,15 +3080,15 @@ ErrorHandler:
     ''*               ビットマップ名            ：    LPTSTR : in                 *
     ''*               結果コード                ：    cowork : in                 *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintImageField(ByVal datafield As String,
+    Public Function ISEC_CoPrintImageField(ByVal datafield As String,
                                             ByVal fname As String, ByRef wrk As Integer) As Integer
         ' Loads the image file fname into the named image field. A failed lookup gives -3 and a
         ' failed load gives -4. Both raise 1035.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintImageField")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintImageField")
 
-        RALDAVAN_CoPrintImageField = 0
+        ISEC_CoPrintImageField = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -3116,7 +3116,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintImageField = 0
+            ISEC_CoPrintImageField = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then
@@ -3132,11 +3132,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintImageField")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintImageField")
             Return 0
         End If
 
-        RALDAVAN_CoPrintImageField = 8
+        ISEC_CoPrintImageField = 8
 
         Err.Number = 1035
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3158,14 +3158,14 @@ ErrorHandler:
     ''*             1000：実行時の定型フォームテンプレート格納場所指定            *
     ''*             1001：ドキュメントテンプレート格納場所指定                    *
     ''******************************************************************************
-    Public Function RALDAVAN_CoSetString(ByVal kubun As Integer, ByVal param As String, ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoSetString(ByVal kubun As Integer, ByVal param As String, Optional ByRef wrk As Integer = 0) As Integer
         ' Sets CnDraw paths: 102 is the work path, 1000 the form path and 1001 the document path.
         ' A CnException while setting one gives -3. Errors raise 1010.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoSetString")
+        GBLDebugTrace.ZZEnt("ISEC_CoSetString")
 
-        RALDAVAN_CoSetString = 0
+        ISEC_CoSetString = 0
 
         ' These paths live on the CnDraw instance, but an open form is still required. A FormPath
         ' set here therefore only affects forms opened later by COChangeForm.
@@ -3215,7 +3215,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoSetString = 0
+            ISEC_CoSetString = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then
@@ -3225,10 +3225,10 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoSetString")
+            GBLDebugTrace.ZZExit("ISEC_CoSetString")
             Return 0
         End If
-        RALDAVAN_CoSetString = 8
+        ISEC_CoSetString = 8
 
         Err.Number = 1010
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3245,19 +3245,19 @@ ErrorHandler:
     ''*             : False：印刷処理エラー発生せず                                *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoReport_CHKERR() As Boolean
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoReport_CHKERR")
+    Public Function ISEC_CoReport_CHKERR() As Boolean
+        GBLDebugTrace.ZZEnt("ISEC_CoReport_CHKERR")
 
-        RALDAVAN_CoReport_CHKERR = False
+        ISEC_CoReport_CHKERR = False
 
         ' This reads the global Err object, so it only works while Err still holds the error
         ' raised by the failing call. Anything that clears Err in between makes it return False.
         ' Every number raised by this class is 1001 or higher, which satisfies the > 1000 test.
         If Err.Number > 1000 And Err.Source = PVTCONSTERRSOURCE Then
-            RALDAVAN_CoReport_CHKERR = True
+            ISEC_CoReport_CHKERR = True
         End If
 
-        GBLDebugTrace.ZZExit("RALDAVAN_CoReport_CHKERR")
+        GBLDebugTrace.ZZExit("ISEC_CoReport_CHKERR")
     End Function
 
     ''******************************************************************************
@@ -3270,14 +3270,14 @@ ErrorHandler:
     ''*                                                                           *
     ''*令和　１　　　５月２３日　プリンタ制御エラー　追加                       *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintOut(ByRef wrk As Integer) As Integer
+    Public Function ISEC_CoPrintOut(Optional ByRef wrk As Integer = 0) As Integer
         ' Outputs the open form through the current job. Any CnException from PrintOut becomes -7
         ' and raises 1006 with the unspecified-error message.
         Dim rtn As Integer
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintOut")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintOut")
 
-        RALDAVAN_CoPrintOut = 0
+        ISEC_CoPrintOut = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -3300,7 +3300,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintOut = 0
+            ISEC_CoPrintOut = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -5 Then        ' スプール用ディスク容量不足
@@ -3312,11 +3312,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_COPrintOut")
+            GBLDebugTrace.ZZExit("ISEC_COPrintOut")
             Return 0
         End If
 
-        RALDAVAN_CoPrintOut = 8
+        ISEC_CoPrintOut = 8
 
         Err.Number = 1006       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3331,15 +3331,15 @@ ErrorHandler:
     ''*   機能説明  : CoAbort機能を実行後終了します。                             *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_ExceptionTerm(ByRef Cowork As Integer) As Integer
+    Public Function ISEC_ExceptionTerm(Optional ByRef Cowork As Integer = 0) As Integer
         ' Aborts the job only if COINIT succeeded, and is meant for error paths in the caller.
         On Error GoTo ErrorHandler
-        GBLDebugTrace.ZZEnt("RALDAVAN_ExceptionTerm")
+        GBLDebugTrace.ZZEnt("ISEC_ExceptionTerm")
 
-        RALDAVAN_ExceptionTerm = 0
+        ISEC_ExceptionTerm = 0
 
         If PVTCoInitFlag = True Then
-            RALDAVAN_ExceptionTerm = RALDAVAN_CoAbort(Cowork)
+            ISEC_ExceptionTerm = ISEC_CoAbort(Cowork)
             PVTCoInitFlag = False       ' CoInit処理未実行フラグオン
         End If
 
@@ -3347,7 +3347,7 @@ ErrorHandler:
 ' is written either way. An error from CoAbort stops here and is not raised again; the method then
 ' returns 0.
 ErrorHandler:
-        GBLDebugTrace.ZZExit("RALDAVAN_ExceptionTerm")
+        GBLDebugTrace.ZZExit("ISEC_ExceptionTerm")
     End Function
 
     ''******************************************************************************
@@ -3357,14 +3357,14 @@ ErrorHandler:
     ''*   機能説明  : 　                                                           *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoLayerVisible(ByVal layer As String, ByVal mode As Boolean) As Integer
+    Public Function ISEC_CoLayerVisible(ByVal layer As String, ByVal mode As Boolean) As Integer
         ' Sets VisibleAtPrint on the named layer of the open form. No form gives -2, an unknown
         ' layer -4 and a failed set -3. All raise 1040.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoLayerVisible")
+        GBLDebugTrace.ZZEnt("ISEC_CoLayerVisible")
 
-        RALDAVAN_CoLayerVisible = 0
+        ISEC_CoLayerVisible = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -3390,7 +3390,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoLayerVisible = 0
+            ISEC_CoLayerVisible = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then
@@ -3402,11 +3402,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoLayerVisible")
+            GBLDebugTrace.ZZExit("ISEC_CoLayerVisible")
             Return 0
         End If
 
-        RALDAVAN_CoLayerVisible = 8
+        ISEC_CoLayerVisible = 8
 
         Err.Number = 1040       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3422,15 +3422,15 @@ ErrorHandler:
     ''*   機能説明  : 　                                                           *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoLayerShiftPos(ByVal layer As String, ByVal X As Integer, ByVal Y As Integer) As Integer
+    Public Function ISEC_CoLayerShiftPos(ByVal layer As String, ByVal X As Integer, ByVal Y As Integer) As Integer
         ' Sets the layer offset to X and Y; the values replace the current offset rather than
         ' being added to it. No form gives -2, an unknown layer -7 and a failed set -3. All raise
         ' 1041.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoLayerShiftPos")
+        GBLDebugTrace.ZZEnt("ISEC_CoLayerShiftPos")
 
-        RALDAVAN_CoLayerShiftPos = 0
+        ISEC_CoLayerShiftPos = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -3457,7 +3457,7 @@ ErrorHandler:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoLayerShiftPos = 0
+            ISEC_CoLayerShiftPos = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then
@@ -3469,11 +3469,11 @@ ErrorHandler:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoLayerShiftPos")
+            GBLDebugTrace.ZZExit("ISEC_CoLayerShiftPos")
             Return 0
         End If
 
-        RALDAVAN_CoLayerShiftPos = 8
+        ISEC_CoLayerShiftPos = 8
 
         Err.Number = 1041       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3486,17 +3486,17 @@ ErrorHandler:
     ''*             : 通常使うプリンタがPDF等の場合、他のプリンタに切り替えます。  *
     ''*   注      意: プレビュー中にプリンタが変わってしまわないように            *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPreviewReady() As Integer
+    Public Function ISEC_CoPreviewReady() As Integer
         ' If the stored printer is a PDF or Acrobat printer, switches to the first other printer
         ' whose name contains neither PDF, Acrobat nor FAX. The usual printer is saved for
         ' CoPreviewFinish. This must run while no job exists.
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPreviewReady")
+        GBLDebugTrace.ZZEnt("ISEC_CoPreviewReady")
 
-        RALDAVAN_CoPreviewReady = 0
+        ISEC_CoPreviewReady = 0
 
         Dim Printer As String = ""
         Dim errCode As Short
-        errCode = RALDAVAN_CoGetPrinter(Printer)
+        errCode = ISEC_CoGetPrinter(Printer)
 
         Dim ErrDispMsg As String = ""
         If errCode = -3 Then
@@ -3526,7 +3526,7 @@ ErrorHandler:
                         Printer = tmpPrinter
                         ' CoSetPrinter refuses while a job or form exists, so preview preparation
                         ' has to come before COINIT.
-                        errCode = RALDAVAN_CoSetPrinter(Printer)
+                        errCode = ISEC_CoSetPrinter(Printer)
 
                         If errCode = -1 Then
                             ErrDispMsg = "初期化済エラー"
@@ -3548,12 +3548,12 @@ ErrorHandler:
             End If
             ' When no switch is needed, or no other printer is found, nothing changes and 0 is
             ' returned.
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPreviewReady")
+            GBLDebugTrace.ZZExit("ISEC_CoPreviewReady")
             Return 0
         End If
 
 CoPreviewReadyERR:
-        RALDAVAN_CoPreviewReady = 8
+        ISEC_CoPreviewReady = 8
 
         Err.Number = 1050       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3567,20 +3567,20 @@ CoPreviewReadyERR:
     ''*             : 切り替えたプリンタを通常使うプリンタに戻します。             *
     ''*   注      意: プレビュー中にプリンタが変わってしまわないように            *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPreviewFinish() As Integer
+    Public Function ISEC_CoPreviewFinish() As Integer
         ' Restores the printer saved by CoPreviewReady, if there is one. The saved name is always
         ' emptied, so a second call does nothing. Like CoPreviewReady, this must run while no job
         ' exists.
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPreviewFinish")
+        GBLDebugTrace.ZZEnt("ISEC_CoPreviewFinish")
 
-        RALDAVAN_CoPreviewFinish = 0
+        ISEC_CoPreviewFinish = 0
 
         Dim ErrDispMsg As String
 
         'CoPreviewReadyでセーブしておいた通常使うプリンタ名に戻す
         If PVTSavePrinterName <> "" Then
             Dim errCode As Short
-            errCode = RALDAVAN_CoSetPrinter(PVTSavePrinterName)
+            errCode = ISEC_CoSetPrinter(PVTSavePrinterName)
             ErrDispMsg = ""
             If errCode = -1 Then
                 ErrDispMsg = "初期化済エラー"
@@ -3598,11 +3598,11 @@ CoPreviewReadyERR:
         End If
         PVTSavePrinterName = ""
 
-        GBLDebugTrace.ZZExit("RALDAVAN_CoPreviewFinish")
+        GBLDebugTrace.ZZExit("ISEC_CoPreviewFinish")
         Exit Function
 
 CoPreviewFinishERR:
-        RALDAVAN_CoPreviewFinish = 8
+        ISEC_CoPreviewFinish = 8
 
         Err.Number = 1051       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3617,13 +3617,13 @@ CoPreviewFinishERR:
     ''*                                                       令和元年　８月２１日*
     ''*             : 　　　　　　　　                    頒布版リリース　　　　　*
     ''******************************************************************************
-    Public Function RALDAVAN_CoGetPrinter(ByRef printername As String) As Integer
+    Public Function ISEC_CoGetPrinter(ByRef printername As String) As Integer
         ' Returns the name of the stored printer info. With no printer info, printername keeps
         ' whatever the caller passed in. Raises 1022 only when CnDraw is missing or on a
         ' CnException.
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoGetPrinter")
+        GBLDebugTrace.ZZEnt("ISEC_CoGetPrinter")
 
-        RALDAVAN_CoGetPrinter = 0
+        ISEC_CoGetPrinter = 0
 
         Dim rtn As Short
 
@@ -3645,7 +3645,7 @@ CoPreviewFinishERR:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoGetPrinter = 0
+            ISEC_CoGetPrinter = 0
         ElseIf rtn = -3 Then
             ErrDispMsg = "設定エラー"
         ElseIf rtn = -4 Then
@@ -3653,11 +3653,11 @@ CoPreviewFinishERR:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoGetPrinter")
+            GBLDebugTrace.ZZExit("ISEC_CoGetPrinter")
             Return 0
         End If
 
-        RALDAVAN_CoGetPrinter = 8
+        ISEC_CoGetPrinter = 8
 
         Err.Number = 1022
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3671,10 +3671,10 @@ CoPreviewFinishERR:
     ''*                                            　　　　　　　　　　　　　　　　*
     ''*             : 　　　　　　　　                    頒布版リリース　　　　　*
     ''******************************************************************************
-    Public Function RALDAVAN_CoGetPrinterQuality(ByRef printerquality As Single) As Integer
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoGetPrinterQuality")
+    Public Function ISEC_CoGetPrinterQuality(ByRef printerquality As Single) As Integer
+        GBLDebugTrace.ZZEnt("ISEC_CoGetPrinterQuality")
 
-        RALDAVAN_CoGetPrinterQuality = 0
+        ISEC_CoGetPrinterQuality = 0
 
         Dim rtn As Short
 
@@ -3696,7 +3696,7 @@ CoPreviewFinishERR:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoGetPrinterQuality = 0
+            ISEC_CoGetPrinterQuality = 0
         ElseIf rtn = -3 Then
             ErrDispMsg = "設定エラー"
         ElseIf rtn = -4 Then
@@ -3704,11 +3704,11 @@ CoPreviewFinishERR:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoGetPrinterQuality")
+            GBLDebugTrace.ZZExit("ISEC_CoGetPrinterQuality")
             Return 0
         End If
 
-        RALDAVAN_CoGetPrinterQuality = 8
+        ISEC_CoGetPrinterQuality = 8
 
         Err.Number = 1022
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3722,13 +3722,13 @@ CoPreviewFinishERR:
     ''*                                                  　　　　　　　　　　　　*
     ''*             : 　　　　　　　　                    頒布版リリース　　　　　*
     ''******************************************************************************
-    Public Function RALDAVAN_CoSetPrinter(ByVal printername As String) As Integer
+    Public Function ISEC_CoSetPrinter(ByVal printername As String) As Integer
         ' Looks the name up in CnDraw's printer list and stores the result for the next COINIT. It
         ' is refused with -1 while a job or form exists, and an unknown name gives -3. Errors
         ' raise 1022.
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoSetPrinter")
+        GBLDebugTrace.ZZEnt("ISEC_CoSetPrinter")
 
-        RALDAVAN_CoSetPrinter = 0
+        ISEC_CoSetPrinter = 0
 
         Dim rtn As Short
 
@@ -3754,7 +3754,7 @@ CoPreviewFinishERR:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoSetPrinter = 0
+            ISEC_CoSetPrinter = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "CoInit関数コール済み"
         ElseIf rtn = -2 Then
@@ -3766,11 +3766,11 @@ CoPreviewFinishERR:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoSetPrinter")
+            GBLDebugTrace.ZZExit("ISEC_CoSetPrinter")
             Return 0
         End If
 
-        RALDAVAN_CoSetPrinter = 8
+        ISEC_CoSetPrinter = 8
 
         Err.Number = 1022
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3782,18 +3782,18 @@ CoPreviewFinishERR:
     ''*   機能      : プリンターの準備状態をチェックします                          *
     ''*   注      意:                                                             *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrinterReadyCheck(ByVal PrintStatus As Integer) As Long
+    Public Function ISEC_CoPrinterReadyCheck(ByVal PrintStatus As Integer) As Long
         ' Returns 0 when a printer name is set. When the name is blank, it shows a message box and
         ' returns -999. It raises 1051 otherwise. PrintStatus 0 words the message for printing;
         ' any other value words it for preview.
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrinterReadyCheck")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrinterReadyCheck")
 
-        RALDAVAN_CoPrinterReadyCheck = 0
+        ISEC_CoPrinterReadyCheck = 0
 
         Dim ErrDispMsg As String = ""
         Dim errCode As Integer
         Dim Printer As String
-        errCode = RALDAVAN_CoGetPrinter(Printer)
+        errCode = ISEC_CoGetPrinter(Printer)
 
         If errCode = -3 Then
             ErrDispMsg = "設定エラー"
@@ -3814,12 +3814,12 @@ CoPreviewFinishERR:
                 ErrDispMsg = ErrDispMsg + "できません。" + vbCr
                 ErrDispMsg = ErrDispMsg + "ｺﾝﾄﾛｰﾙ ﾊﾟﾈﾙでﾌﾟﾘﾝﾀが正しくｲﾝｽﾄｰﾙされているか確認してください。"
                 MsgBox(ErrDispMsg, vbExclamation, My.Application.Info.ProductName)
-                RALDAVAN_CoPrinterReadyCheck = -999
+                ISEC_CoPrinterReadyCheck = -999
             End If
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrinterReadyCheck")
+            GBLDebugTrace.ZZExit("ISEC_CoPrinterReadyCheck")
             Exit Function
         Else
-            RALDAVAN_CoPrinterReadyCheck = 8
+            ISEC_CoPrinterReadyCheck = 8
             Err.Number = 1051                       'エラー番号
             Err.Source = PVTCONSTERRSOURCE     'エラー発生元
             Err.Description = ErrDispMsg     'エラーメッセージ
@@ -3837,14 +3837,14 @@ CoPreviewFinishERR:
     ''*               ビットマップ名          ：    LPTSTR : in                   *
     ''*               結果コード              ：    cowork : in                   *
     ''******************************************************************************
-    Public Function RALDAVAN_CoPrintImageArea(ByVal sx As Integer, ByVal sy As Integer, ByVal ww As Integer, ByVal hh As Integer, ByVal fname As String, ByRef wrk As Integer, Optional ByRef expand As Short = 0) As Integer
+    Public Function ISEC_CoPrintImageArea(ByVal sx As Integer, ByVal sy As Integer, ByVal ww As Integer, ByVal hh As Integer, ByVal fname As String, ByRef wrk As Integer, Optional ByRef expand As Short = 0) As Integer
         ' Fits the image into the ww by hh area at (sx, sy), keeping its aspect ratio and centring
         ' it. The image's own resolution gives its natural size. Errors raise 1027.
         Dim rtn As Short
 
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintImageArea")
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintImageArea")
 
-        RALDAVAN_CoPrintImageArea = 0
+        ISEC_CoPrintImageArea = 0
 
         If PVTCnDraw Is Nothing Then
             rtn = -1
@@ -3903,7 +3903,7 @@ CoPreviewFinishERR:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintImageArea = 0
+            ISEC_CoPrintImageArea = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then
@@ -3919,11 +3919,11 @@ CoPreviewFinishERR:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintImageArea")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintImageArea")
             Return 0
         End If
 
-        RALDAVAN_CoPrintImageArea = 8
+        ISEC_CoPrintImageArea = 8
 
         Err.Number = 1027
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -3961,13 +3961,13 @@ CoPreviewFinishERR:
     ''*   機能      : プリンター設定をビューアに反映します                          *
     ''*   注      意: オブジェクトのnullチェック
     ''******************************************************************************
-    Public Function RALDAVAN_CoSetSettings(ByRef cnView As Hos.CnView.CnView) As Integer
+    Public Function ISEC_CoSetSettings(ByRef cnView As Hos.CnView.CnView) As Integer
         ' Copies the stored printer's collate, colour, copies, paper source, duplex, orientation,
         ' paper size and quality onto the CnView printer of the same name. It is refused with -1
         ' while a job or form exists, and a CnException gives -3. Errors raise 1022.
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoSetSettings")
+        GBLDebugTrace.ZZEnt("ISEC_CoSetSettings")
 
-        RALDAVAN_CoSetSettings = 0
+        ISEC_CoSetSettings = 0
 
         Dim rtn As Short
 
@@ -4001,7 +4001,7 @@ CoPreviewFinishERR:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoSetSettings = 0
+            ISEC_CoSetSettings = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "CoInit関数コール済み"
         ElseIf rtn = -2 Then
@@ -4013,11 +4013,11 @@ CoPreviewFinishERR:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoSetSettings")
+            GBLDebugTrace.ZZExit("ISEC_CoSetSettings")
             Return 0
         End If
 
-        RALDAVAN_CoSetSettings = 8
+        ISEC_CoSetSettings = 8
 
         Err.Number = 1022
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -4030,10 +4030,10 @@ CoPreviewFinishERR:
     ''' other value changes nothing and still returns 0. A failed lookup or set gives -3. Errors
     ''' raise 1040.
     ''' </summary>
-    Public Function RALDAVAN_CoPrintDataVisible(ByVal datafield As String, ByVal mode As Boolean, ByVal fieldType As Short) As Integer
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintDataVisible")
+    Public Function ISEC_CoPrintDataVisible(ByVal datafield As String, ByVal mode As Boolean, ByVal fieldType As Short) As Integer
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintDataVisible")
 
-        RALDAVAN_CoPrintDataVisible = 0
+        ISEC_CoPrintDataVisible = 0
 
         Dim rtn As Short
 
@@ -4072,7 +4072,7 @@ CoPreviewFinishERR:
         Dim ErrDispMsg As String
         ErrDispMsg = ""
         If rtn = 0 Then
-            RALDAVAN_CoPrintDataVisible = 0
+            ISEC_CoPrintDataVisible = 0
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -2 Then
@@ -4084,11 +4084,11 @@ CoPreviewFinishERR:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintDataVisible")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintDataVisible")
             Return 0
         End If
 
-        RALDAVAN_CoPrintDataVisible = 8
+        ISEC_CoPrintDataVisible = 8
 
         Err.Number = 1040       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -4100,10 +4100,10 @@ CoPreviewFinishERR:
     ''' Returns the named object of the open form as an Object. When error 1040 is raised instead,
     ''' the result stays Nothing.
     ''' </summary>
-    Public Function RALDAVAN_CoPrintControl(ByVal datafield As String) As Object
-        GBLDebugTrace.ZZEnt("RALDAVAN_CoPrintControl")
+    Public Function ISEC_CoPrintControl(ByVal datafield As String) As Object
+        GBLDebugTrace.ZZEnt("ISEC_CoPrintControl")
 
-        RALDAVAN_CoPrintControl = Nothing
+        ISEC_CoPrintControl = Nothing
 
         Dim rtn As Short
 
@@ -4116,7 +4116,7 @@ CoPreviewFinishERR:
         Else
             Try
                 Try
-                    RALDAVAN_CoPrintControl = CType(PVTCnForm.CnObjects(datafield), Object)
+                    ISEC_CoPrintControl = CType(PVTCnForm.CnObjects(datafield), Object)
                     rtn = 0
                 Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                     rtn = -3
@@ -4140,11 +4140,11 @@ CoPreviewFinishERR:
         End If
 
         If rtn >= 0 Then
-            GBLDebugTrace.ZZExit("RALDAVAN_CoPrintControl")
+            GBLDebugTrace.ZZExit("ISEC_CoPrintControl")
             Exit Function
         End If
 
-        RALDAVAN_CoPrintControl = Nothing
+        ISEC_CoPrintControl = Nothing
 
         Err.Number = 1040       'エラー番号
         Err.Source = PVTCONSTERRSOURCE     'エラー発生元
@@ -4155,10 +4155,10 @@ CoPreviewFinishERR:
     ''******************************************************************************
     ''*   機能      : 現在セットされているプリンター情報を取得します                *
     ''******************************************************************************
-    Public Sub RALDAVAN_InitActivePrinterInfo()
+    Public Sub ISEC_InitActivePrinterInfo()
         ' Uses a fresh PrintDocument only to read the Windows default printer name, then looks
         ' that name up in CnDraw's printer list. PVTCnDraw must already exist.
-        GBLDebugTrace.ZZEnt("RALDAVAN_InitActivePrinterInfo")
+        GBLDebugTrace.ZZEnt("ISEC_InitActivePrinterInfo")
         Using prnDoc As New Printing.PrintDocument
             Try
 
@@ -4171,6 +4171,6 @@ CoPreviewFinishERR:
             End Try
         End Using
         ' 詳細ログの終了
-        GBLDebugTrace.ZZExit("RALDAVAN_InitActivePrinterInfo")
+        GBLDebugTrace.ZZExit("ISEC_InitActivePrinterInfo")
     End Sub
 End Class

@@ -146,38 +146,38 @@ Module K11
         '試算表（種別＝１）の場合、回線の外気を表示する。
         If RoomRec.VRM.Syubetu = 1 Then
             pnum = RTrim(EXKigou)
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEITOUKIGOU1", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEITOUKIGOU1", pnum, 0)
             pnum = RTrim(EXMeisyou)
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEITOUMEI1", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEITOUMEI1", pnum, 0)
         End If
 
         '試算表（種別=１）、仮想負荷計算書（種別＝2）の場合、回線の蓄熱を表示する。
         If RoomRec.VRM.Syubetu = 1 Then '試算表（種別＝１）の場合
             pnum = RTrim(SAKigou)
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEITOUKIGOU2", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEITOUKIGOU2", pnum, 0)
             pnum = RTrim(SAMeisyou)
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEITOUMEI2", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEITOUMEI2", pnum, 0)
 
         ElseIf RoomRec.VRM.Syubetu = 2 Then 'ワンステップ部屋別冷暖房負荷計算書（種別＝２)
             pnum = RTrim(SAKigou)
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEITOUKIGOU2", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEITOUKIGOU2", pnum, 0)
             pnum = RTrim(SAMeisyou)
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEITOUMEI2", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEITOUMEI2", pnum, 0)
 
         ElseIf RoomRec.VRM.Syubetu = 3 Then     'APPROACH部屋別冷暖房負荷計算書(種別＝３)の場合、外気を表示する。
             pnum = RTrim(EXKigou)
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEITOUKIGOU1", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEITOUKIGOU1", pnum, 0)
             pnum = RTrim(EXMeisyou)
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEITOUMEI1", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEITOUMEI1", pnum, 0)
         End If
 
         '回線の室名、系統を表示する。
-        rtn = GBLCoRep.RALDAVAN_CoPrintDataField("RoomN", RTrim(RoomRec.ROOM.Meisyou), 0)
-        rtn = GBLCoRep.RALDAVAN_CoPrintDataField("Syubetu", RoomRec.VRM.Syubetu, 0)
+        rtn = GBLCoRep.ISEC_CoPrintDataField("RoomN", RTrim(RoomRec.ROOM.Meisyou), 0)
+        rtn = GBLCoRep.ISEC_CoPrintDataField("Syubetu", RoomRec.VRM.Syubetu, 0)
         pnum = RTrim(RoomRec.ROOM.Kigou)
-        rtn = GBLCoRep.RALDAVAN_CoPrintDataField("RoomM", pnum, 0)
+        rtn = GBLCoRep.ISEC_CoPrintDataField("RoomM", pnum, 0)
         pnum = RTrim(RoomRec.ROOM.Kai)
-        rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KAI", pnum, 0)
+        rtn = GBLCoRep.ISEC_CoPrintDataField("KAI", pnum, 0)
 
         ' Only the first PRTCNT rows are printed, and never more than four. Row i uses field row i
         ' - 1.
@@ -186,7 +186,7 @@ Module K11
                 KEISUU6 = KEISANREC(i).DAT5
 
                 pnum = Strf_.strform(KEISUU6, 5, 1)
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 0), "Ａ1＝" & pnum, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 0), "Ａ1＝" & pnum, 0)
 
                 '形状係数による冷房負荷
                 KEISUU6 = KEISANREC(i).DAT5
@@ -202,16 +202,16 @@ Module K11
                 ' notes printed below.
                 Cal2 = Strf_.strform(InputManSub.W_to_kW(KEISANREC(i).DAT3), 9, 3) & "＋" & pnum2 & "×" & Strf_.strform(InputManSub.W_to_kW(KEISANREC(i).DAT4), 9, 3) & ")"
                 Cal = Cal1 & Cal2
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldKeisan(i - 1, 1), Cal, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldKeisan(i - 1, 1), Cal, 0)
                 ' i is concatenated as a number, giving the field names K8601 to K8604.
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField("K860" & i, "・860", 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField("K860" & i, "・860", 0)
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldKeisan(i - 1, 0), "ＱD  ＝", 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldKeisan(i - 1, 0), "ＱD  ＝", 0)
 
                 KEISUU6 = KEISANREC(i).DAT6
 
                 pnum = Strf_.strform(KEISUU6, 5, 1)
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 1), "Ａ2＝" & pnum, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 1), "Ａ2＝" & pnum, 0)
 
                 KEISUU6 = KEKSOU.DAT5
 
@@ -221,18 +221,18 @@ Module K11
                 pnum2 = Strf_.strform(KEISUUKTHDT, 5, 1)
                 ' KEKSOU supplies the same th and tx values on every row, not values specific to
                 ' the row.
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldKeisan(i - 1, 2), pnum & "－" & pnum2, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldKeisan(i - 1, 2), pnum & "－" & pnum2, 0)
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 2), "ｑ1＝" & Strf_.strform(InputManSub.W_to_kW(KEISANREC(i).DAT3), 9, 3), 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 2), "ｑ1＝" & Strf_.strform(InputManSub.W_to_kW(KEISANREC(i).DAT3), 9, 3), 0)
 
 
                 KEISUU6 = KEISANREC(i).DAT7
 
                 pnum = Strf_.strform(KEISUU6, 6, 1)
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldKeisan(i - 1, 3), "     ＝" & pnum, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldKeisan(i - 1, 3), "     ＝" & pnum, 0)
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 3), "ｑ2＝" & Strf_.strform(InputManSub.W_to_kW(KEISANREC(i).DAT4), 9, 3), 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 3), "ｑ2＝" & Strf_.strform(InputManSub.W_to_kW(KEISANREC(i).DAT4), 9, 3), 0)
 
                 KEISUU6 = KEISANREC(i).DAT7
 
@@ -252,16 +252,16 @@ Module K11
                 StrEnd = "1.05×(" & pnum2 & "＋" & pnum3 & ")]"
                 StrResult = StrSt & StrEnd
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldKeisan(i - 1, 4), StrResult, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldKeisan(i - 1, 4), StrResult, 0)
 
                 KEISUU6 = KEISANREC(i).DAT7
 
                 pnum = Strf_.strform(KEISUU6, 6, 1)
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 4), "ＱD＝" & pnum, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 4), "ＱD＝" & pnum, 0)
 
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldKeisan(i - 1, 5), "     ＝" & KEISANREC(i).DAT12, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldKeisan(i - 1, 5), "     ＝" & KEISANREC(i).DAT12, 0)
 
                 '帳票の Ｑ2 算出のための加算
                 KEISUU5Q1 = KEISUU5Q1 + KEISANREC(i).DAT12
@@ -269,7 +269,7 @@ Module K11
                 KEISUU6 = KEISANREC(i).DAT10
 
                 pnum = Strf_.strform(KEISUU6, 3, 0)
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 5), "ＱC＝" & pnum, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 5), "ＱC＝" & pnum, 0)
 
                 KEISUU6 = KEISANREC(i).DAT10
 
@@ -280,17 +280,17 @@ Module K11
                 StrEnd1 = "0.95×" & KEISANREC(i).DAT12
                 StrResult1 = StrSt1 & StrEnd1
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldKeisan(i - 1, 6), StrResult1, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldKeisan(i - 1, 6), StrResult1, 0)
 
 
                 KEISUU6 = KEISANREC(i).DAT8
 
                 pnum = Strf_.strform(KEISUU6, 4, 0)
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 6), "ＱE＝" & pnum, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 6), "ＱE＝" & pnum, 0)
 
                 ' DAT11 is this row's Q1.i result and the value added to the Q1 total.
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldKeisan(i - 1, 7), "     ＝" & KEISANREC(i).DAT11, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldKeisan(i - 1, 7), "     ＝" & KEISANREC(i).DAT11, 0)
 
                 '帳票の Q1 算出のための加算の実行
                 pp = pp + KEISANREC(i).DAT11
@@ -299,17 +299,17 @@ Module K11
 
                 pnum = Strf_.strform(KEISUU6, 4, 0)
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 7), "ＱG＝" & pnum, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 7), "ＱG＝" & pnum, 0)
 
                 KEISUU6 = KEKSOU.DAT5
 
                 pnum = Strf_.strform(KEISUU6, 5, 1)
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 8), "th ＝" & pnum, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 8), "th ＝" & pnum, 0)
 
                 KEISUU6 = KEKSOU.DAT6
 
                 pnum = Strf_.strform(KEISUU6, 5, 1)
-                rtn = GBLCoRep.RALDAVAN_CoPrintDataField(PVTFieldBikou(i - 1, 9), "tx ＝" & pnum, 0)
+                rtn = GBLCoRep.ISEC_CoPrintDataField(PVTFieldBikou(i - 1, 9), "tx ＝" & pnum, 0)
 
                 X11 = 9300
                 ' Each row is 4600 lower than the one before, so the divider sits at y = 4850,
@@ -318,14 +318,14 @@ Module K11
                 X22 = 14500
                 Y22 = 4850 + 4600 * (i - 1)
 
-                rtn = GBLCoRep.RALDAVAN_CoPrintLine(X11, Y11, X22, Y22, 0)
+                rtn = GBLCoRep.ISEC_CoPrintLine(X11, Y11, X22, Y22, 0)
 
                 PRINT1 = PRINT1 - 1
             End If
 
         Next
 
-        rtn = GBLCoRep.RALDAVAN_CoPrintDataField("BIKOU41", "Ｑ1＝" & pp, 0)
+        rtn = GBLCoRep.ISEC_CoPrintDataField("BIKOU41", "Ｑ1＝" & pp, 0)
 
         ' With PRTCNT = 3, KEISAN33 shows "Ｑ1＝Ｑ1.1＋Ｑ1.2＋Ｑ1.3" and KEISAN34 shows the value. A
         ' negative PRTCNT prints neither field.
@@ -339,22 +339,22 @@ Module K11
                 pnum2 = "＋Ｑ1." & j
                 pnum = pnum & pnum2
             Next j
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEISAN33", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEISAN33", pnum, 0)
 
         ElseIf PRTCNT = 0 Then
 
             pnum = "Ｑ1＝" & pp
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEISAN33", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEISAN33", pnum, 0)
 
         End If
 
         If PRTCNT > 0 Then
 
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEISAN34", "   ＝" & pp, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEISAN34", "   ＝" & pp, 0)
 
         End If
 
-        rtn = GBLCoRep.RALDAVAN_CoPrintDataField("BIKOU42", "Ｑ2＝" & KEISUU5Q1, 0)
+        rtn = GBLCoRep.ISEC_CoPrintDataField("BIKOU42", "Ｑ2＝" & KEISUU5Q1, 0)
 
         If PRTCNT > 0 Then
 
@@ -366,18 +366,18 @@ Module K11
                 pnum2 = "＋Ｑ2." & j
                 pnum = pnum & pnum2
             Next j
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEISAN35", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEISAN35", pnum, 0)
 
         ElseIf PRTCNT = 0 Then
 
             pnum = "Ｑ2＝" & KEISUU5Q1
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEISAN35", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEISAN35", pnum, 0)
 
         End If
 
         If PRTCNT > 0 Then
 
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("KEISAN36", "   ＝" & KEISUU5Q1, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("KEISAN36", "   ＝" & KEISUU5Q1, 0)
 
         End If
 
@@ -386,22 +386,22 @@ Module K11
             ' Type 1 prints both the outdoor-air and storage values, type 2 storage only, and type
             ' 3 outdoor air only. This matches the KEITOU fields above.
             pnum = RoomRec.VRM.EXKeisan
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("EXKeisan", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("EXKeisan", pnum, 0)
         End If
 
         If RoomRec.VRM.Syubetu = 1 Or RoomRec.VRM.Syubetu = 2 Then
             pnum = RoomRec.VRM.SAKeisan
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("SAKeisan", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("SAKeisan", pnum, 0)
         End If
 
         If RoomRec.VRM.Syubetu = 1 Or RoomRec.VRM.Syubetu = 3 Then
             pnum = RoomRec.VRM.EXKettei
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("EXKettei", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("EXKettei", pnum, 0)
         End If
 
         If RoomRec.VRM.Syubetu = 1 Or RoomRec.VRM.Syubetu = 2 Then
             pnum = RoomRec.VRM.SAKettei
-            rtn = GBLCoRep.RALDAVAN_CoPrintDataField("SAKettei", pnum, 0)
+            rtn = GBLCoRep.ISEC_CoPrintDataField("SAKettei", pnum, 0)
         End If
 
         ' Each call overwrites rtn, so only the status of the last print call is returned.

@@ -58,7 +58,7 @@ Friend Class frmPreview
 
 		CrView1.Flags = &H4
 		SubResize()
-		GBLCoRep.RALDAVAN_CoSetSettings(CrView1)
+		GBLCoRep.ISEC_CoSetSettings(CrView1)
 	End Sub
 
 	Private Sub frmPreview_Resize(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Me.Resize
