@@ -1,5 +1,11 @@
 Module AppMain
     Public GBL_Appli As Application
+    ''' <summary>
+    ''' Indexes into GBL_Appli (its default property GetMemorysPath, the file history).
+    ''' </summary>
+    Public Enum GBL_Appli_Form As Short
+        APPLI_Form_coPath = 0   '最新の物件データのパス
+    End Enum
     Public GBLDebugTrace As DebugTrace
     Public GBLCoRep As COReportClass
     Public GBLUSBProtectCls As USB_Protect

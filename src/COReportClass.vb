@@ -4174,3 +4174,9 @@ CoPreviewFinishERR:
         GBLDebugTrace.ZZExit("ISEC_InitActivePrinterInfo")
     End Sub
 End Class
+''' <summary>
+''' Kinds for ISEC_COSetLong.
+''' </summary>
+Friend Enum CORActSetLong
+    CO_SET_OPTION = 5   'オプション指定（色利用フラグ）
+End Enum

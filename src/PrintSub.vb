@@ -199,7 +199,7 @@ Module PrintSub
     ' 機能説明          : ヘッダ／フッタページ番号を印字する
     ' 備考              : 後Obj = objCreate.GetObjは削除するから
     '------------------------------------------------------------------------------------------------
-    Public Sub gPrintHeadFootPageNo(ByVal piDrc As Short, ByVal piID As Short)
+    Public Sub gPrintHeadFootPageNo(Optional ByVal piDrc As Short = 0, Optional ByVal piID As Short = 0)
         '印刷トレースを追加
 
         'トレース

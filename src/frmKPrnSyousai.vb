@@ -58,6 +58,10 @@ Friend Class frmKPrnSyousai
     '''<remarks></remarks>
     Private PVTPrintStatus As Short
     '''<summary>
+    '''ファイル出力終了（4以下の正常系ステータス）
+    '''</summary>
+    Private Const cCFO_FileOutput As Short = 1
+    '''<summary>
     '''テンポラリファイル
     '''</summary>
     '''<remarks></remarks>

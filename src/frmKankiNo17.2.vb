@@ -7,6 +7,8 @@ Imports FarPoint.Win
 Partial Friend Class frmKankiNo17
 	Inherits System.Windows.Forms.Form
 
+	Private Const PrnPrtPos4 As Short = 4 '単位表示の文字間隔
+
 	Protected Overrides Sub WndProc(ByRef m As Message)
 		Const WM_CREATE As Integer = &H1
 		Const WS_CAPTION As Integer = &HC00000

@@ -95,7 +95,7 @@ PrintEnd:
 		End If
 		
 		'プレビュー処理
-        PrintSub.gDispPreviewOrPDF(intRet, PVTPrintStatus, GetPVTTempFile, PVT_FrmPreview, "SOLDEVO-ACE 令和３年版 ダブルコイル空調システム 空気線図表(様式 機-023-2)", Me.Text)
+        PrintSub.gDispPreviewOrPDF(intRet, PVTPrintStatus, MPrn11.GetPVTTempFile, PVT_FrmPreview, "SOLDEVO-ACE 令和３年版 ダブルコイル空調システム 空気線図表(様式 機-023-2)", Me.Text)
 
         Exit Sub
 ErrorHandler:

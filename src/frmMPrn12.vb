@@ -5,6 +5,8 @@ Friend Class frmMPrn12
 	Inherits System.Windows.Forms.Form
 	
 	'ＰＲＩＶＡＴＥ定数宣言///////////////////////////////////////////////////
+	Private Const FUNCTION_RETURN_SUCCESS As Short = 0 '正常
+	Private Const FUNCTION_RETURN_CANCEL As Short = 9 '中断
 	
 	'ＰＲＩＶＡＴＥ変数宣言///////////////////////////////////////////////////
 	

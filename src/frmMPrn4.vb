@@ -122,9 +122,9 @@ Friend Class frmMPrn4
         If gblAce.GBL_OldStyle Then
             ' PceRptSts holds the MPrn4_ExecPrint result only on the first pass. On later calls it
             ' stays 0.
-            Call gDispPreviewOrPDF(PceRptSts, PVTPrintStatus, GetPVTTempFile(), PVT_FrmPreview, "SOLDEVO-ACE 令和３年版 ユニット形空気調和機 空気線図表(様式12)", Me.Text)
+            Call gDispPreviewOrPDF(PceRptSts, PVTPrintStatus, MPrn4.GetPVTTempFile(), PVT_FrmPreview, "SOLDEVO-ACE 令和３年版 ユニット形空気調和機 空気線図表(様式12)", Me.Text)
         Else
-            Call gDispPreviewOrPDF(PceRptSts, PVTPrintStatus, GetPVTTempFile(), PVT_FrmPreview, "SOLDEVO-ACE 令和３年版 ユニット形空気調和機 空気線図表(様式 機-022-2～機-022-3・機-025-2)", Me.Text)
+            Call gDispPreviewOrPDF(PceRptSts, PVTPrintStatus, MPrn4.GetPVTTempFile(), PVT_FrmPreview, "SOLDEVO-ACE 令和３年版 ユニット形空気調和機 空気線図表(様式 機-022-2～機-022-3・機-025-2)", Me.Text)
         End If
 
         Exit Sub

@@ -15,6 +15,7 @@ Partial Friend Class frmPrnSelect
     Private mblPrintPageNo As Boolean    'ページ番号印刷権限あり
     Private IsInitializing As Boolean
     Private PVTTitle As String
+    Private g_KeyValue As Short          '呼出し元キー（1:SH 2 3:ABC 4:SH）
 
 
     ' SetWindowLong API呼び出しに必要な定数／宣言を追加
