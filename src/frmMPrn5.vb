@@ -1375,7 +1375,7 @@ ExecPrintErr:
 
 			' Only whole records are counted. For example, 1000 bytes with 96-byte records gives
 			' 10 records, and the last 40 bytes are not read.
-			RECCNT = VB6.Int(LOF(FilNum) / Len(ACUSELDATA))
+			RECCNT = Int(LOF(FilNum) / Len(ACUSELDATA))
 
 			For kaisuu = 1 To RECCNT
 
@@ -1470,7 +1470,7 @@ ErrHandler:
 			FI = -1
 		Else
 
-			RECCNT = VB6.Int(LOF(FilNum) / Len(ACCSELDATA)) '***** レコード数の計算
+			RECCNT = Int(LOF(FilNum) / Len(ACCSELDATA)) '***** レコード数の計算
 
 
 			For kaisuu = 1 To RECCNT
