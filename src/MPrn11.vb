@@ -1758,6 +1758,114 @@ gcp_Exit:
 
     End Sub
 
+    '-------------------------------------------------------------
+    '機能：状態点と線図の結線の印刷（画面の PlotSenzuSub に合わせる）
+    '引数：AIRSET - 状態点（1～10，kind）
+    '      FORM   - 形式（kind で引く）
+    '      kind   - 1:冷房 2:暖房
+    '      SHF    - 顕熱比（冷房時）
+    '      OA     - 外気量（0 のとき点２を結ばない）
+    '戻値：0
+    '-------------------------------------------------------------
+    Private Function PlotSenzuSub(ByRef AIRSET(,) As typAcu.AirState, ByRef FORM() As Short, ByVal kind As Integer, ByVal SHF As Double, ByVal OA As Integer) As Short
+        Dim KSNo As Short
+        Dim PtX(10) As Double, PtY(10) As Double
+        Dim P1 As Short, P2 As Short
+        Dim IC(10) As String, ICC(10) As Short
+        Dim FIC As String
+        Dim NKess As Short, sq As Short
+        Dim ii As Short, jj As Short, MM As Short, PP As Short
+        Dim X As Single, Y As Single, XX As Single, YY As Single, S As Single
+        Dim XXS As Single, YYS As Single, XXT As Single, YYT As Single, ZZ As Single
+        Dim A As Double, T As Double
+        Dim cw As Single
+        Dim rc As Integer
+
+        Call AppMain.GBLDebugTrace.ZZEnt("PlotSenzuSub")
+        PlotSenzuSub = 0
+
+        For ii = 1 To 10
+            ICC(ii) = ii
+            IC(ii) = CStr(ii)
+        Next ii
+        If kind = 1 Then
+            Call SearchKessen("SENZUC1", KSNo)
+        Else
+            Call SearchKessen("SENZUH1", KSNo)
+        End If
+        For ii = 1 To 10
+            A = AIRSET(ii, kind).X
+            T = AIRSET(ii, kind).h
+            Call Aircd.CalENTAL(AIRSET(ii, kind).t, A, T)
+            Call SetWin.AirToScr(A, T, PtX(ii), PtY(ii))
+        Next ii
+
+        ' 結線：先頭は点数，次が線数，以降が線ごとの始点・終点
+        FIC = Kessen(KSNo, 1)
+        NKess = Val(MidDelim(FIC, 1))
+        sq = Val(MidDelim(FIC, 2))
+        rc = AppMain.GBLCoRep.ISEC_CoSetLine(0, LINE_WIDTH_2, 0)
+        For ii = 1 To sq
+            P1 = Val(MidDelim(FIC, (ii - 1) * 2 + 3))
+            P2 = Val(MidDelim(FIC, (ii - 1) * 2 + 4))
+            ' 外気なしでは点２に掛かる線を引かない
+            If Not (OA = 0 And (P1 = 2 Or P2 = 2)) Then
+                Call gline(PtX(P1), PtY(P1), PtX(P2), PtY(P2))
+            End If
+        Next ii
+        rc = AppMain.GBLCoRep.ISEC_CoSetLine(0, LINE_WIDTH_1, 0)
+
+        ' 番号は点１のＸと各点Ｙの平均を中心に外側へ置く
+        cw = gblSenzu.GBL_VectSizeY
+        Y = 0
+        For ii = 1 To NKess
+            Y = Y + PtY(ICC(ii))
+        Next ii
+        X = PtX(1)
+        Y = Y / NKess
+        For ii = NKess To 1 Step -1
+            jj = ICC(ii)
+            FIC = Microsoft.VisualBasic.Left(IC(jj), 2)
+            If OA = 0 And Val(FIC) = 2 Then
+            Else
+                Call gcirclefillcolor(PtX(jj), PtY(jj), 12, "BLACK")
+                XX = PtX(jj) - X
+                YY = PtY(jj) - Y
+                If XX = 0 And YY = 0 Then
+                    XX = 0
+                    YY = 1
+                Else
+                    S = System.Math.Sqrt(XX ^ 2 + YY ^ 2)
+                    XX = XX / S
+                    YY = YY / S
+                End If
+                ZZ = (cw + 2) / 2
+                XXS = PtX(jj) + XX * cw * 1.2
+                YYS = PtY(jj) + YY * cw * 1.2
+                For MM = 1 To NKess
+                    PP = ICC(MM)
+                    XXT = PtX(PP) - XXS
+                    YYT = PtY(PP) - YYS
+                    S = System.Math.Sqrt(XXT ^ 2 + YYT ^ 2)
+                    If (ZZ + 3) > S Then
+                        XX = XX * 1.5
+                        YY = YY * 0.5
+                        S = System.Math.Sqrt(XX ^ 2 + YY ^ 2)
+                        XX = XX / S
+                        YY = YY / S
+                        XXS = PtX(jj) + XX * ZZ
+                        YYS = PtY(jj) + YY * ZZ
+                    End If
+                Next MM
+                Call gcirclefillcolor(XXS, YYS, ZZ + 3, "WHITE")
+                Call gcircle(XXS, YYS, ZZ + 2)
+                Call DrawCoText(IC(jj), 0, XXS - gblSenzu.GBL_VectSizeX * Strf_.KlenB(FIC) / 2, YYS, 1, 1, 1, 0, -1, "ＭＳ ゴシック")
+            End If
+        Next ii
+
+        Call AppMain.GBLDebugTrace.ZZExit("PlotSenzuSub")
+    End Function
+
     Public Sub SetPrintStatus(ByRef intPrint As Short)
         GBLDebugTrace.ZZEnt("SetPrintStatus")
 
