@@ -88,6 +88,58 @@ ErrorHandler:
 #End Region
 
 #Region "専用線図表示"
+    '-------------------------------------------------------------
+    '機能：空気線図の描画（基線・状態点）
+    '引数：描画フォーム（Me または frmMSenzu）
+    '戻値：0
+    '-------------------------------------------------------------
+    Private Function Draw空気線図(ByRef frm As Object) As Short
+        Dim bmp As System.Drawing.Bitmap
+        Dim scl As Single
+        Dim i As Short
+
+        GBLDebugTrace.ZZEnt("Draw空気線図")
+        Draw空気線図 = 0
+
+        ' 画面内の線図は PVT_Zoom，拡大線図（frmMSenzu）は等倍
+        If frm Is Me Then
+            scl = PVT_Zoom
+        Else
+            scl = 1
+        End If
+        bmp = New System.Drawing.Bitmap(frm.Picture1.ClientRectangle.Width, frm.Picture1.ClientRectangle.Height)
+        PVTGraphics = System.Drawing.Graphics.FromImage(bmp)
+        PVTGraphics.Clear(System.Drawing.Color.White)
+
+        ' 文字バッファは X = -1 が空き
+        For i = 0 To 100
+            EntalBuf(i).X = -1
+        Next i
+        Call Ental.BufCopy(EntalBuf)
+        Call Ental.SetDrawForm(frm)
+        Call Ental.kindCopy(frm)
+        Call Ental.Read_SteamRec()
+        Call SetWin.SetSenzScrPara(scl)
+        Call Ental.gSetPlotScale(frm, PVTGraphics, scl)
+        If frm Is Me Then
+            Call Ental.drawSenzuBaseLine(PVTGraphics, scl, DCUDATA.Ventirate.Kashitsu, DCUDATA.Capacity.KeisanKubun, True)
+        Else
+            Call Ental.drawSenzuBaselineM(PVTGraphics, scl, DCUDATA.Ventirate.Kashitsu, DCUDATA.Capacity.KeisanKubun, True)
+        End If
+
+        '状態点
+        Call PLOTSENZU(frm, AirCond, AcuForm)
+
+        If frm Is Me Then
+            PVT_bmp1 = bmp
+        Else
+            PVT_bmp2 = bmp
+        End If
+        frm.Picture1.Invalidate()
+
+        GBLDebugTrace.ZZExit("Draw空気線図")
+    End Function
+
     Public Sub PLOTSENZU(ByRef frm As Object, ByRef AirCond(,) As typAcu.AirState, ByRef AcuForm() As Short)
         AppMain.GBLDebugTrace.ZZEnt("PLOTSENZU")
 
