@@ -256,6 +256,118 @@ Prn_Initialize_END:
 	End Function
 
 
+	'* [機能]  ＦＣＵ一覧表出力
+	'* [引数]  HCNT    -   対象室数
+	'*         THCNT   -   対象ＦＣＵ数
+	'* [戻値]  復帰=0 , 中断=9
+	Private Function PrnFCU(ByRef HCNT As Short, ByRef THCNT As Short) As Short
+		Const ProcName As String = "PrnFCU"
+		Dim ResURN, RET As Short
+		Dim i, j, ROW, MAXROW, wPer As Short
+		Dim sForm As String
+		Dim tdsp3, tdsp4, tdsp5 As String
+
+		GBLDebugTrace.ZZEnt(ProcName)
+
+		ResURN = 0
+		tdsp3 = "床置,天井,ﾛｰﾎﾞｲ,ｶｾｯﾄ"
+		tdsp4 = "二方弁(二),流量調整弁,調整用弁無,二方弁(比),定流量弁"
+		tdsp5 = "高中低"
+		'-- １頁の明細行数（旧様式 M20 は RowName の１５行）
+		If gblAce.GBL_OldStyle Then
+			MAXROW = 15
+		Else
+			MAXROW = OnePage_Maxline
+		End If
+		PVTcount = 0
+		PVTmaxcount = THCNT
+		ROW = 0
+		sForm = ""
+
+		For i = 1 To HCNT
+			For j = 1 To PVTSELROOM(i).FCURecNum
+
+				If ChkCancel() = True Then
+					RET = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+					RET = GBLCoRep.ISEC_CoPrintOut(0)
+					ResURN = 9
+					GoTo PrnFCU_END
+				End If
+
+				'-- 頁の始め
+				If ROW = 0 Then RET = GBLCoRep.ISEC_COPrintForm(sForm, 0)
+
+				RET = ReadFCUDT(i, j)
+
+				lblKeitou(0).Text = PVTSELROOM(i).ROOMS
+				lblKeitou(1).Text = PVTSELROOM(i).ROOMM
+				lblKeitou(2).Text = PVTSELROOM(i).ROOM
+				lblKeitou(3).Text = MidDelim(gblAce.GBL_HouiKigou, PVTfcudata.houi + 1)
+
+				'-- 室は最初のＦＣＵの行にだけ出す
+				If j = 1 Then
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 0), RTrim(PVTSELROOM(i).ROOMS), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 1), RTrim(PVTSELROOM(i).ROOMM), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 2), RTrim(PVTSELROOM(i).ROOM), 0)
+				End If
+				With PVTfcudata
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 3), MidDelim(gblAce.GBL_HouiKigou, .houi + 1), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 4), strform(W_to_kW(.maxcSH), 7, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 5), strform(W_to_kW(.maxcTH), 7, 2), 0)
+					If .maxcTH <> 0 Then
+						RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 6), Strf(.maxcSH / .maxcTH, 4, 2), 0)
+					End If
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 7), strform(W_to_kW(.HTH), 7, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 8), Strf(.n, 2, 0), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 9), strform(W_to_kW(.qfcSH), 7, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 10), strform(W_to_kW(.qfcTH), 7, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 11), strform(W_to_kW(.qfhTH), 7, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 12), MidDelim(tdsp3, .Kata), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 13), MidDelim(tdsp4, .ChyouseiNo), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 14), Strf(.Suiryou, 5, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 15), Strf(.Sonshitsu, 4, 1), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 16), Strf(.tcw, 4, 1), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 17), Strf(.k4, 4, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 18), strform(W_to_kW(.qfcSHN), 7, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 19), strform(W_to_kW(.qfcTHN), 7, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 20), strform(W_to_kW(.qfhTHN), 7, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 21), RTrim(VB.Left(.Kataban, 6)), 0)
+					If .fanspeed >= 1 And .fanspeed <= 3 Then
+						RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 22), Mid(tdsp5, .fanspeed, 1), 0)
+					End If
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 23), Strf(.tww, 4, 1), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 24), Strf(.k5, 4, 2), 0)
+				End With
+				'-- 計算区分で出さない欄を消す
+				Call AceSanteiDspSub.gDisablePrnRowByCalc(ROW + 1, PVTfcudata.KeisanKubun)
+
+				ROW = ROW + 1
+				PVTcount = PVTcount + 1
+				wPer = Int(PVTcount / PVTmaxcount * 100)
+				If wPer > 100 Then wPer = 100
+				ProgressBar1.Value = wPer
+				Me.Refresh()
+
+				'-- 頁の終わり（行が埋まったか最後のＦＣＵ）
+				If ROW = MAXROW Or PVTcount >= PVTmaxcount Then
+					Call PrintSub.gPrintHeadFootPageNo(1, 1)
+					RET = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+					RET = GBLCoRep.ISEC_CoPrintOut(0)
+					ROW = 0
+				End If
+			Next j
+		Next i
+
+		RET = GBLCoRep.ISEC_COTerm(0)
+
+PrnFCU_END:
+		PrnFCU = ResURN
+
+		GBLDebugTrace.ZZExit(ProcName & " " & CStr(ResURN))
+
+	End Function
+
+
 	'* [機能]  ＦＣＵレコード読込
 	'* [引数]  ＦＣＵレコードカウンタ
 	'* [戻値]  復帰=0 , Error=1
