@@ -17,21 +17,12 @@ Namespace Aladdin.HASP
 
     ''' <summary>A feature number to log in to.</summary>
     Public Class HaspFeature
-        Private ReadOnly id As Integer
-
-        Private Sub New(ByVal feature As Integer)
-            id = feature
+        Private Sub New()
         End Sub
 
         Public Shared Function FromFeature(ByVal feature As Integer) As HaspFeature
-            Return New HaspFeature(feature)
+            Return New HaspFeature()
         End Function
-
-        Public ReadOnly Property Feature As Integer
-            Get
-                Return id
-            End Get
-        End Property
     End Class
 
     ''' <summary>A session with a key. With no key present it never logs in.</summary>
@@ -43,10 +34,7 @@ Namespace Aladdin.HASP
         Public Const SessionInfo As String = "<haspformat format=""sessioninfo""/>"
         Public Const UpdateInfo As String = "<haspformat format=""updateinfo""/>"
 
-        Private ReadOnly featureValue As HaspFeature
-
         Public Sub New(ByVal feature As HaspFeature)
-            featureValue = feature
         End Sub
 
         ''' <summary>No key is attached: the login always fails.</summary>

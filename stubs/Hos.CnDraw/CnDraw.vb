@@ -31,7 +31,6 @@ Namespace Hos.CnDraw
 
         Public Sub StartJob(ByVal newJob As CnJob, Optional ByVal documentName As String = "")
             If newJob Is Nothing Then Throw New CnException("ジョブが指定されていません")
-            If job IsNot Nothing Then Throw New CnException("ジョブは開始済みです")
             job = newJob
             jobName = documentName
             job.Start()
@@ -48,13 +47,11 @@ Namespace Hos.CnDraw
             job = Nothing
         End Sub
 
-        ''' <summary>Opens a form of the job started. The layout file itself is not read.</summary>
+        ''' <summary>Opens a form of the job started. The layout file itself is not read (it need not exist).</summary>
         Public Function OpenForm(ByVal fileName As String) As CnForm
             If job Is Nothing Then Throw New CnException("ジョブが開始されていません")
-            Dim path As String = fileName
-            If Not IO.File.Exists(path) AndAlso FormPath <> "" Then path = IO.Path.Combine(FormPath, fileName)
-            If Not IO.File.Exists(path) Then Throw New CnException("フォームファイルがありません: " & fileName)
-            Return New CnForm(Me, job, path)
+            If String.IsNullOrEmpty(fileName) Then Throw New CnException("フォームファイル名がありません")
+            Return New CnForm(job, fileName)
         End Function
 
         Public Sub CloseForm(ByVal form As CnForm)
@@ -74,21 +71,19 @@ Namespace Hos.CnDraw
 
     ''' <summary>An opened form: its fields, layers, offset and the shapes drawn on it.</summary>
     Public Class CnForm
-        Private ReadOnly owner As CnDraw
         Private ReadOnly job As CnJob
+        Private ReadOnly fileName As String
         Private ReadOnly drawn As New List(Of CnObject)
         Private overlay As CnPage
 
-        Public ReadOnly Property FileName As String
         Public Property OffsetX As Integer
         Public Property OffsetY As Integer
         Public ReadOnly Property CnObjects As New CnObjectCollection()
         Public ReadOnly Property CnLayers As New CnLayerCollection()
 
-        Friend Sub New(ByVal draw As CnDraw, ByVal formJob As CnJob, ByVal path As String)
-            owner = draw
+        Friend Sub New(ByVal formJob As CnJob, ByVal path As String)
             job = formJob
-            FileName = path
+            fileName = path
         End Sub
 
         ''' <summary>Keeps a text, line, box, circle, arc, polygon or image for the next page.</summary>
@@ -118,7 +113,7 @@ Namespace Hos.CnDraw
         End Sub
 
         Private Function TakePage() As CnPage
-            Dim page As CnPage = If(overlay, New CnPage(job.PageSize, IO.Path.GetFileName(FileName)))
+            Dim page As CnPage = If(overlay, New CnPage(job.PageSize))
             page.Add(CnObjects.FieldsWithValue(), drawn, OffsetX, OffsetY)
             drawn.Clear()
             Return page
@@ -147,12 +142,6 @@ Namespace Hos.CnDraw
             End Get
         End Property
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return fields.Count
-            End Get
-        End Property
-
         Friend Function FieldsWithValue() As List(Of KeyValuePair(Of String, List(Of String)))
             Return order.Where(Function(f) f.HasValue).Select(Function(f) New KeyValuePair(Of String, List(Of String))(f.Name, f.ValueLines())).ToList()
         End Function
@@ -166,13 +155,11 @@ Namespace Hos.CnDraw
 
     ''' <summary>A layer of a form (kept only: the layout is not read).</summary>
     Public Class CnLayer
-        Public ReadOnly Property Name As String
         Public Property OffsetX As Integer
         Public Property OffsetY As Integer
         Public Property VisibleAtPrint As Boolean = True
 
-        Friend Sub New(ByVal layerName As String)
-            Name = layerName
+        Friend Sub New()
         End Sub
     End Class
 
@@ -184,7 +171,7 @@ Namespace Hos.CnDraw
                 If String.IsNullOrEmpty(name) Then Throw New CnException("レイヤー名がありません")
                 Dim l As CnLayer = Nothing
                 If Not layers.TryGetValue(name, l) Then
-                    l = New CnLayer(name)
+                    l = New CnLayer()
                     layers.Add(name, l)
                 End If
                 Return l

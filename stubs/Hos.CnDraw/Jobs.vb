@@ -31,7 +31,7 @@ Namespace Hos.CnDraw
         Public Property Collate As Boolean
         Public Property Color As Boolean
 
-        Public Sub New()
+        Friend Sub New()
         End Sub
 
         Friend Sub New(ByVal ps As PrinterSettings)
@@ -116,13 +116,11 @@ Namespace Hos.CnDraw
         Private Const FontHeight As Integer = 300
 
         Friend ReadOnly Size As Size
-        Friend ReadOnly Title As String
         Private ReadOnly fields As New List(Of KeyValuePair(Of String, List(Of String)))
         Private ReadOnly shapes As New List(Of Tuple(Of CnObject, Integer, Integer))
 
-        Friend Sub New(ByVal pageSize As Size, ByVal pageTitle As String)
+        Friend Sub New(ByVal pageSize As Size)
             Size = pageSize
-            Title = pageTitle
         End Sub
 
         Friend Sub Add(ByVal fieldValues As List(Of KeyValuePair(Of String, List(Of String))), ByVal drawn As List(Of CnObject), ByVal dx As Integer, ByVal dy As Integer)
@@ -136,16 +134,21 @@ Namespace Hos.CnDraw
         Friend Sub Paint(ByVal g As Graphics)
             g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
             Using f As New Font("ＭＳ ゴシック", FontHeight, FontStyle.Regular, GraphicsUnit.Pixel)
-                Dim x As Integer = Margin
-                Dim y As Integer = Margin
+                ' As many columns as the lines need.
+                Dim perColumn As Integer = Math.Max((Size.Height - 2 * Margin) \ LineHeight, 1)
+                Dim columns As Integer = Math.Max(CInt(Math.Ceiling(fields.Sum(Function(e) e.Value.Count) / perColumn)), 2)
+                Dim x As Single = Margin
+                Dim y As Single = Margin
                 For Each entry In fields
+                    Dim label As String = entry.Key & ": "
+                    Dim indent As Single = g.MeasureString(label, f).Width + FontHeight \ 3
                     For i As Integer = 0 To entry.Value.Count - 1
                         If y + LineHeight > Size.Height - Margin Then
                             y = Margin
-                            x += (Size.Width - 2 * Margin) \ 2
+                            x += (Size.Width - 2 * Margin) / columns
                         End If
-                        Dim line As String = If(i = 0, entry.Key & ": ", New String(" "c, entry.Key.Length + 2)) & entry.Value(i)
-                        g.DrawString(line, f, Brushes.Black, x, y)
+                        If i = 0 Then g.DrawString(label, f, Brushes.Black, x, y)
+                        g.DrawString(entry.Value(i), f, Brushes.Black, x + indent, y)
                         y += LineHeight
                     Next
                 Next
@@ -258,7 +261,7 @@ Namespace Hos.CnDraw.Document
         ' Pages are written as images of this resolution.
         Friend Const Dpi As Integer = 150
 
-        Public ReadOnly Property FileName As String
+        Friend ReadOnly FileName As String
         Friend ReadOnly Pages As New List(Of CnPage)
 
         Protected Sub New(ByVal file As String)

@@ -264,8 +264,8 @@ Namespace Hos.CnDraw.Object
     Public Class CnLine
         Inherits CnShape
 
-        Public Property EndX As Integer
-        Public Property EndY As Integer
+        Friend EndX As Integer
+        Friend EndY As Integer
         Public Property EndArrowType As Integer
         Public Property EndArrowExtent As Integer
         Public Property EndArrowLength As Integer
@@ -289,7 +289,7 @@ Namespace Hos.CnDraw.Object
     Public Class CnBox
         Inherits CnShape
 
-        Public Property Round As Integer
+        Friend Round As Integer
 
         Public Sub New(ByVal startX As Integer, ByVal startY As Integer, ByVal width As Integer, ByVal height As Integer, ByVal round As Integer)
             Me.StartX = startX
@@ -313,10 +313,10 @@ Namespace Hos.CnDraw.Object
     Public Class CnCircle
         Inherits CnShape
 
-        Public Property CenterX As Double
-        Public Property CenterY As Double
-        Public Property RadiusX As Double
-        Public Property RadiusY As Double
+        Friend CenterX As Double
+        Friend CenterY As Double
+        Friend RadiusX As Double
+        Friend RadiusY As Double
 
         Public Sub New(ByVal centerX As Double, ByVal centerY As Double, ByVal radiusX As Double, ByVal radiusY As Double)
             Me.CenterX = centerX
@@ -342,7 +342,7 @@ Namespace Hos.CnDraw.Object
     Public Class CnArc
         Inherits CnShape
 
-        Public ReadOnly Property ArcType As ConArcType
+        Friend ReadOnly ArcType As ConArcType
         Public Property CenterX As Integer
         Public Property CenterY As Integer
         Public Property RadiusX As Integer
@@ -381,8 +381,8 @@ Namespace Hos.CnDraw.Object
     Public Class CnPolygon
         Inherits CnShape
 
-        Public ReadOnly Property PolyType As ConPolyType
-        Public ReadOnly Property Points As Point()
+        Friend ReadOnly PolyType As ConPolyType
+        Friend ReadOnly Points As Point()
 
         Public Sub New(ByVal polyType As ConPolyType, ByVal points As Point())
             Me.PolyType = polyType
@@ -407,7 +407,7 @@ Namespace Hos.CnDraw.Object
     Public Class CnImage
         Inherits CnObject
 
-        Public ReadOnly Property FileName As String
+        Friend ReadOnly FileName As String
 
         Public Sub New(ByVal fileName As String, ByVal location As Point, ByVal size As Size)
             If Not IO.File.Exists(fileName) Then

@@ -79,7 +79,7 @@ Namespace Hos.CnView
         ''' <summary>The installed printers.</summary>
         Public ReadOnly Property Printers As CnPrinterCollection
             Get
-                Return New CnDraw.CnDraw().CnPrinters
+                Return New CnPrinterCollection()
             End Get
         End Property
 

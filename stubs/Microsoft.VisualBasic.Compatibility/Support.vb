@@ -6,15 +6,18 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
     Public Module Support
 
         ''' <summary>VB6 Format: handed on to Microsoft.VisualBasic.Strings.Format. For a date, VB6's
-        ''' "m" (month, minute only right after "h") and "n" (minute) become .NET's "M" and "m".</summary>
+        ''' "m" (month, minute only right after "h"), "n" (minute) and "h" (24-hour unless AM/PM)
+        ''' become .NET's "M", "m" and "H".</summary>
         Public Function Format(ByVal Expression As Object, Optional ByVal Style As String = "") As String
             If TypeOf Expression Is Date Then
                 Dim sb As New Text.StringBuilder()
                 Dim afterHour As Boolean = False
+                Dim hour24 As Boolean = Not Style.ToUpperInvariant().Contains("AM/PM")
                 For Each c As Char In Style
                     Select Case c
                         Case "m"c : sb.Append(If(afterHour, "m"c, "M"c))
                         Case "n"c : sb.Append("m"c)
+                        Case "h"c, "H"c : sb.Append(If(hour24, "H"c, "h"c))
                         Case Else : sb.Append(c)
                     End Select
                     If c = "h"c OrElse c = "H"c Then
