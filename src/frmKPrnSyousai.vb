@@ -58,7 +58,7 @@ Friend Class frmKPrnSyousai
     '''<remarks></remarks>
     Private PVTPrintStatus As Short
     '''<summary>
-    '''ファイル出力終了（4以下の正常系ステータス）
+    '''ファイル出力終了（4以下の正常系ステータス。値を返す処理はなく 1 とした）
     '''</summary>
     Private Const cCFO_FileOutput As Short = 1
     '''<summary>

@@ -7,7 +7,7 @@ Imports FarPoint.Win
 Partial Friend Class frmKankiNo17
 	Inherits System.Windows.Forms.Form
 
-	Private Const PrnPrtPos4 As Short = 4 '単位表示の文字間隔
+	Private Const PrnPrtPos4 As Short = 4 '単位表示の文字間隔（名前どおり 4。他の画面は既定の 5）
 
 	Protected Overrides Sub WndProc(ByRef m As Message)
 		Const WM_CREATE As Integer = &H1
