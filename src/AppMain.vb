@@ -73,8 +73,8 @@ Module AppMain
         frmACETitle.lblTaiken.Visible = GBLProtectWrapper.trial
         ' Timer counts seconds since midnight and CInt rounds, so the title stays for roughly 1.5
         ' to 2.5 seconds while messages keep being processed.
-        EndTimer = CInt(Timer + 2)
-        Do While (EndTimer > Timer)
+        EndTimer = CInt(DateAndTime.Timer + 2)
+        Do While (EndTimer > DateAndTime.Timer)
             System.Windows.Forms.Application.DoEvents()
         Loop
 

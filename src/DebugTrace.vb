@@ -28,15 +28,15 @@ Class DebugTrace
     ''' <summary>
     ''' ユーザー用　処理モジュール開始情報登録処理
     ''' </summary>
-    ''' <param name="eventProc">処理モジュール名</param>
+    ''' <param name="ModuleName">処理モジュール名</param>
     ''' <remarks>
     ''' 通常呼び出しでの処理モジュール単位のトレースを行う
     ''' </remarks>
-    Sub ZZStart(ByRef eventProc As String)
-        PVTmoduleName(PVTstackPoint) = " *START*" & Trim$(eventProc)
+    Sub ZZStart(ByRef ModuleName As String)
+        PVTmoduleName(PVTstackPoint) = " *START*" & Trim$(ModuleName)
         ShiftPoint()
         If GBL_EventLog Then
-            EventLog.List1.Items.Add((eventProc))
+            EventLog.List1.Items.Add((ModuleName))
         End If
     End Sub
 

@@ -18,7 +18,7 @@ Module Round
 
 	'***********************************************************************
 	
-	Public Function AROUND(ByRef X As Single, ByRef R As Single) As Single
+	Public Function AROUND(ByRef X As Single, Optional ByRef R As Single = 1) As Single
         '----- 変数定義
         Dim DMAX As Decimal
         Dim DMIN As Decimal
@@ -53,7 +53,7 @@ Module Round
     '功績　：
     '----------------------------------------------------
     '
-    Public Function DROUND(ByRef X As Double, ByRef R As Double) As Double
+    Public Function DROUND(ByRef X As Double, Optional ByRef R As Double = 1) As Double
 
         '宣言
         Dim DMAX As Decimal

@@ -242,7 +242,7 @@ Module Strf_
     '   機能：
     '   変数argVを文字列に変換するサブルーチン
     '
-    Public Function strform(ByRef argV As Object, ByRef FSIZE As Short, ByRef Num As Short) As String
+    Public Function strform(ByRef argV As Object, ByRef FSIZE As Short, Optional ByRef Num As Short = 0) As String
         Dim wX As Decimal
         Dim wform As String
         Dim strformstd As String
@@ -376,7 +376,7 @@ Module Strf_
         Loop
     End Function
     Public Function Strf(ByRef argV As Object,
-                         ByRef FSIZE As Short, ByRef Num As Short) As String
+                         ByRef FSIZE As Short, Optional ByRef Num As Short = 0) As String
 
         Dim F1W, F0W, F0 As Decimal
         Dim FIND As Decimal = New Decimal(5, 0, 0, False, 1)

@@ -66,7 +66,7 @@ Friend Class frmIppan
         End If
 
         'CO2
-        txtCO2.Text = Strf.strform(PVT_Bukken.OACO2 _
+        txtCO2.Text = Strf_.strform(PVT_Bukken.OACO2 _
          , 7, 5)
 
         '使用ガス種別の選択
@@ -97,11 +97,11 @@ Friend Class frmIppan
         cboChimei(0).SelectedIndex = PVT_Mech_Bukken.CHIMEInum - 1
 
         'Ｔｏ       '設計用屋外条件
-        txtTo.Text = Strf.strform(PVT_Bukken.sngTo _
+        txtTo.Text = Strf_.strform(PVT_Bukken.sngTo _
          , 5, 1)
 
         'Ｔｏ（８時） '室負荷計算用温度
-        txtTo8.Text = Strf.strform(PVT_Bukken.sngTo8 _
+        txtTo8.Text = Strf_.strform(PVT_Bukken.sngTo8 _
          , 5, 1)
 
         chkFuryo.Checked = (PVT_Bukken.FuryoFlag = 1)
@@ -172,10 +172,10 @@ Friend Class frmIppan
         Next i
 
         strUnit = "m^3@/m^3"
-        SmartPrint.SmartPrint(strUnit, picUNIT(0), GR(0), New Font("ＭＳ Ｐ明朝", 11), 5)
+        SmartPrint_.SmartPrint(strUnit, picUNIT(0), GR(0), New Font("ＭＳ Ｐ明朝", 11), 5)
 
         strUnit = "CO_2"
-        SmartPrint.SmartPrint(strUnit, picUNIT(1), GR(1), New Font("ＭＳ Ｐ明朝", 11), 5)
+        SmartPrint_.SmartPrint(strUnit, picUNIT(1), GR(1), New Font("ＭＳ Ｐ明朝", 11), 5)
 
         For i As Short = 0 To 1
             picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None
@@ -272,13 +272,13 @@ Friend Class frmIppan
 
         ' The rounding factors match the decimals shown at load: 5 places for CO2 and 1 place for
         ' the temperatures.
-        PVT_Bukken.OACO2 = Round.AROUND(CSng(Strf.ChgVal((txtCO2.Text))), 100000)        '19/08/28
+        PVT_Bukken.OACO2 = Round.AROUND(CSng(Strf_.ChgVal((txtCO2.Text))), 100000)        '19/08/28
         ' The index is never -1, because InitInpData selects index 0 or a match and the list is
         ' drop-down only.
         PVT_Bukken.GAS = cboGas.Items.Item(cboGas.SelectedIndex).ToString       '20/06/02
 
-        PVT_Bukken.sngTo = Round.AROUND(CSng(Strf.ChgVal((txtTo.Text))), 10)                '設計用屋外条件
-        PVT_Bukken.sngTo8 = Round.AROUND(CSng(Strf.ChgVal((txtTo8.Text))), 10)              '室負荷計算用温度
+        PVT_Bukken.sngTo = Round.AROUND(CSng(Strf_.ChgVal((txtTo.Text))), 10)                '設計用屋外条件
+        PVT_Bukken.sngTo8 = Round.AROUND(CSng(Strf_.ChgVal((txtTo8.Text))), 10)              '室負荷計算用温度
         '地名                                                                    19/01/04
         PVT_Mech_Bukken.CHIMEInum = CShort(cboChimei(0).SelectedIndex + 1)
         PVT_Mech_Bukken.NDIR = cboChimei(0).Items.Item(PVT_Mech_Bukken.CHIMEInum - 1).ToString    '19/01/04
@@ -498,8 +498,8 @@ ErrorHandler:
             Call ResetOnshitudo()
             Call Recalc_h(0)
 
-            txtTo.Text = Strf.strform(PVT_Bukken.sngTo, 5, 1)
-            txtTo8.Text = Strf.strform(PVT_Bukken.sngTo8, 5, 1)
+            txtTo.Text = Strf_.strform(PVT_Bukken.sngTo, 5, 1)
+            txtTo8.Text = Strf_.strform(PVT_Bukken.sngTo8, 5, 1)
             PVT_CHIMEIFlag = True
         End If
 EXIT_:

@@ -111,21 +111,20 @@ Partial Friend Class frmKInpRoom
         '現在レコードファイルの読み込み
         rtn = FILVSL.ReadVSL(KeibiKBN)
 
-        With gblACVind
             If rtn < 0 Then
                 ret = rtn
                 GoTo EXIT_Renamed
             ElseIf Mid(KeibiKBN, 1, 6) = "NOWREC" Then '通常条件で起動された場合の処理
                 '読み込んだ制御情報よりレコード番号を取得
                 nowrec = CShort(Mid(KeibiKBN, 8))
-                PVT_recno = .GBL_RMDINDEX(nowrec).RecNo
+                PVT_recno = gblACVind.GBL_RMDINDEX(nowrec).RecNo
                 ' Cond 1 is a stored room whose calculation file is also read, and any nonzero
                 ' read result aborts. Cond 255 reads the room only, aborts only on a negative
                 ' result, and leaves the grid's enabled state unchanged. Any other Cond starts
                 ' from an empty record.
-                Select Case .GBL_RMDINDEX(nowrec).Cond
+                Select Case gblACVind.GBL_RMDINDEX(nowrec).Cond
                     Case 1
-                        rtn = GetVRoom(.GBL_RMDINDEX(nowrec).RecNo, ROMREC)
+                        rtn = GetVRoom(gblACVind.GBL_RMDINDEX(nowrec).RecNo, ROMREC)
                         If rtn <> 0 Then
                             ret = rtn
                             GoTo EXIT_Renamed
@@ -139,7 +138,7 @@ Partial Friend Class frmKInpRoom
                         End If
                         spdKRoom.Enabled = True
                     Case 255
-                        rtn = GetVRoom(.GBL_RMDINDEX(nowrec).RecNo, ROMREC)
+                        rtn = GetVRoom(gblACVind.GBL_RMDINDEX(nowrec).RecNo, ROMREC)
                         If rtn < 0 Then
                             ret = rtn
                             GoTo EXIT_Renamed
@@ -153,17 +152,17 @@ Partial Friend Class frmKInpRoom
                         spdKRoom.Enabled = True
                 End Select
 
-                SetInpKeitoInf(EDT, .GBL_VKT, .GBL_NUMVKT, .GBL_VKTINDEX, EXKigou, EXMeisyou, SAKigou, SAMeisyou)
+                SetInpKeitoInf(EDT, gblACVind.GBL_VKT, gblACVind.GBL_NUMVKT, gblACVind.GBL_VKTINDEX, EXKigou, EXMeisyou, SAKigou, SAMeisyou)
 
             ElseIf Mid(KeibiKBN, 1, 6) = "CPYNOW" Then '複写条件で起動された場合の処理
 
                 '複写元のレコード番号を取り出す
                 COPYINDEX = CShort(Mid(KeibiKBN, 8))
                 'レコードファイル中の空きレコードを取り出す
-                nowrec = .GBL_NUMRMD + 1
-                PVT_recno = .GBL_RMDINDEX(nowrec).RecNo
+                nowrec = gblACVind.GBL_NUMRMD + 1
+                PVT_recno = gblACVind.GBL_RMDINDEX(nowrec).RecNo
                 'レコードファイルよりレコードの読込
-                rtn = GetVRoom(.GBL_RMDINDEX(COPYINDEX).RecNo, CPYREC)
+                rtn = GetVRoom(gblACVind.GBL_RMDINDEX(COPYINDEX).RecNo, CPYREC)
                 If rtn < 0 Then
                     ret = rtn
                     GoTo EXIT_Renamed
@@ -181,7 +180,7 @@ Partial Friend Class frmKInpRoom
                     EDT.VRM.Syubetu = CPYREC.VRM.Syubetu
                     EDT.VRM.FukaKouryo = CPYREC.VRM.FukaKouryo
                     EDT.VRM.KeisanNo = CPYREC.VRM.KeisanNo
-                    EDT.VRM.KeisanID = .GBL_RMDINDEX(nowrec).RecNo
+                    EDT.VRM.KeisanID = gblACVind.GBL_RMDINDEX(nowrec).RecNo
                     EDT.VRM.EXKeitouID = CPYREC.VRM.EXKeitouID
                     EDT.VRM.EXKeisan = CPYREC.VRM.EXKeisan
                     EDT.VRM.EXKettei = CPYREC.VRM.EXKettei
@@ -209,12 +208,12 @@ Partial Friend Class frmKInpRoom
                     For i = 1 To CALCNUM Step 1
                         ' Every calculation row is renumbered to the new record, so the copy's
                         ' calculation data is separate from the source's.
-                        CALCREC(i).ID = .GBL_RMDINDEX(nowrec).RecNo
+                        CALCREC(i).ID = gblACVind.GBL_RMDINDEX(nowrec).RecNo
                     Next i
 
                     ' The codes and names are looked up from the source record; EDT carries the
                     ' same system IDs, so the result matches.
-                    SetInpKeitoInf(CPYREC, .GBL_VKT, .GBL_NUMVKT, .GBL_VKTINDEX, EXKigou, EXMeisyou, SAKigou, SAMeisyou)
+                    SetInpKeitoInf(CPYREC, gblACVind.GBL_VKT, gblACVind.GBL_NUMVKT, gblACVind.GBL_VKTINDEX, EXKigou, EXMeisyou, SAKigou, SAMeisyou)
 
                 End If
             End If
@@ -232,7 +231,6 @@ Partial Friend Class frmKInpRoom
             If EDT.VRM.KeisanNo = 0 Then EDT.VRM.KeisanNo = 1
             Call DispRoomData(EDT, EXKigou, EXMeisyou, SAKigou, SAMeisyou)
 
-        End With
 
 ' ret is only set on a failed read, so it stays 0 on success. Failures skip the display step.
 EXIT_Renamed:

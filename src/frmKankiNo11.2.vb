@@ -68,7 +68,7 @@ ErrorHandler:
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim Index As Short = GetCtrlIndex(eventSender)
         ' Return commits the entry through the Leave handler without moving focus.
-        If KeyCode = System.Windows.Forms.Keys.Return Then Call txtt_Leave(txtt.Item(Index), New System.EventArgs())
+        If KeyCode = System.Windows.Forms.Keys.Return Then Call txtt_Leave(txtt(Index), New System.EventArgs())
     End Sub
 
     Private Sub txtt_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -82,7 +82,7 @@ ErrorHandler:
         TextBoxInvalid = InputManSub.TextBoxNumInvalidRange(txtt(Index))
         ' Text that CSng cannot convert jumps to ErrorHandler, so neither Calc nor Disp runs and
         ' the old message stays.
-        pt = CSng(txtt.Item(Index).Text)
+        pt = CSng(txtt(Index).Text)
         ' Index 0 holds th and must stay above tx; index 1 holds tx and must stay below th. A
         ' value that breaks this is not stored, but Calc and Disp still run on the old values.
         pt = AROUND(pt, 10)
@@ -116,7 +116,7 @@ ErrorHandler:
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim Index As Short = GetCtrlIndex(eventSender)
         ' Return commits the entry through the Leave handler without moving focus.
-        If KeyCode = System.Windows.Forms.Keys.Return Then Call txtV_Leave(txtV.Item(Index), New System.EventArgs())
+        If KeyCode = System.Windows.Forms.Keys.Return Then Call txtV_Leave(txtV(Index), New System.EventArgs())
     End Sub
     Private Sub txtV_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim Index As Short = GetCtrlIndex(eventSender)
@@ -125,7 +125,7 @@ ErrorHandler:
         Dim pt As Integer
         Dim pstr As String
         '入力された文字をへんかんする
-        pstr = Strf_.ChgVal(txtV.Item(Index).Text)
+        pstr = Strf_.ChgVal(txtV(Index).Text)
 
         pt = CInt(pstr)
         ' Zero or a negative entry falls back to the calculated volume for the same point, rounded
@@ -149,7 +149,7 @@ ErrorHandler:
         End Select
         ' The text is rewritten from the stored value, so a replaced or capped entry shows what
         ' was actually kept.
-        txtV.Item(Index).Text = Strf_.strform(pt, 8, 0)
+        txtV(Index).Text = Strf_.strform(pt, 8, 0)
         Exit Sub
 ErrorHandler:
         Call GBLDebugTrace.TraceBack()

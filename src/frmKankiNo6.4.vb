@@ -526,7 +526,7 @@ cmdPASTE_Click_Error:
             FontSize = IIf(i = 0, 10, 11)
             Str1 = "m^3@/h"
             j = picUNIT(i)
-            SmartPrint.SmartPrint(Str1, j, bmp(i), New System.Drawing.Font("ＭＳ Ｐ明朝", FontSize), 5)
+            SmartPrint_.SmartPrint(Str1, j, bmp(i), New System.Drawing.Font("ＭＳ Ｐ明朝", FontSize), 5)
             picUNIT(i) = CType(j, System.Windows.Forms.PictureBox)
             picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None
             picUNIT(i).BringToFront()
@@ -540,7 +540,7 @@ cmdPASTE_Click_Error:
             bmp(i) = System.Drawing.Graphics.FromImage(PVT_bmp(i))
             Str1 = "[m^3@/h]"
             j = picUNIT(i)
-            SmartPrint.SmartPrint(Str1, j, bmp(i), New System.Drawing.Font("ＭＳ Ｐ明朝", 10), 5)
+            SmartPrint_.SmartPrint(Str1, j, bmp(i), New System.Drawing.Font("ＭＳ Ｐ明朝", 10), 5)
             picUNIT(i) = CType(j, System.Windows.Forms.PictureBox)
             picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None
             picUNIT(i).BringToFront()

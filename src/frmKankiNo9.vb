@@ -318,19 +318,17 @@ ErrorHandler:
         Call TURNR(wkRoomRec, RoomRec_Renamed)    '-> GBL_EditVentRoom
         Call TURNKHO(Keh, KEISANREC2, Ond, rs)
 
-        With gblACVind
 
-            .GBL_EditVentRoom = RoomRec_Renamed.Clone
+            gblACVind.GBL_EditVentRoom = RoomRec_Renamed.Clone
 
             ' The bound KIKIMAX + 1 must match the read loop in Activate_Renamed and the upper
             ' bound of KEISANREC2, which is 5.
             For i = 1 To KIKIMAX + 1
-                .GBL_CLREC(i) = KEISANREC2(i)    'レコード転記
+                gblACVind.GBL_CLREC(i) = KEISANREC2(i)    'レコード転記
             Next i
 
-            .GBL_CLNUM = rs
+            gblACVind.GBL_CLNUM = rs
 
-        End With
 
         Call frmKInpRoom.EndChildForm(True)
         Me.Close()

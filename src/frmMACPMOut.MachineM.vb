@@ -168,7 +168,7 @@ ErrorHandler:
             End If
             ' -1 means no matching model. IERR(2) flags this and the model is reset to "********".
             If outM2 = -1 Then
-                IERR(2) = 1
+                Me.IERR(2) = 1
                 ACPDATA(0).MachineM.Kataban = "********"
             Else
                 Call SetLimits(ACPSDR)
@@ -189,7 +189,7 @@ procReturn:
         AppMain.GBLDebugTrace.ZZExit("AceMPacM " & CStr(iRet))
     End Function
     '機器キー入力の設定
-    Private Function ACPKeyInMTO2(ByRef ikno As Short, ByRef a_ACPDATA() As typAcp.ACPMInformRec, ByRef a_ACPNum As Short, ByRef ACPSDR As typAcpsm.ACPMultiTSelectDataRec, ByRef IERR() As Short) As Short
+    Private Function ACPKeyInMTO2(ByRef ikno As Short, ByRef a_ACPDATA() As typAcp.ACPMInformRec, ByRef a_ACPNum As Short, ByRef ACPSDR As typAcpsm.ACPMultiTSelectDataRec, ByRef a_IERR() As Short) As Short
         Dim i As Short
         Dim ncc, nHc As Double
         Dim XX(8), XXX(2) As Double
@@ -216,14 +216,14 @@ procReturn:
         Call ACPDispMTO2(a_ACPDATA)
         '*****品番が変わっていて部品組が選択された場合は必ず出力する
         kataban = a_ACPDATA(0).MachineM.Kataban
-        IERR(2) = 0
+        a_IERR(2) = 0
         iErr = SelectAcpSubMulti.SelectACPMTK(a_ACPDATA, a_ACPNum, ACPSDR, outM)
         If iErr < 0 Then
             iRet = iErr : GoTo procReturn
         End If
 
         If outM = -1 Then
-            IERR(2) = 1
+            a_IERR(2) = 1
             a_ACPDATA(0).MachineM.Kataban = "********"
         Else
             Call SetLimits(ACPSDR)

@@ -9,7 +9,7 @@ Partial Friend Class frmMInpRoom
     '----- PVT_GRowsは本来は PVT_ZoneMax と同じだが現在1CHしか未対応のため -----
 
 
-    Private Function ComputeACP(ByRef ig1 As Short, ByRef ig2 As Short) As Short
+    Private Function ComputeACP(Optional ByRef ig1 As Short = 0, Optional ByRef ig2 As Short = 0) As Short
         Dim i As Short, ZAcpS As Short, hour As Short
         Dim HM(6) As Single
         Dim tmp As Short
@@ -60,7 +60,7 @@ ComputeACP_Exit:
         AppMain.GBLDebugTrace.ZZExit("ComputeACP")
     End Function
 
-    Private Function ComputeACPM(ByRef ig1 As Short, ByRef ig2 As Short) As Short
+    Private Function ComputeACPM(Optional ByRef ig1 As Short = 0, Optional ByRef ig2 As Short = 0) As Short
         Dim ZAcpS As Short, hour As Short
         Dim HM(6) As Single
         Dim i As Short

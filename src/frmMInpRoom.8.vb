@@ -137,7 +137,7 @@ NextACPISet:
         AppMain.GBLDebugTrace.ZZExit(PROC_NAME)
     End Sub
 
-    Private Function ComputeFCU(ByRef ig1 As Short, ByRef ig2 As Short) As Short
+    Private Function ComputeFCU(Optional ByRef ig1 As Short = 0, Optional ByRef ig2 As Short = 0) As Short
         Dim i As Short
         Dim rcd As Short
         Dim tcode As Short

@@ -36,24 +36,24 @@ Partial Friend Class frmMSDU
 			txtPlanK4(0).Visible = True
 
 			tmp = "     ＝"
-			tmp = tmp & Strf.strform(SDUIDATA.Capacity.cK4, 4, 2) '消費量　Q計算   2016.09.05 内部4桁質量流量
-			tmp = tmp & "×" & Strf.strform(W_to_kW(SDUIDATA.Capacity.qc), 7, 3) '2015.06.29 kW単位変換追加
-			tmp = tmp & "≒" & Strf.strform(W_to_kW(SDUIDATA.Capacity.Hc), 5, 1) '2015.06.29 kW単位変換追加
+			tmp = tmp & Strf_.strform(SDUIDATA.Capacity.cK4, 4, 2) '消費量　Q計算   2016.09.05 内部4桁質量流量
+			tmp = tmp & "×" & Strf_.strform(W_to_kW(SDUIDATA.Capacity.qc), 7, 3) '2015.06.29 kW単位変換追加
+			tmp = tmp & "≒" & Strf_.strform(W_to_kW(SDUIDATA.Capacity.Hc), 5, 1) '2015.06.29 kW単位変換追加
 			lblPlanHc.Text = tmp
 
 			' Same format as in the formula label, so the textbox and the formula show the same
 			' figure.
-			txtPlanK4(0).Text = Strf.strform(SDUIDATA.Capacity.cK4, 4, 2) '消費量　Q計算   2016.09.05 内部4桁質量流量
+			txtPlanK4(0).Text = Strf_.strform(SDUIDATA.Capacity.cK4, 4, 2) '消費量　Q計算   2016.09.05 内部4桁質量流量
 
 			tmp = "     ＝"
-			tmp = tmp & Strf.strform(SDUIDATA.Capacity.hK4, 4, 2) '2016.09.05 内部4桁質量流量
-			tmp = tmp & "×" & Strf.strform(W_to_kW(SDUIDATA.Capacity.qh), 7, 3) '2015.06.29 kW単位変換追加
-			tmp = tmp & "≒" & Strf.strform(W_to_kW(SDUIDATA.Capacity.Hh), 5, 1) '2015.06.29 kW単位変換追加
+			tmp = tmp & Strf_.strform(SDUIDATA.Capacity.hK4, 4, 2) '2016.09.05 内部4桁質量流量
+			tmp = tmp & "×" & Strf_.strform(W_to_kW(SDUIDATA.Capacity.qh), 7, 3) '2015.06.29 kW単位変換追加
+			tmp = tmp & "≒" & Strf_.strform(W_to_kW(SDUIDATA.Capacity.Hh), 5, 1) '2015.06.29 kW単位変換追加
 			lblPlanHh.Text = tmp
 
-			txtPlanK4(1).Text = Strf.strform(SDUIDATA.Capacity.hK4, 4, 2) '消費量　Q計算   2016.09.05 内部4桁質量流量
+			txtPlanK4(1).Text = Strf_.strform(SDUIDATA.Capacity.hK4, 4, 2) '消費量　Q計算   2016.09.05 内部4桁質量流量
 
-			lblPlanOA.Text = Strf.Strf(SDUIDATA.Ventirate.OAtot, 6, 0) '外気量[m3/h]
+			lblPlanOA.Text = Strf_.Strf(SDUIDATA.Ventirate.OAtot, 6, 0) '外気量[m3/h]
 
 			' CStr without a width or digit count, so the value appears at full precision, unlike
 			' the formatted labels.
@@ -62,42 +62,42 @@ Partial Friend Class frmMSDU
 			txtPlanReisuidt.Visible = True
 			lblKeisan(15).Visible = True
 
-			lblPlanOnsuidt.Text = Strf.Strf(SDUIDATA.Capacity.dtwh, 4, 1)
+			lblPlanOnsuidt.Text = Strf_.Strf(SDUIDATA.Capacity.dtwh, 4, 1)
 
-			lblPlanWater.Text = Strf.Strf(SDUIDATA.Capacity.Water, 5, 0) '人体発生水量 2017.01.05追加
+			lblPlanWater.Text = Strf_.Strf(SDUIDATA.Capacity.Water, 5, 0) '人体発生水量 2017.01.05追加
 
-			lblPlanDBi(0).Text = Strf.Strf(SDUIDATA.Capacity.tcDB, 6, 1) '乾球温度
-			lblPlanWBi(0).Text = Strf.Strf(SDUIDATA.Capacity.tcWB, 6, 1) '湿球温度
+			lblPlanDBi(0).Text = Strf_.Strf(SDUIDATA.Capacity.tcDB, 6, 1) '乾球温度
+			lblPlanWBi(0).Text = Strf_.Strf(SDUIDATA.Capacity.tcWB, 6, 1) '湿球温度
 
-			lblPlanDBi(1).Text = Strf.Strf(SDUIDATA.Capacity.thDB, 6, 1) '乾球温度
-			lblPlanWBi(1).Text = Strf.Strf(SDUIDATA.Capacity.thWB, 6, 1) '湿球温度
+			lblPlanDBi(1).Text = Strf_.Strf(SDUIDATA.Capacity.thDB, 6, 1) '乾球温度
+			lblPlanWBi(1).Text = Strf_.Strf(SDUIDATA.Capacity.thWB, 6, 1) '湿球温度
 
 			With AirCond(3, 1)
-				_lblPlanDBi_6.Text = Strf.Strf(.t, 6, 1) '乾球温度
+				_lblPlanDBi_6.Text = Strf_.Strf(.t, 6, 1) '乾球温度
 
 				CalxRH(.t, .x, qk)
 				qk = Int(qk + 0.5)
 
 				CalxWB(.t, .x, Hrk)
 				Hrk = AROUND(Hrk, 10)
-				_lblPlanWBi_6.Text = Strf.Strf(Hrk, 6, 1) '湿球温度
+				_lblPlanWBi_6.Text = Strf_.Strf(Hrk, 6, 1) '湿球温度
 			End With
 
 			With AirCond(3, 2)
-				_lblPlanDBi_7.Text = Strf.Strf(.t, 6, 1) '乾球温度
+				_lblPlanDBi_7.Text = Strf_.Strf(.t, 6, 1) '乾球温度
 
 				CalxRH(.t, .x, qk)
 				qk = Int(qk + 0.5)
 
 				CalxWB(.t, .x, Hrk)
 				Hrk = AROUND(Hrk, 10)
-				_lblPlanWBi_7.Text = Strf.Strf(Hrk, 6, 1) '湿球温度
+				_lblPlanWBi_7.Text = Strf_.Strf(Hrk, 6, 1) '湿球温度
 			End With
 
 			'人体発生熱量Hb
 			tmp = "   ＝1.2" & _
-				  "×" & Strf.strform(SDUIDATA.Ventirate.OAtot, 6, 0) & _
-				  "×(" & Strf.Strf(SDUIDATA.AirPicture.Airh(0).x, 6, 4) & "－" & Strf.Strf(SDUIDATA.AirPicture.Airh(3).x, 6, 4) & ")"
+				  "×" & Strf_.strform(SDUIDATA.Ventirate.OAtot, 6, 0) & _
+				  "×(" & Strf_.Strf(SDUIDATA.AirPicture.Airh(0).x, 6, 4) & "－" & Strf_.Strf(SDUIDATA.AirPicture.Airh(3).x, 6, 4) & ")"
 
 
 			lblSenGs(0).Text = tmp '顕熱QsGの計算
@@ -110,14 +110,14 @@ Partial Friend Class frmMSDU
 
 			qk = 1.2 * SDUIDATA.Ventirate.OAtot * Outp
 
-			tmp = "   ＝ " & Strf.strform(qk, 7, 1)
+			tmp = "   ＝ " & Strf_.strform(qk, 7, 1)
 			lblSenGs(1).Text = tmp '顕熱QsGの計算
 
 			tmp = ""
 			' GT is shown as stored and not recomputed from Gs and Kashikou, so the quotient only
 			' agrees if those fields were kept in step.
-			tmp = tmp & Strf.strform(SDUIDATA.Capacity.Gs, 7, 1) & "／" & Strf.Strf(SDUIDATA.Ventirate.Kashikou, 4, 2)
-			tmp = tmp & "＝ " & Strf.strform(SDUIDATA.Capacity.GT, 7, 1)
+			tmp = tmp & Strf_.strform(SDUIDATA.Capacity.Gs, 7, 1) & "／" & Strf_.Strf(SDUIDATA.Ventirate.Kashikou, 4, 2)
+			tmp = tmp & "＝ " & Strf_.strform(SDUIDATA.Capacity.GT, 7, 1)
 			lblSenGT.Text = tmp '顕熱QsGT
 
 			' GetCurrentMethod.Name passes "DispTab4"; renaming this routine changes that
@@ -141,49 +141,49 @@ Partial Friend Class frmMSDU
 
 			txtPlanhK4r.Visible = True
 			tmp = "     ＝"
-			tmp = tmp & Strf.strform(SDUIDATA.Capacity.cK4r, 4, 2) '2016.09.05 内部4桁質量流量
-			tmp = tmp & "×" & Strf.strform(W_to_kW(SDUIDATA.Capacity.qcr), 7, 3) '2015.06.29 kW単位変換追加
-			tmp = tmp & "≒" & Strf.strform(W_to_kW(SDUIDATA.Capacity.Hcr), 5, 1) '2015.06.29 kW単位変換追加
+			tmp = tmp & Strf_.strform(SDUIDATA.Capacity.cK4r, 4, 2) '2016.09.05 内部4桁質量流量
+			tmp = tmp & "×" & Strf_.strform(W_to_kW(SDUIDATA.Capacity.qcr), 7, 3) '2015.06.29 kW単位変換追加
+			tmp = tmp & "≒" & Strf_.strform(W_to_kW(SDUIDATA.Capacity.Hcr), 5, 1) '2015.06.29 kW単位変換追加
 			lblPlanHhr.Text = tmp
 
-			txtPlanhK4r.Text = Strf.strform(SDUIDATA.Capacity.cK4r, 4, 2) '2016.09.05 内部4桁質量流量
+			txtPlanhK4r.Text = Strf_.strform(SDUIDATA.Capacity.cK4r, 4, 2) '2016.09.05 内部4桁質量流量
 
-			lblPlanOAr.Text = Strf.Strf(SDUIDATA.Ventirate.OAtot, 6, 0) '外気量[m3/h]
+			lblPlanOAr.Text = Strf_.Strf(SDUIDATA.Ventirate.OAtot, 6, 0) '外気量[m3/h]
 
 			txtPlanReisuidtr.Text = CStr(SDUIDATA.Capacity.dtwhr) '再熱水温度差	[℃]
 
 			txtPlanReisuidtr.Visible = True
 
-			lblPlanWaterr.Text = Strf.Strf(SDUIDATA.Capacity.Waterr, 5, 0) '人体発生水量 2017.01.05追加
+			lblPlanWaterr.Text = Strf_.Strf(SDUIDATA.Capacity.Waterr, 5, 0) '人体発生水量 2017.01.05追加
 
 			With AirCond(1, 1)
-				lblPlanDBi2.Text = Strf.Strf(.t, 6, 1) '乾球温度
+				lblPlanDBi2.Text = Strf_.Strf(.t, 6, 1) '乾球温度
 
 				CalxRH(.t, .x, qkr)
 				qkr = Int(qkr + 0.5)
 
 				CalxWB(.t, .x, Hrkr)
 				Hrkr = AROUND(Hrkr, 10)
-				lblPlanWBi2.Text = Strf.Strf(Hrkr, 6, 1) '湿球温度
+				lblPlanWBi2.Text = Strf_.Strf(Hrkr, 6, 1) '湿球温度
 			End With
 
 			With AirCond(6, 1)
-				lblPlanDBi4.Text = Strf.Strf(.t, 6, 1) '乾球温度
+				lblPlanDBi4.Text = Strf_.Strf(.t, 6, 1) '乾球温度
 
 				CalxRH(.t, .x, qkr)
 				qkr = Int(qkr + 0.5)
 
 				CalxWB(.t, .x, Hrkr)
 				Hrkr = AROUND(Hrkr, 10)
-				lblPlanWBi4.Text = Strf.Strf(Hrkr, 6, 1) '湿球温度
+				lblPlanWBi4.Text = Strf_.Strf(Hrkr, 6, 1) '湿球温度
 			End With
 
 			'負荷計算書の値
-			LblNetsuryo.Text = Strf.strform(SDUIDATA.Capacity.RegHR, 5, 0)
+			LblNetsuryo.Text = Strf_.strform(SDUIDATA.Capacity.RegHR, 5, 0)
 			' Copied from the first label so both always show the same formatted figure.
 			LblNetsuryo2.Text = LblNetsuryo.Text
-			txtQra.Text = Strf.strform(SDUIDATA.Ventirate.QRA, 6, 0)
-			TxtOutOndo.Text = Strf.strform(SDUIDATA.Ventirate.t6cDB, 5, 1)
+			txtQra.Text = Strf_.strform(SDUIDATA.Ventirate.QRA, 6, 0)
+			TxtOutOndo.Text = Strf_.strform(SDUIDATA.Ventirate.t6cDB, 5, 1)
 
 			With SDUDATA.Capacity
 				' Each factor is rounded before multiplying and the product is rounded again, and
@@ -234,21 +234,21 @@ Partial Friend Class frmMSDU
 			HR5 = AirCond(5, 1).x
 
 			Sennetsuritsu = SDUIDATA.Ventirate.hatsugenC
-			LblHatsugenritsu.Text = Strf.strform(Sennetsuritsu, 3, 0)
+			LblHatsugenritsu.Text = Strf_.strform(Sennetsuritsu, 3, 0)
 			' hatsugenC is a percentage shown again as a fraction, e.g. 30 becomes 0.30.
-			LblHatsugen.Text = Strf.strform(Sennetsuritsu / 100, 4, 2)
+			LblHatsugen.Text = Strf_.strform(Sennetsuritsu / 100, 4, 2)
 
 			k4 = SDUIDATA.Capacity.cK4DRotor
 			k5 = SDUIDATA.Capacity.cK5DRotor
 
 			Shitsunetsuritsu = SDUDATA.Capacity.KoritsuSLN
 
-			LblSennetsuC1.Text = Strf.strform(Shitsunetsuritsu, 4, 0)
+			LblSennetsuC1.Text = Strf_.strform(Shitsunetsuritsu, 4, 0)
 
 			LblSennetsuC.Text = TxtSennetsuC.Text
 
-			LblK4C.Text = Strf.strform(k4, 4, 2)
-			LblK5C.Text = Strf.strform(k5, 4, 2)
+			LblK4C.Text = Strf_.strform(k4, 4, 2)
+			LblK5C.Text = Strf_.strform(k5, 4, 2)
 
 			' Unlike the reheat check, a plain Else is used, so a NaN value on either side falls
 			' into the yellow and red branch.
@@ -268,8 +268,8 @@ Partial Friend Class frmMSDU
 			HRk4 = SDUIDATA.Capacity.hK4DRotor
 			HRk5 = SDUIDATA.Capacity.hK5DRotor
 
-			LblK4H.Text = Strf.strform(HRk4, 4, 2)
-			LblK5H.Text = Strf.strform(HRk5, 4, 2)
+			LblK4H.Text = Strf_.strform(HRk4, 4, 2)
+			LblK5H.Text = Strf_.strform(HRk5, 4, 2)
 
 			' From here HR3 and HR5 hold the column-2 states; the figure below and the X5 and X3
 			' labels use these.
@@ -280,11 +280,11 @@ Partial Friend Class frmMSDU
 			' Example: (0.0120 - 0.0080) × 0.80 × 1.2 / 1.0 = 0.00384.
 			Shitsunetsuryo = (HR5 - HR3) * HRLG * HRk5 / HRk4
 
-			LblKashitsu.Text = Strf.strform(Shitsunetsuryo, 6, 4)
+			LblKashitsu.Text = Strf_.strform(Shitsunetsuryo, 6, 4)
 
-			LblX5.Text = Strf.strform(HR5, 6, 4)
-			LblX3.Text = Strf.strform(HR3, 6, 4)
-			LblSennetsuH.Text = Strf.strform(HRLG, 5, 2)
+			LblX5.Text = Strf_.strform(HR5, 6, 4)
+			LblX3.Text = Strf_.strform(HR3, 6, 4)
+			LblSennetsuH.Text = Strf_.strform(HRLG, 5, 2)
 
 			gDisableDispByCalc(Me, System.Reflection.MethodBase.GetCurrentMethod.Name, SDUIDATA.Capacity.KeisanKubun, -1)
 

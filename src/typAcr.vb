@@ -127,6 +127,11 @@ Module typAcr
         Dim GaikiHenko As Short 'air1-11で起動した場合0 それ以外で1
         Dim woX As Single
 	End Structure
+	' ACN.Calc: 1/4 冷暖とも, 2/5 冷房のみ, 3/6 暖房のみ. Callers test each pair together, so which group is SHORT is a guess.
+	Public Const ACN_CALC_COOLING As Short = 2
+	Public Const ACN_CALC_WARMING As Short = 3
+	Public Const ACN_CALC_COOLSHORT As Short = 5
+	Public Const ACN_CALC_HEATSHORT As Short = 6
 
 	'内部発熱中間ファイル（ｐａｒａｍ側出力）
 	Public Structure RoomAirRec
@@ -146,6 +151,7 @@ Module typAcr
 	''' 251 = 2 + 2 + 40 (ROOM) + 40 (RoomIn) + 72 (ACN) + 2 x 26 (ACV) + 41 (VRM) + 2 (ZoneRecNo).
 	''' </summary>
 	Public Const RoomConditionRecLength As Integer = 251
+	Public Const RLEN As Integer = RoomConditionRecLength
 
 	Public Structure VrmRec
 		Dim Syubetu As Byte               ''1:33/34型排気量制御
@@ -165,4 +171,10 @@ Module typAcr
 		Dim Calckind As Byte        '冷房軸なら1,暖房軸なら2
 		Dim GAIKI As Single          '風量変動率
 	End Structure
+	' VrmRec.Syubetu: 1 給排気とも, 2 給気のみ, 3 排気のみ
+	Public Enum Syubetu As Byte
+		Haitui = 1
+		Sekisetu = 2
+		Kyousei = 3
+	End Enum
 End Module
