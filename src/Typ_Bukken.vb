@@ -27,6 +27,13 @@ Module Typ_Bukken
             setDataWithSpace(DataVersion, 10)
             setDataWithSpace(DataFileName, 255)
         End Sub
+        'ファイルから読んだ構造体の文字列の後ろの空白を取る（setDataForFilePut の逆）
+        Public Sub setDataFromFileGet()
+            BLD = RTrim(BLD)
+            KindOfSOLDEVO = RTrim(KindOfSOLDEVO)
+            DataVersion = RTrim(DataVersion)
+            DataFileName = RTrim(DataFileName)
+        End Sub
     End Structure
 
     ''' <summary>

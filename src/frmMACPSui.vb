@@ -31,6 +31,7 @@ Partial Friend Class frmMACPSui
     ''' </summary>
     Dim PVT_FrmActivateFlag As Short
     Dim IDSP As Short
+    Dim ai As Short '前回選択されていたタブ (tabMACP)
     Dim ACPNum As Short
     Private p_LastCond As Short
     Private itype As Short

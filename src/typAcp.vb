@@ -39,6 +39,9 @@ Module typAcp
         Dim AcCWB As Single         '冷房ＷＢ
         Dim AcHDB As Single         '暖房ＤＢ
         Dim AcHWB As Single         '暖房ＷＢ
+        ' Properties, not fields, so that Len and FileGet/FilePut (public fields only) keep the 236-byte layout.
+        Public Property HcBAK As Integer
+        Public Property hhBAK As Integer
 
 
         '2011/03/09
@@ -414,6 +417,15 @@ Module typAcp
             For i = 0 To UBound(VerticalPos, 1)
                 For j = 0 To UBound(VerticalPos, 2)
                     VerticalPos(i, j) = 1
+                Next j
+            Next i
+        End Sub
+        'ファイル出力のために構造体の文字列を初期化する
+        Public Sub setDataForFilePut()
+            Dim i, j As Short
+            For i = 0 To UBound(MakerInfo, 1)
+                For j = 0 To UBound(MakerInfo, 2)
+                    setDataWithSpace(MakerInfo(i, j), 40)
                 Next j
             Next i
         End Sub

@@ -58,6 +58,11 @@ Module typAcps
 		Dim HukW4 As Single      '噴霧加湿器の１台あたりによる水量'20121012
 
 		Dim ComMeth As Short         '2006/5/15追加 0:デフォルト(入力Dig)12-15行目,1:ｺﾒﾝﾄ追加5行目,2:ｺﾒﾝﾄ差し替え,3:ｺﾒﾝﾄ上書き
+		' Properties, not fields, so that Len and FileGet (public fields only) keep the 166-byte ACPSELDT.ACE record.
+		Public Property Hc As Integer
+		Public Property hh As Integer
+		Public Property HcBAK As Integer
+		Public Property hhBAK As Integer
 		'*************************CO2制御対応
 		Public Sub Initialize()
 			' Without these the three arrays are Nothing, and the loops in Clone throw.

@@ -1,4 +1,12 @@
 Module typAcselrom
+    'SelRoomRec.SelFlag / SelFlagM
+    Public Const SELECTED_NO As Short = 0
+    Public Const SELECTED_YES As Short = 1
+    'SelRoomRec.ACFlag / ACFlagM: 1 = 空調(室内機), otherwise the system kind (DiscrimNo \ 1000)
+    Public Const SELECT_TYPE_ACU_NOT_NEED As Short = 0
+    Public Const SELECT_TYPE_ACU_UNIT As Short = 1
+    Public Const SELECT_TYPE_ACU_FuseiromOff As Short = 2
+    Public Const SELECT_TYPE_ACU_M_M_SAF_OAF As Short = 4
     Public Structure SelRoomRec '室種類の判定の変数設定形(FCUMenu.frmFCU関連)(位置情報ファイル：FC)
         <VBFixedString(2)>
         Dim ROOMS As String    '重複室記号入力機能 階

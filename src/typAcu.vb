@@ -112,6 +112,11 @@ Module typAcu
     End Structure
 
 
+    'ACUInformRec.Syurui (Syukei Mod 100): 1 暖房専用
+    Public Enum Syuruis
+        AHU = 1
+    End Enum
+
     '空調機情報レコード構造    
     Public Structure ACUInformRec
 

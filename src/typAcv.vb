@@ -37,6 +37,11 @@ Module typAcv
         End Sub
     End Structure
 
+    'VclRec.RecATR: 2 フードレコード(始め), 3 フードの終わり
+    Public Enum APPATR
+        HOOD_STR = 2
+        HOOD_END = 3
+    End Enum
     '属性テーブルファイルVCL
     Public Structure VclRec
         ''' <summary>
