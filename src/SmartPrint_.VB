@@ -1,4 +1,8 @@
 Module SmartPrint_
+    'piInterval (文字間隔) of SmartPrint
+    Public Enum PrintMode As Short
+        PrintNormal = 5
+    End Enum
     Public Sub SmartPrint(ByRef ST As String, ByRef obj As Object, ByRef g As System.Drawing.Graphics, ByVal fntObj As System.Drawing.Font, Optional ByVal piInterval As Short = 5)
         Dim lwBas As Integer
         Dim lngX As Integer
@@ -63,3 +67,8 @@ Module SmartPrint_
     End Sub
 
 End Module
+
+'piInterval (文字間隔) of SmartPrint_.SmartPrint
+Public Enum APMode As Short
+    AP_WorldUnit = 5
+End Enum

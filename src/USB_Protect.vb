@@ -27,6 +27,15 @@ Friend Class USB_Protect
     Private Const USB_PIPEflag As Short = 8
     Private Const USB_CAPSflag As Short = 16
 
+    '商品コード (soldevoCd)
+    Private Const MECH As Short = 1
+    Private Const ACE As Short = 2
+    Private Const DUCT As Short = 3
+    Private Const PIPE As Short = 4
+    Private Const CAPS As Short = 5
+
+    Private Const KeyNoErr As Short = 0 '正常 (KeyNotFound は -2)
+
     Private Const USB_Keitai_3M As Short = 1
     Private Const USB_Keitai_Rental As Short = 2
     Private Const USB_Keitai_Normal As Short = 3

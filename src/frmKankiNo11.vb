@@ -454,6 +454,15 @@ ERR_Renamed:
 		GBLDebugTrace.TraceBack()
 	End Sub
 	
+    'spdTable の列 (ロードでロックする列): 0 行見出し, 14 HS_CMAX, 15 HE_CMAX
+    Private Const SC_ROOM As Short = 0
+    Private Const SC_HS As Short = 14
+    Private Const SC_HE As Short = 15
+    'txtV の Index: 0 排気, 1 給気
+    Private Enum enmPoint
+        Out = 0
+        Room = 1
+    End Enum
     '2022-10-17 UIChanged対応　一時的にスプレッドリセットのため、実装
     Public Event UIChanged As EventHandler
     Private Sub frmKankiNo11_UIChangedEvent(sender As Object, e As EventArgs) Handles Me.UIChanged

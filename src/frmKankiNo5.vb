@@ -30,6 +30,10 @@ Friend Class frmKankiNo5
 	' 変数 ---------------------------------------------------------------------------------
 	Public picUNIT(3) As System.Windows.Forms.PictureBox
 	Public txtV(1) As System.Windows.Forms.TextBox
+	'txtV の Index: 0 排気
+	Private Enum enmExFlg
+		ex = 0
+	End Enum
 	Public txtx(1) As System.Windows.Forms.TextBox
 	Public fraV(1) As System.Windows.Forms.GroupBox
 	

@@ -1,5 +1,15 @@
 Module typAck
 
+    'KeitouInformRec.Syukei
+    Public Enum eKeiType
+        GAICHOKI_20101 = 20101
+        GAICHOKI_20103 = 20103
+    End Enum
+    'KeitouInformRec.SenteiFlag
+    Public Enum JOKEN_CHK As Short
+        SENTEI_OK = 1
+    End Enum
+
     '//************************************************************************************************
     '//
     Public Structure KeitouInformRec

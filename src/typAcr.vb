@@ -132,6 +132,15 @@ Module typAcr
 	Public Const ACN_CALC_WARMING As Short = 3
 	Public Const ACN_CALC_COOLSHORT As Short = 5
 	Public Const ACN_CALC_HEATSHORT As Short = 6
+	' ACN.Calc as 計算区分 (frmMDCU): 1/4 冷暖とも, 2/5 冷房のみ, 3/6 暖房のみ
+	Public Enum KeisanKubun As Short
+		SAM1 = 1
+		SAM2 = 2
+		FCU3 = 3
+		SAM4 = 4
+		SAM5 = 5
+		FCU6 = 6
+	End Enum
 
 	'内部発熱中間ファイル（ｐａｒａｍ側出力）
 	Public Structure RoomAirRec
