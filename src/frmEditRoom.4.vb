@@ -5,6 +5,57 @@ Partial Friend Class frmEditRoom
 
     Inherits System.Windows.Forms.Form
 
+    'spdEditRoom の列 (frmEditRoom.2.Designer.vb の列見出し, RoomFukaInp.cl_FInp_Col_*)
+    Private Enum spdId
+        Kai = 0
+        Kigou = 1
+        Meisyou = 2
+        MENSEKI = 3
+        TAKASA = 4
+        YouSeki = 5
+        RSDB = 6
+        RSX = 7
+        RWDB = 8
+        RWX = 9
+        ACNCalc = 10
+        ACNMitsudo = 11
+        ACNNHITO = 12
+        ACNGAIKI = 13
+        ACNOAman = 14
+        ACNZen_S = 15
+        ACNZen_W = 16
+        ACNSukiuu_W = 17
+        ACNFuu_W = 18
+        ACNKou_W = 19
+        ACNOAZero = 20
+        ACNGAIKIHenko = 21
+        WK_ACNWOX = 22
+        '内部負荷 (外皮 n は + 11 * n, その前の列が方位)
+        LightSH9 = 23
+        LightSH12 = 24
+        LightSH14 = 25
+        LightSH16 = 26
+        LightLH9 = 27
+        LightLH12 = 28
+        LightLH14 = 29
+        LightLH16 = 30
+        LightSH = 31
+        LightLH = 32
+        LightCalc = 23
+        'mblCheckWB: 乾球温度 (L) と絶対湿度 (H) の組 (夏期 6, 7, 冬期 8, 9)
+        OutWallL = 6
+        OutWallH = 7
+        MidWallL = 8
+        MidWallH = 9
+        RecNo = 83
+        Cond = 84
+        ZoneNo = 85
+        wkSort = 86
+        '87 部屋の状態, 88 削除フラグ: which name is which is a guess (both start at "0")
+        RoadSuu = 87
+        RoadAns = 88
+    End Enum
+
     '**********************************************************************************
     '　関数名     : miReadRoomData
     '　機能       : 指定ブロックの居住者データ、指示データを読み込む
