@@ -569,6 +569,21 @@ Module AppUtilForDotNet
 
 
     '********************************************************************************
+    '関数名    :  setSPDCellComboIndex
+    '機能      :  スプレッドのComboBoxCellTypeオブジェクトのIndexを設定する
+    '引数      :  oCell - セル
+    '             index - 設定するIndex
+    '返り値    :  なし
+    '備考      :  getSPDCellComboIndexの逆（Valueに項目の文字列を入れる）
+    '********************************************************************************
+    Public Sub setSPDCellComboIndex(ByVal oCell As FarPoint.Win.Spread.Cell, ByVal index As Integer)
+        Dim oCellType As ComboBoxCellType
+        oCellType = oCell.CellType
+        oCell.Value = oCellType.Items(index)
+    End Sub
+
+
+    '********************************************************************************
     '関数名    :  setFontUnderLine
     '機能      :  アンダーラインを設定する
     '引数      :  oFont アンダーラインセット必要

@@ -1064,5 +1064,10 @@ LoadThisError:
         AppMain.GBLDebugTrace.ZZExit("GetVersionSeparate")
     End Sub
 
+    'このクラスが System.Windows.Forms.Application を隠すので、Application.DoEvents() をそちらへ渡す
+    Public Shared Sub DoEvents()
+        System.Windows.Forms.Application.DoEvents()
+    End Sub
+
 
 End Class

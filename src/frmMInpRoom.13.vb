@@ -419,6 +419,12 @@ ErrorHandler:
         ControlSheet(2) = _ControlSheet_2
         cboSuion(0) = _cboSuion_0
         cboSuion(1) = _cboSuion_1
+        lblFcu(0) = _lblFcu_0
+        lblFcu(1) = _lblFcu_1
+        lblFcu(2) = _lblFcu_2
+        lblFcu(3) = _lblFcu_3
+        lblFcu(4) = _lblFcu_4
+        lblFcu(5) = _lblFcu_5
         lblFuyu(7) = _lblFuyu_7
         lblFuyu(8) = _lblFuyu_8
         lblHituGaiki(0) = _lblHituGaiki_0

@@ -3,6 +3,7 @@ Partial Friend Class frmMInpRoom
 
     Public ControlSheet(2) As System.Windows.Forms.Panel
     Public cboSuion(1) As System.Windows.Forms.ComboBox
+    Public lblFcu(5) As System.Windows.Forms.Label
     Public lblFuyu(8) As System.Windows.Forms.Label
     Public lblHituGaiki(1) As System.Windows.Forms.Label
     Public lblInpFuyu(8) As System.Windows.Forms.Label
