@@ -238,6 +238,57 @@ ErrorHandler:
         GBLDebugTrace.TraceBack()
     End Sub
 
+    Private Sub cmdDELETE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo10:cmdDELETE_Click")
+
+        Dim ANS As Short
+        Dim PT As Short
+
+        Me.Enabled = False
+
+        PT = spdTable_Sheet1.ActiveRowIndex + 1
+
+        ' PT is one-based; row 5 is the total row, which cannot be deleted.
+        If PT <= KIKIMAX Then
+            ANS = VB.MsgBox("No." & PT & " の発電機を削除します。よろしいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "換気量計算［発電機室（ディーゼル）］")
+            If ANS = 1 Then
+                Call KIKIDEL(PT, wkKEISANREC, KIKISU, KIKIMAX)
+                Call Calc()      '再計算
+                Call Disp()        '再表示
+            End If
+        End If
+
+        Me.Enabled = True
+
+        Exit Sub
+ErrorHandler:
+        GBLDebugTrace.TraceBack()
+        Me.Enabled = True
+
+    End Sub
+
+    '****************************************************************
+    '-　機能：参考値ボタンの処理（発電機定格出力の選択）
+    '-　引数：なし
+    '-　戻値：なし
+    '****************************************************************
+    Private Sub cmdREF_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Dim Index As Short = AppUtilForDotNet.GetCtrlIndex(eventSender)
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo10:cmdREF_Click")
+        If Index = 0 Then
+            ' frmKRHG writes the chosen rating into the active row through EditTable.
+            Call frmKRHG.Activate_Renamed()
+            frmKRHG.ShowDialog()
+            spdTable.Focus()
+        End If
+
+        Exit Sub
+ErrorHandler:
+        GBLDebugTrace.TraceBack()
+    End Sub
+
     Private Sub KEISAN10()
         ' Order matters. The working room record and records are prepared before Calc fills the
         ' decided airflow and Disp shows it.

@@ -222,6 +222,57 @@ ErrorHandler:
         e.Cancel = True
     End Sub
 
+    '----------------------------------------------------------------------
+    '　機能：スプレッド内の参考ボタン（...）押下時の処理
+    '　　　　各欄の参考値フォームを開き、選ばれた値を押された行に設定する
+    '----------------------------------------------------------------------
+    Private Sub spdTable_ButtonClicked(ByVal sender As Object, ByVal eventArgs As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles spdTable.ButtonClicked
+        Dim qe As Integer
+        Dim qc As Integer
+        Dim LastCond As Boolean
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo11:spdTable_ButtonClicked")
+
+        ' Only the four equipment rows take reference values, as in spdTable_Change.
+        If eventArgs.Row < 0 Or eventArgs.Row > 3 Then Exit Sub
+        ' The reference forms write into the active row.
+        spdTable_Sheet1.SetActiveCell(eventArgs.Row, eventArgs.Column)
+
+        ' Each button sits right of its value column. frmKRq1, frmKRq2 and frmKRQG set the value
+        ' themselves through EditTable; frmKRQE and frmKRQc hand it back through GetArg.
+        Select Case eventArgs.Column
+            Case 4      'ｑ1
+                frmKRq1.gblsExecActivated = False
+                frmKRq1.ShowDialog()
+            Case 6      'ｑ2
+                frmKRq2.gblsExecActivated = False
+                frmKRq2.ShowDialog()
+            Case 9      'ＱE
+                frmKRQE.ShowDialog()
+                frmKRQE.GetArg(qe, LastCond)
+                If LastCond = True Then
+                    spdTable_Sheet1.Cells(eventArgs.Row, 8).Text = CStr(qe)
+                    Call EditTable(9, eventArgs.Row + 1)
+                End If
+            Case 11     'ＱG
+                frmKRQG.gblsExecActivated = False
+                frmKRQG.ShowDialog()
+            Case 13     'ＱC
+                frmKRQc.SetArg(wkKEISANREC(eventArgs.Row + 1).DAT5, wkKEISANREC(eventArgs.Row + 1).DAT10)
+                frmKRQc.ShowDialog()
+                frmKRQc.GetArg(qc, LastCond)
+                If LastCond = True Then
+                    spdTable_Sheet1.Cells(eventArgs.Row, 12).Text = CStr(qc)
+                    Call EditTable(13, eventArgs.Row + 1)
+                End If
+        End Select
+
+        spdTable.Focus()
+        Exit Sub
+ErrorHandler:
+        Call GBLDebugTrace.TraceBack()
+    End Sub
+
     Private Sub mInitCtrlArray()
         GBLDebugTrace.ZZEnt("mInitCtrlArray")
 

@@ -254,6 +254,37 @@ ErrorHandler:
         GBLDebugTrace.TraceBack()
     End Sub
 
+    ' Joined to cmdDelete.Click by the AddHandler in New (frmKankiNo13.Designer.vb).
+    Private Sub cmdDELETE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo13:cmdDELETE_Click")
+
+        Dim ANS As Short
+        Dim PT As Short
+
+        Me.Enabled = False
+
+        PT = spdTable_Sheet1.ActiveRowIndex + 1
+
+        ' PT is one-based; row 5 is the total row, which cannot be deleted.
+        If PT <= KIKIMAX Then
+            ANS = MsgBox("No." & PT & " のエレベーターを削除します。よろしいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "換気量計算［エレベーター機械室（油圧式）］")
+            If ANS = 1 Then
+                Call KIKIDEL(PT, wkKEISANREC, KIKISU, KIKIMAX)
+                Call calc()      '再計算
+                Call Disp()        '再表示
+            End If
+        End If
+
+        Me.Enabled = True
+
+        Exit Sub
+ErrorHandler:
+        GBLDebugTrace.TraceBack()
+        Me.Enabled = True
+
+    End Sub
+
     Private Sub KEISAN13()
         '   換気計算用吸排気量データを計算用データにセットする
         Call SETDATR(RoomRec_Renamed, wkRoomRec)

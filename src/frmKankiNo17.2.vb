@@ -232,6 +232,36 @@ ZZErrorHandler:
 
 	End Sub
 
+    Private Sub cmdDELETE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo17:cmdDELETE_Click")
+
+        Dim ANS As Short
+        Dim PT As Short
+
+        Me.Enabled = False
+
+        PT = spdTable_Sheet1.ActiveRowIndex + 1
+
+        ' PT is one-based; row 5 is the total row, which cannot be deleted.
+        If PT <= KIKIMAX Then
+            ANS = MsgBox("No." & PT & " の機器を削除します。よろしいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "換気量計算［コージェネレーションシステムの機器設置室］")
+            If ANS = 1 Then
+                Call KIKIDEL(PT, wkKEISANREC, KIKISU, KIKIMAX)
+                Call Calc()      '再計算
+                Call Disp()        '再表示
+            End If
+        End If
+
+        Me.Enabled = True
+
+        Exit Sub
+ErrorHandler:
+        GBLDebugTrace.TraceBack()
+        Me.Enabled = True
+
+    End Sub
+
 	Sub Resize_Renamed()
 
 		If IsInitializing Then Exit Sub

@@ -262,6 +262,35 @@ ErrorHandler:
 
     End Sub
 
+    Private Sub cmdDELETE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo7:cmdDELETE_Click")
+
+        Dim ANS As Short
+        Dim PT As Short
+
+        Me.Enabled = False
+
+        PT = spdTable_Sheet1.ActiveRowIndex + 1
+
+        If PT <= KIKIMAX Then
+            ANS = MsgBox("No." & PT & " のボイラーを削除します。よろしいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "換気量計算［ボイラー室］")
+            If ANS = 1 Then
+                Call KIKIDEL(PT, wkKEISANREC, KIKISU, KIKIMAX)
+                Call Calc()      '再計算
+                Call Disp()        '再表示
+            End If
+        End If
+
+        Me.Enabled = True
+
+        Exit Sub
+ErrorHandler:
+        GBLDebugTrace.TraceBack()
+        Me.Enabled = True
+
+    End Sub
+
     Private Sub KEISAN7()
         ' The order matters: Calc reads wkRoomRec, wkKEISANREC and Ond, so all three must be
         ' loaded before it runs, and Disp shows what Calc produced.

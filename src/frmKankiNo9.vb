@@ -297,6 +297,27 @@ ErrorHandler:
         Me.Enabled = True
 
     End Sub
+    '****************************************************************
+    '-　機能：参考値ボタンの処理（変圧器容量の選択）
+    '-　引数：なし
+    '-　戻値：なし
+    '****************************************************************
+    Private Sub cmdREF_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Dim Index As Short = AppUtilForDotNet.GetCtrlIndex(eventSender)
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo9:cmdREF_Click")
+        If Index = 0 Then
+            ' frmKRkVA writes the chosen capacity and heat value into the active row through
+            ' EditTable.
+            frmKRkVA.gblsExecActivated = False
+            frmKRkVA.ShowDialog()
+            spdTable.Focus()
+        End If
+
+        Exit Sub
+ErrorHandler:
+        GBLDebugTrace.TraceBack()
+    End Sub
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         On Error GoTo ErrorHandler
         GBLDebugTrace.ZZStart("frmKankiNo9:cmdOK_Click")
