@@ -829,6 +829,100 @@ LostFocusERR:
 
     End Sub
 
+    Private Sub spdTable_ButtonClicked(ByVal sender As System.Object, ByVal eventArgs As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles spdTable.ButtonClicked
+        '----------------------------------------------------------------------
+        'スプレッドのボタン（...）が押された時に発生するイベントの処理
+        '	・1列目：器具名の選択（フード行はフードの設定）
+        '	・3列目：燃料種類の選択
+        '	・6列目：排気装置別定数の選択
+        '	・選ばれた値をTypeのデータへ移動し、再計算・再表示する
+        '----------------------------------------------------------------------
+        Dim nowrec As Integer
+        Dim LastCond As Boolean
+        Dim wName As String
+        Dim wKind As Short
+        Dim wTei As Short
+
+        On Error GoTo ERR_spdTable_ButtonClicked
+
+        GBLDebugTrace.ZZStart("frmKankiNo6:spdTable_ButtonClicked")
+
+        ' The grid row is 0-based and the record number 1-based.
+        nowrec = eventArgs.Row + 1
+
+        Select Case eventArgs.Column
+            Case 1
+                If Keh(nowrec).RecATR = 2 Then          'フードレコード
+                    'フードの設定
+                    Call InpHood(nowrec, FUE, SFSU, KIGU, LastCond)
+                    If LastCond = True Then
+                        Call Calc_ALL()                 '計算
+                        Call Disp_ALL()                 '表示
+                    End If
+                ElseIf Keh(nowrec).RecATR <= 1 Then    '器具レコード
+                    '器具名の選択（燃焼器具マスタ）
+                    wName = Trim(Keh(nowrec).DAT1)
+                    With frmKSelNenKigu
+                        .FormLoad()
+                        .Hide()
+                        .LoadMaster()
+                        .SetArg(2, wName)
+                        .ShowDialog()
+                        .GetArg(wName, LastCond)
+                        .frmKSelNenKigu_FormClosed()
+                        .Close()
+                    End With
+                    If LastCond = True Then
+                        spdTable_Sheet1.Cells(eventArgs.Row, 0).Text = wName
+                        Call EditTable(1, nowrec)
+                    End If
+                End If
+            Case 3
+                ' Only an appliance row has a fuel to start the dialog from.
+                If Keh(nowrec).RecATR = 1 Then
+                    '燃料種類の選択
+                    wKind = Keh(nowrec).DAT2
+                    With frmKSelNenryou
+                        .FormLoad()
+                        .Hide()
+                        .gblsExecActivated = False
+                        .SetArg(wKind)
+                        .ShowDialog()
+                        .GetArg(wKind, LastCond)
+                        .Close()
+                    End With
+                    ' EditTable(4) takes the new fuel from DAT2 and looks up its exhaust gas volume.
+                    If LastCond = True Then
+                        Keh(nowrec).DAT2 = wKind
+                        Call EditTable(4, nowrec)
+                    End If
+                End If
+            Case 6
+                If Keh(nowrec).RecATR = 1 Then
+                    '排気装置別定数の選択
+                    wTei = Keh(nowrec).DAT6
+                    With frmKSelEXTeisu
+                        .FormLoad()
+                        .Hide()
+                        .SetArg(wTei)
+                        .ShowDialog()
+                        LastCond = .GetEndStatus()
+                        .GetArg(wTei)
+                        .Close()
+                    End With
+                    If LastCond = True Then
+                        spdTable_Sheet1.Cells(eventArgs.Row, 6).Text = CStr(wTei)
+                        Call EditTable(7, nowrec)
+                    End If
+                End If
+        End Select
+
+        Exit Sub
+
+ERR_spdTable_ButtonClicked:
+        GBLDebugTrace.TraceBack()
+    End Sub
+
     Private Sub spdTable_EditModeOff(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spdTable.EditModeOff
         Call spdSub.spd_CRPress(spdTable)
 

@@ -28,6 +28,14 @@ Partial Friend Class frmMACU
         sp.ImeMode = Windows.Forms.ImeMode.Off
     End Sub
 
+    Private Sub spdAirCond_PreviewKeyDown(sender As Object, eventArgs As PreviewKeyDownEventArgs) Handles spdAirCond_0.PreviewKeyDown, spdAirCond_1.PreviewKeyDown
+        Dim sp As FarPoint.Win.Spread.FpSpread = DirectCast(sender, FarPoint.Win.Spread.FpSpread)
+        ' Left and Right go through spd_LeaveCell, as a move by the mouse does.
+        spdSub.spd_PreviewKeyDown(sp, eventArgs)
+        If sp.ActiveSheet.ActiveColumnIndex = 0 Then Exit Sub
+        sp.ImeMode = Windows.Forms.ImeMode.Off
+    End Sub
+
     Private Sub spdSoufuu_Change(EventSender As Object, eventArgs As FarPoint.Win.Spread.ChangeEventArgs) Handles spdSoufuu.Change
         Dim Col As Long
         Dim Row As Long
@@ -384,6 +392,11 @@ ErrorHandler:
 
     Private Sub spdSoufuu_LeaveCell(EventSender As Object, eventArgs As FarPoint.Win.Spread.LeaveCellEventArgs) Handles spdSoufuu.LeaveCell
         Call spdSub.spd_LeaveCell(spdSoufuu, eventArgs.Column, eventArgs.Row, eventArgs.NewColumn, eventArgs.NewRow)
+        spdSoufuu.ImeMode = Windows.Forms.ImeMode.Off
+    End Sub
+
+    Private Sub spdSoufuu_PreviewKeyDown(sender As Object, eventArgs As PreviewKeyDownEventArgs) Handles spdSoufuu.PreviewKeyDown
+        Call spdSub.spd_PreviewKeyDown(spdSoufuu, eventArgs)
         spdSoufuu.ImeMode = Windows.Forms.ImeMode.Off
     End Sub
 
