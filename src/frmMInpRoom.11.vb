@@ -220,6 +220,64 @@ SysError:
         Me.Enabled = True
     End Sub
 
+    '-------------------------------------------------------------------------------
+    '　機能：設置形ボタンクリック
+    '　　　　選択されている方位の空調機器の設置形を設定し、機器を選び直す
+    '-------------------------------------------------------------------------------
+    Private Sub cmdSetti_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSetti.Click
+        Dim ig2 As Short
+        Dim lcond As Boolean
+        Dim FUKA_RESULT As Short
+
+        If FrmActivateFlag <> 1 Then Exit Sub
+
+        On Error GoTo SysError
+
+        GBLDebugTrace.ZZStart("frmMInpRoom:cmdSetti_Click")
+
+        ' Zone rows follow the zone numbers, so grid row 0 is zone 1, as in spdMZone_ChangeEvent.
+        ig2 = spdMZone_Sheet1.ActiveRowIndex + 1
+        ' Only a row that shows a unit has its 台数 cell (column 10) unlocked.
+        If ig2 > PVT_GRows OrElse spdMZone_Sheet1.Cells(ig2 - 1, 10).Locked Then
+            lblMessageArea.Text = "先に設置形を設定するための方位を選択してください。 "
+            Beep()
+            Exit Sub
+        End If
+
+        lcond = False
+        Select Case PVT_Itype
+            Case 1, 2
+                Call InpCtrl_FCU設置形(ig2, lcond)
+            Case 3
+                If (gblAce.GBL_KEITOU.Syukei Mod 100) <= 4 Then
+                    Call InpCtrl_ACP設置形(ig2, lcond)
+                Else
+                    Call InpCtrl_ACPMT設置形(ig2, lcond)
+                End If
+        End Select
+
+        If lcond = True Then
+            ' Key 21 keeps the load split; only the units are selected again and shown.
+            a_Rkey = 21
+            Select Case PVT_Itype
+                Case 1, 2
+                    FUKA_RESULT = ComputeFCU(0, ig2)
+                Case 3
+                    If (gblAce.GBL_KEITOU.Syukei Mod 100) <= 4 Then
+                        FUKA_RESULT = ComputeACP(0, ig2)
+                    Else
+                        FUKA_RESULT = ComputeACPM(0, ig2)
+                    End If
+            End Select
+            '算定フラグの初期化
+            Call SanteiFlagClearAll()
+        End If
+
+        Exit Sub
+SysError:
+        GBLDebugTrace.TraceBack()
+    End Sub
+
     Public Sub FormActivate()
         Dim ConrolSheet_num As Short
         Dim RetFlag As Short

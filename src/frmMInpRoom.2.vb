@@ -44,6 +44,14 @@ ErrorHandler:
         End Set
     End Property
 
+    '-------------------------------------------------------------------------------
+    '　機能：引数の設定（FormLoadの前に呼ぶ）
+    '　引数：In  AcType  :室情報の対象機器タイプ（1,2:FCU 3:空調機 4,5:全熱）
+    '-------------------------------------------------------------------------------
+    Public Sub SetArg(ByRef AcType As Short)
+        PVT_Itype = AcType
+    End Sub
+
     Public Property LastCond() As Short
         Get
             Return PVT_LastCond
