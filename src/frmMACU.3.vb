@@ -590,7 +590,7 @@ ErrorHandler:
         Else
             scl = 1
         End If
-        bmp = New System.Drawing.Bitmap(frm.Picture1.ClientRectangle.Width, frm.Picture1.ClientRectangle.Height)
+        bmp = New System.Drawing.Bitmap(CInt(frm.Picture1.ClientRectangle.Width), CInt(frm.Picture1.ClientRectangle.Height))
         PVTGraphics = System.Drawing.Graphics.FromImage(bmp)
         PVTGraphics.Clear(System.Drawing.Color.White)
 

@@ -42,7 +42,7 @@ Partial Friend Class frmMSDU
 		Else
 			scl = 1
 		End If
-		bmp = New System.Drawing.Bitmap(frm.Picture1.ClientRectangle.Width, frm.Picture1.ClientRectangle.Height)
+		bmp = New System.Drawing.Bitmap(CInt(frm.Picture1.ClientRectangle.Width), CInt(frm.Picture1.ClientRectangle.Height))
 		PVTGraphics = System.Drawing.Graphics.FromImage(bmp)
 		PVTGraphics.Clear(System.Drawing.Color.White)
 
