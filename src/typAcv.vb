@@ -37,10 +37,10 @@ Module typAcv
         End Sub
     End Structure
 
-    'VclRec.RecATR: 2 フードレコード(始め), 3 フードの終わり
+    'VclRec.RecATR: 3 フードの始め（小計行）, 2 フードの終わり（フード行）
     Public Enum APPATR
-        HOOD_STR = 2
-        HOOD_END = 3
+        HOOD_STR = 3
+        HOOD_END = 2
     End Enum
     '属性テーブルファイルVCL
     Public Structure VclRec
