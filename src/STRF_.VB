@@ -376,7 +376,7 @@ Module Strf_
         Loop
     End Function
     Public Function Strf(ByRef argV As Object,
-                         ByRef FSIZE As Short, Optional ByRef Num As Short = 0) As String
+                         Optional ByRef FSIZE As Short = 4, Optional ByRef Num As Short = 0) As String 'FSIZE 4: as the fields beside the one-argument calls in MPrnACP (WcW, HeW)
 
         Dim F1W, F0W, F0 As Decimal
         Dim FIND As Decimal = New Decimal(5, 0, 0, False, 1)
