@@ -68,7 +68,7 @@ ErrorHandler:
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim Index As Short = GetCtrlIndex(eventSender)
         ' Return commits the entry through the Leave handler without moving focus.
-        If KeyCode = System.Windows.Forms.Keys.Return Then Call txtt_Leave(txtt.Item(Index), New System.EventArgs())
+        If KeyCode = System.Windows.Forms.Keys.Return Then Call txtt_Leave(txtt(Index), New System.EventArgs())
     End Sub
 
     Private Sub txtt_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -82,7 +82,7 @@ ErrorHandler:
         TextBoxInvalid = InputManSub.TextBoxNumInvalidRange(txtt(Index))
         ' Text that CSng cannot convert jumps to ErrorHandler, so neither Calc nor Disp runs and
         ' the old message stays.
-        pt = CSng(txtt.Item(Index).Text)
+        pt = CSng(txtt(Index).Text)
         ' Index 0 holds th and must stay above tx; index 1 holds tx and must stay below th. A
         ' value that breaks this is not stored, but Calc and Disp still run on the old values.
         pt = AROUND(pt, 10)
@@ -116,7 +116,7 @@ ErrorHandler:
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim Index As Short = GetCtrlIndex(eventSender)
         ' Return commits the entry through the Leave handler without moving focus.
-        If KeyCode = System.Windows.Forms.Keys.Return Then Call txtV_Leave(txtV.Item(Index), New System.EventArgs())
+        If KeyCode = System.Windows.Forms.Keys.Return Then Call txtV_Leave(txtV(Index), New System.EventArgs())
     End Sub
     Private Sub txtV_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim Index As Short = GetCtrlIndex(eventSender)
@@ -125,7 +125,7 @@ ErrorHandler:
         Dim pt As Integer
         Dim pstr As String
         '入力された文字をへんかんする
-        pstr = Strf_.ChgVal(txtV.Item(Index).Text)
+        pstr = Strf_.ChgVal(txtV(Index).Text)
 
         pt = CInt(pstr)
         ' Zero or a negative entry falls back to the calculated volume for the same point, rounded
@@ -149,7 +149,7 @@ ErrorHandler:
         End Select
         ' The text is rewritten from the stored value, so a replaced or capped entry shows what
         ' was actually kept.
-        txtV.Item(Index).Text = Strf_.strform(pt, 8, 0)
+        txtV(Index).Text = Strf_.strform(pt, 8, 0)
         Exit Sub
 ErrorHandler:
         Call GBLDebugTrace.TraceBack()
@@ -220,6 +220,57 @@ ErrorHandler:
     Private Sub spdTable_SubEditorOpening(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.SubEditorOpeningEventArgs) Handles spdTable.SubEditorOpening
         ' Sub-editors never open for any cell.
         e.Cancel = True
+    End Sub
+
+    '----------------------------------------------------------------------
+    '　機能：スプレッド内の参考ボタン（...）押下時の処理
+    '　　　　各欄の参考値フォームを開き、選ばれた値を押された行に設定する
+    '----------------------------------------------------------------------
+    Private Sub spdTable_ButtonClicked(ByVal sender As Object, ByVal eventArgs As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles spdTable.ButtonClicked
+        Dim qe As Integer
+        Dim qc As Integer
+        Dim LastCond As Boolean
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo11:spdTable_ButtonClicked")
+
+        ' Only the four equipment rows take reference values, as in spdTable_Change.
+        If eventArgs.Row < 0 Or eventArgs.Row > 3 Then Exit Sub
+        ' The reference forms write into the active row.
+        spdTable_Sheet1.SetActiveCell(eventArgs.Row, eventArgs.Column)
+
+        ' Each button sits right of its value column. frmKRq1, frmKRq2 and frmKRQG set the value
+        ' themselves through EditTable; frmKRQE and frmKRQc hand it back through GetArg.
+        Select Case eventArgs.Column
+            Case 4      'ｑ1
+                frmKRq1.gblsExecActivated = False
+                frmKRq1.ShowDialog()
+            Case 6      'ｑ2
+                frmKRq2.gblsExecActivated = False
+                frmKRq2.ShowDialog()
+            Case 9      'ＱE
+                frmKRQE.ShowDialog()
+                frmKRQE.GetArg(qe, LastCond)
+                If LastCond = True Then
+                    spdTable_Sheet1.Cells(eventArgs.Row, 8).Text = CStr(qe)
+                    Call EditTable(9, eventArgs.Row + 1)
+                End If
+            Case 11     'ＱG
+                frmKRQG.gblsExecActivated = False
+                frmKRQG.ShowDialog()
+            Case 13     'ＱC
+                frmKRQc.SetArg(wkKEISANREC(eventArgs.Row + 1).DAT5, wkKEISANREC(eventArgs.Row + 1).DAT10)
+                frmKRQc.ShowDialog()
+                frmKRQc.GetArg(qc, LastCond)
+                If LastCond = True Then
+                    spdTable_Sheet1.Cells(eventArgs.Row, 12).Text = CStr(qc)
+                    Call EditTable(13, eventArgs.Row + 1)
+                End If
+        End Select
+
+        spdTable.Focus()
+        Exit Sub
+ErrorHandler:
+        Call GBLDebugTrace.TraceBack()
     End Sub
 
     Private Sub mInitCtrlArray()

@@ -233,6 +233,36 @@ ERR_Renamed:
 		GBLDebugTrace.TraceBack()
 	End Sub
 	
+    Private Sub cmdDELETE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
+        On Error GoTo ERR_Renamed
+        GBLDebugTrace.ZZStart("frmKankiNo11:cmdDELETE_Click")
+
+        Dim ANS As Short
+        Dim PT As Short
+
+        Me.Enabled = False
+
+        PT = spdTable_Sheet1.ActiveRowIndex + 1
+
+        ' PT is one-based; row 5 is the total row, which cannot be deleted.
+        If PT <= KIKIMAX Then
+            ANS = MsgBox("No." & PT & " のガスタービンを削除します。よろしいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "換気量計算［発電機室（ガスタービン）］")
+            If ANS = 1 Then
+                Call KIKIDEL(PT, wkKEISANREC, KIKISU, KIKIMAX)
+                Call Calc()      '再計算
+                Call Disp()        '再表示
+            End If
+        End If
+
+        Me.Enabled = True
+
+        Exit Sub
+ERR_Renamed:
+        GBLDebugTrace.TraceBack()
+        Me.Enabled = True
+
+    End Sub
+	
 	Public Sub Resize_Renamed()
         If Me.IsInitializing Then Exit Sub
         Call ACV_Resize(Me)
@@ -454,6 +484,15 @@ ERR_Renamed:
 		GBLDebugTrace.TraceBack()
 	End Sub
 	
+    'spdTable の列 (ロードでロックする列): 0 行見出し, 14 HS_CMAX, 15 HE_CMAX
+    Private Const SC_ROOM As Short = 0
+    Private Const SC_HS As Short = 14
+    Private Const SC_HE As Short = 15
+    'txtV の Index: 0 排気, 1 給気
+    Private Enum enmPoint
+        Out = 0
+        Room = 1
+    End Enum
     '2022-10-17 UIChanged対応　一時的にスプレッドリセットのため、実装
     Public Event UIChanged As EventHandler
     Private Sub frmKankiNo11_UIChangedEvent(sender As Object, e As EventArgs) Handles Me.UIChanged

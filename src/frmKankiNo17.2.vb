@@ -7,6 +7,8 @@ Imports FarPoint.Win
 Partial Friend Class frmKankiNo17
 	Inherits System.Windows.Forms.Form
 
+	Private Const PrnPrtPos4 As Short = 4 '単位表示の文字間隔（名前どおり 4。他の画面は既定の 5）
+
 	Protected Overrides Sub WndProc(ByRef m As Message)
 		Const WM_CREATE As Integer = &H1
 		Const WS_CAPTION As Integer = &HC00000
@@ -231,6 +233,36 @@ ZZErrorHandler:
 
 
 	End Sub
+
+    Private Sub cmdDELETE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo17:cmdDELETE_Click")
+
+        Dim ANS As Short
+        Dim PT As Short
+
+        Me.Enabled = False
+
+        PT = spdTable_Sheet1.ActiveRowIndex + 1
+
+        ' PT is one-based; row 5 is the total row, which cannot be deleted.
+        If PT <= KIKIMAX Then
+            ANS = MsgBox("No." & PT & " の機器を削除します。よろしいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "換気量計算［コージェネレーションシステムの機器設置室］")
+            If ANS = 1 Then
+                Call KIKIDEL(PT, wkKEISANREC, KIKISU, KIKIMAX)
+                Call Calc()      '再計算
+                Call Disp()        '再表示
+            End If
+        End If
+
+        Me.Enabled = True
+
+        Exit Sub
+ErrorHandler:
+        GBLDebugTrace.TraceBack()
+        Me.Enabled = True
+
+    End Sub
 
 	Sub Resize_Renamed()
 

@@ -297,6 +297,27 @@ ErrorHandler:
         Me.Enabled = True
 
     End Sub
+    '****************************************************************
+    '-　機能：参考値ボタンの処理（変圧器容量の選択）
+    '-　引数：なし
+    '-　戻値：なし
+    '****************************************************************
+    Private Sub cmdREF_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Dim Index As Short = AppUtilForDotNet.GetCtrlIndex(eventSender)
+        On Error GoTo ErrorHandler
+        GBLDebugTrace.ZZStart("frmKankiNo9:cmdREF_Click")
+        If Index = 0 Then
+            ' frmKRkVA writes the chosen capacity and heat value into the active row through
+            ' EditTable.
+            frmKRkVA.gblsExecActivated = False
+            frmKRkVA.ShowDialog()
+            spdTable.Focus()
+        End If
+
+        Exit Sub
+ErrorHandler:
+        GBLDebugTrace.TraceBack()
+    End Sub
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         On Error GoTo ErrorHandler
         GBLDebugTrace.ZZStart("frmKankiNo9:cmdOK_Click")
@@ -318,19 +339,17 @@ ErrorHandler:
         Call TURNR(wkRoomRec, RoomRec_Renamed)    '-> GBL_EditVentRoom
         Call TURNKHO(Keh, KEISANREC2, Ond, rs)
 
-        With gblACVind
 
-            .GBL_EditVentRoom = RoomRec_Renamed.Clone
+            gblACVind.GBL_EditVentRoom = RoomRec_Renamed.Clone
 
             ' The bound KIKIMAX + 1 must match the read loop in Activate_Renamed and the upper
             ' bound of KEISANREC2, which is 5.
             For i = 1 To KIKIMAX + 1
-                .GBL_CLREC(i) = KEISANREC2(i)    'レコード転記
+                gblACVind.GBL_CLREC(i) = KEISANREC2(i)    'レコード転記
             Next i
 
-            .GBL_CLNUM = rs
+            gblACVind.GBL_CLNUM = rs
 
-        End With
 
         Call frmKInpRoom.EndChildForm(True)
         Me.Close()
