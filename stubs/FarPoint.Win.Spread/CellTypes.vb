@@ -316,7 +316,6 @@ Namespace FarPoint.Win.Spread.CellType
     Public Class CurrencyCellType
         Inherits NumberCellType
         Public Sub New()
-            ShowSeparator = True
         End Sub
         Public Shadows Property MaximumValue As Decimal = 99999999999999D
         Public Shadows Property MinimumValue As Decimal = -99999999999999D
@@ -434,7 +433,7 @@ Namespace FarPoint.Win.Spread.CellType
                 tr = New Rectangle(r.Left, r.Top, r.Width - bw, r.Height)
             End If
             DrawText(g, tr, appearance, FormatValue(value), False, False, False)
-            If bw > 4 AndAlso r.Height > 4 Then
+            If bw > 4 AndAlso r.Height > 4 AndAlso (appearance Is Nothing OrElse appearance.ShowButton) Then
                 ControlPaint.DrawComboButton(g, br, ButtonState.Flat)
             End If
         End Sub

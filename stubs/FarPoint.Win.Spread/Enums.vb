@@ -100,11 +100,12 @@ Namespace FarPoint.Win.Spread
         Letters = 2
     End Enum
 
+    <Flags()>
     Public Enum ButtonDrawModes
         Always = 0
         CurrentCell = 1
         CurrentColumn = 2
-        CurrentRow = 3
+        CurrentRow = 4
     End Enum
 
     Public Enum CursorType
@@ -121,6 +122,8 @@ Namespace FarPoint.Win.Spread
         Public Property Font As Font
         Public Property HorizontalAlignment As CellHorizontalAlignment
         Public Property VerticalAlignment As CellVerticalAlignment
+        ''' <summary>Whether drop-down buttons are drawn (ButtonDrawMode).</summary>
+        Friend ShowButton As Boolean = True
         Public Sub New()
         End Sub
     End Class

@@ -667,14 +667,16 @@ Namespace FarPoint.Win.Spread
                 End If
             End If
             ' frozen separators
+            Dim dataBottom = If(rows.Count > 0, rows(rows.Count - 1).Pos + rows(rows.Count - 1).Size, vr.Top + hh)
+            Dim dataRight = If(cols.Count > 0, cols(cols.Count - 1).Pos + cols(cols.Count - 1).Size, vr.Left + hw)
             Using p As New Pen(Color.FromArgb(90, 90, 90))
                 If FrozenRows(s) > 0 Then
                     Dim last = rows.FindLast(Function(b) b.Index < FrozenRows(s))
-                    If last.Size > 0 Then g.DrawLine(p, vr.Left, last.Pos + last.Size - 1, vr.Right, last.Pos + last.Size - 1)
+                    If last.Size > 0 Then g.DrawLine(p, vr.Left, last.Pos + last.Size - 1, dataRight - 1, last.Pos + last.Size - 1)
                 End If
                 If FrozenColumns(s) > 0 Then
                     Dim last = cols.FindLast(Function(b) b.Index < FrozenColumns(s))
-                    If last.Size > 0 Then g.DrawLine(p, last.Pos + last.Size - 1, vr.Top, last.Pos + last.Size - 1, vr.Bottom)
+                    If last.Size > 0 Then g.DrawLine(p, last.Pos + last.Size - 1, vr.Top, last.Pos + last.Size - 1, dataBottom - 1)
                 End If
             End Using
             ' active cell
@@ -802,6 +804,11 @@ Namespace FarPoint.Win.Spread
             ' content
             Dim ct = TryCast(eff.CellType, CellType.BaseCellType)
             Dim app As New Appearance() With {.BackColor = back, .ForeColor = fore, .Font = If(eff.Font, Font), .HorizontalAlignment = eff.HAlign, .VerticalAlignment = eff.VAlign}
+            If ButtonDrawMode <> ButtonDrawModes.Always Then
+                app.ShowButton = ((ButtonDrawMode And ButtonDrawModes.CurrentCell) <> 0 AndAlso r = s.ActiveRowIndex AndAlso c = s.ActiveColumnIndex) OrElse
+                    ((ButtonDrawMode And ButtonDrawModes.CurrentColumn) <> 0 AndAlso c = s.ActiveColumnIndex) OrElse
+                    ((ButtonDrawMode And ButtonDrawModes.CurrentRow) <> 0 AndAlso r = s.ActiveRowIndex)
+            End If
             Dim content As New Rectangle(rect.X + 1, rect.Y + 1, rect.Width - 2, rect.Height - 2)
             If kind = AreaKind.Data Then
                 If Not (mEditor IsNot Nothing AndAlso r = mEditRow AndAlso c = mEditColumn) Then
@@ -962,7 +969,6 @@ Namespace FarPoint.Win.Spread
             End If
             ' data cell
             If mEditor IsNot Nothing Then Return ' click inside the editor's own cell
-            If s.OperationMode = OperationMode.ReadOnly Then Return
             Dim sameCell = (r = s.ActiveRowIndex AndAlso c = s.ActiveColumnIndex)
             If e.Button = MouseButtons.Left AndAlso (ModifierKeys And Keys.Shift) <> 0 AndAlso IsRangeMode(s) Then
                 ' extend the selection from the anchor
@@ -1111,7 +1117,8 @@ Namespace FarPoint.Win.Spread
                 s.SetActiveRaw(r, c)
             End If
             Select Case s.OperationMode
-                Case OperationMode.RowMode, OperationMode.SingleSelect, OperationMode.ReadOnly
+                Case OperationMode.ReadOnly
+                Case OperationMode.RowMode, OperationMode.SingleSelect
                     s.SetSelectionRaw(New CellRange(r, 0, 1, s.ColumnCount), False)
                     RaiseSelectionChanged(s)
                 Case OperationMode.MultiSelect, OperationMode.ExtendedSelect

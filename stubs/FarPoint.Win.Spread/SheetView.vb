@@ -504,7 +504,10 @@ Namespace FarPoint.Win.Spread
             order.Sort(Function(a, b)
                            For Each si In sortInfo
                                If si Is Nothing Then Continue For
-                               Dim x = CompareValues(keyOf(lines(a), si.Index), keyOf(lines(b), si.Index))
+                               Dim va = keyOf(lines(a), si.Index), vb = keyOf(lines(b), si.Index)
+                               Dim ea = IsBlank(va), eb = IsBlank(vb)
+                               If ea <> eb Then Return If(ea, 1, -1) ' blanks stay at the end
+                               Dim x = CompareValues(va, vb)
                                If x <> 0 Then Return If(si.Ascending, x, -x)
                            Next
                            Return a.CompareTo(b)
@@ -524,12 +527,12 @@ Namespace FarPoint.Win.Spread
             Invalidate()
         End Sub
 
+        Private Shared Function IsBlank(ByVal a As Object) As Boolean
+            Return a Is Nothing OrElse TypeOf a Is DBNull OrElse (TypeOf a Is String AndAlso CStr(a) = "")
+        End Function
+
         Private Shared Function CompareValues(ByVal a As Object, ByVal b As Object) As Integer
-            Dim ea As Boolean = a Is Nothing OrElse TypeOf a Is DBNull OrElse (TypeOf a Is String AndAlso CStr(a) = "")
-            Dim eb As Boolean = b Is Nothing OrElse TypeOf b Is DBNull OrElse (TypeOf b Is String AndAlso CStr(b) = "")
-            If ea AndAlso eb Then Return 0
-            If ea Then Return 1
-            If eb Then Return -1
+            If IsBlank(a) OrElse IsBlank(b) Then Return 0
             Dim da, db As Double
             If Double.TryParse(CStr(a), da) AndAlso Double.TryParse(CStr(b), db) Then Return da.CompareTo(db)
             Return String.Compare(CStr(a), CStr(b), StringComparison.Ordinal)
