@@ -79,7 +79,7 @@ Class DebugTrace
     ''' 午前0時からの経過秒数を付けてトレースする
     ''' </remarks>
     Sub ZZTimerMsg(ByRef mode As Integer, ByRef msg As String)
-        PVTmoduleName(PVTstackPoint) = Trim$(msg) & " " & Format(Timer, "0.000")
+        PVTmoduleName(PVTstackPoint) = Trim$(msg) & " " & Format(DateAndTime.Timer, "0.000")
         ShiftPoint()
     End Sub
 
