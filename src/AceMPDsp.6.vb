@@ -5,12 +5,13 @@ Partial Module AceMPDsp
 
     '=========================================================================
     '機能      :パッケージ空調機データ読込（AceMPSubM.ACPReadMT の単体版）
+    '           ACPDATA(1) の系統・室のレコード番号と方位を取得してから、方位の合うデータを読む
     '
     '戻値      :0 正常終了  -1 EOF  -2 ファイルエラー
     '
-    '引数      :ACPDATA : OUT : ACPデータ（houi は呼出し前に設定しておく）
-    '           RecNo   : IN  : 読込IDX番号
-    '           houi    : IN  : 検索方位
+    '引数      :ACPDATA : IN,OUT : ACPデータ（DiscrimNo, RoomRecNo, houi は呼出し前に設定しておく）
+    '           RecNo   : OUT    : 読込IDX番号（空きは書込用の番号）
+    '           houi    : OUT    : 検索方位
     '=========================================================================
     Public Function ACPRead(ByRef ACPDATA() As typAcp.ACPInformRec, ByRef RecNo() As Short, ByRef houi() As Short) As Short
         Dim flno As Short
@@ -19,6 +20,9 @@ Partial Module AceMPDsp
         ACPRead = 0
         On Error GoTo ACPRead_1
         GBLDebugTrace.ZZEnt("ACPRead")
+
+        ACPRead = SelRoomSub.ACPRecGet(ACPDATA(1).DiscrimNo, ACPDATA(1).RoomRecNo, RecNo, houi)
+        If ACPRead < 0 Then GoTo ACPRead_2
 
         flno = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ACP", "RAND_RW", Len(ACPDATA(0)))
         If flno < 0 Then
