@@ -9,7 +9,7 @@ Friend Class frmACETitle
         '-- カーソルをビジー（砂時計）に設定
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
-        Picture1.Image = System.Drawing.Image.FromFile(gblAce.GBL_SYSD & "ace-startup.gif")
+        Picture1.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(gblAce.GBL_SYSD & "ace-startup.gif")))
 
         Dim lngPicWidth, lngPicHeight As Integer
         Dim lngLeft, lngTop As Integer
