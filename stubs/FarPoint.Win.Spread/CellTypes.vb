@@ -187,12 +187,13 @@ Namespace FarPoint.Win.Spread.CellType
             Dim code As Integer = AscW(ch)
             Dim singleByte As Boolean = code < 128 OrElse (code >= &HFF61 AndAlso code <= &HFF9F)
             Select Case CharacterSet
-                Case CharacterSet.Numeric : Return Char.IsDigit(ch) AndAlso code < 128
+                Case CharacterSet.Numeric : Return (Char.IsDigit(ch) OrElse ch = "."c OrElse ch = "-"c) AndAlso code < 128
                 Case CharacterSet.Alpha : Return code < 128 AndAlso Char.IsLetter(ch)
                 Case CharacterSet.AlphaNumeric : Return code < 128 AndAlso Char.IsLetterOrDigit(ch)
                 Case CharacterSet.ASCII : Return code < 128
                 Case CharacterSet.SingleByte : Return singleByte
-                Case CharacterSet.DBCS, CharacterSet.KanaAndDoubleByte, CharacterSet.KanaAndKanji, CharacterSet.KanjiMode : Return Not singleByte OrElse code >= &HFF61
+                ' KanjiMode only turns the IME to kanji input; it refuses nothing (Case Else)
+                Case CharacterSet.DBCS, CharacterSet.KanaAndDoubleByte, CharacterSet.KanaAndKanji : Return Not singleByte OrElse code >= &HFF61
                 Case Else : Return True
             End Select
         End Function
@@ -365,7 +366,8 @@ Namespace FarPoint.Win.Spread.CellType
 
         Public Overrides Function FormatValue(ByVal value As Object) As String
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return ""
-            If EditorValue = EditorValue.Index AndAlso Not TypeOf value Is String Then
+            ' an index is shown as its item, also when it is set as a string ("3")
+            If EditorValue = EditorValue.Index Then
                 Dim d As Double
                 If ToDouble(value, d) Then
                     Dim i = CInt(d)
