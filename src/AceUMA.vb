@@ -137,7 +137,7 @@ Module AceUMA
 
         'JNLデータの取り込み
         FILJNL.JNLGET()
-        ' The building data is kept before the DRATELIN copy. After the copied file is reloaded, only
+        ' The building data is kept before the .DRAT copy. After the copied file is reloaded, only
         ' ADDRESS, USE and KOUZOU are put back from this snapshot, so this order of steps must be
         ' kept.
         BukkenTmp = GBL_Mech_Bukken.Clone()
@@ -153,13 +153,13 @@ Module AceUMA
         Try
             ' A failed copy is reported, but the conversion carries on with whatever file is
             ' already there.
-            Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(ACEDIR & ".DRATELIN", ZFILE & ".DRATELIN", True)
+            Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(ACEDIR & ".DRAT", ZFILE & ".DRAT", True)
             ret = True
         Catch ex As Exception
             ret = False
         End Try
         If ret = False Then
-            OperateFile.CopyFileError(Err.LastDllError, ACEDIR & ".DRATELIN", ZFILE & ".DRATELIN", "TransferMtoA_Room")
+            OperateFile.CopyFileError(Err.LastDllError, ACEDIR & ".DRAT", ZFILE & ".DRAT", "TransferMtoA_Room")
         End If
         Try
             Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(ACEDIR & ".OND", ZFILE & ".OND", True)
@@ -1011,13 +1011,13 @@ TransferMtoA:
         ' ACE ファイルのバックアップ作成
         ' コピー中にエラーが発生した場合はエラー表示
         Try
-            Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(ACEDIR & ".DRATELIN", ZFILE & ".DRATELIN", True)
+            Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(ACEDIR & ".DRAT", ZFILE & ".DRAT", True)
             ret = True
         Catch ex As Exception
             ret = False
         End Try
         If ret = False Then
-            OperateFile.CopyFileError(Err.LastDllError, ACEDIR & ".DRATELIN", ZFILE & ".DRATELIN", "AceUMA:TransferMtoA_All")
+            OperateFile.CopyFileError(Err.LastDllError, ACEDIR & ".DRAT", ZFILE & ".DRAT", "AceUMA:TransferMtoA_All")
         End If
         Try
             Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(ACEDIR & ".OND", ZFILE & ".OND", True)

@@ -229,10 +229,10 @@ ErrorHandler:
             PVTtheDoc.DataFileName = ToFile
             PVTtheDoc.PrimName = ""
 
-            ' PrimName becomes the text after the last backslash. A path without one leaves
+            ' PrimName becomes the text after the last path separator (\ on Windows). A path without one leaves
             ' PrimName empty.
             For i As Short = Len(PVTtheDoc.DataFileName) To 1 Step -1
-                If Mid(PVTtheDoc.DataFileName, i, 1) = "\" Then
+                If Mid(PVTtheDoc.DataFileName, i, 1) = System.IO.Path.DirectorySeparatorChar Then
                     PVTtheDoc.PrimName = Mid(PVTtheDoc.DataFileName, i + 1)
                     Exit For
                 End If
@@ -427,7 +427,7 @@ ErrorHandler:
         '----------------------------------------------------------------
         PVTtheDoc.DataFileName = PATHNAME
         For i As Short = Len(PVTtheDoc.DataFileName) To 1 Step -1
-            If Mid(PVTtheDoc.DataFileName, i, 1) = "\" Then
+            If Mid(PVTtheDoc.DataFileName, i, 1) = System.IO.Path.DirectorySeparatorChar Then
                 PVTtheDoc.PrimName = Mid(PVTtheDoc.DataFileName, i + 1)
                 Exit For
             End If
@@ -696,7 +696,7 @@ ErrorTrap:
         OldPRIM = PVTtheDoc.PrimName
         PVTtheDoc.DataFileName = PATHNAME
         For i As Short = Len(PVTtheDoc.DataFileName) To 1 Step -1
-            If Mid(PVTtheDoc.DataFileName, i, 1) = "\" Then
+            If Mid(PVTtheDoc.DataFileName, i, 1) = System.IO.Path.DirectorySeparatorChar Then
                 PVTtheDoc.PrimName = Mid(PVTtheDoc.DataFileName, i + 1)
                 Exit For
             End If

@@ -3,7 +3,7 @@ Option Explicit On
 
 ''' <summary>
 ''' Handles two single-record working files of the active document: .IPC holds Gbl_SOLDEVO_Bukken and
-''' .DRATELIN holds Gbl_Mech_Bukken.
+''' .DRAT holds Gbl_Mech_Bukken.
 ''' </summary>
 Module FILJNL
 
@@ -42,9 +42,9 @@ Module FILJNL
         FileGet(PVTFileNumber, Gbl_DRATELIN.Gbl_SOLDEVO_Bukken, 1)         'レコード取り出し
         FileClose(PVTFileNumber)
 
-        ' The .IPC read completes before .DRATELIN is opened, so an error there leaves the DRATELIN data
+        ' The .IPC read completes before .DRAT is opened, so an error there leaves the DRATELIN data
         ' unread.
-        BW = APACM.GetWorkingDirectory & ".DRATELIN"
+        BW = APACM.GetWorkingDirectory & ".DRAT"
 
         PVTFileNumber = FreeFile()
         FileOpen(PVTFileNumber, BW, OpenMode.Random, OpenAccess.Default, OpenShare.Default, Len(Gbl_DRATELIN.Gbl_Mech_Bukken))
@@ -109,7 +109,7 @@ ErrorHandle:
                 Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.DataFileName = ""
             End If
         End If
-        ' .IPC is written before .DRATELIN. If the first write fails, the second is never attempted.
+        ' .IPC is written before .DRAT. If the first write fails, the second is never attempted.
         BW = APACM.GetWorkingDirectory & ".IPC"
 
         PVTFileNumber = FreeFile()
@@ -118,7 +118,7 @@ ErrorHandle:
         FilePut(PVTFileNumber, Gbl_DRATELIN.Gbl_SOLDEVO_Bukken, 1)         'レコード書き込み
         FileClose(PVTFileNumber)
 
-        BW = APACM.GetWorkingDirectory & ".DRATELIN"
+        BW = APACM.GetWorkingDirectory & ".DRAT"
 
         PVTFileNumber = FreeFile()
         FileOpen(PVTFileNumber, BW, OpenMode.Random, OpenAccess.Default, OpenShare.Default, Len(Gbl_DRATELIN.Gbl_Mech_Bukken))

@@ -114,7 +114,7 @@ Module Strf_
             an = n
         End If
 
-        KLeft = System.Text.Encoding.Default.GetString(sjis_bytes, 0, an)
+        KLeft = Text.Encoding.GetEncoding("Shift_JIS").GetString(sjis_bytes, 0, an)
 
     End Function
 
@@ -134,7 +134,7 @@ Module Strf_
         If n > sjis_bytes.Length Then
             KMid = ""
         Else
-            KMid = System.Text.Encoding.Default.GetString(sjis_bytes, n - 1, sjis_bytes.Length - n + 1)
+            KMid = Text.Encoding.GetEncoding("Shift_JIS").GetString(sjis_bytes, n - 1, sjis_bytes.Length - n + 1)
         End If
     End Function
 
