@@ -212,9 +212,10 @@ Namespace FarPoint.Win.Spread
             SetActiveCell(row, column, True)
         End Sub
 
-        ''' <summary>Moves the active cell (no LeaveCell: that is for moves by the user).</summary>
+        ''' <summary>Moves the active cell (no LeaveCell: that is for moves by the user); clearSelection drops the selections.</summary>
         Public Sub SetActiveCell(ByVal row As Integer, ByVal column As Integer, ByVal clearSelection As Boolean)
             If Owner IsNot Nothing AndAlso Owner.ActiveSheet Is Me Then Owner.EndEditFromSheet()
+            If clearSelection Then mSelections.Clear()
             mActiveRow = Math.Max(0, row)
             mActiveColumn = Math.Max(0, column)
             Invalidate()
