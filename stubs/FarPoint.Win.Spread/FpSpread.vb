@@ -147,7 +147,7 @@ Namespace FarPoint.Win.Spread
         Public Property AllowCellOverflow As Boolean
         Public Property ButtonDrawMode As ButtonDrawModes
         Public Property FocusRenderer As Object
-        Public Property Skin As Object
+        Public Property Skin As Object = New SpreadSkin()
         Public Property AllowUserZoom As Boolean = True
         Public Property ShowGrippersInEditingStatus As Boolean
         Public Property ProcessTabKey As Boolean = True
@@ -1196,6 +1196,11 @@ Namespace FarPoint.Win.Spread
                     Return ProcessTabKey AndAlso (keyData And (Keys.Control Or Keys.Alt)) = 0
             End Select
             Return MyBase.IsInputKey(keyData)
+        End Function
+
+        ''' <summary>A typed character starts the cell editor (OnKeyPress); it is no menu mnemonic.</summary>
+        Protected Overrides Function IsInputChar(ByVal charCode As Char) As Boolean
+            Return True
         End Function
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
