@@ -242,7 +242,7 @@ Partial Friend Class frmMSelRoom
         Me.spdMRoom.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.spdMRoom.ContextMenuStrip = Me.PopupMSelRoom
         Me.spdMRoom.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.spdMRoom.HorizontalScrollBarPolicy = FarPoint.Win.Spread.ScrollBarPolicy.AsNeeded
+        Me.spdMRoom.HorizontalScrollBarPolicy = FarPoint.Win.Spread.ScrollBarPolicy.Never
         Me.spdMRoom.VerticalScrollBarPolicy = FarPoint.Win.Spread.ScrollBarPolicy.AsNeeded
         Me.spdMRoom.Location = New System.Drawing.Point(0, 86)
         Me.spdMRoom.Name = "spdMRoom"
@@ -258,6 +258,8 @@ Partial Friend Class frmMSelRoom
         Me.spdMRoom_Sheet1.ColumnCount = 15
         Me.spdMRoom_Sheet1.RowCount = 0
         Me.spdMRoom_Sheet1.ColumnHeader.Visible = False
+        ' The header is spdTitle's; no header row, so TabResize.gResizeSpreadV counts rows only
+        Me.spdMRoom_Sheet1.ColumnHeader.RowCount = 0
         Me.spdMRoom_Sheet1.RowHeader.Columns.Get(0).Width = 36.0!
         Me.spdMRoom_Sheet1.Columns.Get(0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.spdMRoom_Sheet1.Columns.Get(0).Label = "階"
