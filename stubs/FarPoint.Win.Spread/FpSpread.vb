@@ -147,7 +147,7 @@ Namespace FarPoint.Win.Spread
         Public Property AllowCellOverflow As Boolean
         Public Property ButtonDrawMode As ButtonDrawModes
         Public Property FocusRenderer As Object
-        Public Property Skin As Object
+        Public Property Skin As Object = New SpreadSkin()
         Public Property AllowUserZoom As Boolean = True
         Public Property ShowGrippersInEditingStatus As Boolean
         Public Property ProcessTabKey As Boolean = True
