@@ -91,21 +91,21 @@ Module AceVSub
             frm.txtV(0).Enabled = False
             ' OLE system colours: button face for a locked box, window background for an editable
             ' one.
-            frm.txtV(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            frm.txtV(0).BackColor = System.Drawing.SystemColors.Control
         ElseIf Syubetu = 3 Then
             frm.fraV(0).Enabled = True
             frm.fraV(1).Enabled = False
             frm.txtV(1).text = 0
             frm.txtV(1).Enabled = False
-            frm.txtV(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            frm.txtV(1).BackColor = System.Drawing.SystemColors.Control
         Else
             ' Re-enables both sides but leaves any zero written earlier in the text.
             frm.fraV(0).Enabled = True
             frm.fraV(1).Enabled = True
             frm.txtV(0).Enabled = True
-            frm.txtV(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            frm.txtV(0).BackColor = System.Drawing.SystemColors.Window
             frm.txtV(1).Enabled = True
-            frm.txtV(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            frm.txtV(1).BackColor = System.Drawing.SystemColors.Window
         End If
 
     End Sub
@@ -117,7 +117,7 @@ Module AceVSub
             frm.fraV(1).Enabled = True
             frm.txtV(0).text = "0"
             frm.txtV(0).Enabled = False
-            frm.txtV(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            frm.txtV(0).BackColor = System.Drawing.SystemColors.Control
             frm.lblV(0).Text = "0"
             frm.lblV(0).Enabled = False
             frm.lblV(1).Enabled = True
@@ -126,7 +126,7 @@ Module AceVSub
             frm.fraV(1).Enabled = False
             frm.txtV(1).text = "0"
             frm.txtV(1).Enabled = False
-            frm.txtV(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            frm.txtV(1).BackColor = System.Drawing.SystemColors.Control
             frm.lblV(0).Enabled = True
             frm.lblV(1).Text = "0"
             frm.lblV(1).Enabled = False
@@ -134,9 +134,9 @@ Module AceVSub
             frm.fraV(0).Enabled = True
             frm.fraV(1).Enabled = True
             frm.txtV(0).Enabled = True
-            frm.txtV(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            frm.txtV(0).BackColor = System.Drawing.SystemColors.Window
             frm.txtV(1).Enabled = True
-            frm.txtV(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            frm.txtV(1).BackColor = System.Drawing.SystemColors.Window
             frm.lblV(0).Enabled = True
             frm.lblV(1).Enabled = True
         End If

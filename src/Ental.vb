@@ -127,7 +127,7 @@ Module Ental
         Const FNAME As String = "draw飽和水蒸気線"
         GBLDebugTrace.ZZEnt(FNAME)
         IFLG = 0
-        col = ColorTranslator.FromOle(&H80000012)
+        col = System.Drawing.SystemColors.ControlText
         For X = -10 To PVT_DB_MAX
             Call Get_Steam(X, v, H)
             Call SetWin.AirToScr(v, H, xt, yt)

@@ -30,12 +30,12 @@ Partial Friend Class frmACPHpInsetDialog
 
 		If PVT_heater = 0 Then
 			Me.txtSHkW.Enabled = False
-			Me.txtSHkW.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			Me.txtSHkW.BackColor = System.Drawing.SystemColors.Control
 			Me.Label1.Enabled = False
 			Me.Label2.Enabled = False
 
 		Else
-			Me.txtSHkW.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			Me.txtSHkW.BackColor = System.Drawing.SystemColors.Window
 			Me.txtSHkW.Enabled = True
 			Me.Label1.Enabled = True
 			Me.Label2.Enabled = True

@@ -322,10 +322,10 @@ ErrorHandler:
             spdTotal_Sheet1.ColumnHeader.Columns(lNid - 2).Width = spdARoom_Sheet1.ColumnHeader.Columns(lNid - 1).Width
         Next lNid
 
-        spdTitle_Sheet1.Cells(0, 0, 1, 10).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483633)
+        spdTitle_Sheet1.Cells(0, 0, 1, 10).BackColor = System.Drawing.SystemColors.Control
         spdARoom_Sheet1.LockBackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
-        spdTotal_Sheet1.Cells(0, 0).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483633)
-        spdTotal_Sheet1.Cells(1, 0, 1, 7).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483633)
+        spdTotal_Sheet1.Cells(0, 0).BackColor = System.Drawing.SystemColors.Control
+        spdTotal_Sheet1.Cells(1, 0, 1, 7).BackColor = System.Drawing.SystemColors.Control
 
         '// スプレッドサイズセット
         highs = Picture1.Height - spdARoom.Top - spdTotal.Height - DPIUtil.GBL_DPIFactorY

@@ -80,16 +80,16 @@ ER_Renamed:
             lblEAQ(1).Visible = True
             ' These are OLE system colours, window background versus button face, so the greyed
             ' look follows the desktop theme.
-            cboKeitouKigou(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            TXTKeitouMeisyou(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            cboKeitouKigou(0).BackColor = System.Drawing.SystemColors.Window
+            TXTKeitouMeisyou(0).BackColor = System.Drawing.SystemColors.Window
         Else
             For loop1 = 0 To 3
                 lblEA(loop1).Enabled = False
             Next
             lblEAQ(0).Visible = False
             lblEAQ(1).Visible = False
-            cboKeitouKigou(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-            TXTKeitouMeisyou(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F) ' grayed background
+            cboKeitouKigou(0).BackColor = System.Drawing.SystemColors.Control
+            TXTKeitouMeisyou(0).BackColor = System.Drawing.SystemColors.Control ' grayed background
         End If
 
 
@@ -99,16 +99,16 @@ ER_Renamed:
             Next
             lblSAQ(0).Visible = True
             lblSAQ(1).Visible = True
-            cboKeitouKigou(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            TXTKeitouMeisyou(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            cboKeitouKigou(1).BackColor = System.Drawing.SystemColors.Window
+            TXTKeitouMeisyou(1).BackColor = System.Drawing.SystemColors.Window
         Else
             For loop1 = 0 To 3
                 lblSA(loop1).Enabled = False
             Next
             lblSAQ(0).Visible = False
             lblSAQ(1).Visible = False
-            cboKeitouKigou(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-            TXTKeitouMeisyou(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F) ' grayed background
+            cboKeitouKigou(1).BackColor = System.Drawing.SystemColors.Control
+            TXTKeitouMeisyou(1).BackColor = System.Drawing.SystemColors.Control ' grayed background
         End If
 
         ' Syubetu is the combo index plus one: 1 both, 2 supply only, 3 exhaust only. Only a real

@@ -587,9 +587,9 @@ ErrorHandler:
         'スプレッドの設定
         If EDT.Cond = 0 Or EDT.Cond = 2 Then
             lblSyurui.Text = "【ACE】"
-            spdKRoom_Sheet1.Cells(0, 5).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            spdKRoom_Sheet1.Cells(0, 5).BackColor = System.Drawing.SystemColors.Window
             spdKRoom_Sheet1.Cells(0, 5).Locked = False
-            spdKRoom_Sheet1.Cells(0, 3, 0, 4).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            spdKRoom_Sheet1.Cells(0, 3, 0, 4).BackColor = System.Drawing.SystemColors.Window
             spdKRoom_Sheet1.Cells(0, 3, 0, 4).Locked = False
             Check1.Visible = False
         ElseIf EDT.Cond = 1 Or EDT.Cond = 3 Then

@@ -647,7 +647,7 @@ ErrorHandler:
 			' Syubetu 1 is exhaust and uses the window colour. All other values are shown as
 			' supply in light cyan.
 			If gblACVind.GBL_VKT(i).Syubetu = 1 Then '排気系統用の場合行の色を変える
-				spdKSelKeitou_Sheet1.Cells(i - 1, 0, i - 1, spdKSelKeitou_Sheet1.ColumnCount - 1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				spdKSelKeitou_Sheet1.Cells(i - 1, 0, i - 1, spdKSelKeitou_Sheet1.ColumnCount - 1).BackColor = System.Drawing.SystemColors.Window
 			Else
 				spdKSelKeitou_Sheet1.Cells(i - 1, 0, i - 1, spdKSelKeitou_Sheet1.ColumnCount - 1).BackColor = System.Drawing.Color.FromArgb(200, 255, 255)
 			End If

@@ -602,7 +602,7 @@ ERR_Renamed:
             End With
 
             If a_VKT(i).Syubetu = 1 Then
-                My.Forms.frmKDispKeitou.spdKSelKeitou_Sheet1.Cells(i - 1, 0, i - 1, 7).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005) 'System Windowの色
+                My.Forms.frmKDispKeitou.spdKSelKeitou_Sheet1.Cells(i - 1, 0, i - 1, 7).BackColor = System.Drawing.SystemColors.Window 'System Windowの色
             Else
                 My.Forms.frmKDispKeitou.spdKSelKeitou_Sheet1.Cells(i - 1, 0, i - 1, 7).BackColor = System.Drawing.Color.FromArgb(200, 255, 255)
             End If

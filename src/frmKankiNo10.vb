@@ -399,9 +399,9 @@ ErrorHandler:
             Me.picUNIT(j).Invalidate()
         Next j
 
-        Me.spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        Me.spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.SystemColors.Control
         Me.spdTable_Sheet1.Cells(0, 5, 3, 6).BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&H80FFFF))
-        Me.spdTable_Sheet1.Cells(4, 0, 4, 4).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        Me.spdTable_Sheet1.Cells(4, 0, 4, 4).BackColor = System.Drawing.SystemColors.Control
         Me.spdTable_Sheet1.Cells(4, 5, 4, 6).BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&H80FFFF))
 
         Call frmKRHG.FormLoad()

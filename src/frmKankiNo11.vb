@@ -432,10 +432,10 @@ Err_Renamed:
         Next i
 
 
-        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.SystemColors.Control
         spdTable_Sheet1.Cells(0, 7, 3, 7).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
         spdTable_Sheet1.Cells(0, 14, 3, 15).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
-        spdTable_Sheet1.Cells(4, 0, 4, 13).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTable_Sheet1.Cells(4, 0, 4, 13).BackColor = System.Drawing.SystemColors.Control
         spdTable_Sheet1.Cells(4, 14, 4, 15).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
 
 		' The helper forms are loaded and then hidden, so they are ready before this dialog uses

@@ -339,18 +339,18 @@ ErrorHandler:
     Private Sub init_spdTable()
         Dim celltype3 As New FarPoint.Win.Spread.CellType.ButtonCellType
 
-        spdTitle_Sheet1.Cells(0, 0, 0, 5).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTitle_Sheet1.Cells(0, 0, 0, 5).BackColor = System.Drawing.SystemColors.Control
 
         ' Rows 0 to 3 are the equipment rows, column 4 holds buttons, and row 4 is the total row
         ' whose last cell Calc writes.
-        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.SystemColors.Control
         spdTable_Sheet1.Cells(0, 3, 3, 3).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
-        celltype3.ButtonColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        celltype3.ButtonColor = System.Drawing.SystemColors.Control
         spdTable_Sheet1.Cells(0, 4, 3, 4).CellType = celltype3
         spdTable_Sheet1.Cells(0, 6, 3, 6).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
 
         '計
-        spdTable_Sheet1.Cells(4, 0, 4, 5).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTable_Sheet1.Cells(4, 0, 4, 5).BackColor = System.Drawing.SystemColors.Control
         spdTable_Sheet1.Cells(4, 6, 4, 6).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
 
     End Sub

@@ -398,9 +398,9 @@ ErrorHandler:
 
         '       スプレッドの表示設定
         'フォーム左上の入力/データセルのスタイル設定
-        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = ColorTranslator.FromOle(&H8000000F) 'ラベル
+        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.SystemColors.Control 'ラベル
         spdTable_Sheet1.Cells(0, 5, 3, 5).BackColor = ColorTranslator.FromOle(&H80FFFF) 'データ
-        spdTable_Sheet1.Cells(4, 0, 4, 4).BackColor = ColorTranslator.FromOle(&H8000000F) 'ラベル
+        spdTable_Sheet1.Cells(4, 0, 4, 4).BackColor = System.Drawing.SystemColors.Control 'ラベル
         spdTable_Sheet1.Cells(4, 5, 4, 5).BackColor = ColorTranslator.FromOle(&H80FFFF) 'データ
 
         ' 表の初期処理

@@ -461,10 +461,10 @@ Activate_Renamed_Error:
 
 		With Me.spdTable_Sheet1
 			'グレー
-			.Cells(0, 0, 3, 0).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483633) '室名称
+			.Cells(0, 0, 3, 0).BackColor = System.Drawing.SystemColors.Control '室名称
 			.Cells(0, 6, 3, 6).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF) '機器B回転数
 			.Cells(0, 9, 3, 11).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF) '機器の種類、型番、機器名称
-			.Cells(4, 0, 4, 11).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483633)
+			.Cells(4, 0, 4, 11).BackColor = System.Drawing.SystemColors.Control
 
 
 			.Cells(4, 10, 4, 11).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF) '結果は編集不能

@@ -98,14 +98,14 @@ ErrorHandler:
                 cmdREF.Enabled = False
                 ' The background follows the enabled state: the editable box gets &H80000005 and
                 ' the locked one gets &H8000000F.
-                txtN(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                txtN(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                txtN(0).BackColor = System.Drawing.SystemColors.Window
+                txtN(1).BackColor = System.Drawing.SystemColors.Control
             Else
                 txtN(0).Enabled = False
                 txtN(1).Enabled = True
                 cmdREF.Enabled = True
-                txtN(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                txtN(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                txtN(0).BackColor = System.Drawing.SystemColors.Control
+                txtN(1).BackColor = System.Drawing.SystemColors.Window
             End If
         End If
 
@@ -309,15 +309,15 @@ ErrorHandler:
             ' 浮動循環 浮動給気
             MECH = 0
             Picture2.Enabled = True
-            txtN(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            txtN(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            txtN(0).BackColor = System.Drawing.SystemColors.Window
+            txtN(1).BackColor = System.Drawing.SystemColors.Window
             cmdREF.Enabled = True
         ElseIf RoomRec_Renamed.Cond = 1 Or RoomRec_Renamed.Cond = 3 Then
             ' 固定循環 固定給気
             MECH = 1
             Picture2.Enabled = False
-            txtN(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-            txtN(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            txtN(0).BackColor = System.Drawing.SystemColors.Control
+            txtN(1).BackColor = System.Drawing.SystemColors.Control
             cmdREF.Enabled = False
         End If
 
@@ -364,14 +364,14 @@ ErrorHandler:
                     txtN(0).Enabled = True
                     txtN(1).Enabled = False
                     cmdREF.Enabled = False
-                    txtN(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    txtN(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                    txtN(0).BackColor = System.Drawing.SystemColors.Window
+                    txtN(1).BackColor = System.Drawing.SystemColors.Control
                 Else
                     txtN(0).Enabled = False
                     txtN(1).Enabled = True
                     cmdREF.Enabled = True
-                    txtN(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    txtN(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    txtN(0).BackColor = System.Drawing.SystemColors.Control
+                    txtN(1).BackColor = System.Drawing.SystemColors.Window
                 End If
             End If
             ' This reuses the rate handler so the flow is recalculated with the new method.

@@ -350,12 +350,12 @@ ErrorHandler:
             txtMitsudo.Enabled = True
             ' &H80000005 and &H8000000F are the OLE system-colour codes for the window
             ' background and the control face.
-            txtMitsudo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            txtMitsudo.BackColor = System.Drawing.SystemColors.Window
             cmdREF(1).Enabled = True
         ElseIf RoomRec_Renamed.Cond = 1 Or RoomRec_Renamed.Cond = 3 Then  '機械換気量検討の場合
             MECH = 1
             txtMitsudo.Enabled = False
-            txtMitsudo.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            txtMitsudo.BackColor = System.Drawing.SystemColors.Control
             cmdREF(1).Enabled = False
         End If
 

@@ -73,7 +73,7 @@ Partial Friend Class frmKankiNo6
         If wHoodNo = "" Then
             With spdTable_Sheet1
                 '行見出し
-                .Cells(ArrayRec - 1, 0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                .Cells(ArrayRec - 1, 0).BackColor = System.Drawing.SystemColors.Window
                 .Cells(ArrayRec - 1, 0).CellType = New EditBaseCellType
                 .Cells(ArrayRec - 1, 0).HorizontalAlignment = CellHorizontalAlignment.Left
                 .Cells(ArrayRec - 1, 0).Locked = False
@@ -83,7 +83,7 @@ Partial Friend Class frmKankiNo6
                 '給気量
                 .Cells(ArrayRec - 1, 4).CellType = New EditBaseCellType
                 .Cells(ArrayRec - 1, 4).HorizontalAlignment = CellHorizontalAlignment.Center
-                .Cells(ArrayRec - 1, 4).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                .Cells(ArrayRec - 1, 4).BackColor = System.Drawing.SystemColors.Window
                 .Cells(ArrayRec - 1, 4).Locked = False
                 '単位
                 .Cells(ArrayRec - 1, 5).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
@@ -94,7 +94,7 @@ Partial Friend Class frmKankiNo6
                 .Cells(ArrayRec - 1, 7).Locked = True
                 'メモ
                 .Cells(ArrayRec - 1, 8).ForeColor = System.Drawing.ColorTranslator.FromOle(&H0)
-                .Cells(ArrayRec - 1, 8).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                .Cells(ArrayRec - 1, 8).BackColor = System.Drawing.SystemColors.Window
                 .Cells(ArrayRec - 1, 8).CellType = New EditBaseCellType
                 .Cells(ArrayRec - 1, 8).HorizontalAlignment = CellHorizontalAlignment.Right
                 .Cells(ArrayRec - 1, 8).Locked = False
@@ -105,7 +105,7 @@ Partial Friend Class frmKankiNo6
                 CateTb1.TextAlign = FarPoint.Win.ButtonTextAlign.TextRightPictureLeft
                 .Cells(ArrayRec - 1, 1).CellType = CateTb1
                 .Cells(ArrayRec - 1, 1).Locked = False
-                .Cells(ArrayRec - 1, 1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                .Cells(ArrayRec - 1, 1).BackColor = System.Drawing.SystemColors.Window
                 '配管ルート
                 Dim CateTb2 As New ButtonCellType
                 CateTb2.TwoState = False
@@ -113,7 +113,7 @@ Partial Friend Class frmKankiNo6
                 CateTb2.TextAlign = FarPoint.Win.ButtonTextAlign.TextRightPictureLeft
                 .Cells(ArrayRec - 1, 3).CellType = CateTb2
                 .Cells(ArrayRec - 1, 3).Locked = False
-                .Cells(ArrayRec - 1, 3).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                .Cells(ArrayRec - 1, 3).BackColor = System.Drawing.SystemColors.Window
             End With
         End If
 
@@ -153,7 +153,7 @@ Partial Friend Class frmKankiNo6
         End With
 
         'スプレッド行ヘッダー背景色　元に戻す
-        spdTable_Sheet1.RowHeader.Cells(ArrayRec - 1, 0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTable_Sheet1.RowHeader.Cells(ArrayRec - 1, 0).BackColor = System.Drawing.SystemColors.Control
 
     End Sub
 
@@ -195,7 +195,7 @@ Partial Friend Class frmKankiNo6
 
             If wHoodNo = "" Then
                 '行見出し
-                .Cells(Row - 1, 0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                .Cells(Row - 1, 0).BackColor = System.Drawing.SystemColors.Window
                 .Cells(Row - 1, 0).CellType = CellType1.Clone()
                 .Cells(Row - 1, 0).HorizontalAlignment = CellHorizontalAlignment.Left
                 .Cells(Row - 1, 0).Locked = False
@@ -203,12 +203,12 @@ Partial Friend Class frmKankiNo6
                 spdTable_Sheet1.Cells(Row - 1, 2).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
                 spdTable_Sheet1.Cells(Row - 1, 2).Locked = True
                 'コンセント
-                spdTable_Sheet1.Cells(Row - 1, 1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                spdTable_Sheet1.Cells(Row - 1, 3).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                spdTable_Sheet1.Cells(Row - 1, 1).BackColor = System.Drawing.SystemColors.Window
+                spdTable_Sheet1.Cells(Row - 1, 3).BackColor = System.Drawing.SystemColors.Window
                 '給気量
                 .Cells(Row - 1, 4).CellType = New EditBaseCellType
                 .Cells(Row - 1, 4).HorizontalAlignment = CellHorizontalAlignment.Center
-                .Cells(Row - 1, 4).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                .Cells(Row - 1, 4).BackColor = System.Drawing.SystemColors.Window
                 .Cells(Row - 1, 4).Locked = False
                 '単位
                 .Cells(Row - 1, 5).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
@@ -217,7 +217,7 @@ Partial Friend Class frmKankiNo6
                 .Cells(Row - 1, 7).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
                 .Cells(Row - 1, 7).Locked = True
                 'メモ
-                .Cells(Row - 1, 8).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                .Cells(Row - 1, 8).BackColor = System.Drawing.SystemColors.Window
                 .Cells(Row - 1, 8).ForeColor = System.Drawing.ColorTranslator.FromOle(&H0)
                 .Cells(Row - 1, 8).CellType = New EditBaseCellType
                 .Cells(Row - 1, 8).HorizontalAlignment = CellHorizontalAlignment.Right
@@ -253,7 +253,7 @@ Partial Friend Class frmKankiNo6
         End If
 
         'スプレッド行ヘッダー背景色　元に戻す
-        spdTable_Sheet1.RowHeader.Cells(Row - 1, 0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTable_Sheet1.RowHeader.Cells(Row - 1, 0).BackColor = System.Drawing.SystemColors.Control
 
     End Sub
 

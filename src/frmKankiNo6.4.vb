@@ -339,17 +339,17 @@ Partial Friend Class frmKankiNo6
         btnCell1 = CType(spdTable_Sheet1.Columns(1).CellType, FarPoint.Win.Spread.CellType.ButtonCellType)
         ' The high bit marks an OLE system colour, so these cells follow the Windows theme rather
         ' than a fixed RGB.
-        btnCell1.ButtonColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        btnCell1.ButtonColor = System.Drawing.SystemColors.Control
 
         btnCell1 = CType(spdTable_Sheet1.Columns(3).CellType, FarPoint.Win.Spread.CellType.ButtonCellType)
-        btnCell1.ButtonColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        btnCell1.ButtonColor = System.Drawing.SystemColors.Control
 
         btnCell1 = CType(spdTable_Sheet1.Columns(6).CellType, FarPoint.Win.Spread.CellType.ButtonCellType)
-        btnCell1.ButtonColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        btnCell1.ButtonColor = System.Drawing.SystemColors.Control
 
-        vaSpread1_Sheet1.Cells(0, 0, vaSpread1_Sheet1.RowCount - 1, vaSpread1_Sheet1.ColumnCount - 1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-        vaSpread2_Sheet1.Cells(0, 0, vaSpread2_Sheet1.RowCount - 1, vaSpread2_Sheet1.ColumnCount - 1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-        vaSpread2_Sheet1.GrayAreaBackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        vaSpread1_Sheet1.Cells(0, 0, vaSpread1_Sheet1.RowCount - 1, vaSpread1_Sheet1.ColumnCount - 1).BackColor = System.Drawing.SystemColors.Control
+        vaSpread2_Sheet1.Cells(0, 0, vaSpread2_Sheet1.RowCount - 1, vaSpread2_Sheet1.ColumnCount - 1).BackColor = System.Drawing.SystemColors.Control
+        vaSpread2_Sheet1.GrayAreaBackColor = System.Drawing.SystemColors.Control
 
     End Sub
 

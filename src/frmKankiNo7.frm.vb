@@ -98,7 +98,7 @@ ErrorHandler:
 			Me.picUNIT(i).Invalidate()
 		Next 
 
-		Me.spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+		Me.spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.SystemColors.Control
 		Me.spdTable_Sheet1.Cells(0, 5, 3, 5).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
 		Me.spdTable_Sheet1.Cells(0, 7, 3, 7).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
 		Me.spdTable_Sheet1.Cells(0, 10, 3, 10).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)

@@ -330,9 +330,9 @@ Form_Load_ERR:
         picUNIT(5).Invalidate()
         ' The row-number column and the total row's label cells get one colour, and the computed
         ' Q1 column gets another.
-        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.SystemColors.Control
         spdTable_Sheet1.Cells(0, 3, 3, 3).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
-        spdTable_Sheet1.Cells(4, 0, 4, 2).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTable_Sheet1.Cells(4, 0, 4, 2).BackColor = System.Drawing.SystemColors.Control
         spdTable_Sheet1.Cells(4, 3, 4, 3).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FFFF)
 
         ' Hidden until Activate_Renamed has filled in the values.

@@ -619,9 +619,9 @@ ErrorHandler:
         gs(5).Dispose()
         Me.picUNIT(5).Invalidate()
 
-        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483633)
+        spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.SystemColors.Control
         spdTable_Sheet1.Cells(0, 4, 3, 4).BackColor = System.Drawing.ColorTranslator.FromOle(8454143)
-        spdTable_Sheet1.Cells(4, 0, 4, 3).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483633)
+        spdTable_Sheet1.Cells(4, 0, 4, 3).BackColor = System.Drawing.SystemColors.Control
         spdTable_Sheet1.Cells(4, 4, 4, 4).BackColor = System.Drawing.ColorTranslator.FromOle(8454143)
 
         ' The result form is loaded hidden here and closed in FormClosed.

@@ -55,14 +55,14 @@ Partial Friend Class frmMACU
                     optYonetsu(1).Checked = True
                     txtYonetsu.Text = strf_.strform(AirCond(10, 2).t, 5, 1) '（タグに値はある）
                     txtYonetsu.Enabled = True
-                    txtYonetsu.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    txtYonetsu.BackColor = System.Drawing.SystemColors.Window
                     lblYonetsu(0).Enabled = True
                     lblYonetsu(1).Enabled = True
                 Else
                     optYonetsu(0).Checked = True
                     txtYonetsu.Text = ""
                     txtYonetsu.Enabled = False
-                    txtYonetsu.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                    txtYonetsu.BackColor = System.Drawing.SystemColors.Control
                     lblYonetsu(0).Enabled = False
                     lblYonetsu(1).Enabled = False
                 End If

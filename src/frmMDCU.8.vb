@@ -671,7 +671,7 @@ ErrorHandle: '上層でエラー表示するのでここでは不要
 
         '入力スプレッドのセルのプロテクト指定を行う
         spdSoufuu_Sheet1.Cells(0, 0, spdSoufuu_Sheet1.RowCount - 1, 10).Locked = True
-        spdTitle_Sheet1.Cells(0, 0, 0, 10).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTitle_Sheet1.Cells(0, 0, 0, 10).BackColor = System.Drawing.SystemColors.Control
 
         spdTitle_Sheet1.Cells(0, 2).Text = "必要還気量"
 

@@ -670,9 +670,9 @@ SysError:
 
         ' &H8000000F is an OLE system colour, so these rows follow the Windows control colour and
         ' not a fixed RGB.
-        spdACPDetails_Sheet1.Cells(0, 0, 3, spdACPDetails_Sheet1.ColumnCount - 1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdACPDetails_Sheet1.Cells(0, 0, 3, spdACPDetails_Sheet1.ColumnCount - 1).BackColor = System.Drawing.SystemColors.Control
         '//***** 機器 - 風量 網掛け
-        spdACPDetails_Sheet1.Cells(9, 0, 9, 5).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdACPDetails_Sheet1.Cells(9, 0, 9, 5).BackColor = System.Drawing.SystemColors.Control
 
         spdACPDetails.ResumeLayout()
 
@@ -686,10 +686,10 @@ SysError:
         With spdACPMDetails_Sheet1
 
 
-            .Cells(0, 0, 3, .ColumnCount - 1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            .Cells(0, 0, 3, .ColumnCount - 1).BackColor = System.Drawing.SystemColors.Control
 
             ' The last row is shaded only across columns 0 to 4.
-            .Cells(.RowCount - 1, 0, .RowCount - 1, 4).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            .Cells(.RowCount - 1, 0, .RowCount - 1, 4).BackColor = System.Drawing.SystemColors.Control
 
             If PVT_IsMPacGUnitR Then
                 ' The second-to-last row gets its outside-air label only when the breakdown list

@@ -511,7 +511,7 @@ ST:
     Private Sub Init_spdFCUDetails()
         ' Layout is suspended while the first four rows are recoloured, and resumed after.
         spdFCUDetails.SuspendLayout()
-        spdFCUDetails_Sheet1.Cells(0, 0, 3, spdFCUDetails_Sheet1.ColumnCount - 1).BackColor = ColorTranslator.FromOle(&H8000000F)
+        spdFCUDetails_Sheet1.Cells(0, 0, 3, spdFCUDetails_Sheet1.ColumnCount - 1).BackColor = System.Drawing.SystemColors.Control
         spdFCUDetails.ResumeLayout()
     End Sub
 #End Region

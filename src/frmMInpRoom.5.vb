@@ -261,8 +261,8 @@ Partial Friend Class frmMInpRoom
                 ' text system colors and are unlocked up to column 8 for type 4 or column 9
                 ' otherwise.
                 If rowNo >= 2 Then
-                    spdMZone_Sheet1.Cells(rowNo - 1, 0, rowNo - 1, 11).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    spdMZone_Sheet1.Cells(rowNo - 1, 0, rowNo - 1, 11).ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+                    spdMZone_Sheet1.Cells(rowNo - 1, 0, rowNo - 1, 11).BackColor = System.Drawing.SystemColors.Window
+                    spdMZone_Sheet1.Cells(rowNo - 1, 0, rowNo - 1, 11).ForeColor = System.Drawing.SystemColors.ControlText
                     If a_itype = 4 Then
                         spdMZone_Sheet1.Cells(rowNo - 1, 1, rowNo - 1, 8).Locked = False
                     Else
@@ -302,8 +302,8 @@ Partial Friend Class frmMInpRoom
                 spdMZone_Sheet1.Cells(5, 10).Locked = True
             End If
             AppUtilForDotNet.setSPDClip(spdMZone_Sheet1, 5, 0, 1, 12, strRow)
-            spdMZone_Sheet1.Cells(5, 0, 5, 11).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            spdMZone_Sheet1.Cells(5, 0, 5, 11).ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+            spdMZone_Sheet1.Cells(5, 0, 5, 11).BackColor = System.Drawing.SystemColors.Window
+            spdMZone_Sheet1.Cells(5, 0, 5, 11).ForeColor = System.Drawing.SystemColors.ControlText
         End If
 
         If a_itype <> 4 Then

@@ -286,7 +286,7 @@ ErrorHandler:
         spdSoufuu_Sheet1.Cells(0, 0, spdSoufuu_Sheet1.RowCount - 1, 10).Locked = True
 
         'マウス回転ｽﾄｯﾌﾟ
-        spdTitle_Sheet1.Cells(0, 0, 0, 10).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTitle_Sheet1.Cells(0, 0, 0, 10).BackColor = System.Drawing.SystemColors.Control
         spdSoufuu.TabStop = False
 
         '背色ｾｯﾄ

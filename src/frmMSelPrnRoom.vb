@@ -300,7 +300,7 @@ ErrorHandler:
         Call GBLDebugTrace.ZZEnt("Init_spdMRoom")
 
         spdTitle.SuspendLayout()
-        spdTitle_Sheet1.Cells(0, 0, spdTitle_Sheet1.RowCount - 1, spdTitle_Sheet1.ColumnCount - 1).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        spdTitle_Sheet1.Cells(0, 0, spdTitle_Sheet1.RowCount - 1, spdTitle_Sheet1.ColumnCount - 1).BackColor = System.Drawing.SystemColors.Control
         spdMRoom_Sheet1.Cells(0, 4, spdMRoom_Sheet1.RowCount - 1, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
         spdTitle.ResumeLayout()
         ' This is a placeholder until ReadSelRoomData sets the real row count.

@@ -172,7 +172,7 @@ ErrorHandler:
 		GBLDebugTrace.ZZEnt("Init_spdMRoom")
 		
 		spdTitle.SuspendLayout()
-        spdTitle_Sheet1.Cells(0, 0, spdTitle_Sheet1.RowCount - 1, spdTitle_Sheet1.ColumnCount - 1).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483633)
+        spdTitle_Sheet1.Cells(0, 0, spdTitle_Sheet1.RowCount - 1, spdTitle_Sheet1.ColumnCount - 1).BackColor = System.Drawing.SystemColors.Control
 		spdTitle.ResumeLayout()
 		
 		GBLDebugTrace.ZZExit("Init_spdMRoom")

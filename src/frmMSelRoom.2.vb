@@ -83,7 +83,7 @@ ErrorHandler:
 		AppMain.GBLDebugTrace.ZZEnt("Init_spdMRoom")
 		spdTitle.SuspendLayout()
 		' Rows 0-3 and columns 0-11 of the title sheet get the system button-face colour.
-		spdTitle_Sheet1.Cells(0, 0, 3, 11).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+		spdTitle_Sheet1.Cells(0, 0, 3, 11).BackColor = System.Drawing.SystemColors.Control
 		spdTitle.ResumeLayout()
 		AppMain.GBLDebugTrace.ZZExit("Init_spdMRoom")
 	End Sub

@@ -58,10 +58,16 @@ Public Class ProgramFixture
                       Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                       Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                       For Each b As Button In AllControls(f).OfType(Of Button)()
-                          If b.DialogResult = result Then b.PerformClick() : Return True
+                          ' Mono leaves DialogResult unset on some of its buttons: their caption names it.
+                          If b.DialogResult = result OrElse b.Text.Replace("&", "") = result.ToString() Then b.PerformClick() : Return True
                       Next
                       Return False
                   End Function)
+    End Sub
+
+    ''' <summary>Clicks a button or menu item as the user does, also on a hidden form (where PerformClick does nothing).</summary>
+    Public Shared Sub Click(target As Object)
+        target.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
     ''' <summary>The next open form the handler accepts (returns True for) is handed to it.</summary>
@@ -97,7 +103,7 @@ Public Class ProgramFixture
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
-    ''' <summary>The program's default form instances (My.Forms).</summary>
+    ''' <summary>The program's default form instances (My.Forms); they are kept per thread, so read them inside Run.</summary>
     Friend Shared ReadOnly Property Forms As Global.ACE_R3.My.MyProject.MyForms
         Get
             Return Global.ACE_R3.My.MyProject.Forms
