@@ -5,4 +5,4 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/ACER3.Tests/ACER3.Tests.vbproj -c Release -v q -nologo
 cd tests/ACER3.Tests/bin/Release/net48
-LANG=ja_JP.UTF-8 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe ACER3.Tests.dll -noappdomain
+LANG=ja_JP.UTF-8 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe ACER3.Tests.dll -noappdomain "$@"
