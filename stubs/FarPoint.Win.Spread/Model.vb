@@ -594,6 +594,19 @@ Namespace FarPoint.Win.Spread
         Public Property VisualStyles As FarPoint.Win.VisualStyles
         Public Property Tag As Object
 
+        ''' <summary>The column's cell type; unset, that of its named style (StyleName).</summary>
+        Public Shadows Property CellType As Object
+            Get
+                If mCellType IsNot Nothing OrElse mOwner Is Nothing Then Return mCellType
+                Dim e As New EffectiveStyle()
+                e.MergeNamed(StyleName, mOwner.mArea.Styles())
+                Return e.CellType
+            End Get
+            Set(ByVal value As Object)
+                mCellType = value
+            End Set
+        End Property
+
         Public Property Width As Single
             Get
                 If mWidth.HasValue Then Return mWidth.Value
