@@ -180,7 +180,7 @@ ErrorHandler:
         ' Zero means nothing was picked, and the rate is left unchanged.
         If kaisuuTmp <> 0 Then
             txtKaisuu.Text = Strf_.strform(kaisuuTmp, 4, 1)
-            txtKaisuu_KeyPress(txtKaisuu, New System.Windows.Forms.KeyPressEventArgs(CChar(Chr(13))))
+            txtKaisuu_Leave(txtKaisuu, New System.EventArgs())
         End If
 
         frmACE.MDIEnabled = True

@@ -270,4 +270,73 @@ Public Class VentMethodTests
               End Sub)
     End Sub
 
+    ''' <summary>When the dialog formName shows: its first row whose column col reads as a number is made active,
+    ''' its text kept in picked, and OK clicked.</summary>
+    Private Shared Sub PickRow(formName As String, col As Integer, picked As List(Of String), Optional activeCol As Integer = -1)
+        ProgramFixture.WhenShown(Function(d)
+                                     If d.Name <> formName Then Return False
+                                     Dim sh = CType(Ctl(d, "vaSpread1"), FpSpread).ActiveSheet
+                                     For r = 0 To sh.RowCount - 1
+                                         Dim t = sh.Cells(r, col).Text
+                                         If IsNumeric(t) AndAlso Val(t) <> 0 OrElse t.Contains("(") Then
+                                             picked.Add(t)
+                                             sh.SetActiveCell(r, If(activeCol < 0, col, activeCol))
+                                             ProgramFixture.Click(Ctl(d, "cmdOK"))
+                                             Return True
+                                         End If
+                                     Next
+                                     Return False
+                                 End Function)
+    End Sub
+
+    <Fact>
+    Public Sub ReferenceDialogs_TheChosenValueComesBackIntoTheMethod()
+        Check(Sub()
+                  Dim picked As New List(Of String)
+                  ' 換気回数: 室用途別換気回数 (MASTER\kanki.ace)
+                  Dim f = ProgramFixture.Forms.frmKInpRoom
+                  NewRoom("1", "101", "室", "50", "3")
+                  ProgramFixture.Click(f.cmdGoKanki)
+                  Dim k1 = ProgramFixture.Forms.frmKankiNo1
+                  PickRow("frmK", 5, picked)
+                  ProgramFixture.Click(k1.Command1)
+                  Assert.Single(picked)
+                  Assert.Equal(CShort(picked(0)), CShort(Val(k1.txtKaisuu.Text)))
+                  Assert.Equal(CStr(150 * CShort(picked(0))), Trim(k1.lblKaiFuu.Text))
+                  CloseAll()
+                  ' 人員: 人員密度 of the room's use, the typical value in brackets
+                  picked.Clear()
+                  Dim k2 = Method(1)
+                  CType(Ctl(k2, "_optCalcKind_1"), RadioButton).Checked = True
+                  PickRow("frmKRhito", 1, picked)
+                  ProgramFixture.Click(Ctl(k2, "cmdREF"))
+                  Dim n = CDbl(Split(Split(picked(0), "(")(1), ")")(0))
+                  Assert.Equal(n, CDbl(Ctl(k2, "_txtN_1").Text))
+                  Assert.Equal(CStr(CInt(30 * n * 50)), Trim(Ctl(k2, "lblV").Text))
+                  CloseAll()
+                  ' CO2: 人員密度 and CO2 発生量 (first column 0.023)
+                  picked.Clear()
+                  Dim k3 = Method(2)
+                  PickRow("frmKRhito", 1, picked)
+                  ProgramFixture.Click(Ctl(k3, "_cmdREF_1"))
+                  n = CDbl(Split(Split(picked(0), "(")(1), ")")(0))
+                  Assert.Equal(n, CDbl(Ctl(k3, "txtMitsudo").Text))
+                  ProgramFixture.WhenShown(Function(d)
+                                               If d.Name <> "frmKRCO2Hassei" Then Return False
+                                               CType(Ctl(d, "vaSpread1"), FpSpread).ActiveSheet.SetActiveCell(0, 0)
+                                               ProgramFixture.Click(Ctl(d, "cmdOK"))
+                                               Return True
+                                           End Function)
+                  ProgramFixture.Click(Ctl(k3, "_cmdREF_0"))
+                  Assert.Equal("0.0230", Trim(Ctl(k3, "_txtCO2_0").Text))
+                  CloseAll()
+                  ' ホルムアルデヒド: 発散速度 Em
+                  picked.Clear()
+                  Dim k18 = Method(5)
+                  PickRow("frmKREm", 2, picked)
+                  ProgramFixture.Click(Ctl(k18, "_cmdREF_0"))
+                  Assert.Equal(CInt(Val(picked(0))), CInt(Ctl(k18, "_txtAldehyde_0").Text))
+              End Sub)
+    End Sub
+
 End Class
