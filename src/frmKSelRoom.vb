@@ -943,9 +943,9 @@ ERR_Renamed:
 
         On Error GoTo ERR_Renamed
 
-        DirVKT = gblAce.GBL_WorkingDirectory & ".vkt"
+        DirVKT = gblAce.GBL_WorkingDirectory & ".VKT"
         DirTMP = gblAce.GBL_WorkingDirectory & ".tmp"
-        DirROOM = gblAce.GBL_WorkingDirectory & ".rom"
+        DirROOM = gblAce.GBL_WorkingDirectory & ".ROM"
 
         FNOVKT = CShort(FILOPEN.FileOpenMan(DirVKT, "RAND_R", Len(VKT)))
 

@@ -339,4 +339,104 @@ Public Class VentMethodTests
               End Sub)
     End Sub
 
+    Private Shared Sub Leave(c As Control, text As String)
+        c.Text = text
+        Raise(c, "OnLeave", EventArgs.Empty)
+    End Sub
+
+    Private Shared Function ReadRoom(recNo As Short) As typAcr.RoomConditionRec
+        Dim rom As New typAcr.RoomConditionRec
+        rom.Initialize()
+        Dim f As Integer = FreeFile()
+        FileOpen(f, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, 251)
+        FileGet(f, rom, recNo)
+        FileClose(f)
+        Return rom
+    End Function
+
+    ''' <summary>Selects row r of the ventilation room list.</summary>
+    Private Shared Sub SelectListRow(r As Integer)
+        Dim sh = ProgramFixture.Forms.frmKSelRoom.spdKSelRoom_Sheet1
+        sh.ClearSelection()
+        sh.SetActiveCell(r, 0)
+        sh.AddSelection(r, 0, 1, sh.ColumnCount)
+    End Sub
+
+    <Fact>
+    Public Sub RoomList_EditCopyDelete_TheSavedRoomComesBack()
+        Check(Sub()
+                  ' 新規: 温度制御, Hs 1 kW, tr 40, to 30 -> 300, on exhaust system EF-1
+                  Dim k4 = Method(3)
+                  Enter(Ctl(k4, "txtHs"), "1")
+                  Enter(Ctl(k4, "_txtt_0"), "40")
+                  Enter(Ctl(k4, "_txtt_1"), "30")
+                  ProgramFixture.Click(Ctl(k4, "cmdOK"))
+                  Dim inp = ProgramFixture.Forms.frmKInpRoom
+                  Leave(inp.cboKeitouKigou(0), "EF-1")
+                  Leave(inp.TXTKeitouMeisyou(0), "機械室排気")
+                  ProgramFixture.Click(inp.cmdOK)
+                  Dim sel = ProgramFixture.Forms.frmKSelRoom
+                  Assert.Equal(1, sel.spdKSelRoom_Sheet1.RowCount)
+                  Assert.Equal(300, ReadRoom(1).VRM.EXKettei)
+                  ' 修正: the room, its method, its system and the method's inputs come back
+                  SelectListRow(0)
+                  ProgramFixture.Click(sel.cmdOK)
+                  inp = ProgramFixture.Forms.frmKInpRoom
+                  Assert.Equal("101", Trim(inp.spdKRoom_Sheet1.Cells(0, 1).Text))
+                  Assert.StartsWith("温度制御", inp.cboKeisanHoushiki.Text)
+                  Assert.Equal("EF-1", Trim(inp.cboKeitouKigou(0).Text))
+                  ProgramFixture.Click(inp.cmdGoKanki)
+                  k4 = ProgramFixture.Forms.frmKankiNo4
+                  Assert.Equal("1.000", Trim(Ctl(k4, "txtHs").Text))
+                  Assert.Equal("40.0", Trim(Ctl(k4, "_txtt_0").Text))
+                  Assert.Equal("30.0", Trim(Ctl(k4, "_txtt_1").Text))
+                  Assert.Equal("300", Trim(Ctl(k4, "lblQ").Text))
+                  ProgramFixture.Click(Ctl(k4, "cmdCANCEL"))
+                  ProgramFixture.Click(inp.cmdCANCEL)
+                  ' コピー: a second room with the same calculation
+                  SelectListRow(0)
+                  ProgramFixture.Click(sel.cmdCOPY)
+                  inp = ProgramFixture.Forms.frmKInpRoom
+                  ' the copy leaves floor, symbol and name to be given
+                  TypeCell(inp.spdKRoom, 0, 0, "1")
+                  TypeCell(inp.spdKRoom, 0, 1, "102")
+                  TypeCell(inp.spdKRoom, 0, 2, "機械室2")
+                  ProgramFixture.Click(inp.cmdOK)
+                  Assert.Equal(2, sel.spdKSelRoom_Sheet1.RowCount)
+                  Dim copy = ReadRoom(2)
+                  Assert.Equal("102", Trim(copy.ROOM.Kigou))
+                  Assert.Equal(4S, CShort(copy.VRM.KeisanNo))
+                  Assert.Equal(300, copy.VRM.EXKettei)
+                  ' 系統一覧表示: EF-1 carries both rooms
+                  Dim shown = ""
+                  ProgramFixture.WhenShown(Function(d)
+                                               If d.Name <> "frmKDispKeitou" Then Return False
+                                               Dim sh = CType(Ctl(d, "spdKSelKeitou"), FpSpread).ActiveSheet
+                                               For c = 0 To 4 : shown &= Trim(sh.Cells(0, c).Text) & "|" : Next
+                                               ProgramFixture.Click(Ctl(d, "cmdItiranCLOSE"))
+                                               Return True
+                                           End Function)
+                  ProgramFixture.Click(sel.cmdItiran)
+                  Assert.Equal("排気|EF-1|機械室排気|600|2|", shown)
+                  ' 削除
+                  SelectListRow(1)
+                  ProgramFixture.AnswerMessage(DialogResult.OK)
+                  ProgramFixture.Click(sel.cmdDELETE)
+                  Assert.Equal(1, sel.spdKSelRoom_Sheet1.RowCount)
+                  Assert.Equal("101", Trim(sel.spdKSelRoom_Sheet1.Cells(0, 3).Text))
+                  SelectListRow(0)
+                  ProgramFixture.AnswerMessage(DialogResult.OK)
+                  ProgramFixture.Click(sel.cmdDELETE)
+                  Assert.Equal(-1, CInt(ReadRoom(1).Cond))
+                  ' 閉じる: the system file is rebuilt from the rooms, EF-1 now has none and is emptied
+                  ProgramFixture.Click(sel.cmdCLOSE)
+                  Dim vkt As New typAcv.VktRec
+                  Dim fn As Integer = FreeFile()
+                  FileOpen(fn, gblAce.GBL_WorkingDirectory & ".VKT", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, Len(vkt))
+                  FileGet(fn, vkt, 1)
+                  FileClose(fn)
+                  Assert.Equal(-1S, CShort(vkt.ID))
+              End Sub)
+    End Sub
+
 End Class
