@@ -351,6 +351,8 @@ Public Class FileTests
                                    Assert.Contains("通常使うﾌﾟﾘﾝﾀが設定されていません", ProgramFixture.Messages.Last())
                                    Return
                                End If
+                               Dim info = GBLCoRep.GetType().GetField("PVTPrinterInfo", BindingFlags.NonPublic Or BindingFlags.Instance)
+                               Dim before = info.GetValue(GBLCoRep)
                                Dim chosen As String = Nothing
                                ProgramFixture.WhenShown(Function(f)
                                                             Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -359,10 +361,14 @@ Public Class FileTests
                                                             ProgramFixture.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
                                                             Return True
                                                         End Function)
-                               ProgramFixture.Forms.frmACE.mnuFilePrinter_Click(Nothing, Nothing)
-                               Dim stored As String = ""
-                               GBLCoRep.ISEC_CoGetPrinter(stored)
-                               Assert.Equal(chosen, stored)
+                               Try
+                                   ProgramFixture.Forms.frmACE.mnuFilePrinter_Click(Nothing, Nothing)
+                                   Dim stored As String = ""
+                                   GBLCoRep.ISEC_CoGetPrinter(stored)
+                                   Assert.Equal(chosen, stored)
+                               Finally
+                                   info.SetValue(GBLCoRep, before)     ' the other tests print as before
+                               End Try
                            End Sub)
     End Sub
 
