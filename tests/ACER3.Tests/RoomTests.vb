@@ -1,0 +1,309 @@
+Imports System.Reflection
+Imports FarPoint.Win.Spread
+
+''' <summary>
+''' Jobs 12-16: 物件データの入力 (frmIppan), 各室負荷入力 (frmEditRoom) with 各室条件入力 (frmInpRoom,
+''' frmCalcH), 屋外温湿度条件 (frmMIppan, frmCalcODB) and ファイルから読み込み (frmInpRoomFile,
+''' frmErrorLog), through to the work files W.BKN, W.IPC/W.DRATELIN, W.OND, W.ROM and W.ZON.
+''' </summary>
+<Collection("Program")>
+Public Class RoomTests
+
+    ' ---- helpers: act as the user does, through the controls' own events ----
+
+    Private Shared Sub Raise(c As Object, method As String, args As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(c, {args})
+    End Sub
+
+    ''' <summary>A click on a button (PerformClick does nothing while the main window is hidden).</summary>
+    Private Shared Sub Click(b As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub Press(c As Control, key As Keys)
+        GetType(Control).GetMethod("OnPreviewKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New PreviewKeyDownEventArgs(key)})
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>
+    ''' Types into a grid cell as the user does: the cell's editor opens, takes the text, and the key
+    ''' pressed in the editor ends the edit (Change, EditModeOff) and moves on (LeaveCell).
+    ''' </summary>
+    Private Shared Sub TypeCell(spd As FpSpread, row As Integer, col As Integer, text As String, Optional key As Keys = Keys.Return)
+        spd.ActiveSheet.SetActiveCell(row, col)
+        spd.EditMode = True
+        spd.EditingControl.Text = text
+        Press(spd.EditingControl, key)
+    End Sub
+
+    ' The next message box is answered with the button of this text (Mono gives Yes no DialogResult).
+    Private Shared Sub AnswerButton(text As String)
+        ProgramFixture.WhenShown(Function(f)
+                                     If Not f.GetType().Name.Contains("MessageBox") Then Return False
+                                     ProgramFixture.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+                                     Return True
+                                 End Function)
+    End Sub
+
+    ''' <summary>A new document, then 各室負荷入力 from the main window.</summary>
+    Private Shared Function OpenEditRoom() As frmEditRoom
+        Assert.Equal(0S, GBL_Appli.NewDocEvent())
+        Click(ProgramFixture.Forms.frmACE.cmdFuka)
+        Return ProgramFixture.Forms.frmEditRoom
+    End Function
+
+    ''' <summary>One room in row 1 of the grid: floor, symbol, name, area, height, summer and winter DB/x.</summary>
+    Private Shared Sub TypeRoom(f As frmEditRoom, row As Integer, kai As String, kigou As String, name As String)
+        Dim spd = f.spdEditRoom
+        TypeCell(spd, row, 0, kai)
+        TypeCell(spd, row, 1, kigou)
+        TypeCell(spd, row, 2, name)
+        TypeCell(spd, row, 3, "50")
+        TypeCell(spd, row, 4, "2.7")
+        TypeCell(spd, row, 6, "26")
+        TypeCell(spd, row, 7, "0.0105")
+        TypeCell(spd, row, 8, "22")
+        TypeCell(spd, row, 9, "0.0066")
+    End Sub
+
+    ''' <summary>A work file opened as the program opens it (a VB file number belongs to the assembly that opens it).</summary>
+    Private Shared Function OpenWork(ext As String, recLen As Integer) As Integer
+        Dim fp As Integer = FreeFile()
+        FileOpen(fp, gblAce.GBL_WorkingDirectory & ext, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, recLen)
+        Return fp
+    End Function
+
+    Private Shared Function ReadRooms() As List(Of typAcr.RoomConditionRec)
+        Dim list As New List(Of typAcr.RoomConditionRec)
+        Dim fp As Integer = OpenWork(".ROM", 251)
+        Try
+            For i As Integer = 1 To CInt(LOF(fp) / 251)
+                Dim r As New typAcr.RoomConditionRec
+                r.Initialize()
+                FileGet(fp, r, i)
+                list.Add(r)
+            Next
+        Finally
+            FileClose(fp)
+        End Try
+        Return list
+    End Function
+
+    Private Shared Function ReadZone(recNo As Short) As typAcz.RoomZoneRec
+        Dim z As New typAcz.RoomZoneRec
+        z.Initialize()
+        Dim fp As Integer = OpenWork(".ZON", 544)
+        Try
+            FileGet(fp, z, recNo)
+        Finally
+            FileClose(fp)
+        End Try
+        Return z
+    End Function
+
+    Private Shared Sub WriteZone(recNo As Short, z As typAcz.RoomZoneRec)
+        Dim fp As Integer = OpenWork(".ZON", 544)
+        Try
+            FilePut(fp, z, recNo)
+        Finally
+            FileClose(fp)
+        End Try
+    End Sub
+
+    ''' <summary>Types one room and closes 各室負荷入力 with OK (the room is in W.ROM / W.ZON).</summary>
+    Private Shared Sub SaveOneRoom()
+        Dim f = OpenEditRoom()
+        TypeRoom(f, 0, "1", "101", "Office")
+        Click(f.cmdOK)
+    End Sub
+
+    ''' <summary>物件データの入力 from the main window; the action fills the dialog and closes it.</summary>
+    Private Shared Sub EditIppan(fill As Action(Of frmIppan))
+        ProgramFixture.WhenShown(Function(f)
+                                     Dim ip = TryCast(f, frmIppan)
+                                     If ip Is Nothing Then Return False
+                                     fill(ip)
+                                     Return True
+                                 End Function)
+        Click(ProgramFixture.Forms.frmACE.cmdIppan)
+    End Sub
+
+    ''' <summary>The next modal form of type T is handed to the action (which closes it).</summary>
+    Private Shared Sub WhenShown(Of T As Form)(act As Action(Of T))
+        ProgramFixture.WhenShown(Function(f)
+                                     Dim x = TryCast(f, T)
+                                     If x Is Nothing Then Return False
+                                     act(x)
+                                     Return True
+                                 End Function)
+    End Sub
+
+    ' ---- job 12: 物件データの入力 ----
+
+    <Fact>
+    Public Sub Ippan_Ok_WritesTheProjectFiles_AndTheNewLocationResetsTheOutdoorTemperature()
+        ProgramFixture.Run(Sub()
+                               Assert.Equal(0S, GBL_Appli.NewDocEvent())
+                               Dim shownTo As String = Nothing
+                               EditIppan(Sub(ip)
+                                             ip.txtIppan(0).Text = "TestBldg"
+                                             ip.txtIppan(1).Text = "Tokyo 1-1"
+                                             ip.txtTo.Text = "20.0"
+                                             ip.cboChimei(0).SelectedIndex = 30
+                                             shownTo = ip.txtTo.Text
+                                             ip.cmdOK.PerformClick()
+                                         End Sub)
+                               ' the record of the new place gives the design temperature again
+                               Assert.Equal("34.0", Trim(shownTo))
+                               Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.BLD = ""
+                               FILJNL.JNLGET()
+                               Assert.Equal("TestBldg", Trim(Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.BLD))
+                               Assert.Equal("Tokyo 1-1", Trim(Gbl_DRATELIN.Gbl_Mech_Bukken.ADDRESS))
+                               Assert.Equal(31S, Gbl_DRATELIN.Gbl_Mech_Bukken.CHIMEInum)
+                               Dim bkn As typAce.Ace_BukkenInformRec = Nothing
+                               Assert.Equal(0S, FIL_Bukken.GetBukkenData(gblAce.GBL_WorkingDirectory & ".BKN", bkn))
+                               Assert.Equal(34.0F, bkn.sngTo)
+                               Assert.True(GBL_Appli.GetActiveDocument.ModifiedFlag)
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Ippan_OnlyAChangedLocation_ClearsTheRoomsSizingFlags()
+        ProgramFixture.Run(Sub()
+                               SaveOneRoom()
+                               Dim z = ReadZone(1)
+                               z.SenteiFlag(0) = 1
+                               WriteZone(1, z)
+                               EditIppan(Sub(ip) ip.cmdOK.PerformClick())
+                               Assert.Equal(1S, ReadZone(1).SenteiFlag(0))
+                               EditIppan(Sub(ip)
+                                             ip.cboChimei(0).SelectedIndex = 10
+                                             ip.cmdOK.PerformClick()
+                                         End Sub)
+                               Assert.Equal(0S, ReadZone(1).SenteiFlag(0))
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Ippan_Cancel_WritesNothing()
+        ProgramFixture.Run(Sub()
+                               Assert.Equal(0S, GBL_Appli.NewDocEvent())
+                               EditIppan(Sub(ip)
+                                             ip.txtIppan(0).Text = "NotSaved"
+                                                           ip.cmdCANCEL.PerformClick()
+                                         End Sub)
+                               FILJNL.JNLGET()
+                               Assert.Equal("", Trim(Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.BLD))
+                           End Sub)
+    End Sub
+
+    ' ---- job 13: 各室負荷入力 ----
+
+    <Fact>
+    Public Sub EditRoom_TypedRoom_OkWritesRomAndZon_AndTheScreenReadsThemBack()
+        ProgramFixture.Run(Sub()
+                               Dim f = OpenEditRoom()
+                               Dim sh = f.spdEditRoom_Sheet1
+                               Assert.Equal("階", sh.ColumnHeader.Cells(0, 0).Text)
+                               Assert.Equal("室名", sh.ColumnHeader.Cells(0, 2).Text)
+                               TypeRoom(f, 0, "1", "101", "Office")
+                               ' Change: the volume follows area x height; Enter moved on (LeaveCell)
+                               Assert.Equal("135.0", sh.Cells(0, 5).Text)
+                               Assert.Equal(1, sh.ActiveRowIndex)
+                               Click(f.cmdOK)
+                               Assert.False(f.Visible)
+                               Dim rooms = ReadRooms()
+                               Assert.Equal(1, rooms.Count)
+                               Assert.Equal(1S, rooms(0).Cond)
+                               Assert.Equal("101", Trim(rooms(0).ROOM.Kigou))
+                               Assert.Equal("Office", Trim(rooms(0).ROOM.Meisyou))
+                               Assert.Equal(50.0F, rooms(0).ROOM.MENSEKI)
+                               Assert.Equal(26.0F, rooms(0).RoomIn.RSDB)
+                               Assert.Equal(0.0066F, rooms(0).RoomIn.RWX)
+                               Assert.Equal(1S, rooms(0).ZoneRecNo)
+                               Assert.Equal(544L, FileLen(gblAce.GBL_WorkingDirectory & ".ZON"))
+                               Click(ProgramFixture.Forms.frmACE.cmdFuka)
+                               f = ProgramFixture.Forms.frmEditRoom
+                               sh = f.spdEditRoom_Sheet1
+                               Assert.Equal("101", sh.Cells(0, 1).Text)
+                               Assert.Equal("2.70", sh.Cells(0, 4).Text)
+                               Assert.Equal("冷暖とも", sh.Cells(0, 10).Text)
+                               AnswerButton("Yes")
+                               Click(f.cmdCancel)
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditRoom_RightIntoLockedCells_MovesOnToTheNextFreeCell()
+        ProgramFixture.Run(Sub()
+                               Dim f = OpenEditRoom()
+                               Dim sh = f.spdEditRoom_Sheet1
+                               TypeRoom(f, 0, "1", "101", "Office")
+                               ' group 1 has no direction, so its load cells (34..43) are locked
+                               Assert.True(sh.Cells(0, 34).Locked)
+                               sh.SetActiveCell(0, 33)
+                               Press(f.spdEditRoom, Keys.Right)
+                               Assert.Equal(44, sh.ActiveColumnIndex)
+                               AnswerButton("Yes")
+                               Click(f.cmdCancel)
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditRoom_InsertCopyPasteDelete_EditTheRowsThatOkWrites()
+        ProgramFixture.Run(Sub()
+                               Dim f = OpenEditRoom()
+                               Dim sh = f.spdEditRoom_Sheet1
+                               TypeRoom(f, 0, "1", "101", "Office")
+                               TypeRoom(f, 1, "2", "201", "Store")
+                               ' 複写 row 2, 貼付 on row 3, then another symbol for the copy
+                               sh.SetActiveCell(1, 0)
+                               Click(f.cmdCopy)
+                               Assert.True(f.cmdPaste.Enabled)
+                               sh.SetActiveCell(2, 0)
+                               Click(f.cmdPaste)
+                               Assert.Equal("2", sh.Cells(2, 0).Text)
+                               Assert.Equal("Store", sh.Cells(2, 2).Text)
+                               Assert.Equal("135.0", sh.Cells(2, 5).Text)
+                               TypeCell(f.spdEditRoom, 2, 1, "202")
+                               ' 挿入 above row 1: the rooms move down one row
+                               sh.SetActiveCell(0, 0)
+                               Click(f.cmdInsert)
+                               Assert.Equal("", sh.Cells(0, 1).Text)
+                               Assert.Equal("101", sh.Cells(1, 1).Text)
+                               ' 削除 of room 201 (asks first)
+                               sh.SetActiveCell(2, 0)
+                               AnswerButton("Yes")
+                               Click(f.cmdDelete)
+                               Assert.Equal("202", sh.Cells(2, 1).Text)
+                               Click(f.cmdOK)
+                               Dim names = ReadRooms().Where(Function(r) r.Cond = 1).Select(Function(r) Trim(r.ROOM.Kigou)).ToList()
+                               Assert.Equal({"101", "202"}, names)
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditRoom_WrongFloor_ShowsTheErrorLog_AndWritesNothing()
+        Dim log As New List(Of String)
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim f = OpenEditRoom()
+                                   TypeRoom(f, 0, "1F", "101", "Office")
+                                   WhenShown(Of frmErrorLog)(Sub(el)
+                                                                 log.AddRange(el.lstErrorLog.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+                                                                 el.cmdEND.PerformClick()
+                                                             End Sub)
+                                   Click(f.cmdOK)
+                                   Assert.True(f.Visible)
+                                   Assert.Equal(0L, FileLen(gblAce.GBL_WorkingDirectory & ".ROM"))
+                                   AnswerButton("Yes")
+                                   Click(f.cmdCancel)
+                               End Sub)
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+        Assert.Contains(log, Function(m) m.Contains("行：1") AndAlso m.Contains("101"))
+        Assert.Contains(log, Function(m) m.Contains("階") AndAlso m.Contains("1F"))
+    End Sub
+
+End Class
