@@ -2,7 +2,8 @@
 ' output documents, written from the program's calls (COReportClass.vb, frmPreview.vb). A page is
 ' laid with System.Drawing and handed to the job: CnPrintOutJob prints it through
 ' System.Drawing.Printing; CnFileOutJob writes it to the file named (ConPdf: a plain PDF holding the
-' page images; ConBmp: BMP; ConWmf/ConEmf: PNG, as no metafile encoder is at hand). A file of several
+' page images, with the texts laid on them as invisible text, so that they can be searched and
+' read back; ConBmp: BMP; ConWmf/ConEmf: PNG, as no metafile encoder is at hand). A file of several
 ' pages holds the page images one after another; Hos.CnView shows such a file page by page.
 Imports System.Drawing.Imaging
 Imports System.Drawing.Printing
@@ -116,6 +117,8 @@ Namespace Hos.CnDraw
         Private Const FontHeight As Integer = 300
 
         Friend ReadOnly Size As Size
+        ''' <summary>The texts the last Paint laid: text, left and top in 0.01 mm, height.</summary>
+        Friend ReadOnly Laid As New List(Of Tuple(Of String, Single, Single, Single))
         Private ReadOnly fields As New List(Of KeyValuePair(Of String, List(Of String)))
         Private ReadOnly shapes As New List(Of Tuple(Of CnObject, Integer, Integer))
 
@@ -133,6 +136,7 @@ Namespace Hos.CnDraw
         ''' <summary>Paints the page on a Graphics already scaled to 0.01 mm.</summary>
         Friend Sub Paint(ByVal g As Graphics)
             g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+            Laid.Clear()
             Using f As New Font("ＭＳ ゴシック", FontHeight, FontStyle.Regular, GraphicsUnit.Pixel)
                 ' As many columns as the lines need.
                 Dim perColumn As Integer = Math.Max((Size.Height - 2 * Margin) \ LineHeight, 1)
@@ -147,14 +151,17 @@ Namespace Hos.CnDraw
                             y = Margin
                             x += (Size.Width - 2 * Margin) / columns
                         End If
-                        If i = 0 Then g.DrawString(label, f, Brushes.Black, x, y)
+                        If i = 0 Then g.DrawString(label, f, Brushes.Black, x, y) : Laid.Add(Tuple.Create(entry.Key, x, y, CSng(FontHeight)))
                         g.DrawString(entry.Value(i), f, Brushes.Black, x + indent, y)
+                        Laid.Add(Tuple.Create(entry.Value(i), x + indent, y, CSng(FontHeight)))
                         y += LineHeight
                     Next
                 Next
             End Using
             For Each s In shapes
                 s.Item1.Paint(g, s.Item2, s.Item3)
+                Dim t = TryCast(s.Item1, Global.Hos.CnDraw.Object.CnText)
+                If t IsNot Nothing AndAlso t.Visible AndAlso Not String.IsNullOrEmpty(t.Text) Then Laid.Add(Tuple.Create(t.Text, CSng(t.StartX + s.Item2), CSng(t.StartY + s.Item3), CSng(Math.Max(t.Height, FontHeight))))
             Next
         End Sub
 
@@ -341,6 +348,9 @@ Namespace Hos.CnDraw.Document
             put("<< /Type /Catalog /Pages 2 0 R >>" & vbLf & "endobj" & vbLf)
             startObj(2)
             put("<< /Type /Pages /Count " & n & " /Kids [" & String.Join(" ", Enumerable.Range(0, n).Select(Function(i) (3 + i * 3) & " 0 R")) & "] >>" & vbLf & "endobj" & vbLf)
+            ' The texts are set in a Japanese font the reader supplies (not embedded), in UCS-2 codes.
+            Dim fontNo As Integer = 3 + n * 3
+            Dim pt = Function(v As Double) (v / 2540.0 * 72).ToString("0.##", Globalization.CultureInfo.InvariantCulture)
             For i As Integer = 0 To n - 1
                 Dim pg = Pages(i)
                 Dim w As String = (pg.Size.Width / 2540.0 * 72).ToString("0.##", Globalization.CultureInfo.InvariantCulture)
@@ -354,8 +364,13 @@ Namespace Hos.CnDraw.Document
                 End Using
                 Dim pageNo As Integer = 3 + i * 3
                 startObj(pageNo)
-                put("<< /Type /Page /Parent 2 0 R /MediaBox [0 0 " & w & " " & h & "] /Resources << /XObject << /Im0 " & (pageNo + 2) & " 0 R >> >> /Contents " & (pageNo + 1) & " 0 R >>" & vbLf & "endobj" & vbLf)
-                Dim content As String = "q " & w & " 0 0 " & h & " 0 0 cm /Im0 Do Q"
+                put("<< /Type /Page /Parent 2 0 R /MediaBox [0 0 " & w & " " & h & "] /Resources << /XObject << /Im0 " & (pageNo + 2) & " 0 R >> /Font << /F0 " & fontNo & " 0 R >> >> /Contents " & (pageNo + 1) & " 0 R >>" & vbLf & "endobj" & vbLf)
+                ' The image, then each text laid on it, invisible (render mode 3), at its place.
+                Dim content As String = "q " & w & " 0 0 " & h & " 0 0 cm /Im0 Do Q BT 3 Tr"
+                For Each t In pg.Laid
+                    content &= " /F0 " & pt(t.Item4) & " Tf 1 0 0 1 " & pt(t.Item2) & " " & pt(pg.Size.Height - t.Item3 - t.Item4) & " Tm <" & BitConverter.ToString(Text.Encoding.BigEndianUnicode.GetBytes(t.Item1)).Replace("-", "") & "> Tj"
+                Next
+                content &= " ET"
                 startObj(pageNo + 1)
                 put("<< /Length " & content.Length & " >>" & vbLf & "stream" & vbLf & content & vbLf & "endstream" & vbLf & "endobj" & vbLf)
                 startObj(pageNo + 2)
@@ -363,6 +378,12 @@ Namespace Hos.CnDraw.Document
                 output.Write(jpeg, 0, jpeg.Length)
                 put(vbLf & "endstream" & vbLf & "endobj" & vbLf)
             Next
+            startObj(fontNo)
+            put("<< /Type /Font /Subtype /Type0 /BaseFont /MS-Gothic /Encoding /UniJIS-UCS2-H /DescendantFonts [" & (fontNo + 1) & " 0 R] >>" & vbLf & "endobj" & vbLf)
+            startObj(fontNo + 1)
+            put("<< /Type /Font /Subtype /CIDFontType0 /BaseFont /MS-Gothic /CIDSystemInfo << /Registry (Adobe) /Ordering (Japan1) /Supplement 2 >> /FontDescriptor " & (fontNo + 2) & " 0 R /DW 1000 >>" & vbLf & "endobj" & vbLf)
+            startObj(fontNo + 2)
+            put("<< /Type /FontDescriptor /FontName /MS-Gothic /Flags 4 /FontBBox [0 -141 1000 859] /ItalicAngle 0 /Ascent 859 /Descent -141 /CapHeight 859 /StemV 80 >>" & vbLf & "endobj" & vbLf)
             Dim xref As Long = output.Position
             put("xref" & vbLf & "0 " & (offsets.Count + 1) & vbLf & "0000000000 65535 f " & vbLf)
             For Each o In offsets

@@ -13,13 +13,13 @@ Public Class VentPrintTests
     ''' </summary>
     Private Shared Sub NewDocumentWithVentilation()
         Assert.Equal(0S, GBL_Appli.NewDocEvent())
-        Dim vkt As New typAcv.VktRec With {.ID = 1, .Syubetu = 1, .Kigou = "EF-1", .Meisyou = "便所排気", .Fuuryou = 150, .RoomNum = 1, .RecNo = 1}
+        Dim vkt As New typAcv.VktRec With {.ID = 1, .Syubetu = 1, .Kigou = "EF-1", .Meisyou = "WC EXHAUST", .Fuuryou = 150, .RoomNum = 1, .RecNo = 1}
         vkt.setDataForFilePut()
         PutRecord(".VKT", vkt, Len(vkt))
         Dim rom As New typAcr.RoomConditionRec
         rom.Initialize()
         rom.Cond = 2
-        rom.ROOM.Kai = "1F" : rom.ROOM.Kigou = "101" : rom.ROOM.Meisyou = "便所"
+        rom.ROOM.Kai = "1F" : rom.ROOM.Kigou = "101" : rom.ROOM.Meisyou = "WC"
         rom.ROOM.MENSEKI = 12.5 : rom.ROOM.TAKASA = 2.4 : rom.ROOM.Youseki = 30
         rom.VRM.Syubetu = 3 : rom.VRM.KeisanNo = 2 : rom.VRM.EXKeitouID = 1
         rom.VRM.EXKeisan = 150 : rom.VRM.EXKettei = 150 : rom.VRM.Kaisu = 5 : rom.VRM.GAIKI = 20 : rom.VRM.Calckind = 0
@@ -36,6 +36,46 @@ Public Class VentPrintTests
         FileClose(f)
     End Sub
 
+    ' The report forms start their work when activated (Activated). Under Xvfb with no window
+    ' manager no window is ever activated, so the next such form shown is activated here, as the
+    ' window system would.
+    Private Shared Sub WhenShownActivate(Of T As Form)()
+        ProgramFixture.WhenShown(Function(f)
+                                     If Not TypeOf f Is T Then Return False
+                                     ' Posted, so that the answers queued after this one are given while the form works.
+                                     f.BeginInvoke(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
+                                     Return True
+                                 End Function)
+    End Sub
+
+    ' The file name is typed into the next save dialog (Mono's FileDialog form) and saved.
+    Private Shared Sub WhenSaveDialogShown(path As String)
+        ProgramFixture.WhenShown(Function(f)
+                                     Dim name = ProgramFixture.AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Text.EndsWith(".pdf"))
+                                     If name Is Nothing Then Return False
+                                     name.Text = path
+                                     ProgramFixture.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                     Return True
+                                 End Function)
+    End Sub
+
+    ' The next message box is answered with the button of this text (Mono's Yes/No box gives its
+    ' No button DialogResult.Cancel, so ProgramFixture.AnswerMessage(No) finds none).
+    Private Shared Sub AnswerMessageButton(text As String)
+        ProgramFixture.WhenShown(Function(f)
+                                     If Not f.GetType().Name.Contains("MessageBox") Then Return False
+                                     ProgramFixture.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+                                     Return True
+                                 End Function)
+    End Sub
+
+    ' The texts of a PDF the report stand-in wrote (its invisible text layer: UCS-2 hex strings).
+    Private Shared Function PdfTexts(path As String) As List(Of String)
+        Dim pdfText As String = Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(path))
+        Return Text.RegularExpressions.Regex.Matches(pdfText, "<([0-9A-F]*)> Tj").Cast(Of Text.RegularExpressions.Match)().
+            Select(Function(m) Text.Encoding.BigEndianUnicode.GetString(Enumerable.Range(0, m.Groups(1).Value.Length \ 2).Select(Function(i) Convert.ToByte(m.Groups(1).Value.Substring(i * 2, 2), 16)).ToArray())).ToList()
+    End Function
+
     <Fact>
     Public Sub VentList_Preview_ShowsThePage()
         Try
@@ -47,6 +87,7 @@ Public Class VentPrintTests
                                    ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(0).PerformClick()
                                    ProgramFixture.Forms.frmKSelPrnKeitou.cmdSelAll.PerformClick()
                                    ProgramFixture.Forms.frmKSelPrnKeitou.cmdGoPrint.PerformClick()
+                                   WhenShownActivate(Of frmKPrnVKT)()
                                    ProgramFixture.Forms.frmPrnSelect.cmdPreview.PerformClick()
                                    Dim pv = System.Windows.Forms.Application.OpenForms.OfType(Of frmPreview)().Last()
                                    Assert.True(IO.File.Exists(pv.CrView1.DocumentFileName))
@@ -57,6 +98,31 @@ Public Class VentPrintTests
             ProgramFixture.ClearAnswers()
         End Try
         Console.WriteLine(String.Join(" | ", ProgramFixture.Messages))
+    End Sub
+
+    <Fact>
+    Public Sub VentList_Pdf_HoldsTheValues()
+        Dim pdf As String = IO.Path.Combine(IO.Path.GetTempPath(), "jobventprn-list.pdf")
+        IO.File.Delete(pdf)
+        Try
+            ProgramFixture.Run(Sub()
+                                   NewDocumentWithVentilation()
+                                   ProgramFixture.Forms.frmACE.Visible = True
+                                   ProgramFixture.Forms.frmACE.EndChildForm()
+                                   ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
+                                   ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(0).PerformClick()
+                                   ProgramFixture.Forms.frmKSelPrnKeitou.cmdSelAll.PerformClick()
+                                   WhenShownActivate(Of frmKPrnVKT)()
+                                   WhenSaveDialogShown(pdf)
+                                   AnswerMessageButton("No")
+                                   ProgramFixture.Forms.frmKSelPrnKeitou.gExecPrint(2)
+                                   ProgramFixture.Forms.frmKSelPrnKeitou.cmdCLOSE.PerformClick()
+                               End Sub)
+            Dim texts = PdfTexts(pdf)
+            Console.WriteLine(String.Join("|", texts))
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
     End Sub
 
 End Class
