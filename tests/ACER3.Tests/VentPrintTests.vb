@@ -1,128 +1,273 @@
+Imports System.Reflection
+Imports System.Text.RegularExpressions
+
 ''' <summary>
-''' Jobs 20 and 21: 換気量計算印刷, from the main window's button through 印刷種類選択, the choice of
-''' systems or rooms and frmPrnSelect to the report forms (frmKPrnVKT, frmKPrnSyousai and K02..K18),
-''' COReportClass and the preview or the PDF file. The print path needs a default printer
-''' (COReportClass.ISEC_CoPrinterReadyCheck refuses every kind without one).
+''' Jobs 20 and 21, 換気量計算印刷: from the main window's 印刷 button through 印刷種類選択, the choice
+''' of systems or rooms and frmPrnSelect to the report forms (frmKPrnVKT, frmKPrnSyousai with
+''' K02..K18), COReportClass and the preview, the PDF file or the printer. Every kind needs a
+''' default printer: COReportClass.ISEC_CoPrinterReadyCheck refuses all three without one.
+''' 印刷 and PDF出力 are disabled in the trial, so those kinds are started as frmPrnSelect starts
+''' them (gExecPrint of the selection form).
 ''' </summary>
 <Collection("Program")>
 Public Class VentPrintTests
 
     ''' <summary>
-    ''' A new document with one exhaust system EF-1 and its room 1F 101 便所 (換気量 by 法令 2: K02),
-    ''' written as the ventilation input (frmKInpRoom) writes them.
+    ''' A new document with the exhaust systems and rooms given, written as the ventilation input
+    ''' (frmKInpRoom) writes them. Each room: system number (1 = first), floor, symbol, name and
+    ''' exhaust volume; each is worked out by 人員 (KeisanNo 2, sheet K02).
     ''' </summary>
-    Private Shared Sub NewDocumentWithVentilation()
+    Private Shared Sub NewDocument(systems As String(), ParamArray rooms As Object()())
         Assert.Equal(0S, GBL_Appli.NewDocEvent())
-        Dim vkt As New typAcv.VktRec With {.ID = 1, .Syubetu = 1, .Kigou = "EF-1", .Meisyou = "WC EXHAUST", .Fuuryou = 150, .RoomNum = 1, .RecNo = 1}
-        vkt.setDataForFilePut()
-        PutRecord(".VKT", vkt, Len(vkt))
-        Dim rom As New typAcr.RoomConditionRec
-        rom.Initialize()
-        rom.Cond = 2
-        rom.ROOM.Kai = "1F" : rom.ROOM.Kigou = "101" : rom.ROOM.Meisyou = "WC"
-        rom.ROOM.MENSEKI = 12.5 : rom.ROOM.TAKASA = 2.4 : rom.ROOM.Youseki = 30
-        rom.VRM.Syubetu = 3 : rom.VRM.KeisanNo = 2 : rom.VRM.EXKeitouID = 1
-        rom.VRM.EXKeisan = 150 : rom.VRM.EXKettei = 150 : rom.VRM.Kaisu = 5 : rom.VRM.GAIKI = 20 : rom.VRM.Calckind = 0
-        rom.ACN.NHITO = 4
-        rom.setDataForFilePut()
-        PutRecord(".ROM", rom, 251)
+        For i As Short = 1 To CShort(systems.Length)
+            Dim sys As Short = i
+            Dim inSystem = rooms.Where(Function(r) CShort(r(0)) = sys)
+            Dim vkt As New typAcv.VktRec With {.ID = i, .Syubetu = 1, .Kigou = systems(i - 1), .Meisyou = systems(i - 1) & " EXHAUST",
+                .Fuuryou = inSystem.Sum(Function(r) CInt(r(4))), .RoomNum = CShort(inSystem.Count()), .RecNo = i}
+            vkt.setDataForFilePut()
+            PutRecord(".VKT", vkt, Len(vkt), i)
+        Next
+        For i As Short = 1 To CShort(rooms.Length)
+            Dim rom As New typAcr.RoomConditionRec
+            rom.Initialize()
+            rom.Cond = 2
+            rom.ROOM.Kai = CStr(rooms(i - 1)(1)) : rom.ROOM.Kigou = CStr(rooms(i - 1)(2)) : rom.ROOM.Meisyou = CStr(rooms(i - 1)(3))
+            rom.ROOM.MENSEKI = 12.5 : rom.ROOM.TAKASA = 2.4 : rom.ROOM.Youseki = 30
+            rom.VRM.Syubetu = 3 : rom.VRM.KeisanNo = 2 : rom.VRM.EXKeitouID = CShort(rooms(i - 1)(0))
+            rom.VRM.EXKeisan = CInt(rooms(i - 1)(4)) : rom.VRM.EXKettei = rom.VRM.EXKeisan : rom.VRM.Kaisu = 5 : rom.VRM.GAIKI = 20
+            rom.ACN.NHITO = 4
+            rom.setDataForFilePut()
+            PutRecord(".ROM", rom, 251, i)
+        Next
+        ' As after closing 物件データの入力: the main menu with the document open.
+        ProgramFixture.Forms.frmACE.Visible = True
+        ProgramFixture.Forms.frmACE.EndChildForm()
     End Sub
 
-    ' Writes record 1 of a work file (VB file numbers belong to the assembly that opens them).
-    Private Shared Sub PutRecord(ext As String, rec As ValueType, recLen As Integer)
+    Private Shared Sub NewDocumentWithOneRoom()
+        NewDocument({"EF-1"}, New Object() {1, "1F", "101", "WC", 150})
+    End Sub
+
+    ' VB file numbers belong to the assembly that opens them, so the test opens its own.
+    Private Shared Sub PutRecord(ext As String, rec As ValueType, recLen As Integer, recNo As Integer)
         Dim f As Integer = FreeFile()
         FileOpen(f, gblAce.GBL_WorkingDirectory & ext, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, recLen)
-        FilePut(f, rec, 1)
+        FilePut(f, rec, recNo)
         FileClose(f)
     End Sub
 
-    ' The report forms start their work when activated (Activated). Under Xvfb with no window
-    ' manager no window is ever activated, so the next such form shown is activated here, as the
-    ' window system would.
+    ' The report forms start their work when activated. Under Xvfb with no window manager no
+    ' window is ever activated, so the next such form shown is activated here as a window manager
+    ' would; posted, so that the answers queued after this one are given while the form works.
     Private Shared Sub WhenShownActivate(Of T As Form)()
         ProgramFixture.WhenShown(Function(f)
                                      If Not TypeOf f Is T Then Return False
-                                     ' Posted, so that the answers queued after this one are given while the form works.
-                                     f.BeginInvoke(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
+                                     f.BeginInvoke(Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
                                      Return True
                                  End Function)
     End Sub
 
-    ' The file name is typed into the next save dialog (Mono's FileDialog form) and saved.
-    Private Shared Sub WhenSaveDialogShown(path As String)
+    ' The next save dialog (Mono's FileDialog form) gets this file name and Save, or Cancel.
+    Private Shared Sub WhenSaveDialogShown(path As String, Optional button As String = "Save")
         ProgramFixture.WhenShown(Function(f)
                                      Dim name = ProgramFixture.AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Text.EndsWith(".pdf"))
                                      If name Is Nothing Then Return False
                                      name.Text = path
-                                     ProgramFixture.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                     ProgramFixture.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
                                      Return True
                                  End Function)
     End Sub
 
-    ' The next message box is answered with the button of this text (Mono's Yes/No box gives its
-    ' No button DialogResult.Cancel, so ProgramFixture.AnswerMessage(No) finds none).
-    Private Shared Sub AnswerMessageButton(text As String)
+    ' The next message box is answered with the button of this text, and its text kept in seen.
+    ' (Mono's Yes/No box gives its No button DialogResult.Cancel, so AnswerMessage(No) finds none.)
+    Private Shared Sub AnswerMessageButton(text As String, Optional seen As List(Of String) = Nothing)
         ProgramFixture.WhenShown(Function(f)
                                      If Not f.GetType().Name.Contains("MessageBox") Then Return False
+                                     Dim msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                     If seen IsNot Nothing Then seen.Add(If(msg Is Nothing, f.Text, CStr(msg.GetValue(f))))
                                      ProgramFixture.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
                                      Return True
                                  End Function)
     End Sub
 
-    ' The texts of a PDF the report stand-in wrote (its invisible text layer: UCS-2 hex strings).
-    Private Shared Function PdfTexts(path As String) As List(Of String)
-        Dim pdfText As String = Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(path))
-        Return Text.RegularExpressions.Regex.Matches(pdfText, "<([0-9A-F]*)> Tj").Cast(Of Text.RegularExpressions.Match)().
-            Select(Function(m) Text.Encoding.BigEndianUnicode.GetString(Enumerable.Range(0, m.Groups(1).Value.Length \ 2).Select(Function(i) Convert.ToByte(m.Groups(1).Value.Substring(i * 2, 2), 16)).ToArray())).ToList()
+    ' The pages of a PDF the report stand-in wrote, each as the texts laid on it (its invisible
+    ' text layer: UCS-2 hex strings), in the order laid.
+    Private Shared Function PdfPages(path As String) As List(Of List(Of String))
+        Dim pdf As String = Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(path))
+        Return Regex.Matches(pdf, "BT 3 Tr(.*?) ET").Cast(Of Match)().Select(
+            Function(p) Regex.Matches(p.Groups(1).Value, "<([0-9A-F]*)> Tj").Cast(Of Match)().Select(
+                Function(m) Text.Encoding.BigEndianUnicode.GetString(Enumerable.Range(0, m.Groups(1).Length \ 2).Select(Function(i) Convert.ToByte(m.Groups(1).Value.Substring(i * 2, 2), 16)).ToArray())).ToList()).ToList()
     End Function
 
+    ' The value laid after a field's name on a page ("" when the field holds none).
+    Private Shared Function Field(page As List(Of String), name As String) As String
+        Dim i As Integer = page.IndexOf(name)
+        Return If(i < 0, "", Trim(page(i + 1)))
+    End Function
+
+    ' Runs the list (kind 0) or detail (kind 1) print as PDF出力 into path, answering the questions.
+    Private Shared Sub PrintPdf(kind As Short, path As String)
+        IO.File.Delete(path)
+        ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
+        ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(kind).PerformClick()
+        If kind = 0 Then
+            ProgramFixture.Forms.frmKSelPrnKeitou.cmdSelAll.PerformClick()
+            WhenShownActivate(Of frmKPrnVKT)()
+        Else
+            ProgramFixture.Forms.frmKSelPrnRoom.cmdSelALL.PerformClick()
+            WhenShownActivate(Of frmKPrnSyousai)()
+        End If
+        WhenSaveDialogShown(path)
+        AnswerMessageButton("No")       ' 出力したPDFファイルを表示しますか？
+        If kind = 0 Then
+            ProgramFixture.Forms.frmKSelPrnKeitou.gExecPrint(2)
+            ProgramFixture.Forms.frmKSelPrnKeitou.cmdCLOSE.PerformClick()
+        Else
+            ProgramFixture.Forms.frmKSelPrnRoom.gExecPrint(2)
+            ProgramFixture.Forms.frmKSelPrnRoom.cmdCLOSE.PerformClick()
+        End If
+    End Sub
+
     <Fact>
-    Public Sub VentList_Preview_ShowsThePage()
+    Public Sub VentList_Preview_ShowsThePageInThePreview()
         Try
             ProgramFixture.Run(Sub()
-                                   NewDocumentWithVentilation()
-                                   ProgramFixture.Forms.frmACE.Visible = True
-                                   ProgramFixture.Forms.frmACE.EndChildForm()
+                                   NewDocumentWithOneRoom()
                                    ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
                                    ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(0).PerformClick()
                                    ProgramFixture.Forms.frmKSelPrnKeitou.cmdSelAll.PerformClick()
                                    ProgramFixture.Forms.frmKSelPrnKeitou.cmdGoPrint.PerformClick()
                                    WhenShownActivate(Of frmKPrnVKT)()
                                    ProgramFixture.Forms.frmPrnSelect.cmdPreview.PerformClick()
-                                   Dim pv = System.Windows.Forms.Application.OpenForms.OfType(Of frmPreview)().Last()
-                                   Assert.True(IO.File.Exists(pv.CrView1.DocumentFileName))
-                                   Assert.Equal(0, pv.CrView1.Page)
-                                   pv.Close()
+                                   Dim pv = System.Windows.Forms.Application.OpenForms.OfType(Of frmPreview)().Single()
+                                   Try
+                                       Assert.True(pv.Visible)
+                                       Assert.True(IO.File.Exists(pv.CrView1.DocumentFileName))
+                                       Assert.Equal(0, pv.CrView1.Page)
+                                       ' The selection and print choice screens are closed.
+                                       Assert.False(ProgramFixture.Forms.frmKSelPrnKeitou.Visible)
+                                   Finally
+                                       pv.Close()
+                                   End Try
                                End Sub)
         Finally
             ProgramFixture.ClearAnswers()
         End Try
-        Console.WriteLine(String.Join(" | ", ProgramFixture.Messages))
     End Sub
 
     <Fact>
-    Public Sub VentList_Pdf_HoldsTheValues()
-        Dim pdf As String = IO.Path.Combine(IO.Path.GetTempPath(), "jobventprn-list.pdf")
-        IO.File.Delete(pdf)
+    Public Sub VentList_Pdf_HoldsTheRoomsAndTheSystemTotal()
+        Dim pdf As String = IO.Path.Combine(IO.Path.GetTempPath(), "acer3-ventlist.pdf")
         Try
             ProgramFixture.Run(Sub()
-                                   NewDocumentWithVentilation()
-                                   ProgramFixture.Forms.frmACE.Visible = True
-                                   ProgramFixture.Forms.frmACE.EndChildForm()
+                                   NewDocument({"EF-2"},
+                                               New Object() {1, "2F", "201", "WC2", 100},
+                                               New Object() {1, "2F", "202", "WC3", 80})
+                                   PrintPdf(0, pdf)
+                               End Sub)
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+        Dim page = PdfPages(pdf).Single()
+        ' EF-2, two rooms (rows 1 and 2) with the system beside the first, then its total row (計)
+        ' with the system volume.
+        Assert.Equal("EF-2", Field(page, "A1"))
+        Assert.Equal("201", Field(page, "D1"))
+        Assert.Equal("12.5", Field(page, "G1"))
+        Assert.Equal("30.0", Field(page, "I1"))
+        Assert.Equal("( 5)", Field(page, "J1"))
+        Assert.Equal("100", Field(page, "L1"))
+        Assert.Equal("", Field(page, "A2"))
+        Assert.Equal("202", Field(page, "D2"))
+        Assert.Equal("（計）", Field(page, "B3"))
+        Assert.Equal("180", Field(page, "M3"))
+        Assert.Equal("（令和３年版）", Field(page, "TAIOHNEN"))
+    End Sub
+
+    <Fact>
+    Public Sub VentDetail_Pdf_HoldsTheRoomsCalculation()
+        Dim pdf As String = IO.Path.Combine(IO.Path.GetTempPath(), "acer3-ventdetail.pdf")
+        Try
+            ProgramFixture.Run(Sub()
+                                   NewDocumentWithOneRoom()
+                                   PrintPdf(1, pdf)
+                               End Sub)
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+        Dim page = PdfPages(pdf).Single()
+        Assert.Equal("EF-1", Field(page, "K02.KEITOUKIGOU1"))
+        Assert.Equal("101", Field(page, "K02.RoomM"))
+        ' Q = K x N: 20.00 per person x 4 persons = 150 (as worked out and stored by the input)
+        Assert.Equal("Ｑ＝20.00×4", Field(page, "K02.KEISAN1"))
+        Assert.Equal("＝150", Field(page, "K02.KEISAN2"))
+        Assert.Equal("150", Field(page, "K02.EXKettei"))
+    End Sub
+
+    <Fact>
+    Public Sub VentList_Print_GoesToTheDefaultPrinter()
+        Dim seen As New List(Of String)
+        Try
+            ProgramFixture.Run(Sub()
+                                   NewDocumentWithOneRoom()
                                    ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
                                    ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(0).PerformClick()
                                    ProgramFixture.Forms.frmKSelPrnKeitou.cmdSelAll.PerformClick()
                                    WhenShownActivate(Of frmKPrnVKT)()
-                                   WhenSaveDialogShown(pdf)
-                                   AnswerMessageButton("No")
-                                   ProgramFixture.Forms.frmKSelPrnKeitou.gExecPrint(2)
+                                   ' An error of the printer would be told in a message box.
+                                   AnswerMessageButton("OK", seen)
+                                   ProgramFixture.Forms.frmKSelPrnKeitou.gExecPrint(0)
+                                   Assert.False(ProgramFixture.Forms.frmKPrnVKT.Visible)
                                    ProgramFixture.Forms.frmKSelPrnKeitou.cmdCLOSE.PerformClick()
                                End Sub)
-            Dim texts = PdfTexts(pdf)
-            Console.WriteLine(String.Join("|", texts))
         Finally
             ProgramFixture.ClearAnswers()
         End Try
+        Assert.Empty(seen)
+    End Sub
+
+    <Fact>
+    Public Sub VentPdf_SaveCancelled_WritesNothing()
+        Dim pdf As String = IO.Path.Combine(IO.Path.GetTempPath(), "acer3-ventcancel.pdf")
+        IO.File.Delete(pdf)
+        Dim seen As New List(Of String)
+        Try
+            ProgramFixture.Run(Sub()
+                                   NewDocumentWithOneRoom()
+                                   ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
+                                   ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(0).PerformClick()
+                                   ProgramFixture.Forms.frmKSelPrnKeitou.cmdSelAll.PerformClick()
+                                   WhenShownActivate(Of frmKPrnVKT)()
+                                   WhenSaveDialogShown(pdf, "Cancel")
+                                   AnswerMessageButton("OK", seen)
+                                   ProgramFixture.Forms.frmKSelPrnKeitou.gExecPrint(2)
+                                   Assert.False(ProgramFixture.Forms.frmKPrnVKT.Visible)
+                                   ProgramFixture.Forms.frmKSelPrnKeitou.cmdCLOSE.PerformClick()
+                               End Sub)
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+        Assert.False(IO.File.Exists(pdf))
+        Assert.Empty(seen)
+    End Sub
+
+    <Fact>
+    Public Sub VentList_NothingSelected_AsksForASystem()
+        Dim seen As New List(Of String)
+        Try
+            ProgramFixture.Run(Sub()
+                                   NewDocumentWithOneRoom()
+                                   ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
+                                   ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(0).PerformClick()
+                                   AnswerMessageButton("OK", seen)
+                                   ProgramFixture.Forms.frmKSelPrnKeitou.cmdGoPrint.PerformClick()
+                                   Assert.False(ProgramFixture.Forms.frmPrnSelect.Visible)
+                                   ProgramFixture.Forms.frmKSelPrnKeitou.cmdCLOSE.PerformClick()
+                               End Sub)
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+        Assert.Equal({"印刷する系統を選択してください。"}, seen)
     End Sub
 
 End Class
