@@ -11,6 +11,7 @@ Public Class VentTests
     ''' <summary>Error boxes of GBLDebugTrace.TraceBack seen (and closed) while a test ran.</summary>
     Private Shared ReadOnly errors As New List(Of String)
     Private Shared watch As System.Windows.Forms.Timer
+    Private Shared ReadOnly seen As New Dictionary(Of Form, DateTime)
 
     Public Sub New()
         ProgramFixture.Run(Sub()
@@ -27,14 +28,35 @@ Public Class VentTests
             If Not f.Visible OrElse Not f.GetType().Name.Contains("MessageBox") Then Continue For
             Dim fld = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dim text = If(fld Is Nothing, f.Text, CStr(fld.GetValue(f)))
+            ' error boxes at once; any other box that no answer took within 3 s, so a test fails, not hangs
             If text.Contains("エラー番号") OrElse f.Text.Contains("異常終了") Then
                 errors.Add(text)
+                f.Close()
+            ElseIf Not seen.ContainsKey(f) Then
+                seen(f) = DateTime.Now
+            ElseIf (DateTime.Now - seen(f)).TotalSeconds > 3 Then
+                errors.Add("unanswered: " & text)
                 f.Close()
             End If
         Next
     End Sub
 
     ' ---- helpers: act as the user does, through the controls' own events ----
+
+    ''' <summary>The next message box is answered with the button of this caption. (Mono's message box
+    ''' gives its OK and Yes buttons no DialogResult, so ProgramFixture.AnswerMessage finds none.)</summary>
+    Private Shared Sub Answer(caption As String)
+        ProgramFixture.WhenShown(Function(f)
+                                     If Not f.GetType().Name.Contains("MessageBox") Then Return False
+                                     For Each b As Button In ProgramFixture.AllControls(f).OfType(Of Button)()
+                                         If b.Text.Replace("&", "").StartsWith(caption) Then
+                                             Raise(b, "OnClick", EventArgs.Empty)
+                                             Return True
+                                         End If
+                                     Next
+                                     Return False
+                                 End Function)
+    End Sub
 
     ''' <summary>Types text into a grid cell: the editor opens, takes the text and closes (Change).</summary>
     Private Shared Sub TypeCell(spd As FpSpread, row As Integer, col As Integer, text As String)
@@ -100,6 +122,64 @@ Public Class VentTests
         For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
             If f.Name.StartsWith("frmK") Then f.Close()
         Next
+    End Sub
+
+    ''' <summary>The room form with a room typed in, switched to method keisanNo: by the 計算方式 list when
+    ''' it offers the method (answering the question Yes), else as a room stored with that number.</summary>
+    Private Shared Function OpenMethod(keisanNo As Short) As Form
+        Dim f = NewRoom("1", "101", "室", "50", "3")
+        Dim index = -1
+        For i = 0 To f.cboKeisanHoushiki.Items.Count - 1
+            If CShort(MidDelim(CStr(f.cboKeisanHoushiki.Items(i)), 2)) = keisanNo Then index = i
+        Next
+        If index >= 0 Then
+            Answer("Yes")
+            f.cboKeisanHoushiki.SelectedIndex = index
+        Else
+            Dim fld = GetType(frmKInpRoom).GetField("EDT", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim edt As typAcr.RoomConditionRec = fld.GetValue(f)
+            edt.VRM.KeisanNo = keisanNo
+            fld.SetValue(f, edt)
+            Click(f.cmdGoKanki)
+        End If
+        Return System.Windows.Forms.Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Name = "frmKankiNo" & keisanNo)
+    End Function
+
+    Private Shared Function Field(o As Object, name As String) As Object
+        Const all = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        Dim p = o.GetType().GetProperty(name, all)
+        If p IsNot Nothing Then Return p.GetValue(o)
+        Return o.GetType().GetField(name, all).GetValue(o)
+    End Function
+
+    <Theory>
+    <InlineData(7S)>
+    <InlineData(8S)>
+    <InlineData(10S)>
+    <InlineData(11S)>
+    <InlineData(12S)>
+    <InlineData(13S)>
+    <InlineData(17S)>
+    Public Sub DeleteButton_RemovesTheSelectedEquipmentRow(keisanNo As Short)
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim k = OpenMethod(keisanNo)
+                                   Dim spd As FpSpread = Field(k, "spdTable")
+                                   TypeCell(spd, 0, 1, "10")
+                                   TypeCell(spd, 1, 1, "20")
+                                   Assert.Equal(2S, CShort(Field(k, "KIKISU")))
+                                   spd.ActiveSheet.SetActiveCell(0, 1)
+                                   Answer("OK")
+                                   Click(Field(k, "cmdDelete"))
+                                   Assert.Equal(1S, CShort(Field(k, "KIKISU")))
+                                   ' the second row moved up
+                                   Assert.Equal(20.0, CDbl(Strf_.ChgVal(spd.ActiveSheet.Cells(0, 1).Text)))
+                                   CloseAll()
+                               End Sub)
+            Assert.Empty(errors)
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
     End Sub
 
     <Fact>
