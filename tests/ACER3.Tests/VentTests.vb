@@ -182,6 +182,38 @@ Public Class VentTests
         End Try
     End Sub
 
+    ''' <summary>参考値 of frmKankiNo9 (frmKRkVA: transformer size and its heat) and of frmKankiNo10
+    ''' (frmKRHG: generator data): the pick in the dialog lands in the active equipment row.</summary>
+    <Theory>
+    <InlineData(9S, "frmKRkVA", "vaSpread2_0", 3, 7)>
+    <InlineData(10S, "frmKRHG", "vaSpread1", 0, 2)>
+    Public Sub ReferenceButton_PickLandsInTheActiveRow(keisanNo As Short, dialog As String, grid As String, row As Integer, col As Integer)
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim k = OpenMethod(keisanNo)
+                                   Dim spd As FpSpread = Field(k, "spdTable")
+                                   spd.ActiveSheet.SetActiveCell(0, 1)
+                                   Dim picked As String = Nothing
+                                   ProgramFixture.WhenShown(Function(d)
+                                                                If d.Name <> dialog Then Return False
+                                                                Dim g As FpSpread = Field(d, grid)
+                                                                g.ActiveSheet.SetActiveCell(row, col)
+                                                                picked = If(keisanNo = 9, g.ActiveSheet.ColumnHeader.Cells(0, col).Text, g.ActiveSheet.Cells(0, col).Text)
+                                                                Click(Field(d, "cmdOK"))
+                                                                Return True
+                                                            End Function)
+                                   Click(Field(k, "_cmdREF_0"))
+                                   Assert.False(String.IsNullOrEmpty(picked))
+                                   Assert.Equal(CDbl(Strf_.ChgVal(picked)), CDbl(Strf_.ChgVal(spd.ActiveSheet.Cells(0, 1).Text)))
+                                   Assert.Equal(1S, CShort(Field(k, "KIKISU")))
+                                   CloseAll()
+                               End Sub)
+            Assert.Empty(errors)
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub NewRoom_AirChanges_OK_WritesTheRoomAndItsSystem()
         Try
