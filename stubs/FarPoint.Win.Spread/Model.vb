@@ -594,6 +594,19 @@ Namespace FarPoint.Win.Spread
         Public Property VisualStyles As FarPoint.Win.VisualStyles
         Public Property Tag As Object
 
+        ''' <summary>The column's cell type, else that of its named style (StyleName).</summary>
+        Public Shadows Property CellType As Object
+            Get
+                If mCellType IsNot Nothing OrElse String.IsNullOrEmpty(StyleName) OrElse mOwner Is Nothing Then Return mCellType
+                Dim ns = mOwner.mArea.Styles()
+                Dim st = If(ns Is Nothing, Nothing, ns.Find(StyleName))
+                Return If(st Is Nothing, Nothing, st.CellType)
+            End Get
+            Set(ByVal value As Object)
+                MyBase.CellType = value
+            End Set
+        End Property
+
         Public Property Width As Single
             Get
                 If mWidth.HasValue Then Return mWidth.Value

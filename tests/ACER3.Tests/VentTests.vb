@@ -176,7 +176,7 @@ Public Class VentTests
                                    Assert.Equal(20.0, CDbl(Strf_.ChgVal(spd.ActiveSheet.Cells(0, 1).Text)))
                                    CloseAll()
                                End Sub)
-            Assert.Empty(errors)
+            Assert.True(errors.Count = 0, String.Join(vbLf, errors))
         Finally
             ProgramFixture.ClearAnswers()
         End Try
@@ -208,7 +208,67 @@ Public Class VentTests
                                    Assert.Equal(1S, CShort(Field(k, "KIKISU")))
                                    CloseAll()
                                End Sub)
-            Assert.Empty(errors)
+            Assert.True(errors.Count = 0, String.Join(vbLf, errors))
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+    End Sub
+
+    ''' <summary>frmKankiNo6 (火を使用する室): the grid's button cells open the appliance master
+    ''' (frmKSelNenKigu), the fuel (frmKSelNenryou) and the exhaust constant (frmKSelEXTeisu) and take
+    ''' back the choice.</summary>
+    <Fact>
+    Public Sub FireRoom_ButtonCells_OpenThePickersAndTakeTheChoice()
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim k = OpenMethod(6)
+                                   Dim spd As FpSpread = Field(k, "spdTable")
+                                   Dim name As String = Nothing
+                                   ProgramFixture.WhenShown(Function(d)
+                                                                If d.Name <> "frmKSelNenKigu" Then Return False
+                                                                Dim g As FpSpread = Field(d, "spdNenKigu")
+                                                                g.ActiveSheet.SetActiveCell(1, 0)
+                                                                name = g.ActiveSheet.Cells(1, 0).Text
+                                                                Click(Field(d, "cmdOK"))
+                                                                Return True
+                                                            End Function)
+                                   PressCell(spd, 0, 1)
+                                   Assert.False(String.IsNullOrEmpty(Trim(name)))
+                                   Assert.Equal(Trim(name), Trim(spd.ActiveSheet.Cells(0, 0).Text))
+                                   Dim keh As Array = Field(k, "Keh")
+                                   Assert.Equal(1, CInt(Field(keh.GetValue(1), "RecATR")))
+
+                                   Dim kind As Short = 0
+                                   ProgramFixture.WhenShown(Function(d)
+                                                                If d.Name <> "frmKSelNenryou" Then Return False
+                                                                Dim opts As Array = Field(d, "optNenryou")
+                                                                For Each o As RadioButton In opts
+                                                                    If o IsNot Nothing AndAlso Not o.Checked Then o.Checked = True : kind = CShort(o.Tag) : Exit For
+                                                                Next
+                                                                Click(Field(d, "cmdOK"))
+                                                                Return True
+                                                            End Function)
+                                   PressCell(spd, 0, 3)
+                                   Assert.NotEqual(0S, kind)
+                                   keh = Field(k, "Keh")
+                                   Assert.Equal(kind, CShort(Field(keh.GetValue(1), "DAT2")))
+
+                                   Dim tei As String = Nothing
+                                   ProgramFixture.WhenShown(Function(d)
+                                                                If d.Name <> "frmKSelEXTeisu" Then Return False
+                                                                Dim opts As Array = Field(d, "optTeisu")
+                                                                For Each o As RadioButton In opts
+                                                                    If Not o.Checked Then o.Checked = True : tei = Trim(Microsoft.VisualBasic.Right(o.Text, 2)) : Exit For
+                                                                Next
+                                                                Click(Field(d, "cmdOK"))
+                                                                Return True
+                                                            End Function)
+                                   PressCell(spd, 0, 6)
+                                   keh = Field(k, "Keh")
+                                   Assert.Equal(CInt(tei), CInt(Field(keh.GetValue(1), "DAT6")))
+                                   CloseAll()
+                               End Sub)
+            Assert.True(errors.Count = 0, String.Join(vbLf, errors))
         Finally
             ProgramFixture.ClearAnswers()
         End Try
@@ -240,7 +300,7 @@ Public Class VentTests
                                    Assert.Equal("EF-1", Trim(sel.spdKSelRoom_Sheet1.Cells(0, 0).Text))
                                    CloseAll()
                                End Sub)
-            Assert.Empty(errors)
+            Assert.True(errors.Count = 0, String.Join(vbLf, errors))
         Finally
             ProgramFixture.ClearAnswers()
         End Try
