@@ -13,11 +13,11 @@ Module SetColor_
     Public Sub SetCOLOR(ByRef itype As Short, ByRef obj As Object)
         '通常
         If itype = 0 Then
-            ' Codes with the high bit set (&H8000xxxx) are OLE system-colour codes, so normal and
-            ' edit colours follow the Windows theme. Any itype other than 0, 1 or 2 leaves obj
-            ' unchanged.
-            obj.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            obj.ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+            ' Normal and edit colours follow the system theme (window, button text and button face;
+            ' named directly, as Mono's FromOle does not map the system-colour codes &H8000xxxx).
+            ' Any itype other than 0, 1 or 2 leaves obj unchanged.
+            obj.BackColor = System.Drawing.SystemColors.Window
+            obj.ForeColor = System.Drawing.SystemColors.ControlText
         ElseIf itype = 1 Then
             'ハンぅんテン
             obj.BackColor = System.Drawing.Color.FromArgb(255, 255, 0)
@@ -25,8 +25,8 @@ Module SetColor_
             obj.ForeColor = System.Drawing.Color.FromArgb(255, 0, 0)
         ElseIf itype = 2 Then
             '編集中
-            obj.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-            obj.ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+            obj.BackColor = System.Drawing.SystemColors.Control
+            obj.ForeColor = System.Drawing.SystemColors.ControlText
         End If
     End Sub
 

@@ -1,0 +1,217 @@
+''' <summary>
+''' Job 25: packaged air conditioners (パッケージ形). A system of kind 3 is made through frmMSelKeito /
+''' frmMInpKeito, a room is given to it on frmMSelRoom (室の選択), and 空調機の算定 opens frmMACPHp
+''' (air-source heat pump) or frmMACPSui (water-cooled) through ACPInpRoom.AceMPac and AceMPDsp.
+''' Catalogue: MASTER\ACPSELDT.ACE (P1-xx water-cooled, P3-xx heat pump with compressor indoors).
+''' </summary>
+<Collection("Program")>
+Public Class PackagedACTests
+
+    Private Const HeatPump As Integer = 5      ' frmMInpKeito.optKind(5): 空気熱源ﾋｰﾄﾎﾟﾝﾌﾟ（圧縮機屋内）, 30103
+    Private Const WaterCooled As Integer = 3   ' optKind(3): 水冷式, 30101
+
+    ''' <summary>Clicks a button as the user does. PerformClick does nothing while the main window is
+    ''' hidden (the fixture keeps it hidden), so the button's own click (OnClick) is raised.</summary>
+    Private Shared Sub Click(b As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The next message box is answered OK. (ProgramFixture.AnswerMessage looks for the button by its
+    ''' DialogResult, which Mono's message box leaves unset on its OK button, so the button is found by its text.)</summary>
+    Private Shared Sub AnswerOK()
+        ProgramFixture.WhenShown(Function(m)
+                                     If Not m.GetType().Name.Contains("MessageBox") Then Return False
+                                     Dim text = m.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                     ProgramFixture.Messages.Add(If(text Is Nothing, m.Text, CStr(text.GetValue(m))))
+                                     ProgramFixture.AllControls(m).OfType(Of Button)().First(Function(b) b.DialogResult = DialogResult.OK OrElse b.Text = "OK").PerformClick()
+                                     Return True
+                                 End Function)
+    End Sub
+
+    ''' <summary>A new document with one room (1F 101, 100 m2): records as frmEditRoom.miAppendRoomRec makes
+    ''' them, written to W.ROM / W.ZON by SelRoomSub.RdWtRoom. Cooling load qc at 14時 (less at the other
+    ''' hours, plus 10 % latent), heating load qh.</summary>
+    Private Shared Sub NewDocWithRoom(qc As Integer, qh As Integer)
+        Assert.Equal(0S, GBL_Appli.NewDocEvent())
+        Dim room As typAcr.RoomConditionRec
+        Dim zone As typAcz.RoomZoneRec
+        Dim data(76) As String
+        room.Initialize()
+        zone.Initialize()
+        RoomFukaInp.gInitRoomData(room, data, 1)
+        RoomFukaInp.gInitZoneData(zone, data, 1)
+        room.ROOM.Kai = "1"
+        room.ROOM.Kigou = "101"
+        room.ROOM.Meisyou = "ROOM1"
+        room.ROOM.MENSEKI = 100
+        zone.Zone(0).Area = 100
+        With zone.qT
+            .qcSH9 = qc * 0.8 : .qcSH12 = qc * 0.9 : .qcSH14 = qc : .qcSH16 = qc * 0.85
+            .qcLH9 = qc * 0.1 : .qcLH12 = qc * 0.1 : .qcLH14 = qc * 0.1 : .qcLH16 = qc * 0.1
+            .qhSH = qh
+        End With
+        zone.Zone(0).qro = zone.qT
+        zone.Zone(0).Qr = zone.qT
+        Assert.Equal(0S, SelRoomSub.RdWtRoom(1, 12, 0, 1, room, zone))
+    End Sub
+
+    ''' <summary>空調機器算定 > 新規作成 (system PAC-1 of the given kind) > OK, 所属室設定, 室の選択 of the room,
+    ''' 空調機の算定: the packaged A/C screen opens.</summary>
+    Private Shared Sub OpenPackagedScreen(kind As Integer, qc As Integer, qh As Integer)
+        NewDocWithRoom(qc, qh)
+        Dim f = ProgramFixture.Forms
+        Click(f.frmACE.cmdAC)
+        Click(f.frmMSelKeito.cmdNEW)
+        f.frmMInpKeito.txtKeitouKigou.Text = "PAC-1"
+        f.frmMInpKeito.txtKeitouMeisyou.Text = "PAC"
+        f.frmMInpKeito.optKind(kind).Checked = True
+        Click(f.frmMInpKeito.cmdOK)
+        f.frmMSelKeito.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
+        Click(f.frmMSelKeito.cmdSYOZOKU)
+        f.frmMSelRoom.spdMRoom_Sheet1.AddSelection(0, 0, 1, 1)
+        Click(f.frmMSelRoom.cmdInpRoom)
+        Assert.Equal(typAcselrom.SELECTED_YES, gblAce.GBL_SELROOM(1).SelFlag)
+        Click(f.frmMSelRoom.cmdGoAC)
+    End Sub
+
+    ''' <summary>The system's unit as stored in W.ACP, read back through AceMPDsp.ACPRead.</summary>
+    Private Shared Function StoredUnit() As typAcp.ACPInformRec
+        Dim acp(5) As typAcp.ACPInformRec, recNo(5) As Short, houi(5) As Short
+        For i = 1 To 5
+            acp(i).Initialize()
+            acp(i).DiscrimNo = -1
+            acp(i).houi = -1
+        Next
+        acp(1).DiscrimNo = gblAce.GBL_KEITOU.DiscrimNo
+        acp(1).houi = 0
+        Assert.Equal(0S, AceMPDsp.ACPRead(acp, recNo, houi))
+        Return acp(1)
+    End Function
+
+    ''' <summary>The system record as stored in W.KEI.</summary>
+    Private Shared Function StoredSystem() As typAck.KeitouInformRec
+        Dim kei(10) As typAck.KeitouInformRec, n As Short
+        Assert.Equal(1S, KeitouSub.mtGetKeitouList(kei, n))
+        Return kei(1)
+    End Function
+
+    ''' <summary>Leaves the screens as the user does: ｷｬﾝｾﾙ on the packaged A/C screen, 閉じる on the room
+    ''' list and on the system list.</summary>
+    Private Shared Sub CloseAll()
+        ProgramFixture.ClearAnswers()
+        Dim f = ProgramFixture.Forms
+        If f.frmMACPHp.Visible Then Click(f.frmMACPHp.cmdCANCEL)
+        If f.frmMACPSui.Visible Then Click(f.frmMACPSui.cmdCANCEL)
+        If f.frmMSelRoom.Visible Then Click(f.frmMSelRoom.cmdCLOSE)
+        If f.frmMSelKeito.Visible Then Click(f.frmMSelKeito.cmdCLOSE)
+    End Sub
+
+    <Fact>
+    Public Sub HeatPump_Santei_And_OK_WriteTheChosenUnitToTheSystem()
+        Try
+            ProgramFixture.Run(Sub()
+                                   OpenPackagedScreen(HeatPump, 3000, 2500)
+                                   Dim hp = ProgramFixture.Forms.frmMACPHp
+                                   Assert.True(hp.Visible)
+                                   ' 基本条件: Hc = K4·K5·qm with qm the 14時 peak, 3.3 kW
+                                   Assert.Contains("1.05×1.05×3.300", hp.lblPlanHc(0).Text)
+                                   Click(hp.cmdSantei)
+                                   Assert.Equal("P3-02", Trim(hp.lblkataban.Text))
+                                   ' 送風量 and 機外静圧 are left empty, so OK asks first (選定図表の範囲外).
+                                   AnswerOK()
+                                   Click(hp.cmdOK)
+                                   Assert.Contains(ProgramFixture.Messages, Function(m) m.Contains("選定図表の諸元値と異なる値"))
+                                   Assert.False(hp.Visible)
+                                   Dim unit = StoredUnit()
+                                   Assert.Equal("P3-02", Trim(unit.Machine.Kataban))
+                                   Assert.Equal(4500, unit.Machine.CapaC)
+                                   Assert.Equal(1S, StoredSystem().SenteiFlag)
+                               End Sub)
+        Finally
+            ProgramFixture.Run(AddressOf CloseAll)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WaterCooled_Santei_And_OK_WriteTheChosenUnitToTheSystem()
+        Try
+            ProgramFixture.Run(Sub()
+                                   OpenPackagedScreen(WaterCooled, 3000, 2500)
+                                   Dim sui = ProgramFixture.Forms.frmMACPSui
+                                   Assert.True(sui.Visible)
+                                   Click(sui.cmdSantei)
+                                   Assert.Equal("P1-02", Trim(sui.lblkataban.Text))
+                                   AnswerOK()
+                                   Click(sui.cmdOK)
+                                   Assert.False(sui.Visible)
+                                   Assert.Equal("P1-02", Trim(StoredUnit().Machine.Kataban))
+                                   Assert.Equal(1S, StoredSystem().SenteiFlag)
+                               End Sub)
+        Finally
+            ProgramFixture.Run(AddressOf CloseAll)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Kataban_UpDown_StepThroughTheCatalogue_And_Cancel_WritesNothing()
+        Try
+            ProgramFixture.Run(Sub()
+                                   OpenPackagedScreen(HeatPump, 3000, 2500)
+                                   Dim hp = ProgramFixture.Forms.frmMACPHp
+                                   Click(hp.cmdSantei)
+                                   Click(hp.cmdKatabanUp)
+                                   Assert.Equal("P3-03", Trim(hp.lblkataban.Text))
+                                   Click(hp.cmdKatabanDown)
+                                   Assert.Equal("P3-02", Trim(hp.lblkataban.Text))
+                                   ' The user may step below the capacity needed (P3-01, 2.8 kW for 3.6 kW).
+                                   Click(hp.cmdKatabanDown)
+                                   Assert.Equal("P3-01", Trim(hp.lblkataban.Text))
+                                   Click(hp.cmdCANCEL)
+                                   Assert.False(hp.Visible)
+                                   Assert.NotEqual("P3-01", Trim(StoredUnit().Machine.Kataban))
+                                   Assert.Equal(0S, StoredSystem().SenteiFlag)
+                               End Sub)
+        Finally
+            ProgramFixture.Run(AddressOf CloseAll)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NoUnitLargeEnough_ShowsNoModel_And_OK_AsksBeforeLeaving()
+        Try
+            ProgramFixture.Run(Sub()
+                                   OpenPackagedScreen(HeatPump, 20000, 15000)
+                                   Dim hp = ProgramFixture.Forms.frmMACPHp
+                                   Click(hp.cmdSantei)
+                                   Assert.Equal("********", Trim(hp.lblkataban.Text))
+                                   ProgramFixture.AnswerMessage(DialogResult.Cancel)
+                                   Click(hp.cmdOK)
+                                   Assert.Contains(ProgramFixture.Messages, Function(m) m.Contains("形番が選定されていません"))
+                                   Assert.True(hp.Visible)
+                                   Click(hp.cmdCANCEL)
+                                   Assert.False(hp.Visible)
+                               End Sub)
+        Finally
+            ProgramFixture.Run(AddressOf CloseAll)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OutdoorAirHour_RecomputesTheCoolingCapacityAtThatHour()
+        Try
+            ProgramFixture.Run(Sub()
+                                   OpenPackagedScreen(HeatPump, 3000, 2500)
+                                   Dim hp = ProgramFixture.Forms.frmMACPHp
+                                   hp.tabMACP.SelectedIndex = 1     ' 計算値・選定
+                                   Assert.Equal("3.6", Trim(hp.lblHc2.Text))
+                                   ' 9時: qm = 2.4 + 0.3 kW, Hc = 1.05 × 1.05 × 2.7 ≈ 3.0
+                                   hp.cboOAHour.SelectedIndex = 0
+                                   Assert.Equal("3.0", Trim(hp.lblHc2.Text))
+                                   Click(hp.cmdCANCEL)
+                               End Sub)
+        Finally
+            ProgramFixture.Run(AddressOf CloseAll)
+        End Try
+    End Sub
+
+End Class
