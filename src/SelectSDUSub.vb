@@ -76,13 +76,13 @@ Module SelectSDUSub
             ErrCode = InitFlg
         Else
 
-            SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", Len(SDUDATA))
+            SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", 494)
             If SduFileNo < 0 Then
                 ErrCode = -1
             Else
                 ' Record count is file length over record length. For example, a 600-byte file of
                 ' 200-byte records holds 3, and a RecNo of 4 means the system is new.
-                wTotal = CShort((FileSystem.LOF(SduFileNo) / Len(SDUDATA)))
+                wTotal = CShort((FileSystem.LOF(SduFileNo) / 494))
                 If RecNo <= wTotal Then
                     FileGet(SduFileNo, SDUDATA, RecNo)
                 Else
@@ -240,7 +240,7 @@ ErrorHandler:
         SYSTEMTOTAL = CShort(FileSystem.LOF(SYSTEMFILE) / Len(KEIWork))
 
         If piRomFileNo = -1 Then
-            ROMFILE = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", Len(ROMDATA))
+            ROMFILE = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
             If ROMFILE < 0 Then
                 RtnCode = -1
                 GoTo Exit_MODULE
@@ -249,10 +249,10 @@ ErrorHandler:
             ROMFILE = piRomFileNo
         End If
 
-        ROMTOTAL = CShort(FileSystem.LOF(ROMFILE) / Len(ROMDATA))
+        ROMTOTAL = CShort(FileSystem.LOF(ROMFILE) / 251)
 
         If piZonFileNo = -1 Then
-            ZONEFILE = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", Len(Zonwork))
+            ZONEFILE = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
             If ZONEFILE < 0 Then
                 RtnCode = -1
                 GoTo Exit_MODULE
@@ -261,7 +261,7 @@ ErrorHandler:
             ZONEFILE = piZonFileNo
         End If
 
-        ZONETOTAL = CShort(FileSystem.LOF(ZONEFILE) / Len(Zonwork))
+        ZONETOTAL = CShort(FileSystem.LOF(ZONEFILE) / 544)
 
         '系統作業用ファイルの読込み
         For Sys = 1 To SYSTEMTOTAL
@@ -371,11 +371,11 @@ ErrorHandler:
             ErrCode = InitFlg
         Else
 
-            SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", Len(SDUDATA))
+            SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", 494)
             If SduFileNo < 0 Then
                 ErrCode = -1
             Else
-                wTotal = CShort((FileSystem.LOF(SduFileNo) / Len(SDUDATA)))
+                wTotal = CShort((FileSystem.LOF(SduFileNo) / 494))
                 If RecNo <= wTotal Then
                     FileGet(SduFileNo, SDUDATA, RecNo)
                 Else
@@ -423,13 +423,13 @@ ErrorHandler:
         SDUDATA.Initialize()
 
         ErrCode = 0
-        SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", Len(SDUDATA))
+        SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", 494)
         If SduFileNo < 0 Then
             ErrCode = -1
             GoTo Exit_MODULE
         End If
 
-        totalRec = CShort(FileSystem.LOF(SduFileNo) / Len(SDUDATA))
+        totalRec = CShort(FileSystem.LOF(SduFileNo) / 494)
 
         RecNo = -1
         FreeRec = -1
@@ -486,7 +486,7 @@ ErrorHandler:
         Call AppMain.GBLDebugTrace.ZZEnt("SDUWrite")
 
         ErrCode = 0
-        SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_W", Len(SDUDATA))
+        SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_W", 494)
         If SduFileNo < 0 Then
             ErrCode = -1
         Else

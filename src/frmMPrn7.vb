@@ -258,7 +258,7 @@ ErrorHandler:
         '前回読み込んでいるデータでなければﾚｺｰﾄﾞ読み込み
         If RoomRecNo <> SaveRecNo Then
 
-            FileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", Len(PVTRoom))
+            FileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", 251)
             If FileNo < 0 Then
                 M24_ReadZone = -1
                 Exit Function
@@ -273,7 +273,7 @@ ErrorHandler:
 
             FileClose(FileNo)
 
-            FileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", Len(PVTZone))
+            FileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", 544)
             If FileNo < 0 Then
                 M24_ReadZone = -1
                 Exit Function
