@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Text.RegularExpressions
 
 ''' <summary>
 ''' Jobs 29-32: the equipment reports (空調機器印刷). The document is set up through the program's own
@@ -120,8 +121,7 @@ Public Class EquipPrintTests
         Assert.True(ProgramFixture.Forms.frmPrnSelect.Visible)
         ActivateReport()
         AnswerSaveDialog(file)
-        ' 出力したPDFファイルを表示しますか？ -> No (Mono gives the No button of a Yes/No box DialogResult.Cancel)
-        ProgramFixture.AnswerMessage(DialogResult.Cancel)
+        ProgramFixture.AnswerMessage(DialogResult.No)    ' 出力したPDFファイルを表示しますか？
         keito.gExecPrint(2)
     End Sub
 
@@ -143,9 +143,19 @@ Public Class EquipPrintTests
         Next
     End Sub
 
-    Private Shared Function PdfPages(file As String) As Integer
-        Dim text As String = System.Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(file))
-        Return (text.Length - text.Replace("/Type /Page ", "").Length) \ "/Type /Page ".Length
+    ' The pages of a PDF the report stand-in wrote, each as the texts laid on it (its invisible
+    ' text layer: UCS-2 hex strings), in the order laid.
+    Private Shared Function PdfPages(file As String) As List(Of List(Of String))
+        Dim pdf As String = System.Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(file))
+        Return Regex.Matches(pdf, "BT 3 Tr(.*?) ET").Cast(Of Match)().Select(
+            Function(p) Regex.Matches(p.Groups(1).Value, "<([0-9A-F]*)> Tj").Cast(Of Match)().Select(
+                Function(m) System.Text.Encoding.BigEndianUnicode.GetString(Enumerable.Range(0, m.Groups(1).Length \ 2).Select(Function(i) Convert.ToByte(m.Groups(1).Value.Substring(i * 2, 2), 16)).ToArray())).ToList()).ToList()
+    End Function
+
+    ' The value laid after a field's name on a page ("" when the field holds none).
+    Private Shared Function Field(page As List(Of String), name As String) As String
+        Dim i As Integer = page.IndexOf(name)
+        Return If(i < 0, "", Trim(page(i + 1)))
     End Function
 
     <Fact>
@@ -169,7 +179,19 @@ Public Class EquipPrintTests
                                    CloseScreens()
                                End Try
                            End Sub)
-        Assert.Equal(1, PdfPages(file))
+        ' one page: the room, then the unit's loads and capacities in kW, count, type and control valve
+        Dim page = PdfPages(file).Single()
+        Assert.Equal("R101", Field(page, "RoomM1"))
+        Assert.Equal("OFFICE", Field(page, "Room1"))
+        Assert.Equal("4.00", Field(page, "cTH1"))
+        Assert.Equal("0.75", Field(page, "cSHF1"))
+        Assert.Equal("2", Field(page, "N1"))
+        Assert.Equal("4.20", Field(page, "qfcTH1"))
+        Assert.Equal("3.80", Field(page, "qfhTH1"))
+        Assert.Equal("床置", Field(page, "Kata1"))
+        Assert.Equal("二方弁(二)", Field(page, "ChyouseiNo1"))
+        Assert.Equal("", Field(page, "RoomM2"))
+        Assert.Equal("（令和３年版）", Field(page, "TAIOHNEN"))
         Assert.Contains(ProgramFixture.Messages, Function(m) m = "出力したPDFファイルを表示しますか？")
     End Sub
 
