@@ -1,0 +1,342 @@
+Imports FarPoint.Win.Spread
+
+''' <summary>
+''' 空調機器算定 (jobs 22–24, 26–28): the system list, the rooms of a system, the room load
+''' correction with its dialogs (負荷分担内訳, 設置形), and the unit sizing screens.
+''' Each test starts a new document with one room entered through 各室負荷入力 and leaves the
+''' equipment screens closed again.
+''' </summary>
+<Collection("Program")>
+Public Class EquipTests
+
+    ''' <summary>Clicks a button as the user does. PerformClick does nothing while the main window is
+    ''' hidden (the fixture keeps it hidden), so the button's own click (OnClick) is raised.</summary>
+    Friend Shared Sub Click(b As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Types a value into a grid cell as a user does (editor opened, text, editor closed).</summary>
+    Friend Shared Sub TypeCell(spd As FpSpread, r As Integer, c As Integer, text As String)
+        spd.ActiveSheet.SetActiveCell(r, c)
+        spd.EditMode = True
+        spd.EditingControl.Text = text
+        spd.StopCellEditing()
+    End Sub
+
+    ''' <summary>Runs the action once the form is shown, from the program's own wait loop (it pumps
+    ''' messages while frmMInpRoom is open).</summary>
+    Friend Shared Sub WhenVisible(form As Form, action As Action)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               If Not form.Visible Then Return
+                               t.Stop()
+                               t.Dispose()
+                               action()
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Function RowText(sheet As SheetView, r As Integer, lastCol As Integer) As String
+        Return String.Join("|", Enumerable.Range(0, lastCol + 1).Select(Function(c) sheet.Cells(r, c).Text.Trim()))
+    End Function
+
+    ''' <summary>New document with one room (1F 101 ROOM1, 100 m2) and its loads in zone 0, entered in
+    ''' 各室負荷入力 and written with OK.</summary>
+    Friend Shared Sub NewDocWithRoom()
+        Dim f = ProgramFixture.Forms
+        Assert.Equal(0S, GBL_Appli.NewDocEvent())
+        Click(f.frmACE.cmdFuka)
+        Dim spd = f.frmEditRoom.spdEditRoom
+        TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Kai, "1")
+        TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Kigou, "101")
+        TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Meisyou, "ROOM1")
+        TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Menseki, "100")
+        TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Takasa, "3")
+        ' 冷房 顕熱 9,12,14,16時, 潜熱 9,12,14,16時, 暖房 顕熱, 潜熱 [W]
+        Dim loads = {5000, 6000, 7000, 6500, 1000, 1000, 1000, 1000, 4000, 500}
+        For i = 0 To loads.Length - 1
+            TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_qcSH9_0 + i, CStr(loads(i)))
+        Next
+        Click(f.frmEditRoom.cmdOK)
+        Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".ROM"))
+    End Sub
+
+    ''' <summary>From the main menu 空調機器算定: 新規作成, code, name and kind, OK.</summary>
+    Friend Shared Sub NewSystem(kigou As String, kind As Func(Of frmMInpKeito, RadioButton))
+        Dim f = ProgramFixture.Forms
+        f.frmACE._mnuEditAC_0.PerformClick()
+        Click(f.frmMSelKeito.cmdNEW)
+        f.frmMInpKeito.txtKeitouKigou.Text = kigou
+        f.frmMInpKeito.txtKeitouMeisyou.Text = "SYS " & kigou
+        kind(f.frmMInpKeito).Checked = True
+        Click(f.frmMInpKeito.cmdOK)
+    End Sub
+
+    ''' <summary>所属室設定 of the first system, then 室の選択 of the room; inRoom acts on the open
+    ''' frmMInpRoom and must end it (OK or キャンセル).</summary>
+    Private Shared Sub AssignRoom(selKeito As Button, inRoom As Action)
+        Dim f = ProgramFixture.Forms
+        Click(selKeito)
+        Assert.Equal(1, f.frmMSelRoom.spdMRoom_Sheet1.RowCount)
+        Assert.Equal("101", f.frmMSelRoom.spdMRoom_Sheet1.Cells(0, 1).Text.Trim())
+        f.frmMSelRoom.spdMRoom_Sheet1.SetActiveCell(0, 0)
+        f.frmMSelRoom.spdMRoom_Sheet1.AddSelection(0, 0, 1, 1)
+        Dim failure As Exception = Nothing
+        WhenVisible(f.frmMInpRoom, Sub()
+                                       Try
+                                           inRoom()
+                                       Catch ex As Exception
+                                           failure = ex
+                                           Click(f.frmMInpRoom.cmdCANCEL)
+                                       End Try
+                                   End Sub)
+        Click(f.frmMSelRoom.cmdInpRoom)
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>Leaves the equipment screens as 閉じる does and gives the main menu back.</summary>
+    Private Shared Sub CloseScreens()
+        Dim f = ProgramFixture.Forms
+        ProgramFixture.ClearAnswers()
+        ' 閉じる of the room list and of the system lists, as the user leaves them
+        If f.frmMSelRoom.Visible Then Click(f.frmMSelRoom.cmdCLOSE)
+        If f.frmMSelKeitoSDU.Visible Then Click(f.frmMSelKeitoSDU.cmdCLOSE)
+        If f.frmMSelKeito.Visible Then Click(f.frmMSelKeito.cmdCLOSE)
+        ' what a failed step left open
+        For Each frm As Form In {f.frmMACU, f.frmMDCU, f.frmMSDU, f.frmMSelRoom, f.frmMSelKeitoSDU, f.frmMSelKeito}
+            If frm.Visible Then frm.Hide()
+        Next
+        gblAce.GBL_CHAINFLAG = 0
+        TypAcdcu.gblIsDCU = False
+        TypAcsdu.gblIsSDU = False
+        f.frmACE.EndChildForm()
+    End Sub
+
+    Private Shared Sub Job(action As Action)
+        ProgramFixture.Run(Sub()
+                               ' An error box (DebugTrace.TraceBack) is closed and its text kept, so that a
+                               ' fault fails the test instead of blocking it.
+                               Dim errors As New List(Of String)
+                               Dim watch As New Timer With {.Interval = 100}
+                               AddHandler watch.Tick, Sub()
+                                                          For Each d In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
+                                                              Dim text = d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                              If text Is Nothing OrElse Not CStr(text.GetValue(d)).StartsWith("エラー番号") Then Continue For
+                                                              errors.Add(CStr(text.GetValue(d)))
+                                                              ProgramFixture.AllControls(d).OfType(Of Button)().First().PerformClick()
+                                                          Next
+                                                      End Sub
+                               watch.Start()
+                               Try
+                                   NewDocWithRoom()
+                                   action()
+                                   Assert.Empty(errors)
+                               Finally
+                                   watch.Dispose()
+                                   CloseScreens()
+                               End Try
+                           End Sub)
+    End Sub
+
+    ''' <summary>The next message box is answered with this button. Mono gives the buttons of its OK and
+    ''' Yes/No boxes no DialogResult, so ProgramFixture.AnswerMessage does not find them; their text
+    ''' (OK, Yes, No) names them.</summary>
+    Private Shared Sub Answer(result As DialogResult)
+        ProgramFixture.WhenShown(Function(d)
+                                     If Not d.GetType().Name.Contains("MessageBox") Then Return False
+                                     Dim text = d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                     ProgramFixture.Messages.Add(If(text Is Nothing, d.Text, CStr(text.GetValue(d))))
+                                     ProgramFixture.AllControls(d).OfType(Of Button)().First(Function(b) b.DialogResult = result OrElse b.Text = result.ToString()).PerformClick()
+                                     Return True
+                                 End Function)
+    End Sub
+
+    Private Shared Function NewMessages(before As Integer) As String
+        Return String.Join(" / ", ProgramFixture.Messages.Skip(before))
+    End Function
+
+    ' ---- job 22: the system list ----
+
+    <Fact>
+    Public Sub SystemList_NewModifyDelete()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                NewSystem("A1", Function(k) k.optKind(1))
+                Dim list = f.frmMSelKeito.spdMSelKeitou_Sheet1
+                Assert.Equal(1, list.RowCount)
+                Assert.Equal("A1|SYS A1|TYPE 20102", RowText(list, 0, 2))
+                Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".KEI"))
+
+                ' 修正: the form comes back filled, the name is changed
+                list.AddSelection(0, 0, 1, 1)
+                Click(f.frmMSelKeito.cmdModify)
+                Assert.Equal("A1", f.frmMInpKeito.txtKeitouKigou.Text.Trim())
+                Assert.True(f.frmMInpKeito.optKind(1).Checked)
+                f.frmMInpKeito.txtKeitouMeisyou.Text = "RENAMED"
+                Click(f.frmMInpKeito.cmdOK)
+                Assert.Equal("A1|RENAMED", RowText(list, 0, 1))
+
+                ' 削除 asks first; No keeps the system, Yes removes it
+                Dim before = ProgramFixture.Messages.Count
+                Answer(DialogResult.No)
+                Click(f.frmMSelKeito.cmdDELETE)
+                Assert.Contains("を削除していいですか", NewMessages(before))
+                Assert.Equal(1, list.RowCount)
+                Answer(DialogResult.Yes)
+                Click(f.frmMSelKeito.cmdDELETE)
+                Assert.Equal(0, list.RowCount)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SystemList_RoomsWithoutASystem_AreRefused()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                f.frmACE._mnuEditAC_0.PerformClick()
+                Dim before = ProgramFixture.Messages.Count
+                Answer(DialogResult.OK)
+                Click(f.frmMSelKeito.cmdSYOZOKU)
+                Assert.Contains("系統がありませんので、所属室設定はできません。", NewMessages(before))
+                Assert.False(f.frmMSelRoom.Visible)
+            End Sub)
+    End Sub
+
+    ' ---- jobs 23 and 26: rooms of an FCU system, load correction, 負荷分担内訳, 設置形 ----
+
+    <Fact>
+    Public Sub FcuRoom_LoadSplit_InstallType_Sizing()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                NewSystem("F1", Function(k) k.optKind(13))
+                Dim split As String = Nothing
+                Dim houi As String = Nothing
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU,
+                           Sub()
+                               Dim zone = f.frmMInpRoom.spdMZone_Sheet1
+                               ' the room's loads: SH 9..16時, TH max, heating TH, 設置形, 台数
+                               Assert.Equal("FCU|100.0|0|5000|6000|7000|6500|8000|4500|床置|1", RowText(zone, 0, 10))
+
+                               ' 負荷分担内訳表示: the dialog shows the split of the chosen orientation
+                               ProgramFixture.WhenShown(Function(d)
+                                                            If d IsNot f.frmMUchiwake Then Return False
+                                                            houi = f.frmMUchiwake.cboHOUI.Text
+                                                            split = RowText(f.frmMUchiwake.spdUciwake_Sheet1, 3, 11)
+                                                            f.frmMUchiwake.cmdCLOSE.PerformClick()
+                                                            Return True
+                                                        End Function)
+                               Click(f.frmMInpRoom.cmdUchiwake)
+
+                               ' 設置形: the dialog shows the zone's type; 天井吊り形 is chosen
+                               Dim shownFloor As Boolean
+                               ProgramFixture.WhenShown(Function(d)
+                                                            If d IsNot f.frmFCUsetDialog Then Return False
+                                                            shownFloor = f.frmFCUsetDialog._optKeisiki_0.Checked
+                                                            f.frmFCUsetDialog._optKeisiki_1.Checked = True
+                                                            f.frmFCUsetDialog.cmdOK.PerformClick()
+                                                            Return True
+                                                        End Function)
+                               zone.SetActiveCell(0, 10)
+                               Click(f.frmMInpRoom.cmdSetti)
+                               Assert.True(shownFloor)
+                               Assert.Equal("天井", zone.Cells(0, 9).Text.Trim())
+                               Click(f.frmMInpRoom.cmdOK)
+                           End Sub)
+                Assert.Equal("方位［内部］の負荷の内訳", houi)
+                Assert.Equal("内部|100.0 ㎡|5000|6000|7000|6500|1000|1000|1000|1000|4000|500", split)
+                ' OK puts the room in the system (○) and writes the FCU of the room
+                Assert.Equal("○", f.frmMSelRoom.spdMRoom_Sheet1.Cells(0, 4).Text.Trim())
+                Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".FCC"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FcuRoom_InstallType_WithoutAUnitRow_AsksForTheRow()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                NewSystem("F2", Function(k) k.optKind(13))
+                Dim message As String = Nothing
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU,
+                           Sub()
+                               ' the total row (below the zone rows) has no unit
+                               f.frmMInpRoom.spdMZone_Sheet1.SetActiveCell(5, 0)
+                               Click(f.frmMInpRoom.cmdSetti)
+                               message = f.frmMInpRoom.lblMessageArea.Text
+                               Click(f.frmMInpRoom.cmdCANCEL)
+                           End Sub)
+                Assert.StartsWith("先に設置形を設定するための方位を選択してください。", message)
+                Assert.False(f.frmFCUsetDialog.Visible)
+            End Sub)
+    End Sub
+
+    ' ---- job 24: unit air handler ----
+
+    <Fact>
+    Public Sub UnitAirHandler_SizedChartAndWritten()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                NewSystem("A2", Function(k) k.optKind(1))
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() Click(f.frmMInpRoom.cmdOK))
+                Assert.Equal("○", f.frmMSelRoom.spdMRoom_Sheet1.Cells(0, 4).Text.Trim())
+                Assert.True(f.frmMSelRoom.cmdGoAC.Enabled)
+                Click(f.frmMSelRoom.cmdGoAC)
+                Assert.True(f.frmMACU.Visible)
+                Assert.StartsWith("ACu-", f.frmMACU.lblSenKataban.Text)
+
+                ' 拡大描画: the psychrometric chart in its own window
+                Click(f.frmMACU.cmdExtend)
+                Assert.True(f.frmMSenzu.Visible)
+                f.frmMSenzu.Close()
+
+                Click(f.frmMACU.cmdOK)
+                Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".ACU"))
+            End Sub)
+    End Sub
+
+    ' ---- job 27: double coil ----
+
+    <Fact>
+    Public Sub DoubleCoil_SizedAndWritten()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                NewSystem("D1", Function(k) k.optDCU)
+                Assert.Equal(50101, gblAce.GBL_KEITOU.Syukei)
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() Click(f.frmMInpRoom.cmdOK))
+                Click(f.frmMSelRoom.cmdGoAC)
+                Assert.True(f.frmMDCU.Visible)
+                Click(f.frmMDCU.cmdOK)
+                Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".DCU"))
+            End Sub)
+    End Sub
+
+    ' ---- job 28: desiccant system ----
+
+    <Fact>
+    Public Sub Desiccant_ChildSystem_RoomAndSizing()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                NewSystem("S1", Function(k) k.optSDU)
+                Click(f.frmMSelKeito.cmdSYOZOKU)
+                Assert.True(f.frmMSelKeitoSDU.Visible)
+                Click(f.frmMSelKeitoSDU.cmdNEW)
+                f.frmMInpKeitoSDUChild.txtKeitouKigou.Text = "SC1"
+                f.frmMInpKeitoSDUChild.txtKeitouMeisyou.Text = "CHILD"
+                f.frmMInpKeitoSDUChild._optKind_1.Checked = True
+                Click(f.frmMInpKeitoSDUChild.cmdOK)
+                Assert.Equal(1, f.frmMSelKeitoSDU.spdMSelKeitou_Sheet1.RowCount)
+                f.frmMSelKeitoSDU.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
+
+                AssignRoom(f.frmMSelKeitoSDU.cmdSYOZOKU, Sub() Click(f.frmMInpRoom.cmdOK))
+                Click(f.frmMSelRoom.cmdGoAC)
+                Click(f.frmMACU.cmdOK)
+                Assert.True(f.frmMSelKeitoSDU.Visible)
+
+                ' デシカント外調機算定; OK asks whether to end with the rotor short of efficiency
+                Click(f.frmMSelKeitoSDU.cmdGoAC)
+                Assert.True(f.frmMSDU.Visible)
+                Answer(DialogResult.OK)
+                Click(f.frmMSDU.cmdOK)
+                Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".SDU"))
+            End Sub)
+    End Sub
+
+End Class
