@@ -9,12 +9,6 @@ Imports FarPoint.Win.Spread
 <Collection("Program")>
 Public Class EquipTests
 
-    ''' <summary>Clicks a button as the user does. PerformClick does nothing while the main window is
-    ''' hidden (the fixture keeps it hidden), so the button's own click (OnClick) is raised.</summary>
-    Friend Shared Sub Click(b As Button)
-        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Types a value into a grid cell as a user does (editor opened, text, editor closed).</summary>
     Friend Shared Sub TypeCell(spd As FpSpread, r As Integer, c As Integer, text As String)
         spd.ActiveSheet.SetActiveCell(r, c)
@@ -45,7 +39,7 @@ Public Class EquipTests
     Friend Shared Sub NewDocWithRoom()
         Dim f = ProgramFixture.Forms
         Assert.Equal(0S, GBL_Appli.NewDocEvent())
-        Click(f.frmACE.cmdFuka)
+        ProgramFixture.Click(f.frmACE.cmdFuka)
         Dim spd = f.frmEditRoom.spdEditRoom
         TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Kai, "1")
         TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Kigou, "101")
@@ -57,7 +51,7 @@ Public Class EquipTests
         For i = 0 To loads.Length - 1
             TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_qcSH9_0 + i, CStr(loads(i)))
         Next
-        Click(f.frmEditRoom.cmdOK)
+        ProgramFixture.Click(f.frmEditRoom.cmdOK)
         Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".ROM"))
     End Sub
 
@@ -65,18 +59,18 @@ Public Class EquipTests
     Friend Shared Sub NewSystem(kigou As String, kind As Func(Of frmMInpKeito, RadioButton))
         Dim f = ProgramFixture.Forms
         f.frmACE._mnuEditAC_0.PerformClick()
-        Click(f.frmMSelKeito.cmdNEW)
+        ProgramFixture.Click(f.frmMSelKeito.cmdNEW)
         f.frmMInpKeito.txtKeitouKigou.Text = kigou
         f.frmMInpKeito.txtKeitouMeisyou.Text = "SYS " & kigou
         kind(f.frmMInpKeito).Checked = True
-        Click(f.frmMInpKeito.cmdOK)
+        ProgramFixture.Click(f.frmMInpKeito.cmdOK)
     End Sub
 
     ''' <summary>所属室設定 of the first system, then 室の選択 of the room; inRoom acts on the open
     ''' frmMInpRoom and must end it (OK or キャンセル).</summary>
     Private Shared Sub AssignRoom(selKeito As Button, inRoom As Action)
         Dim f = ProgramFixture.Forms
-        Click(selKeito)
+        ProgramFixture.Click(selKeito)
         Assert.Equal(1, f.frmMSelRoom.spdMRoom_Sheet1.RowCount)
         Assert.Equal("101", f.frmMSelRoom.spdMRoom_Sheet1.Cells(0, 1).Text.Trim())
         f.frmMSelRoom.spdMRoom_Sheet1.SetActiveCell(0, 0)
@@ -87,10 +81,10 @@ Public Class EquipTests
                                            inRoom()
                                        Catch ex As Exception
                                            failure = ex
-                                           Click(f.frmMInpRoom.cmdCANCEL)
+                                           ProgramFixture.Click(f.frmMInpRoom.cmdCANCEL)
                                        End Try
                                    End Sub)
-        Click(f.frmMSelRoom.cmdInpRoom)
+        ProgramFixture.Click(f.frmMSelRoom.cmdInpRoom)
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
@@ -99,9 +93,9 @@ Public Class EquipTests
         Dim f = ProgramFixture.Forms
         ProgramFixture.ClearAnswers()
         ' 閉じる of the room list and of the system lists, as the user leaves them
-        If f.frmMSelRoom.Visible Then Click(f.frmMSelRoom.cmdCLOSE)
-        If f.frmMSelKeitoSDU.Visible Then Click(f.frmMSelKeitoSDU.cmdCLOSE)
-        If f.frmMSelKeito.Visible Then Click(f.frmMSelKeito.cmdCLOSE)
+        If f.frmMSelRoom.Visible Then ProgramFixture.Click(f.frmMSelRoom.cmdCLOSE)
+        If f.frmMSelKeitoSDU.Visible Then ProgramFixture.Click(f.frmMSelKeitoSDU.cmdCLOSE)
+        If f.frmMSelKeito.Visible Then ProgramFixture.Click(f.frmMSelKeito.cmdCLOSE)
         ' what a failed step left open
         For Each frm As Form In {f.frmMACU, f.frmMDCU, f.frmMSDU, f.frmMSelRoom, f.frmMSelKeitoSDU, f.frmMSelKeito}
             If frm.Visible Then frm.Hide()
@@ -138,19 +132,6 @@ Public Class EquipTests
                            End Sub)
     End Sub
 
-    ''' <summary>The next message box is answered with this button. Mono gives the buttons of its OK and
-    ''' Yes/No boxes no DialogResult, so ProgramFixture.AnswerMessage does not find them; their text
-    ''' (OK, Yes, No) names them.</summary>
-    Private Shared Sub Answer(result As DialogResult)
-        ProgramFixture.WhenShown(Function(d)
-                                     If Not d.GetType().Name.Contains("MessageBox") Then Return False
-                                     Dim text = d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                     ProgramFixture.Messages.Add(If(text Is Nothing, d.Text, CStr(text.GetValue(d))))
-                                     ProgramFixture.AllControls(d).OfType(Of Button)().First(Function(b) b.DialogResult = result OrElse b.Text = result.ToString()).PerformClick()
-                                     Return True
-                                 End Function)
-    End Sub
-
     Private Shared Function NewMessages(before As Integer) As String
         Return String.Join(" / ", ProgramFixture.Messages.Skip(before))
     End Function
@@ -169,21 +150,21 @@ Public Class EquipTests
 
                 ' 修正: the form comes back filled, the name is changed
                 list.AddSelection(0, 0, 1, 1)
-                Click(f.frmMSelKeito.cmdModify)
+                ProgramFixture.Click(f.frmMSelKeito.cmdModify)
                 Assert.Equal("A1", f.frmMInpKeito.txtKeitouKigou.Text.Trim())
                 Assert.True(f.frmMInpKeito.optKind(1).Checked)
                 f.frmMInpKeito.txtKeitouMeisyou.Text = "RENAMED"
-                Click(f.frmMInpKeito.cmdOK)
+                ProgramFixture.Click(f.frmMInpKeito.cmdOK)
                 Assert.Equal("A1|RENAMED", RowText(list, 0, 1))
 
                 ' 削除 asks first; No keeps the system, Yes removes it
                 Dim before = ProgramFixture.Messages.Count
-                Answer(DialogResult.No)
-                Click(f.frmMSelKeito.cmdDELETE)
+                ProgramFixture.AnswerMessage(DialogResult.No)
+                ProgramFixture.Click(f.frmMSelKeito.cmdDELETE)
                 Assert.Contains("を削除していいですか", NewMessages(before))
                 Assert.Equal(1, list.RowCount)
-                Answer(DialogResult.Yes)
-                Click(f.frmMSelKeito.cmdDELETE)
+                ProgramFixture.AnswerMessage(DialogResult.Yes)
+                ProgramFixture.Click(f.frmMSelKeito.cmdDELETE)
                 Assert.Equal(0, list.RowCount)
             End Sub)
     End Sub
@@ -194,8 +175,8 @@ Public Class EquipTests
                 Dim f = ProgramFixture.Forms
                 f.frmACE._mnuEditAC_0.PerformClick()
                 Dim before = ProgramFixture.Messages.Count
-                Answer(DialogResult.OK)
-                Click(f.frmMSelKeito.cmdSYOZOKU)
+                ProgramFixture.AnswerMessage(DialogResult.OK)
+                ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
                 Assert.Contains("系統がありませんので、所属室設定はできません。", NewMessages(before))
                 Assert.False(f.frmMSelRoom.Visible)
             End Sub)
@@ -224,7 +205,7 @@ Public Class EquipTests
                                                             f.frmMUchiwake.cmdCLOSE.PerformClick()
                                                             Return True
                                                         End Function)
-                               Click(f.frmMInpRoom.cmdUchiwake)
+                               ProgramFixture.Click(f.frmMInpRoom.cmdUchiwake)
 
                                ' 設置形: the dialog shows the zone's type; 天井吊り形 is chosen
                                Dim shownFloor As Boolean
@@ -236,10 +217,10 @@ Public Class EquipTests
                                                             Return True
                                                         End Function)
                                zone.SetActiveCell(0, 10)
-                               Click(f.frmMInpRoom.cmdSetti)
+                               ProgramFixture.Click(f.frmMInpRoom.cmdSetti)
                                Assert.True(shownFloor)
                                Assert.Equal("天井", zone.Cells(0, 9).Text.Trim())
-                               Click(f.frmMInpRoom.cmdOK)
+                               ProgramFixture.Click(f.frmMInpRoom.cmdOK)
                            End Sub)
                 Assert.Equal("方位［内部］の負荷の内訳", houi)
                 Assert.Equal("内部|100.0 ㎡|5000|6000|7000|6500|1000|1000|1000|1000|4000|500", split)
@@ -259,9 +240,9 @@ Public Class EquipTests
                            Sub()
                                ' the total row (below the zone rows) has no unit
                                f.frmMInpRoom.spdMZone_Sheet1.SetActiveCell(5, 0)
-                               Click(f.frmMInpRoom.cmdSetti)
+                               ProgramFixture.Click(f.frmMInpRoom.cmdSetti)
                                message = f.frmMInpRoom.lblMessageArea.Text
-                               Click(f.frmMInpRoom.cmdCANCEL)
+                               ProgramFixture.Click(f.frmMInpRoom.cmdCANCEL)
                            End Sub)
                 Assert.StartsWith("先に設置形を設定するための方位を選択してください。", message)
                 Assert.False(f.frmFCUsetDialog.Visible)
@@ -275,19 +256,19 @@ Public Class EquipTests
         Job(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("A2", Function(k) k.optKind(1))
-                AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() Click(f.frmMInpRoom.cmdOK))
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() ProgramFixture.Click(f.frmMInpRoom.cmdOK))
                 Assert.Equal("○", f.frmMSelRoom.spdMRoom_Sheet1.Cells(0, 4).Text.Trim())
                 Assert.True(f.frmMSelRoom.cmdGoAC.Enabled)
-                Click(f.frmMSelRoom.cmdGoAC)
+                ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
                 Assert.True(f.frmMACU.Visible)
                 Assert.StartsWith("ACu-", f.frmMACU.lblSenKataban.Text)
 
                 ' 拡大描画: the psychrometric chart in its own window
-                Click(f.frmMACU.cmdExtend)
+                ProgramFixture.Click(f.frmMACU.cmdExtend)
                 Assert.True(f.frmMSenzu.Visible)
                 f.frmMSenzu.Close()
 
-                Click(f.frmMACU.cmdOK)
+                ProgramFixture.Click(f.frmMACU.cmdOK)
                 Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".ACU"))
             End Sub)
     End Sub
@@ -300,10 +281,10 @@ Public Class EquipTests
                 Dim f = ProgramFixture.Forms
                 NewSystem("D1", Function(k) k.optDCU)
                 Assert.Equal(50101, gblAce.GBL_KEITOU.Syukei)
-                AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() Click(f.frmMInpRoom.cmdOK))
-                Click(f.frmMSelRoom.cmdGoAC)
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() ProgramFixture.Click(f.frmMInpRoom.cmdOK))
+                ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
                 Assert.True(f.frmMDCU.Visible)
-                Click(f.frmMDCU.cmdOK)
+                ProgramFixture.Click(f.frmMDCU.cmdOK)
                 Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".DCU"))
             End Sub)
     End Sub
@@ -315,26 +296,26 @@ Public Class EquipTests
         Job(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("S1", Function(k) k.optSDU)
-                Click(f.frmMSelKeito.cmdSYOZOKU)
+                ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
                 Assert.True(f.frmMSelKeitoSDU.Visible)
-                Click(f.frmMSelKeitoSDU.cmdNEW)
+                ProgramFixture.Click(f.frmMSelKeitoSDU.cmdNEW)
                 f.frmMInpKeitoSDUChild.txtKeitouKigou.Text = "SC1"
                 f.frmMInpKeitoSDUChild.txtKeitouMeisyou.Text = "CHILD"
                 f.frmMInpKeitoSDUChild._optKind_1.Checked = True
-                Click(f.frmMInpKeitoSDUChild.cmdOK)
+                ProgramFixture.Click(f.frmMInpKeitoSDUChild.cmdOK)
                 Assert.Equal(1, f.frmMSelKeitoSDU.spdMSelKeitou_Sheet1.RowCount)
                 f.frmMSelKeitoSDU.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
 
-                AssignRoom(f.frmMSelKeitoSDU.cmdSYOZOKU, Sub() Click(f.frmMInpRoom.cmdOK))
-                Click(f.frmMSelRoom.cmdGoAC)
-                Click(f.frmMACU.cmdOK)
+                AssignRoom(f.frmMSelKeitoSDU.cmdSYOZOKU, Sub() ProgramFixture.Click(f.frmMInpRoom.cmdOK))
+                ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
+                ProgramFixture.Click(f.frmMACU.cmdOK)
                 Assert.True(f.frmMSelKeitoSDU.Visible)
 
                 ' デシカント外調機算定; OK asks whether to end with the rotor short of efficiency
-                Click(f.frmMSelKeitoSDU.cmdGoAC)
+                ProgramFixture.Click(f.frmMSelKeitoSDU.cmdGoAC)
                 Assert.True(f.frmMSDU.Visible)
-                Answer(DialogResult.OK)
-                Click(f.frmMSDU.cmdOK)
+                ProgramFixture.AnswerMessage(DialogResult.OK)
+                ProgramFixture.Click(f.frmMSDU.cmdOK)
                 Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".SDU"))
             End Sub)
     End Sub
