@@ -306,4 +306,107 @@ Public Class RoomTests
         Assert.Contains(log, Function(m) m.Contains("階") AndAlso m.Contains("1F"))
     End Sub
 
+    ' ---- job 14: 各室条件入力 with 参照 (設計用屋内条件選択) ----
+
+    <Fact>
+    Public Sub InpRoom_Reference_PicksTheIndoorConditions_AndOkBringsThemToTheRoomRow()
+        ProgramFixture.Run(Sub()
+                               Dim f = OpenEditRoom()
+                               TypeRoom(f, 0, "1", "101", "Office")
+                               f.spdEditRoom_Sheet1.SetActiveCell(0, 0)
+                               Click(f.cmdInpRoom)
+                               Dim ir = ProgramFixture.Forms.frmInpRoom
+                               Assert.True(ir.Visible)
+                               Assert.Equal("26.0", Trim(ir.spdInpSitsnai_Sheet1.Cells(0, 0).Text))
+                               ' 参照: the first general condition, 28 ℃ / 0.0107 in summer, 19 ℃ in winter
+                               WhenShown(Of frmCalcH)(Sub(c)
+                                                          c.Option1(0).Checked = True
+                                                          c.cmdOK.PerformClick()
+                                                      End Sub)
+                               Click(ir.cmdHelpSitunai)
+                               Assert.Equal("28.0", Trim(ir.spdInpSitsnai_Sheet1.Cells(0, 0).Text))
+                               Click(ir.cmdOK)
+                               Assert.False(ir.Visible)
+                               Dim sh = f.spdEditRoom_Sheet1
+                               Assert.Equal("28.0", sh.Cells(0, 6).Text)
+                               Assert.Equal("0.0107", sh.Cells(0, 7).Text)
+                               Assert.Equal("19.0", sh.Cells(0, 8).Text)
+                               Click(f.cmdOK)
+                               Assert.Equal(28.0F, ReadRooms()(0).RoomIn.RSDB)
+                           End Sub)
+    End Sub
+
+    ' ---- job 15: 屋外温湿度条件 ----
+
+    <Fact>
+    Public Sub OutdoorConditions_TypedDB_RecomputesHumidity_AndEditRoomOkWritesOnd()
+        ProgramFixture.Run(Sub()
+                               Dim f = OpenEditRoom()
+                               Click(f.cmdOnd)
+                               Dim mi = ProgramFixture.Forms.frmMIppan
+                               Dim sh = mi.spdOnshitudo_Sheet1
+                               Dim x0 = sh.Cells(0, 3).Text
+                               TypeCell(mi.spdOnshitudo, 0, 0, "32")
+                               ' the same relative humidity at a higher temperature holds more water
+                               Assert.True(Val(sh.Cells(0, 3).Text) > Val(x0))
+                               Click(mi.cmdOK)
+                               Assert.False(mi.Visible)
+                               TypeRoom(f, 0, "1", "101", "Office")
+                               Click(f.cmdOK)
+                               Gbl_OND.Gbl_Mech_PlanCondMan.soDB(0) = 0
+                               FILOND.ONDGET()
+                               Assert.Equal(32.0F, Gbl_OND.Gbl_Mech_PlanCondMan.soDB(0))
+                           End Sub)
+    End Sub
+
+    ' ---- job 16: ファイルから読み込み ----
+
+    <Fact>
+    Public Sub ReadFromFile_AddsTheGoodRows_AndListsTheBadOnesInTheErrorLog()
+        Dim csv = IO.Path.Combine(IO.Path.GetTempPath(), "jobroom-rooms.csv")
+        Dim room = Function(kai As String, kigou As String, name As String)
+                       Dim f As New List(Of String) From {kai, kigou, name, "30", "2.5", "75", "26", "0.0105", "22", "0.0066", "1", "0.2", "6", "25", "150", "0", "0", "0", "0", "0", "0", "0", "0.0014",
+                                                          "1000", "1100", "1200", "1100", "200", "200", "200", "200", "900", "100"}
+                       For g = 1 To 4
+                           f.Add("")
+                           f.AddRange(Enumerable.Repeat("0", 10))
+                       Next
+                       Return String.Join(",", f)
+                   End Function
+        IO.File.WriteAllText(csv, String.Join(vbCrLf, {"title", room("2", "201", "Room201"), room("2F", "203", "Bad"), "2,204,Short,30"}) & vbCrLf)
+        Dim log As New List(Of String)
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim f = OpenEditRoom()
+                                   ' the open dialog (Mono's FileDialog form), then 読み込み, then the log
+                                   ProgramFixture.WhenShown(Function(d)
+                                                                Dim name = ProgramFixture.AllControls(d).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                                                If name Is Nothing OrElse TypeOf d Is frmEditRoom Then Return False
+                                                                name.Text = csv
+                                                                ProgramFixture.AllControls(d).OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                                                                Return True
+                                                            End Function)
+                                   WhenShown(Of frmInpRoomFile)(Sub(r) r.cmdOK.PerformClick())
+                                   WhenShown(Of frmErrorLog)(Sub(el)
+                                                                 log.AddRange(el.lstErrorLog.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+                                                                 el.cmdEND.PerformClick()
+                                                             End Sub)
+                                   Click(f.cmdInpFile)
+                                   Dim sh = f.spdEditRoom_Sheet1
+                                   Assert.Equal("201", Trim(sh.Cells(0, 1).Text))
+                                   Assert.Equal("Room201", Trim(sh.Cells(0, 2).Text))
+                                   Assert.Equal("", sh.Cells(1, 1).Text)
+                                   AnswerButton("Yes")
+                                   Click(f.cmdCancel)
+                               End Sub)
+        Finally
+            ProgramFixture.ClearAnswers()
+            IO.File.Delete(csv)
+        End Try
+        Assert.Contains(log, Function(m) m.Contains("201") AndAlso m.Contains("追加されました"))
+        Assert.Contains(log, Function(m) m.Contains("階") AndAlso m.Contains("2F"))
+        Assert.Contains(log, Function(m) m.Contains("データ項目数"))
+        Assert.Contains(log, Function(m) m.Contains("読み込み室数＝1"))
+    End Sub
+
 End Class
