@@ -264,10 +264,12 @@ J_Open_Err:
             ' Answering No leaves the dialog open with LastCond unchanged.
             If rsts = MsgBoxResult.Yes Then
                 LastCond = True
+                Me.Enabled = True
                 Me.Close()
             End If
         Else
             LastCond = True     'キャンセル以外の場合は，変換ＯＫとする
+            Me.Enabled = True
             Me.Close()
         End If
 

@@ -111,20 +111,20 @@ ErrorHandler:
         ' GBL_WorkingDirectory still points at WORKD, so the current list is written into the
         ' temporary files. The copies below carry those files back to DATBb.
         dansa = PUTAirBalance(SELAIR, RoomNum)
-        KBdbName = gblAce.GBL_WorkingDirectory & ".rom"
-        roomName = DATBb & ".rom"
+        KBdbName = gblAce.GBL_WorkingDirectory & ".ROM"
+        roomName = DATBb & ".ROM"
         Call CopyFileForOnErrorTrap(KBdbName, roomName)
 
-        KBdbName = gblAce.GBL_WorkingDirectory & ".vkt"
-        roomName = DATBb & ".vkt"
+        KBdbName = gblAce.GBL_WorkingDirectory & ".VKT"
+        roomName = DATBb & ".VKT"
         Call CopyFileForOnErrorTrap(KBdbName, roomName)
 
-        KBdbName = gblAce.GBL_WorkingDirectory & ".kei"
-        roomName = DATBb & ".kei"
+        KBdbName = gblAce.GBL_WorkingDirectory & ".KEI"
+        roomName = DATBb & ".KEI"
         Call CopyFileForOnErrorTrap(KBdbName, roomName)
 
-        KBdbName = gblAce.GBL_WorkingDirectory & ".zon"
-        roomName = DATBb & ".zon"
+        KBdbName = gblAce.GBL_WorkingDirectory & ".ZON"
+        roomName = DATBb & ".ZON"
         Call CopyFileForOnErrorTrap(KBdbName, roomName)
 
         frmMSelKeito.EndChildForm(True)
@@ -158,20 +158,20 @@ ErrorHandler:
             ' GBL_WorkingDirectory still names them.
             WORKD = gblAce.GBL_TMPD & "tmp"
 
-            KBdbName = gblAce.GBL_WorkingDirectory & ".rom"
-            roomName = WORKD & ".rom"
+            KBdbName = gblAce.GBL_WorkingDirectory & ".ROM"
+            roomName = WORKD & ".ROM"
             Call CopyFileForOnErrorTrap(KBdbName, roomName)
 
-            KBdbName = gblAce.GBL_WorkingDirectory & ".vkt"
-            roomName = WORKD & ".vkt"
+            KBdbName = gblAce.GBL_WorkingDirectory & ".VKT"
+            roomName = WORKD & ".VKT"
             Call CopyFileForOnErrorTrap(KBdbName, roomName)
 
-            KBdbName = gblAce.GBL_WorkingDirectory & ".kei"
-            roomName = WORKD & ".kei"
+            KBdbName = gblAce.GBL_WorkingDirectory & ".KEI"
+            roomName = WORKD & ".KEI"
             Call CopyFileForOnErrorTrap(KBdbName, roomName)
 
-            KBdbName = gblAce.GBL_WorkingDirectory & ".zon"
-            roomName = WORKD & ".zon"
+            KBdbName = gblAce.GBL_WorkingDirectory & ".ZON"
+            roomName = WORKD & ".ZON"
             Call CopyFileForOnErrorTrap(KBdbName, roomName)
 
             ' DATBb keeps the original location for the copy-back in cmdOK_Click and the restore
@@ -344,10 +344,10 @@ ErrorHandler:
         gblAce.GBL_WorkingDirectory = DATBb
 
         ' Each temporary file is deleted only if Dir finds it.
-        If Dir(gblAce.GBL_TMPD & "tmp.rom", FileAttribute.Normal) <> "" Then Kill(gblAce.GBL_TMPD & "tmp.rom")
-        If Dir(gblAce.GBL_TMPD & "tmp.vkt", FileAttribute.Normal) <> "" Then Kill(gblAce.GBL_TMPD & "tmp.vkt")
-        If Dir(gblAce.GBL_TMPD & "tmp.kei", FileAttribute.Normal) <> "" Then Kill(gblAce.GBL_TMPD & "tmp.kei")
-        If Dir(gblAce.GBL_TMPD & "tmp.zon", FileAttribute.Normal) <> "" Then Kill(gblAce.GBL_TMPD & "tmp.zon")
+        If Dir(gblAce.GBL_TMPD & "tmp.ROM", FileAttribute.Normal) <> "" Then Kill(gblAce.GBL_TMPD & "tmp.ROM")
+        If Dir(gblAce.GBL_TMPD & "tmp.VKT", FileAttribute.Normal) <> "" Then Kill(gblAce.GBL_TMPD & "tmp.VKT")
+        If Dir(gblAce.GBL_TMPD & "tmp.KEI", FileAttribute.Normal) <> "" Then Kill(gblAce.GBL_TMPD & "tmp.KEI")
+        If Dir(gblAce.GBL_TMPD & "tmp.ZON", FileAttribute.Normal) <> "" Then Kill(gblAce.GBL_TMPD & "tmp.ZON")
 
         '// スプレッドシートをクリア
         spdARoom_Sheet1.RowCount = 11

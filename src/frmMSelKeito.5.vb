@@ -210,7 +210,7 @@ Partial Friend Class frmMSelKeito
         'acrﾚｺｰﾄﾞクリア
         TMPACR.Initialize()
         Dim fn As Short
-        Dim fp As String = gblAce.GBL_WorkingDirectory & ".acp"
+        Dim fp As String = gblAce.GBL_WorkingDirectory & ".ACP"
         ' Record length is Len(TMPACP). A result of 0 or less means the open failed and nothing is
         ' changed.
         fn = FileOpenMan(fp, "RAND_RW", Len(TMPACP))
@@ -219,7 +219,7 @@ Partial Friend Class frmMSelKeito
             Exit Sub
         End If
         Dim fn_rom As Short
-        Dim fp_rom As String = gblAce.GBL_WorkingDirectory & ".rom"
+        Dim fp_rom As String = gblAce.GBL_WorkingDirectory & ".ROM"
         ' .rom is read-only with a fixed record length of 251 and is read by record number
         ' RoomRecNo.
         fn_rom = FileOpenMan(fp_rom, "RAND_R", 251)
