@@ -1454,7 +1454,11 @@ L0:
     'ヘルプ＋HPへ案内
     '------------------------------------------------------------
     Public Sub mnuHelpPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelpPage.Click
+        On Error GoTo L0
         System.Diagnostics.Process.Start("https://www.vendor.example/apac/")
+        Exit Sub
+L0:
+        AppMain.GBLDebugTrace.TraceBack()
     End Sub
     '================ 処理内容 ====================
     'ヘルプ＋サポート案内
@@ -1634,6 +1638,7 @@ L0:
                 Enabled_OPEN()
                 mnuFileOverWrite.Enabled = True
                 mnuFileChangeSave.Enabled = True
+                EnabledProtect()
                 Me.pnlMainMenu.Visible = True
                 ' The handler is called directly so the main menu is re-centred now that the panel
                 ' is visible again.

@@ -19,8 +19,8 @@ Public Class OtherJobsTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Answers the next message box that has only an OK button (Mono gives that button no DialogResult,
-    ''' so ProgramFixture.AnswerMessage does not find it).</summary>
+    ''' <summary>Answers the next message box with its first button, OK (Mono gives the OK button no DialogResult,
+    ''' so ProgramFixture.AnswerMessage(DialogResult.OK) does not find it).</summary>
     Private Shared Sub AnswerOK()
         ProgramFixture.WhenShown(Function(f)
                                      If Not f.GetType().Name.Contains("MessageBox") Then Return False
@@ -177,16 +177,181 @@ Public Class OtherJobsTests
                                NewDocument()
                                Dim no = PutSystem(1, 10001, "FCU-1", 1)
                                PutRoom(1, "101", 0, no, 1000, 200)
-                               ProgramFixture.Messages.Clear()
+                               Dim seen = ProgramFixture.Messages.Count
                                AnswerOK()
                                Try
                                    ProgramFixture.Forms.frmACE._mnuEditAB_0.PerformClick()
                                Finally
                                    ProgramFixture.ClearAnswers()
                                End Try
-                               Assert.Contains(ProgramFixture.Messages, Function(m) m.Contains("空調機器系統が無いのでエアバランスの設定ができません"))
+                               Assert.Contains(ProgramFixture.Messages.Skip(seen), Function(m) m.Contains("空調機器系統が無いのでエアバランスの設定ができません"))
                                Assert.False(ProgramFixture.Forms.frmMSelKeito.Visible)
                                Assert.False(ProgramFixture.Forms.frmASelRoom.Visible)
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SignificantDigits_OKStoresTheChosenDigitsInROUNDDAT()
+        ProgramFixture.Run(Sub()
+                               Dim saved = IO.File.ReadAllBytes(gblAce.GBL_SYSB.Replace("\", "/") & "ROUND.DAT")
+                               Dim before(3) As typRound.RoundManage
+                               For i = 1 To 3 : before(i) = typRound.GBL_RoundMan(i).Clone : Next
+                               Try
+                                   typRound.GBL_RoundMan(3).RCond(1) = 100
+                                   Dim shown = ""
+                                   ProgramFixture.WhenShown(Function(f)
+                                                                If Not TypeOf f Is frmPlace Then Return False
+                                                                Dim p = DirectCast(f, frmPlace)
+                                                                shown = p.spdRoundCond_Sheet1.Cells(2, 1).Text
+                                                                ' ユニット形空調機の各室決定風量: 有効数字 ３桁
+                                                                setSPDCellComboIndex(p.spdRoundCond_Sheet1.Cells(1, 0), 1)
+                                                                p.cmdOK.PerformClick()
+                                                                Return True
+                                                            End Function)
+                                   ProgramFixture.Forms.frmACE._mnuOption1_0.PerformClick()
+                                   Assert.Equal("百の位", shown)
+                                   Assert.Equal(3S, typRound.GBL_RoundMan(2).RCond(0))
+                                   Assert.Equal(100S, typRound.GBL_RoundMan(3).RCond(1))
+                                   FILROUNDDAT.GetRoundDAT()
+                                   Assert.Equal(3S, typRound.GBL_RoundMan(2).RCond(0))
+                               Finally
+                                   ProgramFixture.ClearAnswers()
+                                   IO.File.WriteAllBytes(gblAce.GBL_SYSB.Replace("\", "/") & "ROUND.DAT", saved)
+                                   For i = 1 To 3 : typRound.GBL_RoundMan(i) = before(i) : Next
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CombustionAppliances_SaveWritesTheList_AndDeleteMovesTheRestUp()
+        ProgramFixture.Run(Sub()
+                               Dim master = gblAce.GBL_SYSB.Replace("\", "/") & "NENKIGU.ACE"
+                               Dim saved = IO.File.ReadAllBytes(master)
+                               Try
+                                   Dim first = ""
+                                   ProgramFixture.WhenShown(Function(f)
+                                                                If Not TypeOf f Is frmKSelNenKigu Then Return False
+                                                                Dim k = DirectCast(f, frmKSelNenKigu)
+                                                                first = k.spdNenKigu_Sheet1.Cells(0, 0).Text
+                                                                TypeInto(k.spdNenKigu, 5, 0, "Stove")
+                                                                k.spdNenKigu_Sheet1.SetActiveCell(0, 0)
+                                                                k.spdNenKigu_Sheet1.ClearSelection()
+                                                                k.spdNenKigu_Sheet1.AddSelection(0, 0, 1, 1)
+                                                                k.BeginInvoke(Sub() k.cmdDelete.PerformClick())
+                                                                Return True
+                                                            End Function)
+                                   AnswerOK()
+                                   ProgramFixture.WhenShown(Function(f)
+                                                                If Not TypeOf f Is frmKSelNenKigu Then Return False
+                                                                Dim k = DirectCast(f, frmKSelNenKigu)
+                                                                k.cmdSAVE.PerformClick()
+                                                                k.cmdCANCEL.PerformClick()
+                                                                Return True
+                                                            End Function)
+                                   ProgramFixture.Forms.frmACE._mnuOption1_1.PerformClick()
+                                   Assert.Equal("Gas range", first)
+                                   Dim lines = IO.File.ReadAllLines(master)
+                                   Assert.Equal(20, lines.Length)
+                                   Assert.Equal("Gas oven", lines(0))
+                                   Assert.Equal("Stove", lines(4))
+                                   Assert.Equal("", lines(5))
+                               Finally
+                                   ProgramFixture.ClearAnswers()
+                                   IO.File.WriteAllBytes(master, saved)
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Psychrometrics_ComputesFromDryBulbAndHumidity_AndClampsTheInput()
+        ProgramFixture.Run(Sub()
+                               Dim r As New Dictionary(Of String, String)
+                               ProgramFixture.WhenShown(Function(f)
+                                                            If Not TypeOf f Is frmCalcSenzu Then Return False
+                                                            Dim c = DirectCast(f, frmCalcSenzu)
+                                                            TypeInto(c.vaSpread1, 0, 0, "26")
+                                                            TypeInto(c.vaSpread1, 0, 1, "50")
+                                                            r("x") = c.vaSpread1_Sheet1.Cells(0, 2).Text
+                                                            r("wb") = c.vaSpread2_Sheet1.Cells(0, 0).Text
+                                                            r("h") = c.vaSpread2_Sheet1.Cells(0, 1).Text
+                                                            r("dew") = c.vaSpread2_Sheet1.Cells(0, 2).Text
+                                                            r("v") = c.vaSpread2_Sheet1.Cells(0, 3).Text
+                                                            TypeInto(c.vaSpread1, 0, 0, "60")
+                                                            r("db") = c.vaSpread1_Sheet1.Cells(0, 0).Text
+                                                            c.cmdCLOSE.PerformClick()
+                                                            Return True
+                                                        End Function)
+                               ProgramFixture.Forms.frmACE._mnuOption1_2.PerformClick()
+                               ' 26 ℃, 50 %: x 0.0105 kg/kg(DA), wet bulb 18.7 ℃, h 52.9 kJ/kg(DA), dew point 14.8 ℃, v 0.861 m3/kg
+                               Assert.InRange(CDbl(r("x")), 0.0103, 0.0107)
+                               Assert.InRange(CDbl(r("wb")), 18.5, 18.9)
+                               Assert.InRange(CDbl(r("h")), 52.5, 53.3)
+                               Assert.InRange(CDbl(r("dew")), 14.6, 15.0)
+                               Assert.InRange(CDbl(r("v")), 0.858, 0.864)
+                               Assert.Equal(50.0, CDbl(r("db")))
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Help_VersionShowsTheTrial_SupportShowsTheHomePage()
+        ProgramFixture.Run(Sub()
+                               Dim r As New Dictionary(Of String, String)
+                               ProgramFixture.WhenShown(Function(f)
+                                                            If Not TypeOf f Is frmAceVer Then Return False
+                                                            Dim v = DirectCast(f, frmAceVer)
+                                                            r("product") = v.lblProduct.Text
+                                                            r("serial") = v.lblSerialNo.Text
+                                                            r("limit") = v.lblUsedDate.Text
+                                                            v.cmdOK.PerformClick()
+                                                            Return True
+                                                        End Function)
+                               ProgramFixture.Forms.frmACE.mnuHelpVersion.PerformClick()
+                               ProgramFixture.WhenShown(Function(f)
+                                                            If Not TypeOf f Is frmSUPPORT Then Return False
+                                                            Dim s = DirectCast(f, frmSUPPORT)
+                                                            r("support") = s.txtSupport.Text
+                                                            s.cmdEND.PerformClick()
+                                                            Return True
+                                                        End Function)
+                               ProgramFixture.Forms.frmACE.mnuHelpSupport.PerformClick()
+                               Assert.Equal(My.Application.Info.ProductName, r("product"))
+                               Assert.Equal("体験版", r("limit"))
+                               Assert.Equal("", r("serial"))
+                               Assert.Contains("https://www.vendor.example/apac/", r("support"))
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Help_HomePageWithNoDesktopOpener_ShowsTheErrorAndTheProgramGoesOn()
+        ' With an opener (xdg-open...) a browser would start: this test is for a machine with none.
+        Dim paths = Environment.GetEnvironmentVariable("PATH").Split(":"c)
+        If paths.Any(Function(d) {"xdg-open", "gnome-open", "kfmclient"}.Any(Function(n) IO.File.Exists(IO.Path.Combine(d, n)))) Then Return
+        ProgramFixture.Run(Sub()
+                               Dim seen = ProgramFixture.Messages.Count
+                               AnswerOK()
+                               Try
+                                   ProgramFixture.Forms.frmACE.mnuHelpPage.PerformClick()
+                               Finally
+                                   ProgramFixture.ClearAnswers()
+                               End Try
+                               Assert.Contains(ProgramFixture.Messages.Skip(seen), Function(m) m.StartsWith("エラー番号は"))
+                               Assert.False(ProgramFixture.Forms.frmACE.IsDisposed)
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Trial_NewDocumentCannotBeSavedNorPrinted()
+        ProgramFixture.Run(Sub()
+                               NewDocument()
+                               Dim main = ProgramFixture.Forms.frmACE
+                               Assert.True(GBLProtectWrapper.trial)
+                               Assert.True(main.mnuEdit1.Enabled)
+                               Assert.False(main.mnuFileOverWrite.Enabled)
+                               Assert.False(main.mnuFileChangeSave.Enabled)
+                               Assert.False(main.Toolbar1.Items("_SAVE").Enabled)
+                               Assert.False(main.mnuFileFromMech.Enabled)
+                               Assert.False(main.mnuFilePrinter.Enabled)
+                               Assert.EndsWith("【体験版】", main.Text)
                            End Sub)
     End Sub
 
