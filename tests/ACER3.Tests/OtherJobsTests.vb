@@ -351,7 +351,7 @@ Public Class OtherJobsTests
                                Assert.False(main.Toolbar1.Items("_SAVE").Enabled)
                                Assert.False(main.mnuFileFromMech.Enabled)
                                Assert.False(main.mnuFilePrinter.Enabled)
-                               Assert.EndsWith("【体験版】", main.Text)
+                               Assert.Contains(" 【体験版】", main.Text)
                            End Sub)
     End Sub
 
