@@ -11,6 +11,7 @@ Public Class VentTests
     ''' <summary>Error boxes of GBLDebugTrace.TraceBack seen (and closed) while a test ran.</summary>
     Private Shared ReadOnly errors As New List(Of String)
     Private Shared watch As System.Windows.Forms.Timer
+    Private Shared ReadOnly seen As New Dictionary(Of Form, DateTime)
 
     Public Sub New()
         ProgramFixture.Run(Sub()
@@ -27,14 +28,35 @@ Public Class VentTests
             If Not f.Visible OrElse Not f.GetType().Name.Contains("MessageBox") Then Continue For
             Dim fld = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dim text = If(fld Is Nothing, f.Text, CStr(fld.GetValue(f)))
+            ' error boxes at once; any other box that no answer took within 3 s, so a test fails, not hangs
             If text.Contains("エラー番号") OrElse f.Text.Contains("異常終了") Then
                 errors.Add(text)
+                f.Close()
+            ElseIf Not seen.ContainsKey(f) Then
+                seen(f) = DateTime.Now
+            ElseIf (DateTime.Now - seen(f)).TotalSeconds > 3 Then
+                errors.Add("unanswered: " & text)
                 f.Close()
             End If
         Next
     End Sub
 
     ' ---- helpers: act as the user does, through the controls' own events ----
+
+    ''' <summary>The next message box is answered with the button of this caption. (Mono's message box
+    ''' gives its OK and Yes buttons no DialogResult, so ProgramFixture.AnswerMessage finds none.)</summary>
+    Private Shared Sub Answer(caption As String)
+        ProgramFixture.WhenShown(Function(f)
+                                     If Not f.GetType().Name.Contains("MessageBox") Then Return False
+                                     For Each b As Button In ProgramFixture.AllControls(f).OfType(Of Button)()
+                                         If b.Text.Replace("&", "").StartsWith(caption) Then
+                                             Raise(b, "OnClick", EventArgs.Empty)
+                                             Return True
+                                         End If
+                                     Next
+                                     Return False
+                                 End Function)
+    End Sub
 
     ''' <summary>Types text into a grid cell: the editor opens, takes the text and closes (Change).</summary>
     Private Shared Sub TypeCell(spd As FpSpread, row As Integer, col As Integer, text As String)
@@ -102,6 +124,156 @@ Public Class VentTests
         Next
     End Sub
 
+    ''' <summary>The room form with a room typed in, switched to method keisanNo: by the 計算方式 list when
+    ''' it offers the method (answering the question Yes), else as a room stored with that number.</summary>
+    Private Shared Function OpenMethod(keisanNo As Short) As Form
+        Dim f = NewRoom("1", "101", "室", "50", "3")
+        Dim index = -1
+        For i = 0 To f.cboKeisanHoushiki.Items.Count - 1
+            If CShort(MidDelim(CStr(f.cboKeisanHoushiki.Items(i)), 2)) = keisanNo Then index = i
+        Next
+        If index >= 0 Then
+            Answer("Yes")
+            f.cboKeisanHoushiki.SelectedIndex = index
+        Else
+            Dim fld = GetType(frmKInpRoom).GetField("EDT", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim edt As typAcr.RoomConditionRec = fld.GetValue(f)
+            edt.VRM.KeisanNo = keisanNo
+            fld.SetValue(f, edt)
+            Click(f.cmdGoKanki)
+        End If
+        Return System.Windows.Forms.Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Name = "frmKankiNo" & keisanNo)
+    End Function
+
+    Private Shared Function Field(o As Object, name As String) As Object
+        Const all = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        Dim p = o.GetType().GetProperty(name, all)
+        If p IsNot Nothing Then Return p.GetValue(o)
+        Return o.GetType().GetField(name, all).GetValue(o)
+    End Function
+
+    <Theory>
+    <InlineData(7S)>
+    <InlineData(8S)>
+    <InlineData(10S)>
+    <InlineData(11S)>
+    <InlineData(12S)>
+    <InlineData(13S)>
+    <InlineData(17S)>
+    Public Sub DeleteButton_RemovesTheSelectedEquipmentRow(keisanNo As Short)
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim k = OpenMethod(keisanNo)
+                                   Dim spd As FpSpread = Field(k, "spdTable")
+                                   TypeCell(spd, 0, 1, "10")
+                                   TypeCell(spd, 1, 1, "20")
+                                   Assert.Equal(2S, CShort(Field(k, "KIKISU")))
+                                   spd.ActiveSheet.SetActiveCell(0, 1)
+                                   Answer("OK")
+                                   Click(Field(k, "cmdDelete"))
+                                   Assert.Equal(1S, CShort(Field(k, "KIKISU")))
+                                   ' the second row moved up
+                                   Assert.Equal(20.0, CDbl(Strf_.ChgVal(spd.ActiveSheet.Cells(0, 1).Text)))
+                                   CloseAll()
+                               End Sub)
+            Assert.True(errors.Count = 0, String.Join(vbLf, errors))
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+    End Sub
+
+    ''' <summary>参考値 of frmKankiNo9 (frmKRkVA: transformer size and its heat) and of frmKankiNo10
+    ''' (frmKRHG: generator data): the pick in the dialog lands in the active equipment row.</summary>
+    <Theory>
+    <InlineData(9S, "frmKRkVA", "vaSpread2_0", 3, 7)>
+    <InlineData(10S, "frmKRHG", "vaSpread1", 0, 2)>
+    Public Sub ReferenceButton_PickLandsInTheActiveRow(keisanNo As Short, dialog As String, grid As String, row As Integer, col As Integer)
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim k = OpenMethod(keisanNo)
+                                   Dim spd As FpSpread = Field(k, "spdTable")
+                                   spd.ActiveSheet.SetActiveCell(0, 1)
+                                   Dim picked As String = Nothing
+                                   ProgramFixture.WhenShown(Function(d)
+                                                                If d.Name <> dialog Then Return False
+                                                                Dim g As FpSpread = Field(d, grid)
+                                                                g.ActiveSheet.SetActiveCell(row, col)
+                                                                picked = If(keisanNo = 9, g.ActiveSheet.ColumnHeader.Cells(0, col).Text, g.ActiveSheet.Cells(0, col).Text)
+                                                                Click(Field(d, "cmdOK"))
+                                                                Return True
+                                                            End Function)
+                                   Click(Field(k, "_cmdREF_0"))
+                                   Assert.False(String.IsNullOrEmpty(picked))
+                                   Assert.Equal(CDbl(Strf_.ChgVal(picked)), CDbl(Strf_.ChgVal(spd.ActiveSheet.Cells(0, 1).Text)))
+                                   Assert.Equal(1S, CShort(Field(k, "KIKISU")))
+                                   CloseAll()
+                               End Sub)
+            Assert.True(errors.Count = 0, String.Join(vbLf, errors))
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+    End Sub
+
+    ''' <summary>frmKankiNo6 (火を使用する室): the grid's button cells open the appliance master
+    ''' (frmKSelNenKigu), the fuel (frmKSelNenryou) and the exhaust constant (frmKSelEXTeisu) and take
+    ''' back the choice.</summary>
+    <Fact>
+    Public Sub FireRoom_ButtonCells_OpenThePickersAndTakeTheChoice()
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim k = OpenMethod(6)
+                                   Dim spd As FpSpread = Field(k, "spdTable")
+                                   Dim name As String = Nothing
+                                   ProgramFixture.WhenShown(Function(d)
+                                                                If d.Name <> "frmKSelNenKigu" Then Return False
+                                                                Dim g As FpSpread = Field(d, "spdNenKigu")
+                                                                g.ActiveSheet.SetActiveCell(1, 0)
+                                                                name = g.ActiveSheet.Cells(1, 0).Text
+                                                                Click(Field(d, "cmdOK"))
+                                                                Return True
+                                                            End Function)
+                                   PressCell(spd, 0, 1)
+                                   Assert.False(String.IsNullOrEmpty(Trim(name)))
+                                   Assert.Equal(Trim(name), Trim(spd.ActiveSheet.Cells(0, 0).Text))
+                                   Dim keh As Array = Field(k, "Keh")
+                                   Assert.Equal(1, CInt(Field(keh.GetValue(1), "RecATR")))
+
+                                   Dim kind As Short = 0
+                                   ProgramFixture.WhenShown(Function(d)
+                                                                If d.Name <> "frmKSelNenryou" Then Return False
+                                                                Dim opts As Array = Field(d, "optNenryou")
+                                                                For Each o As RadioButton In opts
+                                                                    If o IsNot Nothing AndAlso Not o.Checked Then o.Checked = True : kind = CShort(o.Tag) : Exit For
+                                                                Next
+                                                                Click(Field(d, "cmdOK"))
+                                                                Return True
+                                                            End Function)
+                                   PressCell(spd, 0, 3)
+                                   Assert.NotEqual(0S, kind)
+                                   keh = Field(k, "Keh")
+                                   Assert.Equal(kind, CShort(Field(keh.GetValue(1), "DAT2")))
+
+                                   Dim tei As String = Nothing
+                                   ProgramFixture.WhenShown(Function(d)
+                                                                If d.Name <> "frmKSelEXTeisu" Then Return False
+                                                                Dim opts As Array = Field(d, "optTeisu")
+                                                                For Each o As RadioButton In opts
+                                                                    If Not o.Checked Then o.Checked = True : tei = Trim(Microsoft.VisualBasic.Right(o.Text, 2)) : Exit For
+                                                                Next
+                                                                Click(Field(d, "cmdOK"))
+                                                                Return True
+                                                            End Function)
+                                   PressCell(spd, 0, 6)
+                                   keh = Field(k, "Keh")
+                                   Assert.Equal(CInt(tei), CInt(Field(keh.GetValue(1), "DAT6")))
+                                   CloseAll()
+                               End Sub)
+            Assert.True(errors.Count = 0, String.Join(vbLf, errors))
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub NewRoom_AirChanges_OK_WritesTheRoomAndItsSystem()
         Try
@@ -128,7 +300,7 @@ Public Class VentTests
                                    Assert.Equal("EF-1", Trim(sel.spdKSelRoom_Sheet1.Cells(0, 0).Text))
                                    CloseAll()
                                End Sub)
-            Assert.Empty(errors)
+            Assert.True(errors.Count = 0, String.Join(vbLf, errors))
         Finally
             ProgramFixture.ClearAnswers()
         End Try
