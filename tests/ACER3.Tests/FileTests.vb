@@ -78,25 +78,6 @@ Public Class FileTests
         ProgramFixture.Forms.frmACE.mnuFileChangeSave_Click(Nothing, Nothing)
     End Sub
 
-    ''' <summary>
-    ''' ProgramFixture.AnswerMessage by the button's text: Mono's message box gives OK and Yes no DialogResult
-    ''' and No the DialogResult Cancel (it closes the box itself).
-    ''' </summary>
-    Private Shared Sub Answer(result As DialogResult)
-        ProgramFixture.WhenShown(Function(f)
-                                     If Not f.GetType().Name.Contains("MessageBox") Then Return False
-                                     Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                     For Each b As Button In ProgramFixture.AllControls(f).OfType(Of Button)()
-                                         If b.Text = result.ToString() Then
-                                             ProgramFixture.Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-                                             b.PerformClick()
-                                             Return True
-                                         End If
-                                     Next
-                                     Return False
-                                 End Function)
-    End Sub
-
     ''' <summary>The next open form of type T gets the action, run after the tick (so a modal dialog it opens is answered too).</summary>
     Private Shared Sub Later(Of T As Form)(action As Action(Of T))
         ProgramFixture.WhenShown(Function(f)
@@ -176,7 +157,7 @@ Public Class FileTests
                                Dim target = SavedDocument("上書き前", "上書き.apaca")
                                Rename("上書き後")
                                Assert.True(GBL_Appli.GetActiveDocument().ModifiedFlag)
-                               Answer(DialogResult.OK)           ' 物件データを上書きします
+                               ProgramFixture.AnswerMessage(DialogResult.OK)           ' 物件データを上書きします
                                frm.mnuFileOverWrite_Click(Nothing, Nothing)            ' off in the trial: its handler
                                Assert.Contains("物件データを上書きします", ProgramFixture.Messages.Last())
                                Assert.False(GBL_Appli.GetActiveDocument().ModifiedFlag)
@@ -202,7 +183,7 @@ Public Class FileTests
                                Dim doc = GBL_Appli.GetActiveDocument()
                                For Each name In {older, other}
                                    ChooseFile(name)
-                                   Answer(DialogResult.OK)
+                                   ProgramFixture.AnswerMessage(DialogResult.OK)
                                    ProgramFixture.Forms.frmACE.mnuFileOpen.PerformClick()
                                    Assert.True(doc.IsNewData())
                                    Assert.Equal("開いている建物", RTrim(Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.BLD))
@@ -219,7 +200,7 @@ Public Class FileTests
                                Dim before = File.ReadAllBytes(target)
                                Rename("二番目")
                                ChooseFile(target)
-                               Answer(DialogResult.Cancel)                             ' 上書きしていいですか → Cancel
+                               ProgramFixture.AnswerMessage(DialogResult.Cancel)                             ' 上書きしていいですか → Cancel
                                ProgramFixture.Forms.frmACE.mnuFileChangeSave_Click(Nothing, Nothing)
                                Assert.Contains("既存のＡＣＥ物件データ", ProgramFixture.Messages.Last())
                                Assert.Equal(before, File.ReadAllBytes(target))
@@ -229,7 +210,7 @@ Public Class FileTests
                                Text.Encoding.ASCII.GetBytes("MECH").CopyTo(mech, 60)   ' other APAC data: Kind after BLD*60
                                File.WriteAllBytes(target, mech)
                                ChooseFile(target)
-                               Answer(DialogResult.OK)
+                               ProgramFixture.AnswerMessage(DialogResult.OK)
                                ProgramFixture.Forms.frmACE.mnuFileChangeSave_Click(Nothing, Nothing)
                                Assert.Contains("他のＡＰＡＣ物件データ", ProgramFixture.Messages.Last())
                                Assert.Equal(mech, File.ReadAllBytes(target))
@@ -246,7 +227,7 @@ Public Class FileTests
                                Later(Of frmCopyData)(Sub(f) f._cmdFileSet_1.PerformClick())
                                ChooseFile(target)
                                Later(Of frmCopyData)(Sub(f) f.cmdCopyGO.PerformClick())
-                               Answer(DialogResult.OK)           ' コピーができました
+                               ProgramFixture.AnswerMessage(DialogResult.OK)           ' コピーができました
                                Later(Of frmCopyData)(Sub(f) f.cmdEND.PerformClick())
                                ProgramFixture.Forms.frmACE.mnuFileCopy.PerformClick()
                                Assert.Equal("コピーができました", ProgramFixture.Messages.Last())
@@ -260,14 +241,14 @@ Public Class FileTests
                                Dim first = SavedDocument("削除", "削除.apaca")
                                Dim open = SavedDocument("開いている", "開いている.apaca")
                                ChooseFile(first)
-                               Answer(DialogResult.Yes)          ' 削除していいですか？
-                               Answer(DialogResult.OK)           ' 正常に終了しました
+                               ProgramFixture.AnswerMessage(DialogResult.Yes)          ' 削除していいですか？
+                               ProgramFixture.AnswerMessage(DialogResult.OK)           ' 正常に終了しました
                                ProgramFixture.Forms.frmACE.mnuFileDel.PerformClick()
                                Assert.False(File.Exists(first))
                                Assert.Contains("削除は正常に終了しました", ProgramFixture.Messages.Last())
 
                                ChooseFile(open)
-                               Answer(DialogResult.OK)
+                               ProgramFixture.AnswerMessage(DialogResult.OK)
                                ProgramFixture.Forms.frmACE.mnuFileDel.PerformClick()
                                Assert.Contains("現在読み込み中の物件データを削除はできません", ProgramFixture.Messages.Last())
                                Assert.True(File.Exists(open))
@@ -279,7 +260,7 @@ Public Class FileTests
         ProgramFixture.Run(Sub()
                                NewDocument("ACEで作成")
                                Assert.False(ProgramFixture.Forms.frmACE.mnuFileFromMech.Enabled)   ' trial
-                               Answer(DialogResult.OK)
+                               ProgramFixture.AnswerMessage(DialogResult.OK)
                                ProgramFixture.Forms.frmACE.mnuFileFromMech_Click(Nothing, Nothing)
                                Assert.Contains("MECHの室データは読み込めません", ProgramFixture.Messages.Last())
                            End Sub)
@@ -305,7 +286,7 @@ Public Class FileTests
                                Dim doc = GBL_Appli.GetActiveDocument()
                                doc.EditingMode = 1
                                Try
-                                   Answer(DialogResult.No)
+                                   ProgramFixture.AnswerMessage(DialogResult.No)
                                    Assert.Equal(1S, GBL_Appli.ExitEvent())
                                    Assert.Contains("物件データは編集中です", ProgramFixture.Messages.Last())
                                    Assert.True(Directory.Exists(GBL_Appli.GetHomePath & "Unknown"))
@@ -346,7 +327,7 @@ Public Class FileTests
         ProgramFixture.Run(Sub()
                                Assert.False(ProgramFixture.Forms.frmACE.mnuFilePrinter.Enabled)   ' trial
                                If Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then
-                                   Answer(DialogResult.OK)
+                                   ProgramFixture.AnswerMessage(DialogResult.OK)
                                    ProgramFixture.Forms.frmACE.mnuFilePrinter_Click(Nothing, Nothing)
                                    Assert.Contains("通常使うﾌﾟﾘﾝﾀが設定されていません", ProgramFixture.Messages.Last())
                                    Return
