@@ -57,11 +57,14 @@ Public Class ProgramFixture
                       ' Mono's message box draws its text itself and keeps it in a private field.
                       Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                       Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-                      For Each b As Button In AllControls(f).OfType(Of Button)()
-                          ' Mono leaves DialogResult unset on some of its buttons: their caption names it.
-                          If b.DialogResult = result OrElse b.Text.Replace("&", "") = result.ToString() Then b.PerformClick() : Return True
-                      Next
-                      Return False
+                      ' Mono's buttons are named by their caption: it leaves DialogResult unset on OK and Yes
+                      ' and gives No the result Cancel.
+                      Dim buttons = AllControls(f).OfType(Of Button)().ToList()
+                      Dim b = If(buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = result.ToString()),
+                                 buttons.FirstOrDefault(Function(x) x.DialogResult = result))
+                      If b Is Nothing Then Return False
+                      b.PerformClick()
+                      Return True
                   End Function)
     End Sub
 
