@@ -36,11 +36,12 @@ Partial Friend Class frmMSDU
 		GBLDebugTrace.ZZEnt("Draw空気線図")
 		Draw空気線図 = 0
 
-		' 画面内の線図は PVT_Zoom，拡大線図（frmMSenzu）は等倍
+		' 画面内の線図は PVT_Zoom，拡大線図（frmMSenzu）は等倍で，大きさは画面内の線図の 1/PVT_Zoom
 		If frm Is Me Then
 			scl = PVT_Zoom
 		Else
 			scl = 1
+			frm.Picture1.Size = New System.Drawing.Size(CInt(Picture1.Width / PVT_Zoom), CInt(Picture1.Height / PVT_Zoom))
 		End If
 		bmp = New System.Drawing.Bitmap(CInt(frm.Picture1.ClientRectangle.Width), CInt(frm.Picture1.ClientRectangle.Height))
 		PVTGraphics = System.Drawing.Graphics.FromImage(bmp)
@@ -69,7 +70,13 @@ Partial Friend Class frmMSDU
 			PVT_bmp1 = bmp
 		Else
 			PVT_bmp2 = bmp
+			'状態点の表
+			If GBL_KEITOU.Syukei <> 20101 And SDUDATA.Capacity.KeisanKubun <> 3 Then
+				Call DispTab1(frm, AirCond, AcuForm, 1)
+			End If
+			Call DispTab1(frm, AirCond, AcuForm, 2)
 		End If
+		frm.Picture1.Visible = True
 		frm.Picture1.Invalidate()
 
 		GBLDebugTrace.ZZExit("Draw空気線図")
