@@ -39,15 +39,22 @@ Public Class ChartTests
     Private Shared Sub AssignRoom(selKeito As Button)
         Dim f = ProgramFixture.Forms
         ProgramFixture.Click(selKeito)
+        Assert.Equal(1, f.frmMSelRoom.spdMRoom_Sheet1.RowCount)
         f.frmMSelRoom.spdMRoom_Sheet1.SetActiveCell(0, 0)
         f.frmMSelRoom.spdMRoom_Sheet1.AddSelection(0, 0, 1, 1)
         EquipTests.WhenVisible(f.frmMInpRoom, Sub() ProgramFixture.Click(f.frmMInpRoom.cmdOK))
         ProgramFixture.Click(f.frmMSelRoom.cmdInpRoom)
+        Assert.Equal("○", f.frmMSelRoom.spdMRoom_Sheet1.Cells(0, 4).Text.Trim())
     End Sub
 
     Private Shared Sub CloseScreens()
         Dim f = ProgramFixture.Forms
         ProgramFixture.ClearAnswers()
+        ' 閉じる of the room list and of the system lists, as the user leaves them
+        If f.frmMSelRoom.Visible Then ProgramFixture.Click(f.frmMSelRoom.cmdCLOSE)
+        If f.frmMSelKeitoSDU.Visible Then ProgramFixture.Click(f.frmMSelKeitoSDU.cmdCLOSE)
+        If f.frmMSelKeito.Visible Then ProgramFixture.Click(f.frmMSelKeito.cmdCLOSE)
+        ' what a failed step left open
         For Each frm As Form In {f.frmMSenzu, f.frmMACU, f.frmMDCU, f.frmMSDU, f.frmMSelRoom, f.frmMSelKeitoSDU, f.frmMSelKeito}
             If frm.Visible Then frm.Hide()
         Next
@@ -166,6 +173,47 @@ Public Class ChartTests
                 ' outdoor air (state point 2) is taken in: the table shows the design outdoor air
                 AssertExtended(f.frmMACU, f.frmMACU.cmdExtend, f.frmMACU.Picture1)
                 ProgramFixture.Click(f.frmMACU.cmdCANCEL)
+            End Sub)
+    End Sub
+
+    ' ---- job 27: double coil ----
+
+    <Fact>
+    Public Sub DoubleCoil_ChartTabAndExtendedChart()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                EquipTests.NewSystem("D1", Function(k) k.optDCU)
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU)
+                ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
+                Assert.True(f.frmMDCU.Visible)
+                AssertChartTab(f.frmMDCU, f.frmMDCU.tabMACU, f.frmMDCU.Picture1)
+                AssertExtended(f.frmMDCU, f.frmMDCU.cmdExtend, f.frmMDCU.Picture1)
+                ProgramFixture.Click(f.frmMDCU.cmdCANCEL)
+            End Sub)
+    End Sub
+
+    ' ---- job 28: desiccant system ----
+
+    <Fact>
+    Public Sub Desiccant_ChartTabAndExtendedChart()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                EquipTests.NewSystem("S1", Function(k) k.optSDU)
+                ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
+                ProgramFixture.Click(f.frmMSelKeitoSDU.cmdNEW)
+                f.frmMInpKeitoSDUChild.txtKeitouKigou.Text = "SC1"
+                f.frmMInpKeitoSDUChild.txtKeitouMeisyou.Text = "CHILD"
+                f.frmMInpKeitoSDUChild._optKind_1.Checked = True
+                ProgramFixture.Click(f.frmMInpKeitoSDUChild.cmdOK)
+                f.frmMSelKeitoSDU.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
+                AssignRoom(f.frmMSelKeitoSDU.cmdSYOZOKU)
+                ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
+                ProgramFixture.Click(f.frmMACU.cmdOK)
+                ProgramFixture.Click(f.frmMSelKeitoSDU.cmdGoAC)
+                Assert.True(f.frmMSDU.Visible)
+                AssertChartTab(f.frmMSDU, f.frmMSDU.tabMACU, f.frmMSDU.Picture1)
+                AssertExtended(f.frmMSDU, f.frmMSDU.cmdExtend, f.frmMSDU.Picture1)
+                ProgramFixture.Click(f.frmMSDU.cmdCANCEL)
             End Sub)
     End Sub
 
