@@ -421,6 +421,8 @@ ErrorHandler:
         ' The selected tab index is mapped to a panel number through the tab manager, and the
         ' panel number is what drives the logic below.
         pnlNo = _tabPageManager.getTabIndex(CShort(tabMACU.SelectedIndex))
+        ' Mono raises this event with no page selected (-1) while the tab manager rebuilds the pages.
+        If pnlNo = -1 Then GoTo L0
 
         Dim SantSw As Boolean
         SantSw = False

@@ -12,7 +12,7 @@ Public Class ChartTests
 
     ''' <summary>New document with one room (1F 101, 100 m2, 10 persons at 30 m3/h, room air 26 ℃ /
     ''' 0.0105 in summer and 22 ℃ / 0.0065 in winter) and its loads, written with OK.</summary>
-    Private Shared Sub NewDocWithRoom()
+    Private Shared Sub NewDocWithRoom(calc As Integer)
         Dim f = ProgramFixture.Forms
         Assert.Equal(0S, GBL_Appli.NewDocEvent())
         ProgramFixture.Click(f.frmACE.cmdFuka)
@@ -32,6 +32,8 @@ Public Class ChartTests
         For i = 0 To loads.Length - 1
             EquipTests.TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_qcSH9_0 + i, CStr(loads(i)))
         Next
+        ' 空調計算: 0 冷暖とも, 1 冷房のみ, 2 暖房のみ
+        spd.ActiveSheet.Cells(0, RoomFukaInp.cl_FInp_Col_Calc1).Value = calc
         ProgramFixture.Click(f.frmEditRoom.cmdOK)
     End Sub
 
@@ -66,7 +68,7 @@ Public Class ChartTests
 
     ''' <summary>Runs a job on the UI thread from a new document; an error box (DebugTrace.TraceBack)
     ''' is closed and fails the test.</summary>
-    Private Shared Sub Job(action As Action)
+    Private Shared Sub Job(action As Action, Optional calc As Integer = 0)
         ProgramFixture.Run(Sub()
                                Dim errors As New List(Of String)
                                Dim watch As New Timer With {.Interval = 100}
@@ -80,7 +82,7 @@ Public Class ChartTests
                                                       End Sub
                                watch.Start()
                                Try
-                                   NewDocWithRoom()
+                                   NewDocWithRoom(calc)
                                    action()
                                    Assert.Empty(errors)
                                Finally
@@ -99,10 +101,13 @@ Public Class ChartTests
         tab.SelectedIndex = tab.TabPages.Cast(Of TabPage)().ToList().FindIndex(Function(p) p.Text = "空気線図")
     End Sub
 
-    ''' <summary>True when the chart bitmap, drawn at scale scl, holds the blue of a cooling state point
-    ''' (or its line) within 2 pixels of the point (t, x): chart units from SetWin.AirToScr, 645 × 350
-    ''' of them to the picture at scale 1, y upwards from 310.</summary>
-    Private Shared Function CoolingPointAt(bmp As Bitmap, scl As Single, t As Double, x As Double) As Boolean
+    Private Shared ReadOnly Cooling As Func(Of Color, Boolean) = Function(c) c.R = 0 AndAlso c.G = 0 AndAlso c.B >= 200
+    Private Shared ReadOnly Heating As Func(Of Color, Boolean) = Function(c) c.R >= 200 AndAlso c.G = 0 AndAlso c.B = 0
+
+    ''' <summary>True when the chart bitmap, drawn at scale scl, holds the colour of a state point (or
+    ''' its line) within 2 pixels of the point (t, x): chart units from SetWin.AirToScr, 645 × 350 of
+    ''' them to the picture at scale 1, y upwards from 310.</summary>
+    Private Shared Function PointAt(bmp As Bitmap, scl As Single, t As Double, x As Double, colour As Func(Of Color, Boolean)) As Boolean
         Dim h As Double
         Aircd.CalENTAL(t, x, h)
         SetWin.SetSenzScrPara(scl)
@@ -112,11 +117,20 @@ Public Class ChartTests
         Dim py = CInt((310 * scl - sy) * bmp.Height / (350 * scl))
         For dx = -2 To 2
             For dy = -2 To 2
-                Dim c = bmp.GetPixel(px + dx, py + dy)
-                If c.R = 0 AndAlso c.G = 0 AndAlso c.B >= 200 Then Return True
+                If colour(bmp.GetPixel(px + dx, py + dy)) Then Return True
             Next
         Next
         Return False
+    End Function
+
+    Private Shared Function Count(bmp As Bitmap, colour As Func(Of Color, Boolean)) As Integer
+        Dim n = 0
+        For x = 0 To bmp.Width - 1
+            For y = 0 To bmp.Height - 1
+                If colour(bmp.GetPixel(x, y)) Then n += 1
+            Next
+        Next
+        Return n
     End Function
 
     ''' <summary>Share of the bitmap's pixels that are not white: the chart's base lines.</summary>
@@ -137,7 +151,7 @@ Public Class ChartTests
         Dim bmp = CType(Member(form, "PVT_bmp1"), Bitmap)
         Assert.NotNull(bmp)
         Assert.InRange(Inked(bmp), 0.05, 0.9)
-        Assert.True(CoolingPointAt(bmp, CSng(Member(form, "PVT_Zoom")), 26, 0.0105))
+        Assert.True(PointAt(bmp, CSng(Member(form, "PVT_Zoom")), 26, 0.0105, Cooling))
     End Sub
 
     ''' <summary>拡大描画 opens frmMSenzu with the chart, larger than on the tab, and the table of the
@@ -150,7 +164,7 @@ Public Class ChartTests
         Assert.True(senzu.Picture1.Width > picture.Width AndAlso senzu.Picture1.Height > picture.Height)
         Dim bmp = CType(Member(form, "PVT_bmp2"), Bitmap)
         Assert.Equal(senzu.Picture1.ClientSize, bmp.Size)
-        Assert.True(CoolingPointAt(bmp, 1, 26, 0.0105))
+        Assert.True(PointAt(bmp, 1, 26, 0.0105, Cooling))
         Dim table = senzu.spdAirCond_0_Sheet1
         Assert.True(senzu.spdAirCond_0.Visible)
         Assert.Equal("①", table.RowHeader.Cells(0, 0).Text.Trim())
@@ -170,10 +184,36 @@ Public Class ChartTests
                 ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
                 Assert.True(f.frmMACU.Visible)
                 AssertChartTab(f.frmMACU, f.frmMACU.tabMACU, f.frmMACU.Picture1)
-                ' outdoor air (state point 2) is taken in: the table shows the design outdoor air
+                ' the room takes in outdoor air: state point 2, the design outdoor air, is drawn
+                Assert.True(PointAt(CType(Member(f.frmMACU, "PVT_bmp1"), Bitmap), CSng(Member(f.frmMACU, "PVT_Zoom")), 34, 0.02, Cooling))
                 AssertExtended(f.frmMACU, f.frmMACU.cmdExtend, f.frmMACU.Picture1)
                 ProgramFixture.Click(f.frmMACU.cmdCANCEL)
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnitAirHandler_HeatingOnly_ChartAndTableShowHeatingAlone()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                EquipTests.NewSystem("A2", Function(k) k.optKind(1))
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU)
+                ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
+                ShowChartTab(f.frmMACU.tabMACU)
+                Dim bmp = CType(Member(f.frmMACU, "PVT_bmp1"), Bitmap)
+                Assert.Equal(0, Count(bmp, Cooling))
+                Assert.True(PointAt(bmp, CSng(Member(f.frmMACU, "PVT_Zoom")), 22, 0.0065, Heating))
+
+                ' 拡大描画 opens on 暖房, without the choice of 冷房, and its heating table is filled
+                Dim senzu = f.frmMSenzu
+                ProgramFixture.Click(f.frmMACU.cmdExtend)
+                Assert.False(senzu.optSeason(0).Visible)
+                Assert.True(senzu.optSeason(1).Checked)
+                Assert.True(senzu.spdAirCond_1.Visible)
+                Assert.Equal("22.0|0.0065", senzu.spdAirCond_1_Sheet1.Cells(0, 1).Text.Trim() & "|" & senzu.spdAirCond_1_Sheet1.Cells(0, 4).Text.Trim())
+                Assert.Equal(0, Count(CType(Member(f.frmMACU, "PVT_bmp2"), Bitmap), Cooling))
+                senzu.Close()
+                ProgramFixture.Click(f.frmMACU.cmdCANCEL)
+            End Sub, calc:=2)
     End Sub
 
     ' ---- job 27: double coil ----
