@@ -151,7 +151,7 @@ errMain:
         ' The folder names are appended directly, so the base paths must already end with a
         ' backslash.
         gblAce.GBL_SYSD = gblAce.GBL_ProgramHomeDirectory & "MASTER\"  '標準マスタフォルダ
-        gblAce.GBL_TMPD = gblAce.GBL_UserTempPath & "WORK\"            '作業用ワークフォルダ
+        gblAce.GBL_TMPD = gblAce.GBL_UserTempPath & "Work\"            '作業用ワークフォルダ
         gblAce.GBL_SYSB = gblAce.GBL_UserMyDocumentPath & "MASTER2\"    'ワークマスタフォルダ
 
         ' Entry 0 is interior, followed by 16 compass points from N clockwise, each padded to

@@ -305,7 +305,7 @@ ErrorHandler:
 
         ' The return value is ignored. When the open fails, SELTRNROOM returns -1 but has already
         ' set LastCond to True.
-        SELTRNROOM(GBL_TMPD & "UnKnown", LastCond)
+        SELTRNROOM(GBL_TMPD & "Unknown", LastCond)
 
 
         ' sortflag must hold at least 14 entries. Every column starts in the same direction.
