@@ -224,4 +224,48 @@ Public Class MechTests
                                Assert.Equal(4000, z.qT.qcSH9)
                            End Sub)
     End Sub
+    <Fact>
+    Public Sub ImportMechRooms_UpdatesTheRoomsOfTheSameMechRecord_AndAddsTheOthers()
+        ProgramFixture.Run(Sub()
+                               NewDocument("開いている建物")
+                               OpenMech(MakeMechDocument("元.apacm", "ＭＥＣＨの建物", {"旧事務室"}, {"AHU-1"}), New List(Of String))
+                               ' the same MECH project later: room 1 renamed, two rooms more, one of them not calculated
+                               Dim other = MakeMechDocument("追加.apacm", "ＭＥＣＨの建物", {"事務室", "応接室", "未計算室"}, {"AHU-1", "PAC-2"}, {True, True, False})
+                               Dim listed As New List(Of String)
+                               ChooseFile(other)
+                               Later(Of frmUMASelRoom)(Sub(f)
+                                                           Dim sheet = f.spdUMASelRoom_Sheet1
+                                                           For i = 0 To sheet.RowCount - 1
+                                                               listed.Add(sheet.Cells(i, 2).Text.TrimEnd() & sheet.Cells(i, 5).Text.Trim())
+                                                           Next
+                                                           sheet.ClearSelection()
+                                                           sheet.AddSelection(0, 0, sheet.RowCount, sheet.ColumnCount)   ' every room, 未計算室 too
+                                                           ProgramFixture.Click(f.cmdSel)
+                                                           ProgramFixture.Click(f.cmdOK)
+                                                       End Sub)
+                               Dim log As New List(Of String)
+                               CloseErrorLog(log)
+                               ProgramFixture.Forms.frmACE.mnuFileFromMech_Click(Nothing, Nothing)    ' off in the trial: its handler
+                               Assert.Equal({"事務室", "応接室", "未計算室再"}, listed.ToArray())
+                               Assert.Equal({"事務室", "応接室"}, Rooms().Select(Function(x) RTrim(x.ROOM.Meisyou)).ToArray())
+                               Assert.Equal(Path.Combine(folder, "元.apaca"), GBL_Appli.GetActiveDocument().GetDataPath())
+                               Assert.True(GBL_Appli.GetActiveDocument().ModifiedFlag)
+                               Dim krm(150) As typAck.EF5_ACE, nt As Short
+                               For i = 0 To 150 : krm(i).Initialize() : Next
+                               FILEF5.EF5GET(nt, krm)
+                               Assert.Equal(2S, nt)                                                   ' the systems of the file imported
+                               Assert.Empty(Directory.GetFiles(GBL_Appli.GetHomePath & "Work"))       ' Work emptied after the import
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImportMechRooms_IsRefusedForADocumentMadeInAce()
+        ProgramFixture.Run(Sub()
+                               NewDocument("ＡＣＥの建物")
+                               ProgramFixture.AnswerMessage(DialogResult.OK)
+                               ProgramFixture.Forms.frmACE.mnuFileFromMech_Click(Nothing, Nothing)
+                               Assert.Contains("新規作成したデータには、MECHの室データは読み込めません", ProgramFixture.Messages.Last())
+                               Assert.Empty(Rooms())
+                           End Sub)
+    End Sub
 End Class
