@@ -268,4 +268,70 @@ Public Class MechTests
                                Assert.Empty(Rooms())
                            End Sub)
     End Sub
+    <Fact>
+    Public Sub VentilationMechRoom_ListsTheConvertedRooms_AndOpensThePickedOne()
+        ProgramFixture.Run(Sub()
+                               Dim f = ProgramFixture.Forms
+                               NewDocument("開いている建物")
+                               OpenMech(MakeMechDocument("換気.apacm", "ＭＥＣＨの建物", {"事務室", "会議室"}, {"AHU-1"}), New List(Of String))
+                               Try
+                                   ProgramFixture.Click(f.frmACE.cmdKanki)
+                                   Dim listed As New List(Of String)
+                                   Later(Of frmKSelMechRoom)(Sub(m)
+                                                                 Dim sheet = m.spdKSelMechRoom_Sheet1
+                                                                 For i = 0 To sheet.RowCount - 1
+                                                                     listed.Add(sheet.Cells(i, 2).Text.TrimEnd())
+                                                                 Next
+                                                                 sheet.ClearSelection()
+                                                                 sheet.AddSelection(1, 0, 1, sheet.ColumnCount)
+                                                                 ProgramFixture.Click(m.cmdOK)
+                                                             End Sub)
+                                   ProgramFixture.Click(f.frmKSelRoom.cmdInMech)                 ' MECHの室
+                                   Assert.Equal({"事務室", "会議室"}, listed.ToArray())
+                                   Assert.True(f.frmKInpRoom.Visible)
+                                   Assert.Equal("会議室", f.frmKInpRoom.spdKRoom.ActiveSheet.Cells(0, 2).Text.Trim())
+                                   Assert.Equal("40", f.frmKInpRoom.spdKRoom.ActiveSheet.Cells(0, 3).Text.Trim().TrimEnd("0"c).TrimEnd("."c))
+                               Finally
+                                   For Each k In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
+                                       If k.Name.StartsWith("frmK") Then k.Close()
+                                   Next
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SystemInput_MechReference_ListsTheMechSystems_AndTakesTheName()
+        ProgramFixture.Run(Sub()
+                               Dim f = ProgramFixture.Forms
+                               NewDocument("ＡＣＥの建物")
+                               Try
+                                   f.frmACE._mnuEditAC_0.PerformClick()
+                                   ProgramFixture.Click(f.frmMSelKeito.cmdNEW)
+                                   ProgramFixture.AnswerMessage(DialogResult.OK)
+                                   ProgramFixture.Click(f.frmMInpKeito.cmdRefMech)           ' no MECH systems in an ACE document
+                                   Assert.Equal("MECHの系統情報はありません", ProgramFixture.Messages.Last())
+                                   ProgramFixture.Click(f.frmMInpKeito.cmdCANCEL)
+                                   ProgramFixture.Click(f.frmMSelKeito.cmdCLOSE)
+
+                                   OpenMech(MakeMechDocument("系統.apacm", "ＭＥＣＨの建物", {"事務室"}, {"AHU-1", "PAC-2"}), New List(Of String))
+                                   f.frmACE._mnuEditAC_0.PerformClick()
+                                   ProgramFixture.Click(f.frmMSelKeito.cmdNEW)
+                                   Dim listed As New List(Of String)
+                                   Later(Of frmSelMechKeitou)(Sub(m)
+                                                                  For Each item In m.lstKeitou.Items
+                                                                      listed.Add(CStr(item))
+                                                                  Next
+                                                                  m.lstKeitou.SelectedIndex = 1
+                                                                  ProgramFixture.Click(m.cmdOK)
+                                                              End Sub)
+                                   ProgramFixture.Click(f.frmMInpKeito.cmdRefMech)           ' MECHの系統参照
+                                   Assert.Equal({"AHU-1", "PAC-2"}, listed.ToArray())
+                                   Assert.Equal("PAC-2", f.frmMInpKeito.txtKeitouMeisyou.Text)
+                               Finally
+                                   For Each k In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
+                                       If k.Name.StartsWith("frmM") Then k.Close()
+                                   Next
+                               End Try
+                           End Sub)
+    End Sub
 End Class
