@@ -152,7 +152,7 @@ Module PrintSub
         ElseIf piPrintStatus = 1 Then
             ' The 14-digit timestamp runs only to the second, so two calls within the same second
             ' produce the same file name.
-            pcOutf = GBL_Appli.GetHomePath & "WORK\" & Now.ToString("yyyyMMddHHmmss") & ".RSI"
+            pcOutf = GBL_Appli.GetHomePath & "Work\" & Now.ToString("yyyyMMddHHmmss") & ".RSI"
             pcTempFile = pcOutf
         Else
             ' The owner form is brought forward so the dialog opens over it.

@@ -88,9 +88,9 @@ Public Class MechTests
     ''' A MECH R3 document: building and outdoor records as the program writes them (those of a new document),
     ''' one MECH room per name (calculated, cooling load 1000×n, facing south), the room loads (.EF4/.E40,
     ''' .EF6 with one south zone in .E41), one MECH system per name in .EF5; packed by CompressDataFile under
-    ''' a SOLDEVO header of kind MECH, version 11.0. calculated(i) False leaves room i uncalculated (CALFLAG 0).
+    ''' a SOLDEVO header of kind MECH, version 11.0 (or version). calculated(i) False leaves room i uncalculated (CALFLAG 0).
     ''' </summary>
-    Private Function MakeMechDocument(name As String, building As String, rooms() As String, systems() As String, Optional calculated() As Boolean = Nothing) As String
+    Private Function MakeMechDocument(name As String, building As String, rooms() As String, systems() As String, Optional calculated() As Boolean = Nothing, Optional version As String = "11.0") As String
         Dim src = Path.Combine(folder, "src-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(src)
         Dim member = Path.Combine(src, "Unknown")
@@ -149,7 +149,7 @@ Public Class MechTests
 
             Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.BLD = building
             Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.KindOfSOLDEVO = "MECH"
-            Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.DataVersion = "11.0"
+            Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.DataVersion = version
             Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.flag = 0
             Compress.CompressDataFile(src)
             Dim target = Path.Combine(folder, name)
@@ -332,6 +332,26 @@ Public Class MechTests
                                        If k.Name.StartsWith("frmM") Then k.Close()
                                    Next
                                End Try
+                           End Sub)
+    End Sub
+    <Fact>
+    Public Sub OpenMechFile_OlderVersionRefused_DeclinedConversion_KeepTheDocument()
+        ProgramFixture.Run(Sub()
+                               NewDocument("開いている建物")
+                               Dim doc = GBL_Appli.GetActiveDocument()
+                               Dim older = MakeMechDocument("旧ＭＥＣＨ.apacm", "旧", {"事務室"}, {"AHU-1"}, version:="10.0")
+                               Dim current = MakeMechDocument("ＭＥＣＨ.apacm", "新", {"事務室"}, {"AHU-1"})
+                               ChooseFile(older)
+                               ProgramFixture.AnswerMessage(DialogResult.OK)
+                               ProgramFixture.Forms.frmACE.mnuFileOpen.PerformClick()
+                               Assert.Contains("は MECH 平成３０年版の物件データです", ProgramFixture.Messages.Last())
+                               ChooseFile(current)
+                               ProgramFixture.AnswerMessage(DialogResult.No)                          ' 変換しますか → No
+                               ProgramFixture.Forms.frmACE.mnuFileOpen.PerformClick()
+                               Assert.Contains("変換しますか", ProgramFixture.Messages.Last())
+                               Assert.True(doc.IsNewData())
+                               Assert.Equal("開いている建物", RTrim(Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.BLD))
+                               Assert.Empty(Rooms())
                            End Sub)
     End Sub
 End Class
