@@ -1,0 +1,164 @@
+Imports System.Reflection
+Imports FarPoint.Win.Spread
+
+''' <summary>
+''' Jobs 17-19 continued: the dialogs the ventilation method forms open from their grids and buttons
+''' (frmKankiNo11's reference cells, frmKankiNo6's hood, frmKankiNo3's CO2 pick) and what they hand back.
+''' </summary>
+<Collection("Program")>
+Public Class VentDialogTests
+
+    Private Shared ReadOnly errors As New List(Of String)
+    Private Shared watch As System.Windows.Forms.Timer
+
+    Public Sub New()
+        ProgramFixture.Run(Sub()
+                               If watch IsNot Nothing Then Return
+                               watch = New System.Windows.Forms.Timer With {.Interval = 100}
+                               AddHandler watch.Tick, AddressOf CloseErrorBoxes
+                               watch.Start()
+                           End Sub)
+        errors.Clear()
+    End Sub
+
+    Private Shared Sub CloseErrorBoxes(sender As Object, e As EventArgs)
+        For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Visible OrElse Not f.GetType().Name.Contains("MessageBox") Then Continue For
+            Dim fld = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim text = If(fld Is Nothing, f.Text, CStr(fld.GetValue(f)))
+            If text.Contains("エラー番号") OrElse f.Text.Contains("異常終了") Then
+                errors.Add(text)
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    Private Shared Sub Raise(c As Control, method As String, args As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
+    End Sub
+
+    Private Shared Sub TypeCell(spd As Control, row As Integer, col As Integer, text As String)
+        Dim s = CType(spd, FpSpread)
+        s.ActiveSheet.SetActiveCell(row, col)
+        s.EditMode = True
+        s.EditingControl.Text = text
+        s.StopCellEditing()
+    End Sub
+
+    ''' <summary>Presses the space bar on a grid's cell (button cells click).</summary>
+    Private Shared Sub PressCell(spd As Control, row As Integer, col As Integer)
+        CType(spd, FpSpread).ActiveSheet.SetActiveCell(row, col)
+        Raise(spd, "OnKeyDown", New KeyEventArgs(Keys.Space))
+    End Sub
+
+    Private Shared Function Ctl(f As Form, name As String) As Control
+        Return ProgramFixture.AllControls(f).Single(Function(c) c.Name = name)
+    End Function
+
+    Private Shared Function Sheet(f As Form, Optional grid As String = "spdTable") As SheetView
+        Return CType(Ctl(f, grid), FpSpread).ActiveSheet
+    End Function
+
+    Private Shared Sub CloseAll()
+        For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
+            If f.Name.StartsWith("frmK") Then f.Close()
+        Next
+    End Sub
+
+    ''' <summary>Runs a test body on the UI thread; no error box may show, and nothing is left open.</summary>
+    Private Shared Sub Check(body As Action)
+        Try
+            ProgramFixture.Run(Sub()
+                                   Try
+                                       body()
+                                   Finally
+                                       CloseAll()
+                                   End Try
+                               End Sub)
+            Assert.Empty(errors)
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+    End Sub
+
+    ''' <summary>A new room 1F 101 of 50 m2 x 3 m, 換気種別 syubetu, on method keisanNo: chosen from the 計算方式
+    ''' list (answered Yes) where it is offered, else given as the stored room's number. Its method form.</summary>
+    Private Shared Function Method(keisanNo As Short, Optional syubetu As Integer = 3) As Form
+        Assert.Equal(0S, GBL_Appli.NewDocEvent())
+        ProgramFixture.Click(ProgramFixture.Forms.frmACE.cmdKanki)
+        ProgramFixture.Click(ProgramFixture.Forms.frmKSelRoom.cmdNEW)
+        Dim f = ProgramFixture.Forms.frmKInpRoom
+        For Each t In {"1", "101", "室", "50", "3"}.Select(Function(s, i) New With {s, i})
+            TypeCell(f.spdKRoom, 0, t.i, t.s)
+        Next
+        f.cboKankiSyubetsu.SelectedIndex = syubetu - 1
+        Dim index = -1
+        For i = 0 To f.cboKeisanHoushiki.Items.Count - 1
+            If CShort(MidDelim(CStr(f.cboKeisanHoushiki.Items(i)), 2)) = keisanNo Then index = i
+        Next
+        If index >= 0 Then
+            ProgramFixture.AnswerMessage(DialogResult.Yes)
+            f.cboKeisanHoushiki.SelectedIndex = index
+        Else
+            Dim fld = GetType(frmKInpRoom).GetField("EDT", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim edt As typAcr.RoomConditionRec = fld.GetValue(f)
+            edt.VRM.KeisanNo = keisanNo
+            fld.SetValue(f, edt)
+            ProgramFixture.Click(f.cmdGoKanki)
+        End If
+        Return System.Windows.Forms.Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Name = "frmKankiNo" & keisanNo)
+    End Function
+
+    ''' <summary>When the dialog formName shows: act on it, then click its OK button.</summary>
+    Private Shared Sub OnDialog(formName As String, act As Action(Of Form))
+        ProgramFixture.WhenShown(Function(d)
+                                     If d.Name <> formName Then Return False
+                                     act(d)
+                                     ProgramFixture.Click(Ctl(d, "cmdOK"))
+                                     Return True
+                                 End Function)
+    End Sub
+
+    ''' <summary>frmKankiNo11 (ガスタービン): each reference button cell opens its chart or table, and the
+    ''' value taken there lands in the row's value column and in the row's flows.</summary>
+    <Fact>
+    Public Sub GasTurbine_ReferenceCells_TheDialogsValueLandsInTheRow()
+        Check(Sub()
+                  Dim k = Method(11, 1)
+                  Dim sh = Sheet(k)
+                  TypeCell(Ctl(k, "spdTable"), 1, 1, "20")
+                  TypeCell(Ctl(k, "spdTable"), 1, 2, "10")
+                  ' q1 (frmKRq1), q2 (frmKRq2) and QG (frmKRQG): a cell of the table
+                  Dim picked As String = Nothing
+                  For Each c In {New With {.dlg = "frmKRq1", .btn = 4}, New With {.dlg = "frmKRq2", .btn = 6}, New With {.dlg = "frmKRQG", .btn = 11}}
+                      OnDialog(c.dlg, Sub(d)
+                                          Dim g = Sheet(d, "vaSpread2")
+                                          g.SetActiveCell(g.RowCount - 1, 1)
+                                          picked = g.Cells(g.RowCount - 1, 1).Text
+                                      End Sub)
+                      picked = Nothing
+                      PressCell(Ctl(k, "spdTable"), 1, c.btn)
+                      Assert.False(String.IsNullOrEmpty(picked), c.dlg)
+                      Assert.Equal(CDbl(Strf_.ChgVal(picked)), CDbl(Strf_.ChgVal(sh.Cells(1, c.btn - 1).Text)))
+                  Next
+                  ' QE (frmKRQE): from the turbine's output
+                  OnDialog("frmKRQE", Sub(d)
+                                          Dim t = Ctl(d, "txtPS")
+                                          t.Text = "1000"
+                                          Raise(t, "OnLeave", EventArgs.Empty)
+                                      End Sub)
+                  PressCell(Ctl(k, "spdTable"), 1, 9)
+                  Assert.Equal("150", Trim(sh.Cells(1, 8).Text))
+                  ' QC (frmKRQc): from the chart at the noise level chosen
+                  Dim qc As String = Nothing
+                  OnDialog("frmKRQc", Sub(d)
+                                          CType(Ctl(d, "_optdBA_0"), RadioButton).Checked = True
+                                          qc = Trim(Ctl(d, "lblQC").Text)
+                                      End Sub)
+                  PressCell(Ctl(k, "spdTable"), 1, 13)
+                  Assert.Equal(qc, Trim(sh.Cells(1, 12).Text))
+                  Assert.Equal(1S, CShort(GetType(frmKankiNo11).GetField("KIKISU", BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(k)))
+              End Sub)
+    End Sub
+
+End Class
