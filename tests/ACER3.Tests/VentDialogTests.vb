@@ -161,4 +161,78 @@ Public Class VentDialogTests
               End Sub)
     End Sub
 
+    Private Shared Function Rec(k As Form, i As Integer) As typAcv.VclRec
+        Dim keh As Array = GetType(frmKankiNo6).GetField("Keh", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(k)
+        Return CType(keh.GetValue(i), typAcv.VclRec)
+    End Function
+
+    Private Shared Sub SelectRow(k As Form, r As Integer)
+        Dim sh = Sheet(k)
+        sh.ClearSelection()
+        sh.SetActiveCell(r, 0)
+        sh.AddSelection(r, 0, 1, sh.ColumnCount)
+    End Sub
+
+    ''' <summary>frmKankiNo6 (火を使用する室): ﾌｰﾄﾞ作成 puts a hood (a 小計 row, then the フード row) above the
+    ''' active appliance and opens frmKHood, whose size and face velocity give the hood's flow; the フード
+    ''' cell opens it again; copy, paste and delete take the hood's two rows together.</summary>
+    <Fact>
+    Public Sub FireRoom_Hood_MadeInTheDialog_CopiedPastedAndDeletedAsAPair()
+        Check(Sub()
+                  Dim k = Method(6, 1)
+                  TypeCell(Ctl(k, "spdTable"), 0, 0, "コンロ")
+                  TypeCell(Ctl(k, "spdTable"), 0, 4, "10")
+                  Sheet(k).SetActiveCell(0, 0)
+                  Dim shown As String = Nothing
+                  OnDialog("frmKHood", Sub(d)
+                                           For Each t In {New With {.c = Ctl(d, "_txtA_0"), .v = "1.0"}, New With {.c = Ctl(d, "_txtA_1"), .v = "0.6"}, New With {.c = Ctl(d, "txtS"), .v = "0.3"}}
+                                               t.c.Text = t.v
+                                               Raise(t.c, "OnKeyDown", New KeyEventArgs(Keys.Return))
+                                           Next
+                                           shown = Trim(Sheet(d).Cells(0, 1).Text) & "|" & Trim(Sheet(d).Cells(0, 2).Text)
+                                       End Sub)
+                  ProgramFixture.Click(Ctl(k, "cmdHood"))
+                  ' 有効換気量 1.00 m x 0.60 m x 0.30 m/s x 3600 = 648; 修正換気量 the same (no appliance under it yet)
+                  Assert.Equal("648|648", shown)
+                  Assert.Equal(CShort(typAcv.APPATR.HOOD_STR), CShort(Rec(k, 1).RecATR))
+                  Dim hood = Rec(k, 2)
+                  Assert.Equal(CShort(typAcv.APPATR.HOOD_END), CShort(hood.RecATR))
+                  Assert.Equal(648.0, CDbl(hood.DAT8))
+                  Assert.Equal(648.0, CDbl(hood.DAT9))
+                  Assert.Equal(1.0, CDbl(hood.DAT5), 3)
+                  Assert.Equal(0.6, CDbl(hood.DAT6), 3)
+                  Assert.Equal(1S, CShort(Rec(k, 3).RecATR))
+                  Assert.Contains("フード", Sheet(k).Cells(1, 0).Text)
+                  Assert.Equal("648", Trim(Sheet(k).Cells(1, 7).Text))
+                  ' the フード cell opens the dialog on the hood's values: a new face velocity
+                  OnDialog("frmKHood", Sub(d)
+                                           shown = Trim(Ctl(d, "_txtA_0").Text) & "|" & Trim(Ctl(d, "_txtA_1").Text)
+                                           Ctl(d, "txtS").Text = "0.5"
+                                           Raise(Ctl(d, "txtS"), "OnKeyDown", New KeyEventArgs(Keys.Return))
+                                       End Sub)
+                  PressCell(Ctl(k, "spdTable"), 1, 1)
+                  Assert.Equal("1.00|0.60", shown)
+                  Assert.Equal(1080.0, CDbl(Rec(k, 2).DAT8))
+                  Assert.Equal("1080", Trim(Sheet(k).Cells(1, 7).Text))
+                  ' copy the hood (its フード row selected), paste it on the appliance: a second pair above it
+                  SelectRow(k, 1)
+                  ProgramFixture.Click(Ctl(k, "cmdCOPY"))
+                  SelectRow(k, 2)
+                  ProgramFixture.Click(Ctl(k, "cmdPASTE"))
+                  Assert.Equal(CShort(typAcv.APPATR.HOOD_STR), CShort(Rec(k, 3).RecATR))
+                  Assert.Equal(CShort(typAcv.APPATR.HOOD_END), CShort(Rec(k, 4).RecATR))
+                  Assert.Equal(1080.0, CDbl(Rec(k, 4).DAT8))
+                  Assert.Equal(2.0, CDbl(Rec(k, 4).DAT3))
+                  Assert.Equal(1S, CShort(Rec(k, 5).RecATR))
+                  ' delete the second hood by its フード row: both rows go, the appliance moves up
+                  SelectRow(k, 3)
+                  ProgramFixture.AnswerMessage(DialogResult.Yes)
+                  ProgramFixture.Click(Ctl(k, "cmdDelete"))
+                  Assert.Equal(CShort(typAcv.APPATR.HOOD_END), CShort(Rec(k, 2).RecATR))
+                  Assert.Equal(1S, CShort(Rec(k, 3).RecATR))
+                  Assert.Equal("コンロ", Trim(Rec(k, 3).DAT1))
+                  Assert.Equal(0S, CShort(Rec(k, 4).RecATR))
+              End Sub)
+    End Sub
+
 End Class
