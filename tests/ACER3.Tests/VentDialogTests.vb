@@ -204,15 +204,19 @@ Public Class VentDialogTests
                   Assert.Equal(1S, CShort(Rec(k, 3).RecATR))
                   Assert.Contains("フード", Sheet(k).Cells(1, 0).Text)
                   Assert.Equal("648", Trim(Sheet(k).Cells(1, 7).Text))
-                  ' the フード cell opens the dialog on the hood's values: a new face velocity
+                  ' the フード cell opens the dialog on the hood's values: a new face velocity (1080), and a
+                  ' 修正換気量 typed in
                   OnDialog("frmKHood", Sub(d)
                                            shown = Trim(Ctl(d, "_txtA_0").Text) & "|" & Trim(Ctl(d, "_txtA_1").Text)
                                            Ctl(d, "txtS").Text = "0.5"
                                            Raise(Ctl(d, "txtS"), "OnKeyDown", New KeyEventArgs(Keys.Return))
+                                           TypeCell(Ctl(d, "spdTable"), 0, 2, "1200")
+                                           shown &= "|" & Trim(Sheet(d).Cells(0, 2).Text)
                                        End Sub)
                   PressCell(Ctl(k, "spdTable"), 1, 1)
-                  Assert.Equal("1.00|0.60", shown)
+                  Assert.Equal("1.00|0.60|1200", shown)
                   Assert.Equal(1080.0, CDbl(Rec(k, 2).DAT8))
+                  Assert.Equal(1200.0, CDbl(Rec(k, 2).DAT9))
                   Assert.Equal("1080", Trim(Sheet(k).Cells(1, 7).Text))
                   ' copy the hood (its フード row selected), paste it on the appliance: a second pair above it
                   SelectRow(k, 1)
@@ -232,6 +236,30 @@ Public Class VentDialogTests
                   Assert.Equal(1S, CShort(Rec(k, 3).RecATR))
                   Assert.Equal("コンロ", Trim(Rec(k, 3).DAT1))
                   Assert.Equal(0S, CShort(Rec(k, 4).RecATR))
+              End Sub)
+    End Sub
+
+    Private Shared Sub Enter(c As Control, text As String)
+        c.Text = text
+        Raise(c, "OnKeyDown", New KeyEventArgs(Keys.Return))
+    End Sub
+
+    ''' <summary>frmKankiNo3 (CO2): the 発生量 picked in frmKRCO2Hassei (the upper end of the chosen column's
+    ''' range) goes into the CO2 box and the flow is recalculated with it.</summary>
+    <Fact>
+    Public Sub CO2_GenerationPicked_TheFlowIsRecalculated()
+        Check(Sub()
+                  Dim k = Method(3)
+                  Enter(Ctl(k, "txtMitsudo"), "0.2")
+                  Enter(Ctl(k, "_txtCO2_1"), "0.001")
+                  Enter(Ctl(k, "_txtCO2_2"), "0.0004")
+                  For Each c In {New With {.col = 1, .co2 = "0.0184", .v = "307"}, New With {.col = 0, .co2 = "0.0230", .v = "383"}}
+                      OnDialog("frmKRCO2Hassei", Sub(d) Sheet(d, "vaSpread1").SetActiveCell(0, c.col))
+                      ProgramFixture.Click(Ctl(k, "_cmdREF_0"))
+                      Assert.Equal(c.co2, Trim(Ctl(k, "_txtCO2_0").Text))
+                      ' 10 people x co2 / (0.001 - 0.0004)
+                      Assert.Equal(c.v, Trim(Ctl(k, "lblV").Text))
+                  Next
               End Sub)
     End Sub
 
