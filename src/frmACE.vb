@@ -952,14 +952,14 @@ L0:
         Dim DirStr As String
 
         ' Return value is 0 when Unknown holds no files, -1 when it holds any file, and -2 once
-        ' four files ending .IPC, .DRATELIN, .OND or .BKN have been counted. Value counts files, not
+        ' four files ending .IPC, .DRAT, .OND or .BKN have been counted. Value counts files, not
         ' distinct extensions, so repeats of one extension also add up to four.
         DirStr = UCase(Dir(gblAce.GBL_CurrentDirectory & "Unknown\*.*"))
         Do While DirStr <> ""
             Ret = -1
 
             If Strings.Right(DirStr, 4) = ".IPC" Or _
-               Strings.Right(DirStr, 4) = ".DRATELIN" Or _
+               Strings.Right(DirStr, 5) = ".DRAT" Or _
                Strings.Right(DirStr, 4) = ".OND" Or _
                Strings.Right(DirStr, 4) = ".BKN" Then
                 Value = Value + 1
