@@ -162,6 +162,9 @@ Public Class AirBalancePrintTests
                                        Assert.True(IO.File.Exists(pv.CrView1.DocumentFileName))
                                        Assert.Equal(0, pv.CrView1.Page)
                                        Assert.False(ProgramFixture.Forms.frmAPrn.Visible)
+                                       ' the system list is back, its print mark cleared
+                                       Assert.True(keito.Visible)
+                                       Assert.Equal("", Trim(keito.spdMSelKeitou_Sheet1.Cells(0, 6).Text))
                                    Finally
                                        pv.Close()
                                    End Try
