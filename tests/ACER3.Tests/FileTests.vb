@@ -13,23 +13,6 @@ Public Class FileTests
 
     Public Sub New()
         Directory.CreateDirectory(folder)
-        ProgramFixture.Run(AddressOf StampProgramVersion)
-    End Sub
-
-    ''' <summary>
-    ''' Under the test runner My.Application.Info is the runner's (xunit.console 2.9), so the version the
-    ''' program stamps in its files (Application.GetVersion) is set to ACER3's own, as Class_Initialize
-    ''' sets it when ACER3.exe is the program started.
-    ''' </summary>
-    Private Shared Sub StampProgramVersion()
-        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim field = GetType(Global.ACE_R3.Application).GetField("PVTtheapp", flags)
-        Dim app As ValueType = CType(field.GetValue(GBL_Appli), ValueType)  ' one box, set in place
-        Dim v = GetType(AppMain).Assembly.GetName().Version
-        app.GetType().GetField("Ver_major").SetValue(app, Right(" " & v.Major, 2))
-        app.GetType().GetField("Ver_minor").SetValue(app, Right("00" & v.Minor, 2))
-        app.GetType().GetField("Ver_revision").SetValue(app, Right("00" & v.Revision, 2))
-        field.SetValue(GBL_Appli, app)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
