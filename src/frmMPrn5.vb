@@ -1382,7 +1382,7 @@ ExecPrintErr:
 				' FileGet fills temp4, and ACUSELDATA holds the new record only after it is
 				' assigned back. Trim is applied to both model codes, and the first record that
 				' matches wins.
-				Dim temp4 As Object = ACUSELDATA
+				Dim temp4 As ValueType = ACUSELDATA
 				FileGet(FilNum, temp4, kaisuu)
 
 				ACUSELDATA = temp4
@@ -1475,7 +1475,7 @@ ErrHandler:
 
 			For kaisuu = 1 To RECCNT
 
-				Dim temp4 As Object = ACCSELDATA
+				Dim temp4 As ValueType = ACCSELDATA
 				FileGet(FilNum, temp4, kaisuu)
 
 				ACCSELDATA = temp4
