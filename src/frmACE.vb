@@ -952,14 +952,14 @@ L0:
         Dim DirStr As String
 
         ' Return value is 0 when Unknown holds no files, -1 when it holds any file, and -2 once
-        ' four files ending .IPC, .DRATELIN, .OND or .BKN have been counted. Value counts files, not
+        ' four files ending .IPC, .DRAT, .OND or .BKN have been counted. Value counts files, not
         ' distinct extensions, so repeats of one extension also add up to four.
         DirStr = UCase(Dir(gblAce.GBL_CurrentDirectory & "Unknown\*.*"))
         Do While DirStr <> ""
             Ret = -1
 
             If Strings.Right(DirStr, 4) = ".IPC" Or _
-               Strings.Right(DirStr, 4) = ".DRATELIN" Or _
+               Strings.Right(DirStr, 5) = ".DRAT" Or _
                Strings.Right(DirStr, 4) = ".OND" Or _
                Strings.Right(DirStr, 4) = ".BKN" Then
                 Value = Value + 1
@@ -1454,7 +1454,11 @@ L0:
     'ヘルプ＋HPへ案内
     '------------------------------------------------------------
     Public Sub mnuHelpPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelpPage.Click
+        On Error GoTo L0
         System.Diagnostics.Process.Start("https://www.vendor.example/apac/")
+        Exit Sub
+L0:
+        AppMain.GBLDebugTrace.TraceBack()
     End Sub
     '================ 処理内容 ====================
     'ヘルプ＋サポート案内
@@ -1634,6 +1638,7 @@ L0:
                 Enabled_OPEN()
                 mnuFileOverWrite.Enabled = True
                 mnuFileChangeSave.Enabled = True
+                EnabledProtect()
                 Me.pnlMainMenu.Visible = True
                 ' The handler is called directly so the main menu is re-centred now that the panel
                 ' is visible again.
