@@ -396,11 +396,15 @@ Namespace FarPoint.Win.Spread
                     totalW += s.Columns.WidthOf(c)
                 Next
                 Dim innerW = ClientSize.Width - 2 * b, innerH = ClientSize.Height - 2 * b
-                Dim needV = totalH > innerH, needH = totalW > innerW
-                If needV AndAlso Not needH Then needH = totalW > innerW - mVScroll.Width
-                If needH AndAlso Not needV Then needV = totalH > innerH - mHScroll.Height
-                mVScroll.Visible = (mVPolicy = ScrollBarPolicy.Always) OrElse (mVPolicy = ScrollBarPolicy.AsNeeded AndAlso needV)
-                mHScroll.Visible = (mHPolicy = ScrollBarPolicy.Always) OrElse (mHPolicy = ScrollBarPolicy.AsNeeded AndAlso needH)
+                ' A bar shows only when it has something to scroll (two or more rows/columns past the frozen
+                ' ones, not all fitting), under Always too: the program sizes its grids to their rows and
+                ' header and leaves no room for an idle bar (frmMSelKeito, frmCalcSenzu, frmMSenzu).
+                Dim canV = s.RowCount - FrozenRows(s) > 1, canH = s.ColumnCount - FrozenColumns(s) > 1
+                Dim needV = canV AndAlso totalH > innerH, needH = canH AndAlso totalW > innerW
+                If needV AndAlso Not needH Then needH = canH AndAlso totalW > innerW - mVScroll.Width
+                If needH AndAlso Not needV Then needV = canV AndAlso totalH > innerH - mHScroll.Height
+                mVScroll.Visible = mVPolicy <> ScrollBarPolicy.Never AndAlso needV
+                mHScroll.Visible = mHPolicy <> ScrollBarPolicy.Never AndAlso needH
                 Dim vw = If(mVScroll.Visible, mVScroll.Width, 0), hh = If(mHScroll.Visible, mHScroll.Height, 0)
                 mVScroll.SetBounds(ClientSize.Width - b - mVScroll.Width, b, mVScroll.Width, Math.Max(0, innerH - hh))
                 mHScroll.SetBounds(b, ClientSize.Height - b - mHScroll.Height, Math.Max(0, innerW - vw), mHScroll.Height)
