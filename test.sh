@@ -4,7 +4,7 @@
 # Arguments go to the runner (-class, -method...).
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build tests/ACER3.Tests/ACER3.Tests.vbproj -c Release -v q -nologo
+dotnet build tests/ACER3.Tests/ACER3.Tests.vbproj -c Release -v q -nologo "-clp:ErrorsOnly;NoSummary"
 # Xvfb picks a free display itself and writes its number when it is ready.
 dispfile=$(mktemp)
 Xvfb -displayfd 1 -screen 0 1280x1024x24 -nolisten tcp > "$dispfile" 2>/dev/null &
