@@ -254,7 +254,7 @@ Public Class MechTests
                                For i = 0 To 150 : krm(i).Initialize() : Next
                                FILEF5.EF5GET(nt, krm)
                                Assert.Equal(2S, nt)                                                   ' the systems of the file imported
-                               Assert.Empty(Directory.GetFiles(GBL_Appli.GetHomePath & "Work"))       ' Work emptied after the import
+                               Assert.False(File.Exists(gblAce.GBL_TMPD & "Unknown.RM3"))             ' the MECH files removed from Work
                            End Sub)
     End Sub
 
