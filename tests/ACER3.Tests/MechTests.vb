@@ -207,6 +207,8 @@ Public Class MechTests
                                Assert.Equal(Path.Combine(folder, "ＭＥＣＨ物件.apaca"), doc.GetDataPath())
                                Assert.True(doc.ModifiedFlag)
                                Assert.Equal("ＭＥＣＨ物件.apaca", ProgramFixture.Forms.frmACE.stbHeading.Items(1).Text)
+                               Assert.Equal("ＭＥＣＨの建物", RTrim(Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.BLD))
+                               Assert.Equal("ＭＥＣＨの建物", ProgramFixture.Forms.frmACE.stbHeading.Items(3).Text.TrimEnd())
                                Assert.Equal(1S, Gbl_DRATELIN.Gbl_SOLDEVO_Bukken.flag)                ' made from MECH
                                Dim r = Rooms()
                                Assert.Equal({"事務室", "会議室"}, r.Select(Function(x) RTrim(x.ROOM.Meisyou)).ToArray())
