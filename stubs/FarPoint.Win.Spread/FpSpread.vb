@@ -752,20 +752,14 @@ Namespace FarPoint.Win.Spread
                 Return CellType.BaseCellType.PlainText(d.Value)
             End If
             If kind = AreaKind.ColumnHeader Then
-                Dim idx = If(s.ColumnHeader.AutoTextIndex < 0, s.ColumnHeader.RowCount - 1, s.ColumnHeader.AutoTextIndex)
-                If r <> idx Then Return ""
-                Dim col = s.Columns.Peek(c)
-                If col IsNot Nothing AndAlso Not String.IsNullOrEmpty(col.Label) Then Return col.Label
+                If r <> s.ColumnHeader.LabelRow Then Return ""
                 Select Case s.ColumnHeader.AutoText
                     Case HeaderAutoText.Letters : Return ColumnLetters(c)
                     Case HeaderAutoText.Numbers : Return (c + 1).ToString()
                     Case Else : Return ""
                 End Select
             Else
-                Dim idx = If(s.RowHeader.AutoTextIndex < 0, s.RowHeader.ColumnCount - 1, s.RowHeader.AutoTextIndex)
-                If c <> idx Then Return ""
-                Dim row = s.Rows.Peek(r)
-                If row IsNot Nothing AndAlso Not String.IsNullOrEmpty(row.Label) Then Return row.Label
+                If c <> s.RowHeader.LabelColumn Then Return ""
                 Select Case s.RowHeader.AutoText
                     Case HeaderAutoText.Numbers : Return (r + 1).ToString()
                     Case HeaderAutoText.Letters : Return ColumnLetters(r)

@@ -120,6 +120,19 @@ Namespace FarPoint.Win.Spread
             Return e
         End Function
 
+        ''' <summary>Drops the cells from row fromRow down (fromRow &gt;= 0) or from column fromColumn right.</summary>
+        Public Sub Trim(ByVal fromRow As Integer, ByVal fromColumn As Integer)
+            Dim gone As New List(Of Long)
+            For Each k In Store.Keys
+                Dim r As Integer = CInt(k >> 24)
+                Dim c As Integer = CInt(k - (CLng(r) << 24))
+                If (fromRow >= 0 AndAlso r >= fromRow) OrElse (fromColumn >= 0 AndAlso c >= fromColumn) Then gone.Add(k)
+            Next
+            For Each k In gone
+                Store.Remove(k)
+            Next
+        End Sub
+
         ''' <summary>Moves every stored cell whose row is at least atRow by delta rows (removing those that fall below atRow).</summary>
         Public Sub ShiftRows(ByVal atRow As Integer, ByVal delta As Integer)
             Dim moved As New Dictionary(Of Long, CellData)
@@ -453,9 +466,28 @@ Namespace FarPoint.Win.Spread
         End Property
 
         Public Property StyleName As String
-        Public Property Label As String
         Public Property VisualStyles As FarPoint.Win.VisualStyles
         Public Property Tag As Object
+        Private mLabel As String
+
+        ''' <summary>The row's title: the text of its cell in the row header's label column.</summary>
+        Public Property Label As String
+            Get
+                Dim sh = If(mOwner Is Nothing OrElse Not mOwner.mArea.IsData, Nothing, mOwner.mArea.Sheet)
+                If sh Is Nothing OrElse mIndex < 0 Then Return mLabel
+                Dim d = sh.RowHeader.Area.Peek(mIndex, sh.RowHeader.LabelColumn)
+                Return If(d Is Nothing, "", CellType.BaseCellType.PlainText(d.Value))
+            End Get
+            Set(ByVal value As String)
+                Dim sh = If(mOwner Is Nothing OrElse Not mOwner.mArea.IsData, Nothing, mOwner.mArea.Sheet)
+                If sh Is Nothing OrElse mIndex < 0 Then
+                    mLabel = value
+                Else
+                    sh.RowHeader.Area.Ensure(mIndex, sh.RowHeader.LabelColumn).Value = value
+                    sh.Invalidate()
+                End If
+            End Set
+        End Property
 
         Public Property Height As Single
             Get
@@ -549,6 +581,13 @@ Namespace FarPoint.Win.Spread
             Return CInt(Math.Round(r.Height))
         End Function
 
+        Friend Sub Trim(ByVal fromIndex As Integer)
+            Dim gone = Store.Keys.Where(Function(k) k >= fromIndex).ToList()
+            For Each k In gone
+                Store.Remove(k)
+            Next
+        End Sub
+
         Friend Sub Shift(ByVal atIndex As Integer, ByVal delta As Integer)
             Dim moved As New Dictionary(Of Integer, Row)
             For Each kv In Store
@@ -590,9 +629,28 @@ Namespace FarPoint.Win.Spread
         End Property
 
         Public Property StyleName As String
-        Public Property Label As String
         Public Property VisualStyles As FarPoint.Win.VisualStyles
         Public Property Tag As Object
+        Private mLabel As String
+
+        ''' <summary>The column's title: the text of its cell in the column header's label row.</summary>
+        Public Property Label As String
+            Get
+                Dim sh = If(mOwner Is Nothing OrElse Not mOwner.mArea.IsData, Nothing, mOwner.mArea.Sheet)
+                If sh Is Nothing OrElse mIndex < 0 Then Return mLabel
+                Dim d = sh.ColumnHeader.Area.Peek(sh.ColumnHeader.LabelRow, mIndex)
+                Return If(d Is Nothing, "", CellType.BaseCellType.PlainText(d.Value))
+            End Get
+            Set(ByVal value As String)
+                Dim sh = If(mOwner Is Nothing OrElse Not mOwner.mArea.IsData, Nothing, mOwner.mArea.Sheet)
+                If sh Is Nothing OrElse mIndex < 0 Then
+                    mLabel = value
+                Else
+                    sh.ColumnHeader.Area.Ensure(sh.ColumnHeader.LabelRow, mIndex).Value = value
+                    sh.Invalidate()
+                End If
+            End Set
+        End Property
 
         Public Property Width As Single
             Get
@@ -683,6 +741,13 @@ Namespace FarPoint.Win.Spread
             Return c
         End Function
 
+        Friend Sub Trim(ByVal fromIndex As Integer)
+            Dim gone = Store.Keys.Where(Function(k) k >= fromIndex).ToList()
+            For Each k In gone
+                Store.Remove(k)
+            Next
+        End Sub
+
         Friend Function WidthOf(ByVal index As Integer) As Integer
             Dim c As Column = Peek(index)
             If c Is Nothing Then c = [Default]
@@ -740,6 +805,13 @@ Namespace FarPoint.Win.Spread
         Public Property Visible As Boolean = True
         Public Property AutoText As HeaderAutoText = HeaderAutoText.Letters
         Public Property AutoTextIndex As Integer = -1
+
+        ''' <summary>The header row that holds the column labels and automatic texts.</summary>
+        Friend ReadOnly Property LabelRow As Integer
+            Get
+                Return If(AutoTextIndex < 0, Math.Max(0, RowCount - 1), AutoTextIndex)
+            End Get
+        End Property
         Public Property HorizontalGridLine As GridLine = New GridLine(GridLineType.Flat, Color.Gray)
         Public Property VerticalGridLine As GridLine = New GridLine(GridLineType.Flat, Color.Gray)
     End Class
@@ -793,6 +865,12 @@ Namespace FarPoint.Win.Spread
         Public Property Visible As Boolean = True
         Public Property AutoText As HeaderAutoText = HeaderAutoText.Numbers
         Public Property AutoTextIndex As Integer = -1
+
+        Friend ReadOnly Property LabelColumn As Integer
+            Get
+                Return If(AutoTextIndex < 0, Math.Max(0, ColumnCount - 1), AutoTextIndex)
+            End Get
+        End Property
         Public Property HorizontalGridLine As GridLine = New GridLine(GridLineType.Flat, Color.Gray)
         Public Property VerticalGridLine As GridLine = New GridLine(GridLineType.Flat, Color.Gray)
     End Class

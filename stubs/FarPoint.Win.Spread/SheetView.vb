@@ -37,8 +37,9 @@ Namespace FarPoint.Win.Spread
             Data.Rows = New Rows(Data)
             Data.Columns = New Columns(Data)
             Data.DefaultStyle = New StyleInfo()
-            Data.RowCountValue = 3
-            Data.ColumnCountValue = 3
+            ' the designers leave these out for sheets that use up to 500 rows and a dozen columns
+            Data.RowCountValue = 500
+            Data.ColumnCountValue = 26
             mCells = New Cells(Data)
             mColumnHeader = New ColumnHeader(Me, Data)
             mRowHeader = New RowHeader(Me, Data)
@@ -116,6 +117,13 @@ Namespace FarPoint.Win.Spread
                 Return Data.RowCount
             End Get
             Set(ByVal value As Integer)
+                If value < Data.RowCount Then
+                    ' rows cut off lose what they held
+                    Data.Trim(Math.Max(0, value), -1)
+                    RowHeader.Area.Trim(Math.Max(0, value), -1)
+                    Rows.Trim(Math.Max(0, value))
+                    mSelections.Clear()
+                End If
                 Data.RowCount = value
                 If mActiveRow >= Data.RowCount Then mActiveRow = Math.Max(0, Data.RowCount - 1)
                 LayoutChanged()
@@ -127,6 +135,12 @@ Namespace FarPoint.Win.Spread
                 Return Data.ColumnCount
             End Get
             Set(ByVal value As Integer)
+                If value < Data.ColumnCount Then
+                    Data.Trim(-1, Math.Max(0, value))
+                    ColumnHeader.Area.Trim(-1, Math.Max(0, value))
+                    Columns.Trim(Math.Max(0, value))
+                    mSelections.Clear()
+                End If
                 Data.ColumnCount = value
                 If mActiveColumn >= Data.ColumnCount Then mActiveColumn = Math.Max(0, Data.ColumnCount - 1)
                 LayoutChanged()
