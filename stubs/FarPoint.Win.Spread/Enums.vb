@@ -223,7 +223,7 @@ Namespace FarPoint.Win.Spread
     ''' <summary>Draws the focus rectangle around the active cell.</summary>
     Public Class DefaultFocusIndicatorRenderer
         Public Property Thickness As Integer = 1
-        Public Property Color As Color = Color.Black
+        Public Property Color As Color = Color.DimGray
         Public Sub New()
         End Sub
         Public Sub New(ByVal thickness As Integer)

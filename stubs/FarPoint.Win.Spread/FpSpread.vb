@@ -146,8 +146,39 @@ Namespace FarPoint.Win.Spread
         Public Property ScrollBarMaxAlign As Boolean = True
         Public Property AllowCellOverflow As Boolean
         Public Property ButtonDrawMode As ButtonDrawModes
+        Private mFocusRenderer As Object
+        ''' <summary>How the active cell is outlined (DefaultFocusIndicatorRenderer or SolidFocusIndicatorRenderer).</summary>
         Public Property FocusRenderer As Object
+            Get
+                Return mFocusRenderer
+            End Get
+            Set(ByVal value As Object)
+                mFocusRenderer = value
+                Invalidate()
+            End Set
+        End Property
+        Private mSkin As Object
+        ''' <summary>A SpreadSkin: its default styles become the spread's default named styles.</summary>
         Public Property Skin As Object
+            Get
+                Return mSkin
+            End Get
+            Set(ByVal value As Object)
+                mSkin = value
+                Dim sk = TryCast(value, SpreadSkin)
+                If sk IsNot Nothing Then
+                    For Each pair In New KeyValuePair(Of String, NamedStyle)() {
+                        New KeyValuePair(Of String, NamedStyle)("DataAreaDefault", sk.DefaultStyle),
+                        New KeyValuePair(Of String, NamedStyle)("HeaderDefault", sk.ColumnHeaderDefaultStyle),
+                        New KeyValuePair(Of String, NamedStyle)("RowHeaderDefault", sk.RowHeaderDefaultStyle),
+                        New KeyValuePair(Of String, NamedStyle)("CornerDefault", sk.CornerDefaultStyle)}
+                        If pair.Value IsNot Nothing Then mNamedStyles.SetNamed(pair.Key, pair.Value)
+                    Next
+                    If sk.FocusRenderer IsNot Nothing Then mFocusRenderer = sk.FocusRenderer
+                End If
+                Invalidate()
+            End Set
+        End Property
         Public Property AllowUserZoom As Boolean = True
         Public Property ShowGrippersInEditingStatus As Boolean
         Public Property ProcessTabKey As Boolean = True
@@ -770,7 +801,6 @@ Namespace FarPoint.Win.Spread
 
         Private Sub PaintOneCell(ByVal g As Graphics, ByVal s As SheetView, ByVal area As CellArea, ByVal r As Integer, ByVal c As Integer, ByVal rect As Rectangle, ByVal kind As AreaKind)
             Dim eff = area.Resolve(r, c)
-            If kind <> AreaKind.Data Then eff.MergeNamed(If(kind = AreaKind.ColumnHeader, "HeaderDefault", "RowHeaderDefault"), mNamedStyles)
             Dim back = eff.BackColor
             Dim fore = eff.ForeColor
             Dim isLocked = eff.Locked AndAlso s.Protect
@@ -1367,6 +1397,7 @@ Namespace FarPoint.Win.Spread
             AddHandler ed.KeyPress, AddressOf EditorKeyPress
             AddHandler ed.KeyUp, AddressOf EditorKeyUp
             AddHandler ed.LostFocus, AddressOf EditorLostFocus
+            AddHandler ed.MouseDoubleClick, AddressOf EditorDoubleClick
             Dim cb = TryCast(ed, ComboBox)
             If cb IsNot Nothing Then
                 AddHandler cb.DropDownClosed, AddressOf ComboClosed
@@ -1509,6 +1540,12 @@ Namespace FarPoint.Win.Spread
                                     EndEdit(True)
                                 End If
                             End Sub)
+        End Sub
+
+        Private Sub EditorDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+            If mEditor Is Nothing Then Return
+            Dim p = PointToClient(mEditor.PointToScreen(e.Location))
+            RaiseEvent CellDoubleClick(Me, New CellClickEventArgs(New SpreadView(Me), mEditRow, mEditColumn, p.X, p.Y, e.Button, False, False))
         End Sub
 
         Private Sub BeginInvokeSafe(ByVal a As Action)

@@ -33,6 +33,8 @@ Namespace FarPoint.Win.Spread
         ''' <summary>The area whose row count / column count this area shares (headers share with the data area).</summary>
         Public RowCountFrom As CellArea
         Public ColumnCountFrom As CellArea
+        ''' <summary>The named style every cell of the area falls back to.</summary>
+        Public FallbackStyle As String
 
         Public Sub New(ByVal sheet As SheetView, ByVal isData As Boolean)
             Me.Sheet = sheet
@@ -107,8 +109,8 @@ Namespace FarPoint.Win.Spread
             If Columns.mArea Is Me Then e.Merge(Columns.Default)
             If IsData AndAlso Sheet IsNot Nothing Then e.MergeNamed(Sheet.DefaultStyleName, ns)
             e.MergeChain(DefaultStyle, ns)
+            e.MergeNamed(FallbackStyle, ns)
             If IsData Then
-                e.MergeNamed("DataAreaDefault", ns)
                 If e.BackColor.IsEmpty Then e.BackColor = SystemColors.Window
                 If e.ForeColor.IsEmpty Then e.ForeColor = SystemColors.WindowText
             Else
@@ -763,6 +765,7 @@ Namespace FarPoint.Win.Spread
 
         Friend Sub New(ByVal sheet As SheetView, ByVal data As CellArea)
             Area = New CellArea(sheet, False)
+            Area.FallbackStyle = "HeaderDefault"
             Area.RowCountValue = 1
             Area.ColumnCountFrom = data
             Area.Columns = data.Columns
@@ -823,6 +826,7 @@ Namespace FarPoint.Win.Spread
 
         Friend Sub New(ByVal sheet As SheetView, ByVal data As CellArea)
             Area = New CellArea(sheet, False)
+            Area.FallbackStyle = "RowHeaderDefault"
             Area.ColumnCountValue = 1
             Area.RowCountFrom = data
             Area.Rows = data.Rows

@@ -23,6 +23,7 @@ Namespace FarPoint.Win.Spread
 
         Public Sub New()
             Data = New CellArea(Me, True)
+            Data.FallbackStyle = "DataAreaDefault"
             Reset()
         End Sub
 

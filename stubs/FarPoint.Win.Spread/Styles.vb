@@ -152,6 +152,12 @@ Namespace FarPoint.Win.Spread
             Next
         End Sub
 
+        ''' <summary>Makes style answer to name (used by skins).</summary>
+        Friend Sub SetNamed(ByVal name As String, ByVal style As NamedStyle)
+            If Not mList.Contains(style) Then mList.Add(style)
+            mByName(name) = style
+        End Sub
+
         Public ReadOnly Property Count As Integer
             Get
                 Return mList.Count
