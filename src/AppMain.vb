@@ -1,5 +1,11 @@
 Module AppMain
     Public GBL_Appli As Application
+    ''' <summary>
+    ''' Indexes into GBL_Appli (its default property GetMemorysPath, the file history).
+    ''' </summary>
+    Public Enum GBL_Appli_Form As Short
+        APPLI_Form_coPath = 0   '最新の物件データのパス
+    End Enum
     Public GBLDebugTrace As DebugTrace
     Public GBLCoRep As COReportClass
     Public GBLUSBProtectCls As USB_Protect
@@ -73,8 +79,8 @@ Module AppMain
         frmACETitle.lblTaiken.Visible = GBLProtectWrapper.trial
         ' Timer counts seconds since midnight and CInt rounds, so the title stays for roughly 1.5
         ' to 2.5 seconds while messages keep being processed.
-        EndTimer = CInt(Timer + 2)
-        Do While (EndTimer > Timer)
+        EndTimer = CInt(DateAndTime.Timer + 2)
+        Do While (EndTimer > DateAndTime.Timer)
             System.Windows.Forms.Application.DoEvents()
         Loop
 

@@ -28,15 +28,15 @@ Class DebugTrace
     ''' <summary>
     ''' ユーザー用　処理モジュール開始情報登録処理
     ''' </summary>
-    ''' <param name="eventProc">処理モジュール名</param>
+    ''' <param name="ModuleName">処理モジュール名</param>
     ''' <remarks>
     ''' 通常呼び出しでの処理モジュール単位のトレースを行う
     ''' </remarks>
-    Sub ZZStart(ByRef eventProc As String)
-        PVTmoduleName(PVTstackPoint) = " *START*" & Trim$(eventProc)
+    Sub ZZStart(ByRef ModuleName As String)
+        PVTmoduleName(PVTstackPoint) = " *START*" & Trim$(ModuleName)
         ShiftPoint()
         If GBL_EventLog Then
-            EventLog.List1.Items.Add((eventProc))
+            EventLog.List1.Items.Add((ModuleName))
         End If
     End Sub
 
@@ -68,6 +68,19 @@ Class DebugTrace
             EventLog.List1.Items.Add((procName))
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' ユーザー用　経過時間付きメッセージ登録処理
+    ''' </summary>
+    ''' <param name="mode">区分（未使用）</param>
+    ''' <param name="msg">メッセージ</param>
+    ''' <remarks>
+    ''' 午前0時からの経過秒数を付けてトレースする
+    ''' </remarks>
+    Sub ZZTimerMsg(ByRef mode As Integer, ByRef msg As String)
+        PVTmoduleName(PVTstackPoint) = Trim$(msg) & " " & Format(Timer, "0.000")
+        ShiftPoint()
     End Sub
 
     ''' <summary>

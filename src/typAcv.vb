@@ -37,6 +37,11 @@ Module typAcv
         End Sub
     End Structure
 
+    'VclRec.RecATR: 3 フードの始め（小計行）, 2 フードの終わり（フード行）
+    Public Enum APPATR
+        HOOD_STR = 3
+        HOOD_END = 2
+    End Enum
     '属性テーブルファイルVCL
     Public Structure VclRec
         ''' <summary>
