@@ -8,29 +8,8 @@ Imports FarPoint.Win.Spread
 <Collection("Program")>
 Public Class VentDialogTests
 
-    Private Shared ReadOnly errors As New List(Of String)
-    Private Shared watch As System.Windows.Forms.Timer
-
     Public Sub New()
-        ProgramFixture.Run(Sub()
-                               If watch IsNot Nothing Then Return
-                               watch = New System.Windows.Forms.Timer With {.Interval = 100}
-                               AddHandler watch.Tick, AddressOf CloseErrorBoxes
-                               watch.Start()
-                           End Sub)
-        errors.Clear()
-    End Sub
-
-    Private Shared Sub CloseErrorBoxes(sender As Object, e As EventArgs)
-        For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible OrElse Not f.GetType().Name.Contains("MessageBox") Then Continue For
-            Dim fld = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            Dim text = If(fld Is Nothing, f.Text, CStr(fld.GetValue(f)))
-            If text.Contains("エラー番号") OrElse f.Text.Contains("異常終了") Then
-                errors.Add(text)
-                f.Close()
-            End If
-        Next
+        VentTests.WatchErrorBoxes()
     End Sub
 
     Private Shared Sub Raise(c As Control, method As String, args As EventArgs)
@@ -75,7 +54,7 @@ Public Class VentDialogTests
                                        CloseAll()
                                    End Try
                                End Sub)
-            Assert.Empty(errors)
+            Assert.Empty(VentTests.errors)
         Finally
             ProgramFixture.ClearAnswers()
         End Try

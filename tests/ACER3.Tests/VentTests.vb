@@ -8,12 +8,17 @@ Imports FarPoint.Win.Spread
 <Collection("Program")>
 Public Class VentTests
 
-    ''' <summary>Error boxes of GBLDebugTrace.TraceBack seen (and closed) while a test ran.</summary>
-    Private Shared ReadOnly errors As New List(Of String)
+    ''' <summary>Error boxes of GBLDebugTrace.TraceBack seen (and closed) while a test ran; one list and one
+    ''' watcher serve all the ventilation test classes, so no other watcher takes a box from it.</summary>
+    Friend Shared ReadOnly errors As New List(Of String)
     Private Shared watch As System.Windows.Forms.Timer
     Private Shared ReadOnly seen As New Dictionary(Of Form, DateTime)
 
     Public Sub New()
+        WatchErrorBoxes()
+    End Sub
+
+    Friend Shared Sub WatchErrorBoxes()
         ProgramFixture.Run(Sub()
                                If watch IsNot Nothing Then Return
                                watch = New System.Windows.Forms.Timer With {.Interval = 100}
