@@ -249,6 +249,28 @@ Public Class VentMethodTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub FireRoom_LPGasFromTheFuelPicker_GivesItsFuelAndAnAirflow()
+        Check(Sub()
+                  Dim f = Method(6, 1)
+                  Dim spd = CType(Ctl(f, "spdTable"), FpSpread)
+                  TypeCell(spd, 0, 0, "コンロ")
+                  TypeCell(spd, 0, 4, "10")
+                  ' the fuel button: ＬＰガス (fuel id 14) in frmKSelNenryou
+                  ProgramFixture.WhenShown(Function(d)
+                                               If d.Name <> "frmKSelNenryou" Then Return False
+                                               CType(Ctl(d, "_optNenryou_14"), RadioButton).Checked = True
+                                               ProgramFixture.Click(Ctl(d, "cmdOK"))
+                                               Return True
+                                           End Function)
+                  spd.ActiveSheet.SetActiveCell(0, 3)
+                  Raise(spd, "OnKeyDown", New KeyEventArgs(Keys.Space))
+                  Assert.Equal("LPG", Trim(Sheet(f).Cells(0, 2).Text))
+                  ' V1 = 40 x 0.93 x 10 kW
+                  Assert.Equal("372", Trim(Sheet(f).Cells(0, 7).Text))
+              End Sub)
+    End Sub
+
     ''' <summary>When the dialog formName shows: its first row whose column col reads as a number is made active,
     ''' its text kept in picked, and OK clicked.</summary>
     Private Shared Sub PickRow(formName As String, col As Integer, picked As List(Of String), Optional activeCol As Integer = -1)
