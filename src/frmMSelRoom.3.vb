@@ -304,7 +304,7 @@ Partial Friend Class frmMSelRoom
 
         Call GBLDebugTrace.ZZStart("frmMSelRoom:cmdCLOSE_Click")
 
-        GBL_CHAINFLAG = GBL_CHAINFLAG \ 10 * 10
+        GBL_CHAINFLAG = (GBL_CHAINFLAG \ 10) * 10
 
         If PVT_Itype = PROGRID_ONLY Then
             '// 負荷のみのとき。系統がなければ系統作成

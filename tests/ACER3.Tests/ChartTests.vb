@@ -257,4 +257,33 @@ Public Class ChartTests
             End Sub)
     End Sub
 
+    ''' <summary>The room list left with 閉じる, then デシカント外調機算定 → OK: 所属室設定 opens the room
+    ''' list again, and in the main system list the desiccant list.</summary>
+    <Fact>
+    Public Sub Desiccant_AfterSizing_RoomAssignmentOpensAgain()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                EquipTests.NewSystem("S2", Function(k) k.optSDU)
+                ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
+                ProgramFixture.Click(f.frmMSelKeitoSDU.cmdNEW)
+                f.frmMInpKeitoSDUChild.txtKeitouKigou.Text = "SC2"
+                f.frmMInpKeitoSDUChild.txtKeitouMeisyou.Text = "CHILD"
+                f.frmMInpKeitoSDUChild._optKind_1.Checked = True
+                ProgramFixture.Click(f.frmMInpKeitoSDUChild.cmdOK)
+                f.frmMSelKeitoSDU.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
+                AssignRoom(f.frmMSelKeitoSDU.cmdSYOZOKU)
+                ProgramFixture.Click(f.frmMSelRoom.cmdCLOSE)
+                ProgramFixture.Click(f.frmMSelKeitoSDU.cmdGoAC)
+                Assert.True(f.frmMSDU.Visible)
+                ProgramFixture.AnswerMessage(DialogResult.OK)
+                ProgramFixture.Click(f.frmMSDU.cmdOK)
+                ProgramFixture.Click(f.frmMSelKeitoSDU.cmdSYOZOKU)
+                Assert.True(f.frmMSelRoom.Visible)
+                ProgramFixture.Click(f.frmMSelRoom.cmdCLOSE)
+                ProgramFixture.Click(f.frmMSelKeitoSDU.cmdCLOSE)
+                ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
+                Assert.True(f.frmMSelKeitoSDU.Visible)
+            End Sub)
+    End Sub
+
 End Class
