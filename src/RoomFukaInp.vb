@@ -1494,6 +1494,7 @@ ErrorHandler:
 
         Dim liCol As Integer
         Dim lcMsg As String
+        Dim liHouiNo As Short
 
         Dim lo_View As FarPoint.Win.Spread.SheetView
 
@@ -1508,6 +1509,8 @@ ErrorHandler:
             lcMsg = "0"
             lo_View.Cells.Item(plRow, plCol).Value = lcMsg
         End If
+        ' 方位名（各室別入力のコンボ）は方位番号に直す
+        If gCheckHouiName(lcMsg, liHouiNo) Then lcMsg = CStr(liHouiNo)
         ' Only values 1..16 open the group. Anything else clears and locks the cl_FInp_Col_Calc1
         ' (10) columns after plCol, and their values are lost.
         If Val(lcMsg) <= 0 Or Val(lcMsg) > 16 Then
@@ -1553,6 +1556,7 @@ ErrorHandler:
         Dim liCol0 As Integer
         Dim liCol1 As Integer
         Dim liCol As Integer
+        Dim liHouiNo As Short
 
         Dim lo_View As FarPoint.Win.Spread.SheetView
 
@@ -1564,6 +1568,8 @@ ErrorHandler:
             lcTmp = ""
         Else
             lcTmp = lo_View.Cells.Item(plRow, plCol - 1).Value
+            ' 方位名（各室別入力のコンボ）は方位番号に直す
+            If gCheckHouiName(lcTmp, liHouiNo) Then lcTmp = CStr(liHouiNo)
         End If
         ' A zone with no valid direction is left as gLockFCUCell set it. Otherwise all ten load
         ' cells are unlocked, and then some are locked again by the calculation class.

@@ -336,6 +336,43 @@ Public Class RoomTests
                            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub InpRoom_ZoneDirection_KeepsItsLoadsEditable_AndOkWritesThem()
+        ProgramFixture.Run(Sub()
+                               Dim f = OpenEditRoom()
+                               Dim sh = f.spdEditRoom_Sheet1
+                               TypeRoom(f, 0, "1", "101", "Office")
+                               ' zone 1: direction E, loads 1200/1300/1400
+                               TypeCell(f.spdEditRoom, 0, 33, "E")
+                               TypeCell(f.spdEditRoom, 0, 34, "1200")
+                               TypeCell(f.spdEditRoom, 0, 35, "1300")
+                               TypeCell(f.spdEditRoom, 0, 36, "1400")
+                               sh.SetActiveCell(0, 0)
+                               Click(f.cmdInpRoom)
+                               Dim ir = ProgramFixture.Forms.frmInpRoom
+                               Dim g = ir.spdInpGaihi_Sheet1
+                               Assert.Equal("E", g.Cells(1, 0).Text)
+                               Assert.False(g.Cells(1, 1).Locked)
+                               Assert.Equal("1200", Trim(g.Cells(1, 1).Text))
+                               ' another direction picked for zone 2 opens its cells
+                               ir.spdInpGaihi.ActiveSheet.SetActiveCell(2, 0)
+                               ir.spdInpGaihi.EditMode = True
+                               Dim cb = CType(ir.spdInpGaihi.EditingControl, ComboBox)
+                               cb.SelectedItem = "N"
+                               Raise(cb, "OnSelectionChangeCommitted", EventArgs.Empty)
+                               Press(cb, Keys.Return)
+                               Assert.False(g.Cells(2, 1).Locked)
+                               TypeCell(ir.spdInpGaihi, 1, 4, "1500")
+                               Click(ir.cmdOK)
+                               Assert.False(ir.Visible)
+                               Assert.Equal({"1200", "1300", "1400", "1500"}, {34, 35, 36, 37}.Select(Function(c) Trim(sh.Cells(0, c).Text)))
+                               Click(f.cmdOK)
+                               Dim z = ReadZone(1).Zone(1)
+                               Assert.Equal(5S, z.DirectNo)
+                               Assert.Equal({1200, 1300, 1400, 1500}, {z.qro.qcSH9, z.qro.qcSH12, z.qro.qcSH14, z.qro.qcSH16})
+                           End Sub)
+    End Sub
+
     ' ---- job 15: 屋外温湿度条件 ----
 
     <Fact>
