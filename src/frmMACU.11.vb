@@ -331,7 +331,7 @@ L_ErrorHandler:
             spdSoufuu_Sheet1.Cells(rw, 10).Locked = False
         Next rw
 
-        spdTitle_Sheet1.Cells(0, 0, 0, 10).BackColor = System.Drawing.ColorTranslator.FromOle((&H8000000F))
+        spdTitle_Sheet1.Cells(0, 0, 0, 10).BackColor = System.Drawing.SystemColors.Control
         '外調機の場合は、外気量[m3/h]と加湿器１[mmAq]を編集不可に変更 
         If GBL_KEITOU.Syukei = 20103 Or gblIsPacGaichoKi(GBL_KEITOU) Then
             spdSoufuu_Sheet1.Cells(0, 7, spdSoufuu_Sheet1.RowCount - 1, 8).Locked = True

@@ -283,7 +283,7 @@ Namespace FarPoint.Win.Spread.CellType
         Public Overrides Function TryParseText(ByVal text As String, ByRef value As Object) As Boolean
             Dim s = If(text, "").Trim()
             If s = "" Then value = Nothing : Return True
-            If Not String.IsNullOrEmpty(Separator) Then s = s.Replace(Separator, "")
+            If Not String.IsNullOrEmpty(Separator) AndAlso Separator <> DecimalSeparator Then s = s.Replace(Separator, "")
             If Not String.IsNullOrEmpty(DecimalSeparator) AndAlso DecimalSeparator <> "." Then s = s.Replace(DecimalSeparator, ".")
             s = StripSymbol(s)
             Dim d As Double

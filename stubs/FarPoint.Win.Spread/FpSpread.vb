@@ -1007,7 +1007,8 @@ Namespace FarPoint.Win.Spread
                 Invalidate()
                 Return
             End If
-            If Not sameCell Then
+            ' a click on the active cell still selects it (a CellClick handler may have made it active)
+            If Not sameCell OrElse Not s.IsSelected(r, c) Then
                 If Not MoveActive(s, r, c, (ModifierKeys And Keys.Control) <> 0) Then Return
             End If
             mDragAnchorRow = r
@@ -1146,6 +1147,11 @@ Namespace FarPoint.Win.Spread
             End If
             Select Case s.OperationMode
                 Case OperationMode.ReadOnly
+                    ' a read-only sheet selects as its SelectionUnit says (rows), without an active cell
+                    If s.SelectionUnit = SelectionUnit.Row Then
+                        s.SetSelectionRaw(New CellRange(r, 0, 1, s.ColumnCount), False)
+                        RaiseSelectionChanged(s)
+                    End If
                 Case OperationMode.RowMode, OperationMode.SingleSelect
                     s.SetSelectionRaw(New CellRange(r, 0, 1, s.ColumnCount), False)
                     RaiseSelectionChanged(s)

@@ -210,7 +210,7 @@ Namespace FarPoint.Win.Spread
                 Return mActiveRow
             End Get
             Set(ByVal value As Integer)
-                SetActiveCell(value, mActiveColumn)
+                SetActiveCell(value, mActiveColumn, False)
             End Set
         End Property
 
@@ -219,7 +219,7 @@ Namespace FarPoint.Win.Spread
                 Return mActiveColumn
             End Get
             Set(ByVal value As Integer)
-                SetActiveCell(mActiveRow, value)
+                SetActiveCell(mActiveRow, value, False)
             End Set
         End Property
 

@@ -17,6 +17,18 @@ Public Class EquipTests
         spd.StopCellEditing()
     End Sub
 
+    ''' <summary>A left click on a data cell as the user makes it (mouse down and up inside the cell), for
+    ''' a grid without column headers scrolled to its top.</summary>
+    Private Shared Sub ClickCell(spd As FpSpread, r As Integer, c As Integer)
+        Dim s = spd.ActiveSheet
+        Dim x = CInt(s.RowHeader.Columns(0).Width) + Enumerable.Range(0, c).Sum(Function(i) CInt(s.Columns(i).Width)) + 3
+        Dim y = Enumerable.Range(0, r).Sum(Function(i) CInt(s.Rows(i).Height)) + 3
+        For Each name In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(spd, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        Next
+    End Sub
+
     ''' <summary>Runs the action once the form is shown, from the program's own wait loop (it pumps
     ''' messages while frmMInpRoom is open).</summary>
     Friend Shared Sub WhenVisible(form As Form, action As Action)
@@ -249,6 +261,44 @@ Public Class EquipTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RoomList_LeftClick_ChoosesAndCancelsThatRoom()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                ' a second room 1F 102 ROOM2 beside 101
+                ProgramFixture.Click(f.frmACE.cmdFuka)
+                For Each cv In {(RoomFukaInp.cl_FInp_Col_Kai, "1"), (RoomFukaInp.cl_FInp_Col_Kigou, "102"), (RoomFukaInp.cl_FInp_Col_Meisyou, "ROOM2"),
+                                (RoomFukaInp.cl_FInp_Col_Menseki, "50"), (RoomFukaInp.cl_FInp_Col_Takasa, "3"), (RoomFukaInp.cl_FInp_Col_qcSH9_0, "2000")}
+                    TypeCell(f.frmEditRoom.spdEditRoom, 1, cv.Item1, cv.Item2)
+                Next
+                ProgramFixture.Click(f.frmEditRoom.cmdOK)
+                NewSystem("A3", Function(k) k.optKind(1))
+                ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
+                Dim rooms = f.frmMSelRoom.spdMRoom_Sheet1
+                Assert.Equal(2, rooms.RowCount)
+                Dim row = If(rooms.Cells(0, 1).Text.Trim() = "102", 0, 1)
+
+                ' left click on the room, then 室の選択: 各室負荷の修正 of that room
+                ClickCell(f.frmMSelRoom.spdMRoom, row, 2)
+                Dim shown As String = Nothing
+                WhenVisible(f.frmMInpRoom, Sub()
+                                               shown = RowText(f.frmMInpRoom.spdMRoom_Sheet1, 0, 2)
+                                               ProgramFixture.Click(f.frmMInpRoom.cmdOK)
+                                           End Sub)
+                ProgramFixture.Click(f.frmMSelRoom.cmdInpRoom)
+                Assert.Equal("1|102|ROOM2", shown)
+                Assert.Equal("○", rooms.Cells(row, 4).Text.Trim())
+
+                ' left click, then 選択の取消: that room is asked about and taken out of the system
+                ClickCell(f.frmMSelRoom.spdMRoom, row, 1)
+                Dim before = ProgramFixture.Messages.Count
+                ProgramFixture.AnswerMessage(DialogResult.Yes)
+                ProgramFixture.Click(f.frmMSelRoom.cmdTorikesi)
+                Assert.Matches("室記号「102 *」", NewMessages(before))
+                Assert.Equal("", rooms.Cells(row, 4).Text.Trim())
+            End Sub)
+    End Sub
+
     ' ---- job 24: unit air handler ----
 
     <Fact>
@@ -270,6 +320,36 @@ Public Class EquipTests
 
                 ProgramFixture.Click(f.frmMACU.cmdOK)
                 Assert.True(IO.File.Exists(gblAce.GBL_WorkingDirectory & ".ACU"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnitAirHandler_AirStates_ShowTheirEnthalpies()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                ' the room's air: 26 °C / 0.0105 kg/kg in summer, 22 °C / 0.0065 kg/kg in winter
+                ProgramFixture.Click(f.frmACE.cmdFuka)
+                For Each cv In {(RoomFukaInp.cl_FInp_Col_RSDB, "26"), (RoomFukaInp.cl_FInp_Col_RSx, "0.0105"),
+                                (RoomFukaInp.cl_FInp_Col_RWDB, "22"), (RoomFukaInp.cl_FInp_Col_RWx, "0.0065")}
+                    TypeCell(f.frmEditRoom.spdEditRoom, 0, cv.Item1, cv.Item2)
+                Next
+                ProgramFixture.Click(f.frmEditRoom.cmdOK)
+                NewSystem("A4", Function(k) k.optKind(1))
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() ProgramFixture.Click(f.frmMInpRoom.cmdOK))
+                ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
+                ' the tabs 空気状態 冷房/暖房 after the sizing: each point's h [kJ/kg] agrees with its t and x
+                Dim tab = f.frmMACU.tabMACU
+                For Each page In {("空気状態 冷房", f.frmMACU.spdAirCond_0_Sheet1), ("空気状態 暖房", f.frmMACU.spdAirCond_1_Sheet1)}
+                    tab.SelectedIndex = tab.TabPages.Cast(Of TabPage)().ToList().FindIndex(Function(p) p.Text = page.Item1)
+                    Dim sheet = page.Item2
+                    Assert.True(sheet.RowCount > 0)
+                    For r = 0 To sheet.RowCount - 1
+                        Dim t = Val(sheet.Cells(r, 1).Text), x = Val(sheet.Cells(r, 4).Text)
+                        Dim h = 1.006 * t + x * (2501 + 1.805 * t)
+                        Assert.InRange(Val(sheet.Cells(r, 3).Text), h - 1, h + 1)
+                    Next
+                Next
+                ProgramFixture.Click(f.frmMACU.cmdOK)
             End Sub)
     End Sub
 
