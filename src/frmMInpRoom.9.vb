@@ -658,10 +658,10 @@ L0:
     Call frmMDelGaihi.GetArg(ZoneFromIdx, ZoneWhereIdx, bMoveFuka)
     Call frmMDelGaihi.Close()
 
-    ' The +1 turns the dialog's choices into Zone() indices. The Compute calls get the unshifted
-    ' values.
-    DelZidx = ZoneFromIdx + 1
-    ZIdx = ZoneWhereIdx + 1
+    ' The +2 turns the dialog's choices into Zone() indices (its first entry is zone 2). The
+    ' Compute calls get the unshifted values.
+    DelZidx = ZoneFromIdx + 2
+    ZIdx = ZoneWhereIdx + 2
 
     If bMoveFuka Then
       Call MoveFuka(PVT_Itype, 1, DelZidx, ZIdx, MaxG, Area, Zone _

@@ -214,4 +214,110 @@ Public Class PackagedACTests
         End Try
     End Sub
 
+    ''' <summary>A new document with one room (1F 101, 100 m2) whose loads (SH 9, 12, 14, 16時, heating) are
+    ''' split into 内部 and the envelope zones E and N, as frmEditRoom.mSetZoneData makes them.</summary>
+    Private Shared Sub NewDocWithEnvelopes(inner As Integer(), east As Integer(), north As Integer())
+        Assert.Equal(0S, GBL_Appli.NewDocEvent())
+        Dim room As typAcr.RoomConditionRec
+        Dim zone As typAcz.RoomZoneRec
+        Dim data(76) As String
+        room.Initialize()
+        zone.Initialize()
+        RoomFukaInp.gInitRoomData(room, data, 1)
+        RoomFukaInp.gInitZoneData(zone, data, 1)
+        room.ROOM.Kai = "1"
+        room.ROOM.Kigou = "101"
+        room.ROOM.Meisyou = "ROOM1"
+        room.ROOM.MENSEKI = 100
+        zone.Zone(0).Area = 100
+        Dim loads = {inner, east, north}
+        Dim houi = {0S, 5S, 1S}       ' 内部, E, N (GBL_HouiKigou)
+        zone.qT = Nothing
+        For i = 0 To 2
+            Dim q As typAcz.HUKAInfRec
+            q.qcSH9 = loads(i)(0) : q.qcSH12 = loads(i)(1) : q.qcSH14 = loads(i)(2) : q.qcSH16 = loads(i)(3)
+            q.qhSH = loads(i)(4)
+            zone.Zone(i).DirectNo = houi(i)
+            zone.Zone(i).UseNo = 90
+            zone.Zone(i).PRShare = If(i = 0, 0, 100)
+            zone.Zone(i).qro = q
+            zone.Zone(i).Qr = q
+            zone.qT.qcSH9 += q.qcSH9 : zone.qT.qcSH12 += q.qcSH12 : zone.qT.qcSH14 += q.qcSH14
+            zone.qT.qcSH16 += q.qcSH16 : zone.qT.qhSH += q.qhSH
+        Next
+        Assert.Equal(0S, SelRoomSub.RdWtRoom(1, 12, 0, 1, room, zone))
+    End Sub
+
+    ''' <summary>A grid row's name and load cells (SH 9, 12, 14, 16時, TH max, heating TH).</summary>
+    Private Shared Function LoadRow(sheet As FarPoint.Win.Spread.SheetView, r As Integer) As String
+        Return String.Join("|", {0, 3, 4, 5, 6, 7, 8}.Select(Function(c) sheet.Cells(r, c).Text.Trim()))
+    End Function
+
+    <Fact>
+    Public Sub EnvelopeDelete_MovesTheLoadToTheChosenDirection_And_UndeleteBringsItBack()
+        Dim deleted As String = Nothing, listed As String = Nothing, undelEnabled As Boolean, restored As String = Nothing
+        VentTests.WatchErrorBoxes()
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim f = ProgramFixture.Forms
+                                   NewDocWithEnvelopes({2000, 2200, 2400, 2300, 1500}, {1600, 1800, 2000, 1850, 800}, {500, 600, 700, 650, 900})
+                                   ' 空調機器算定 > 新規作成 (ユニット形), 所属室設定, 室の選択 → 各室負荷の修正
+                                   Click(f.frmACE.cmdAC)
+                                   Click(f.frmMSelKeito.cmdNEW)
+                                   f.frmMInpKeito.txtKeitouKigou.Text = "ACU-1"
+                                   f.frmMInpKeito.txtKeitouMeisyou.Text = "ACU"
+                                   f.frmMInpKeito.optKind(1).Checked = True
+                                   Click(f.frmMInpKeito.cmdOK)
+                                   f.frmMSelKeito.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
+                                   Click(f.frmMSelKeito.cmdSYOZOKU)
+                                   f.frmMSelRoom.spdMRoom_Sheet1.AddSelection(0, 0, 1, 1)
+                                   Dim failure As Exception = Nothing
+                                   EquipTests.WhenVisible(f.frmMInpRoom,
+                                       Sub()
+                                           Try
+                                               Dim grid = f.frmMInpRoom.spdMZone_Sheet1
+                                               Dim rows = Function() String.Join(" / ", {0, 1, 2, 5}.Select(Function(r) LoadRow(grid, r)))
+                                               Assert.Equal("ACU|2000|2200|2400|2300|2400|1500 / E|1600|1800|2000|1850|2000|800 / " &
+                                                            "N|500|600|700|650|700|900 / 合計|4100|4600|5100|4800|5100|3200", rows())
+                                               ' 外皮削除: E is deleted and its load moved to N
+                                               ProgramFixture.WhenShown(Function(d)
+                                                                            If d IsNot f.frmMDelGaihi Then Return False
+                                                                            f.frmMDelGaihi.optHoui(0).Checked = True
+                                                                            f.frmMDelGaihi.optHouiMove(1).Checked = True
+                                                                            f.frmMDelGaihi.cmdOK.PerformClick()
+                                                                            Return True
+                                                                        End Function)
+                                               Click(f.frmMInpRoom.cmdDELHOUI)
+                                               deleted = rows()
+                                               undelEnabled = f.frmMInpRoom.cmdUNDELHOUI.Enabled
+                                               ' 外皮復活 of E
+                                               ProgramFixture.WhenShown(Function(d)
+                                                                            If d IsNot f.frmMUndelGaihi Then Return False
+                                                                            listed = f.frmMUndelGaihi.optHoui(0).Text
+                                                                            f.frmMUndelGaihi.cmdOK.PerformClick()
+                                                                            Return True
+                                                                        End Function)
+                                               If undelEnabled Then Click(f.frmMInpRoom.cmdUNDELHOUI)
+                                               restored = rows()
+                                           Catch ex As Exception
+                                               failure = ex
+                                           End Try
+                                           Click(f.frmMInpRoom.cmdCANCEL)
+                                       End Sub)
+                                   Click(f.frmMSelRoom.cmdInpRoom)
+                                   If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+                               End Sub)
+            Assert.Empty(VentTests.errors)
+            ' E's row is listed below the units, empty; N carries both loads and 合計 stays their sum
+            Assert.Equal("ACU|2000|2200|2400|2300|2400|1500 / N|2100|2400|2700|2500|2700|1700 / " &
+                         "E|||||| / 合計|4100|4600|5100|4800|5100|3200", deleted)
+            Assert.True(undelEnabled)
+            Assert.StartsWith("E", listed)
+            Assert.Equal("ACU|2000|2200|2400|2300|2400|1500 / N|500|600|700|650|700|900 / " &
+                         "E|1600|1800|2000|1850|2000|800 / 合計|4100|4600|5100|4800|5100|3200", restored)
+        Finally
+            ProgramFixture.Run(AddressOf CloseAll)
+        End Try
+    End Sub
+
 End Class
