@@ -158,8 +158,11 @@ Partial Friend Class frmKInpRoom
 
                 '複写元のレコード番号を取り出す
                 COPYINDEX = CShort(Mid(KeibiKBN, 8))
-                'レコードファイル中の空きレコードを取り出す
+                'レコードファイル中の空きレコードを取り出す（結果なしの室(255)は飛ばす）
                 nowrec = gblACVind.GBL_NUMRMD + 1
+                Do While gblACVind.GBL_RMDINDEX(nowrec).Cond = 255
+                    nowrec = nowrec + 1
+                Loop
                 PVT_recno = gblACVind.GBL_RMDINDEX(nowrec).RecNo
                 'レコードファイルよりレコードの読込
                 rtn = GetVRoom(gblACVind.GBL_RMDINDEX(COPYINDEX).RecNo, CPYREC)

@@ -1201,9 +1201,12 @@ ERR_Renamed:
                    MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "換気量計算　新規室入力")
         Else
             ' TEMPのインデックスは一覧の一覧の最後尾に作成されていると仮定しているため
-            ' さらにその次を新規として呼び出している
+            ' さらにその次を新規として呼び出している（結果なしの室(255)は空きではないので飛ばす）
             nowrec = TABLEMAX
-            i = EditRoom(TABLEMAX)
+            Do While gblACVind.GBL_RMDINDEX(nowrec).Cond = 255
+                nowrec = nowrec + 1
+            Loop
+            i = EditRoom(nowrec)
         End If
 EXT:
         Exit Sub
@@ -1357,8 +1360,8 @@ ERR_Renamed:
 
         End If
 
-        ' TABLEMAX is one past the last index entry, the position cmdNEW hands to EditRoom for a
-        ' new room.
+        ' TABLEMAX is one past the last index entry, the position from which cmdNEW looks for a
+        ' free record for a new room.
         TABLEMAX = gblACVind.GBL_NUMRMD + 1
 
 

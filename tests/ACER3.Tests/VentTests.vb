@@ -311,4 +311,46 @@ Public Class VentTests
         End Try
     End Sub
 
+    ''' <summary>コピー while a room of 各室負荷入力 (Store) has no ventilation yet: the copy takes an
+    ''' empty record, and Store keeps its record as a room without results (listed under MECHの室).</summary>
+    <Fact>
+    Public Sub CopyRoom_KeepsTheRoomNotYetVentilated()
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim f = NewRoom("1", "101", "事務室", "50", "3")
+                                   Leave(f.cboKeitouKigou(0), "EF-1")
+                                   Click(f.cmdGoKanki)
+                                   Click(ProgramFixture.Forms.frmKankiNo1.cmdOK)
+                                   Click(f.cmdOK)
+                                   CloseAll()
+                                   Click(ProgramFixture.Forms.frmACE.cmdFuka)
+                                   Dim spd = ProgramFixture.Forms.frmEditRoom.spdEditRoom
+                                   TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Kai, "1")
+                                   TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Kigou, "102")
+                                   TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Meisyou, "Store")
+                                   TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Menseki, "20")
+                                   TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_Takasa, "3")
+                                   Click(ProgramFixture.Forms.frmEditRoom.cmdOK)
+                                   Assert.Equal(1S, ReadRoom(2).Cond)
+                                   Click(ProgramFixture.Forms.frmACE.cmdKanki)
+                                   Dim sel = ProgramFixture.Forms.frmKSelRoom
+                                   sel.spdKSelRoom_Sheet1.AddSelection(0, 0, 1, 1)
+                                   Click(sel.cmdCOPY)
+                                   f = ProgramFixture.Forms.frmKInpRoom
+                                   TypeCell(f.spdKRoom, 0, 0, "1")
+                                   TypeCell(f.spdKRoom, 0, 1, "103")
+                                   TypeCell(f.spdKRoom, 0, 2, "会議室")
+                                   Click(f.cmdOK)
+                                   Assert.Equal("Store", Trim(ReadRoom(2).ROOM.Meisyou))
+                                   Assert.Equal(1S, ReadRoom(2).Cond)
+                                   Assert.Equal("103", Trim(ReadRoom(3).ROOM.Kigou))
+                                   Assert.Equal(2, sel.spdKSelRoom_Sheet1.RowCount)
+                                   CloseAll()
+                               End Sub)
+            Assert.True(errors.Count = 0, String.Join(vbLf, errors))
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+    End Sub
+
 End Class
