@@ -109,7 +109,7 @@ Module AppMain
         proc = "frmACE.Show"
         frmACE.Visible = False
         ' This blocks until the main form is closed; Main then returns and the program ends.
-        frmACE.ShowDialog()
+        System.Windows.Forms.Application.Run(frmACE)
 
         Exit Sub
 

@@ -181,14 +181,14 @@ Partial Class frmPrnYohaku
 		Me._spnYohaku_0.Name = "_spnYohaku_0"
 		Me._spnYohaku_0.Size = New System.Drawing.Size(52, 22)
 		Me._spnYohaku_0.TabIndex = 15
-		Me._spnYohaku_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me._spnYohaku_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		Me._spnYohaku_1.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
 		Me._spnYohaku_1.ImeMode = System.Windows.Forms.ImeMode.Off
 		Me._spnYohaku_1.Location = New System.Drawing.Point(128, 44)
 		Me._spnYohaku_1.Name = "_spnYohaku_1"
 		Me._spnYohaku_1.Size = New System.Drawing.Size(52, 22)
 		Me._spnYohaku_1.TabIndex = 16
-		Me._spnYohaku_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me._spnYohaku_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
 		Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
 		Me.BackColor = System.Drawing.SystemColors.Control
