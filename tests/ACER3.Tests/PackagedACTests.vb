@@ -28,13 +28,10 @@ Public Class PackagedACTests
                                  End Function)
     End Sub
 
-    ''' <summary>A new document with one room (1F 101, 100 m2): records as frmEditRoom.miAppendRoomRec makes
-    ''' them, written to W.ROM / W.ZON by SelRoomSub.RdWtRoom. Cooling load qc at 14時 (less at the other
-    ''' hours, plus 10 % latent), heating load qh.</summary>
-    Private Shared Sub NewDocWithRoom(qc As Integer, qh As Integer)
+    ''' <summary>A new document and the records of its one room (1F 101, 100 m2), as frmEditRoom.miAppendRoomRec
+    ''' starts them.</summary>
+    Private Shared Sub NewRoomRecords(ByRef room As typAcr.RoomConditionRec, ByRef zone As typAcz.RoomZoneRec)
         Assert.Equal(0S, GBL_Appli.NewDocEvent())
-        Dim room As typAcr.RoomConditionRec
-        Dim zone As typAcz.RoomZoneRec
         Dim data(76) As String
         room.Initialize()
         zone.Initialize()
@@ -45,6 +42,15 @@ Public Class PackagedACTests
         room.ROOM.Meisyou = "ROOM1"
         room.ROOM.MENSEKI = 100
         zone.Zone(0).Area = 100
+    End Sub
+
+    ''' <summary>A new document with one room (1F 101, 100 m2): records as frmEditRoom.miAppendRoomRec makes
+    ''' them, written to W.ROM / W.ZON by SelRoomSub.RdWtRoom. Cooling load qc at 14時 (less at the other
+    ''' hours, plus 10 % latent), heating load qh.</summary>
+    Private Shared Sub NewDocWithRoom(qc As Integer, qh As Integer)
+        Dim room As typAcr.RoomConditionRec
+        Dim zone As typAcz.RoomZoneRec
+        NewRoomRecords(room, zone)
         With zone.qT
             .qcSH9 = qc * 0.8 : .qcSH12 = qc * 0.9 : .qcSH14 = qc : .qcSH16 = qc * 0.85
             .qcLH9 = qc * 0.1 : .qcLH12 = qc * 0.1 : .qcLH14 = qc * 0.1 : .qcLH16 = qc * 0.1
@@ -217,19 +223,9 @@ Public Class PackagedACTests
     ''' <summary>A new document with one room (1F 101, 100 m2) whose loads (SH 9, 12, 14, 16時, heating) are
     ''' split into 内部 and the envelope zones E and N, as frmEditRoom.mSetZoneData makes them.</summary>
     Private Shared Sub NewDocWithEnvelopes(inner As Integer(), east As Integer(), north As Integer())
-        Assert.Equal(0S, GBL_Appli.NewDocEvent())
         Dim room As typAcr.RoomConditionRec
         Dim zone As typAcz.RoomZoneRec
-        Dim data(76) As String
-        room.Initialize()
-        zone.Initialize()
-        RoomFukaInp.gInitRoomData(room, data, 1)
-        RoomFukaInp.gInitZoneData(zone, data, 1)
-        room.ROOM.Kai = "1"
-        room.ROOM.Kigou = "101"
-        room.ROOM.Meisyou = "ROOM1"
-        room.ROOM.MENSEKI = 100
-        zone.Zone(0).Area = 100
+        NewRoomRecords(room, zone)
         Dim loads = {inner, east, north}
         Dim houi = {0S, 5S, 1S}       ' 内部, E, N (GBL_HouiKigou)
         zone.qT = Nothing
