@@ -1416,7 +1416,8 @@ Namespace FarPoint.Win.Spread
             Dim cb = TryCast(ed, ComboBox)
             If cb IsNot Nothing Then
                 AddHandler cb.DropDownClosed, AddressOf ComboClosed
-                AddHandler cb.SelectionChangeCommitted, AddressOf ComboChanged
+                ' every change of the chosen item, by mouse or keyboard (Mono commits only a mouse pick); the value set above raises none
+                AddHandler cb.SelectedIndexChanged, AddressOf ComboChanged
             End If
             Controls.Add(ed)
             ed.BringToFront()

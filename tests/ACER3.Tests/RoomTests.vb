@@ -446,4 +446,31 @@ Public Class RoomTests
         Assert.Contains(log, Function(m) m.Contains("読み込み室数＝1"))
     End Sub
 
+    <Fact>
+    Public Sub InpRoom_DirectionPickedWithTheKeyboard_OpensItsLoads_AndOkWritesThem()
+        ProgramFixture.Run(Sub()
+                               Dim f = OpenEditRoom()
+                               TypeRoom(f, 0, "1", "101", "Office")
+                               f.spdEditRoom_Sheet1.SetActiveCell(0, 0)
+                               Click(f.cmdInpRoom)
+                               Dim ir = ProgramFixture.Forms.frmInpRoom
+                               Dim g = ir.spdInpGaihi_Sheet1
+                               ' zone 1 has no direction: Down, Down moves the list past (なし) to N and Enter picks it, as the keyboard does
+                               g.SetActiveCell(1, 0)
+                               ir.spdInpGaihi.EditMode = True
+                               Dim cb = CType(ir.spdInpGaihi.EditingControl, ComboBox)
+                               Press(cb, Keys.Down)
+                               Press(cb, Keys.Down)
+                               Press(cb, Keys.Return)
+                               Assert.Equal("N", g.Cells(1, 0).Text)
+                               Assert.False(g.Cells(1, 1).Locked)
+                               TypeCell(ir.spdInpGaihi, 1, 1, "1600")
+                               Click(ir.cmdOK)
+                               Click(f.cmdOK)
+                               Dim z = ReadZone(1).Zone(1)
+                               Assert.Equal(1S, z.DirectNo)
+                               Assert.Equal(1600, z.qro.qcSH9)
+                           End Sub)
+    End Sub
+
 End Class
