@@ -359,7 +359,6 @@ Public Class RoomTests
                                ir.spdInpGaihi.EditMode = True
                                Dim cb = CType(ir.spdInpGaihi.EditingControl, ComboBox)
                                cb.SelectedItem = "N"
-                               Raise(cb, "OnSelectionChangeCommitted", EventArgs.Empty)
                                Press(cb, Keys.Return)
                                Assert.False(g.Cells(2, 1).Locked)
                                TypeCell(ir.spdInpGaihi, 1, 4, "1500")
