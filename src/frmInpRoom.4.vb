@@ -229,7 +229,7 @@ ErrorHandler:
                         strTemp = .Cells(i - 1, j - 1).Text
                         phcData(23 + j - 2) = strTemp
                     ElseIf j = 1 Then
-                        If .Cells(i - 1, 0).Value = "0" Then
+                        If .Cells(i - 1, 0).Value = "0" Or .Cells(i - 1, 0).Value = "(なし)" Then
                             phcData(33 + j + 11 * (i - 2) - 1) = ""
                         Else
                             strTemp = .Cells(i - 1, j - 1).Text

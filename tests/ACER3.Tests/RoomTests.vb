@@ -446,4 +446,40 @@ Public Class RoomTests
         Assert.Contains(log, Function(m) m.Contains("読み込み室数＝1"))
     End Sub
 
+    <Fact>
+    Public Sub InpRoom_ZoneDirectionSetToNone_OkStoresTheZoneWithoutDirection()
+        Dim log As New List(Of String)
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim f = OpenEditRoom()
+                                   TypeRoom(f, 0, "1", "101", "Office")
+                                   TypeCell(f.spdEditRoom, 0, 33, "E")
+                                   TypeCell(f.spdEditRoom, 0, 34, "1200")
+                                   f.spdEditRoom_Sheet1.SetActiveCell(0, 0)
+                                   Click(f.cmdInpRoom)
+                                   Dim ir = ProgramFixture.Forms.frmInpRoom
+                                   ' zone 1's direction picked back to the list's first entry
+                                   ir.spdInpGaihi.ActiveSheet.SetActiveCell(1, 0)
+                                   ir.spdInpGaihi.EditMode = True
+                                   Dim cb = CType(ir.spdInpGaihi.EditingControl, ComboBox)
+                                   cb.SelectedItem = "(なし)"
+                                   Raise(cb, "OnSelectionChangeCommitted", EventArgs.Empty)
+                                   Press(cb, Keys.Return)
+                                   WhenShown(Of frmErrorLog)(Sub(el)
+                                                                 log.AddRange(el.lstErrorLog.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+                                                                 el.cmdEND.PerformClick()
+                                                             End Sub)
+                                   Click(ir.cmdOK)
+                                   Assert.Empty(log)
+                                   Assert.False(ir.Visible)
+                                   ' the list keeps "no direction" as "0", shown as its first entry
+                                   Assert.Equal("0", CStr(f.spdEditRoom_Sheet1.Cells(0, 33).Value))
+                                   Click(f.cmdOK)
+                                   Assert.Equal(-1S, ReadZone(1).Zone(1).DirectNo)
+                               End Sub)
+        Finally
+            ProgramFixture.ClearAnswers()
+        End Try
+    End Sub
+
 End Class
