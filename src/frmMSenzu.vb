@@ -100,10 +100,14 @@ Friend Class frmMSenzu
 	
 	Public Sub FormActivated()
 		' DispChange runs only on the first activation, even if PVT_IsExecActivated is cleared
-		' later through gblsExecActivated.
+		' later through gblsExecActivated. The window waits disabled only when that activation comes
+		' before the callers have drawn (inside Show), as they enable it after drawing; a later one
+		' (under a window manager, after BMPSend) leaves it enabled.
 		If FrmActivateFlag = 0 Then
-			Me.Enabled = False
-			Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+			If PVT_bmp2 Is Nothing Then
+				Me.Enabled = False
+				Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+			End If
 			Call DispChange()
 			FrmActivateFlag = 1
 		End If

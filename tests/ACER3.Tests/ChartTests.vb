@@ -286,4 +286,29 @@ Public Class ChartTests
             End Sub)
     End Sub
 
+    ''' <summary>拡大描画 activated only after frmMACU has drawn it, as a window manager activates it at
+    ''' the first click: the window stays enabled, 暖房 switches the table, and it closes and opens again.</summary>
+    <Fact>
+    Public Sub UnitAirHandler_ExtendedChartActivatedLate_AnswersClicks()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                EquipTests.NewSystem("A3", Function(k) k.optKind(1))
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU)
+                ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
+                Dim senzu = f.frmMSenzu
+                ProgramFixture.Click(f.frmMACU.cmdExtend)
+                ' the activation comes now, after frmMACU has drawn and enabled the window
+                GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(senzu, {EventArgs.Empty})
+                Assert.True(senzu.Enabled)
+                ProgramFixture.Click(senzu.optSeason(1))
+                Assert.True(senzu.spdAirCond_1.Visible AndAlso Not senzu.spdAirCond_0.Visible)
+                ProgramFixture.Click(senzu.cmdCLOSE)
+                Assert.True(senzu.IsDisposed)
+                ProgramFixture.Click(f.frmMACU.cmdExtend)
+                Assert.True(f.frmMSenzu.Visible AndAlso f.frmMSenzu.Enabled)
+                f.frmMSenzu.Close()
+                ProgramFixture.Click(f.frmMACU.cmdCANCEL)
+            End Sub)
+    End Sub
+
 End Class
