@@ -312,10 +312,10 @@ Prn_Initialize_END:
 				End If
 				With PVTfcudata
 					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 3), MidDelim(gblAce.GBL_HouiKigou, .houi + 1), 0)
-					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 4), strform(W_to_kW(.maxcSH), 7, 2), 0)
-					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 5), strform(W_to_kW(.maxcTH), 7, 2), 0)
-					If .maxcTH <> 0 Then
-						RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 6), Strf(.maxcSH / .maxcTH, 4, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 4), strform(W_to_kW(.cSH(.maxcSH - 1)), 7, 2), 0)
+					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 5), strform(W_to_kW(.CTH(.maxcTH - 1)), 7, 2), 0)
+					If .CTH(.maxcTH - 1) <> 0 Then
+						RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 6), Strf(.cSH(.maxcSH - 1) / .CTH(.maxcTH - 1), 4, 2), 0)
 					End If
 					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 7), strform(W_to_kW(.HTH), 7, 2), 0)
 					RET = GBLCoRep.ISEC_CoPrintDataField(RowName(ROW, 8), Strf(.n, 2, 0), 0)

@@ -10,11 +10,11 @@ Module typPageSet
         '=== 用紙余白関係 ====================================
         Dim HeadFlag As Short ' ヘッダ,フッダ 0:なし,1:あり
         <VBFixedString(60)> Dim HeadText As String ' ヘッダテキスト
-        Dim HeadPos As Short ' ヘッダ位置 0:左寄せ,1:右寄せ,2:中央
+        Dim HeadPos As Short ' ヘッダ位置 0:中央,1:左寄せ,2:右寄せ
         Dim HeadMargin As Short ' ヘッダ位置(用紙端より中心までの距離)
         Dim FootFlag As Short ' フッダ  0:なし,1:あり
         <VBFixedString(60)> Dim FootText As String ' フッダテキスト
-        Dim FootPos As Short ' フッダ位置 0:左寄せ,1:右寄せ,2:中央
+        Dim FootPos As Short ' フッダ位置 0:中央,1:左寄せ,2:右寄せ
         Dim FootMargin As Short ' フッダ位置(用紙端より中心までの距離)
         '=== ページ番号関係 ==================================
         Dim PageFlag As Short ' ページ番号 0:なし,1:あり
@@ -55,11 +55,11 @@ Module typPageSet
             Return New PAGESET With {
                 .HeadFlag = HeadFlag, ' ヘッダ,フッダ 0:なし,1:あり
                 .HeadText = HeadText, ' ヘッダテキスト
-                .HeadPos = HeadPos, ' ヘッダ位置 0:左寄せ,1:右寄せ,2:中央
+                .HeadPos = HeadPos, ' ヘッダ位置 0:中央,1:左寄せ,2:右寄せ
                 .HeadMargin = HeadMargin, ' ヘッダ位置(用紙端より中心までの距離)
                 .FootFlag = FootFlag, ' フッダ  0:なし,1:あり
                 .FootText = FootText, ' フッダテキスト
-                .FootPos = FootPos, ' フッダ位置 0:左寄せ,1:右寄せ,2:中央
+                .FootPos = FootPos, ' フッダ位置 0:中央,1:左寄せ,2:右寄せ
                 .FootMargin = FootMargin, ' フッダ位置(用紙端より中心までの距離)
                 .PageFlag = PageFlag,
                 .PageStart = PageStart,
@@ -88,12 +88,12 @@ Module typPageSet
         Private Function getPlace(piPos As Short) As Integer
             Dim RTN As Integer
             Select Case piPos
-                Case 0  ' 左寄せ
-                    RTN = 3 ' 0x03  '左寄せ＆改行しない
-                Case 1  ' 右寄せ
-                    RTN = 1 ' 0x01  '右寄せ＆改行しない
-                Case 2  ' 中央
+                Case 0  ' 中央
                     RTN = 2 ' 0x02  '中央寄せ＆改行しない
+                Case 1  ' 左寄せ
+                    RTN = 1 ' 0x01  '左寄せ＆改行しない
+                Case 2  ' 右寄せ
+                    RTN = 3 ' 0x03  '右寄せ＆改行しない
             End Select
             ' A position other than 0 to 2 returns 0.
             Return RTN

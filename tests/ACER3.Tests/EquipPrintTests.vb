@@ -50,7 +50,7 @@ Public Class EquipPrintTests
             .DiscrimNo = disc
             .RoomRecNo = 1
             .houi = 0
-            .maxcSH = 3000 : .maxcTH = 4000 : .HTH = 3500
+            .maxcSH = 3 : .maxcTH = 3 : .cSH(2) = 3000 : .CTH(2) = 4000 : .HTH = 3500
             .qfcSH = 3200 : .qfcTH = 4200 : .qfhTH = 3800
             .n = 2 : .Kata = 1 : .ChyouseiNo = 1
             .Kataban = "FCU-400"
@@ -211,6 +211,34 @@ Public Class EquipPrintTests
                                    CloseScreens()
                                End Try
                            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FcuList_UnitSizedOnTheRoomScreen_PrintsItsCoolingLoadsAndSHF()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "ACER3-fcu-loads.pdf")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        ProgramFixture.Run(Sub()
+                               Dim old = GivePrinter()
+                               Try
+                                   Dim f = ProgramFixture.Forms
+                                   EquipTests.NewDocWithRoom()
+                                   EquipTests.NewSystem("F1", Function(k) k.optKind(13))
+                                   ' 所属室設定, 室の選択, OK on 各室負荷の修正: the room's FCU is sized and written
+                                   ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
+                                   f.frmMSelRoom.spdMRoom_Sheet1.AddSelection(0, 0, 1, 1)
+                                   EquipTests.WhenVisible(f.frmMInpRoom, Sub() ProgramFixture.Click(f.frmMInpRoom.cmdOK))
+                                   ProgramFixture.Click(f.frmMSelRoom.cmdInpRoom)
+                                   ProgramFixture.Click(f.frmMSelRoom.cmdCLOSE)
+                                   ProgramFixture.Click(f.frmMSelKeito.cmdCLOSE)
+                                   PrintToPdf(SelectFirstSystem(0), file)
+                               Finally
+                                   TakePrinter(old)
+                                   CloseScreens()
+                               End Try
+                           End Sub)
+        ' as the room screen shows the zone: cooling SH at most 7000 W (14時), TH at most 8000 W
+        Dim page = PdfPages(file).Single()
+        Assert.Equal({"7.00", "8.00", "0.88"}, {Field(page, "cSH1"), Field(page, "cTH1"), Field(page, "cSHF1")})
     End Sub
 
 End Class

@@ -105,6 +105,16 @@ Public Class VentPrintTests
         Return If(i < 0, "", Trim(page(i + 1)))
     End Function
 
+    ' Where the header of a previewed page (the PNG the preview shows) lies across the page: the ink of
+    ' its top strip, above the fields (which start 10 mm down), is left of, about or right of the middle.
+    Private Shared Function HeaderPlace(png As String) As String
+        Using page As New Drawing.Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(png)))
+            Dim inked = Enumerable.Range(0, page.Width).Where(Function(x) Enumerable.Range(0, page.Height \ 30).Any(Function(y) page.GetPixel(x, y).R < 128)).ToList()
+            Dim middle As Double = (inked.First() + inked.Last()) / 2 / page.Width
+            Return If(middle < 0.4, "左端", If(middle > 0.6, "右端", "中央"))
+        End Using
+    End Function
+
     ' Runs the list (kind 0) or detail (kind 1) print as PDF出力 into path, answering the questions.
     Private Shared Sub PrintPdf(kind As Short, path As String)
         IO.File.Delete(path)
@@ -268,6 +278,37 @@ Public Class VentPrintTests
             ProgramFixture.ClearAnswers()
         End Try
         Assert.Equal({"印刷する系統を選択してください。"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub VentDetail_Preview_PrintsTheHeaderAtThePlaceSet()
+        Dim places As New List(Of String)
+        Try
+            ProgramFixture.Run(Sub()
+                                   NewDocumentWithOneRoom()
+                                   For Each place In {"中央", "左端", "右端"}
+                                       ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
+                                       ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(1).PerformClick()
+                                       ProgramFixture.Forms.frmKSelPrnRoom.cmdSelALL.PerformClick()
+                                       ProgramFixture.Forms.frmKSelPrnRoom.cmdGoPrint.PerformClick()
+                                       ' ヘッダ on, its text and 表示位置 as the user sets them, then プレビュー
+                                       Dim prnSelect = ProgramFixture.Forms.frmPrnSelect
+                                       prnSelect._chkHF_0.Checked = True
+                                       prnSelect._txtHF_0.Text = "HEADER"
+                                       ProgramFixture.AllControls(prnSelect.pnlHeader).OfType(Of RadioButton)().Single(Function(b) b.Text = place).Checked = True
+                                       WhenShownActivate(Of frmKPrnSyousai)()
+                                       prnSelect.cmdPreview.PerformClick()
+                                       Dim pv = System.Windows.Forms.Application.OpenForms.OfType(Of frmPreview)().Single()
+                                       places.Add(HeaderPlace(pv.CrView1.DocumentFileName))
+                                       pv.Close()
+                                   Next
+                               End Sub)
+        Finally
+            ProgramFixture.ClearAnswers()
+            ' the jobs that other tests start past frmPrnSelect print no header
+            GBL_PageSet_EXT.PAGESETData.HeadFlag = 0
+        End Try
+        Assert.Equal({"中央", "左端", "右端"}, places)
     End Sub
 
 End Class
