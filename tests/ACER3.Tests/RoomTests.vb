@@ -447,10 +447,11 @@ Public Class RoomTests
     End Sub
 
     <Fact>
-    Public Sub InpRoom_DirectionPickedWithTheKeyboard_OpensItsLoads_AndOkWritesThem()
+    Public Sub InpRoom_DirectionPickedWithTheKeyboard_OpensItsLoads_KeptByNextAndPrevRoom_AndOkWritesThem()
         ProgramFixture.Run(Sub()
                                Dim f = OpenEditRoom()
                                TypeRoom(f, 0, "1", "101", "Office")
+                               TypeRoom(f, 1, "1", "102", "Meeting")
                                f.spdEditRoom_Sheet1.SetActiveCell(0, 0)
                                Click(f.cmdInpRoom)
                                Dim ir = ProgramFixture.Forms.frmInpRoom
@@ -465,6 +466,11 @@ Public Class RoomTests
                                Assert.Equal("N", g.Cells(1, 0).Text)
                                Assert.False(g.Cells(1, 1).Locked)
                                TypeCell(ir.spdInpGaihi, 1, 1, "1600")
+                               ' 次室 stores the room, 前室 reads it back
+                               Click(ir.cmdNextRoom)
+                               Click(ir.cmdPrevRoom)
+                               Assert.Equal("N", g.Cells(1, 0).Text)
+                               Assert.Equal("1600", Trim(g.Cells(1, 1).Text))
                                Click(ir.cmdOK)
                                Click(f.cmdOK)
                                Dim z = ReadZone(1).Zone(1)
