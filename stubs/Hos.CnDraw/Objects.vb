@@ -212,15 +212,16 @@ Namespace Hos.CnDraw.Object
                         Case ConVerticalAlignment.ConBottomAligned : sf.LineAlignment = StringAlignment.Far
                         Case Else : sf.LineAlignment = StringAlignment.Near
                     End Select
-                    Dim vertical = Direction = ConDirection.ConTopToBottom OrElse Direction = ConDirection.ConBottomToTop
-                    If vertical Then sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.DirectionVertical
                     If Not AutoLineFeed Then sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.NoWrap
                     Dim state = g.Save()
                     g.TranslateTransform(StartX + dx, StartY + dy)
                     If Angle <> 0 Then g.RotateTransform(90.0F * Angle)
+                    ' A vertical text is its line turned a quarter down (or up) from its start, beside it, so that
+                    ' its Alignment places it along its Width (Mono's DirectionVertical heeds neither).
+                    Dim vertical = Direction = ConDirection.ConTopToBottom OrElse Direction = ConDirection.ConBottomToTop
+                    If vertical Then g.RotateTransform(If(Direction = ConDirection.ConTopToBottom, 90.0F, -90.0F))
                     If Width > 0 AndAlso (Height > 0 OrElse AutoLineFeed) Then
-                        ' a vertical text runs down its Width, where its Alignment places it
-                        g.DrawString(Text, f, Brushes.Black, If(vertical, New RectangleF(0, 0, Math.Max(Height, h), Width), New RectangleF(0, 0, Width, Math.Max(Height, h))), sf)
+                        g.DrawString(Text, f, Brushes.Black, New RectangleF(0, If(vertical, -Math.Max(Height, h), 0), Width, Math.Max(Height, h)), sf)
                     Else
                         g.DrawString(Text, f, Brushes.Black, 0, 0, sf)
                     End If

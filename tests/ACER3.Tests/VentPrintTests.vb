@@ -105,12 +105,16 @@ Public Class VentPrintTests
         Return If(i < 0, "", Trim(page(i + 1)))
     End Function
 
-    ' Where the header of a previewed page (the PNG the preview shows) lies across the page: the ink of
-    ' its top strip, above the fields (which start 10 mm down), is left of, about or right of the middle.
+    ' Where the header of a previewed page (the PNG the preview shows) lies along its edge: across the top strip of
+    ' an upright page, above the fields (which start 10 mm down), or down the right strip of a landscape page,
+    ' right of the fields (its last twelfth), where it runs top to bottom. Its ink is before, about or past the middle of that edge.
     Private Shared Function HeaderPlace(png As String) As String
         Using page As New Drawing.Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(png)))
-            Dim inked = Enumerable.Range(0, page.Width).Where(Function(x) Enumerable.Range(0, page.Height \ 30).Any(Function(y) page.GetPixel(x, y).R < 128)).ToList()
-            Dim middle As Double = (inked.First() + inked.Last()) / 2 / page.Width
+            Dim upright = page.Width < page.Height
+            Dim edge = If(upright, page.Width, page.Height)
+            Dim inked = Enumerable.Range(0, edge).Where(Function(i) Enumerable.Range(0, If(upright, page.Height \ 30, page.Width \ 12)).Any(Function(j) If(upright, page.GetPixel(i, j), page.GetPixel(page.Width - 1 - j, i)).R < 128)).ToList()
+            If inked.Count = 0 Then Return "なし"
+            Dim middle As Double = (inked.First() + inked.Last()) / 2 / edge
             Return If(middle < 0.4, "左端", If(middle > 0.6, "右端", "中央"))
         End Using
     End Function
@@ -281,26 +285,35 @@ Public Class VentPrintTests
     End Sub
 
     <Fact>
-    Public Sub VentDetail_Preview_PrintsTheHeaderAtThePlaceSet()
+    Public Sub VentListAndDetail_Preview_PrintTheHeaderAtThePlaceSet()
         Dim places As New List(Of String)
         Try
             ProgramFixture.Run(Sub()
                                    NewDocumentWithOneRoom()
-                                   For Each place In {"中央", "左端", "右端"}
-                                       ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
-                                       ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(1).PerformClick()
-                                       ProgramFixture.Forms.frmKSelPrnRoom.cmdSelALL.PerformClick()
-                                       ProgramFixture.Forms.frmKSelPrnRoom.cmdGoPrint.PerformClick()
-                                       ' ヘッダ on, its text and 表示位置 as the user sets them, then プレビュー
-                                       Dim prnSelect = ProgramFixture.Forms.frmPrnSelect
-                                       prnSelect._chkHF_0.Checked = True
-                                       prnSelect._txtHF_0.Text = "HEADER"
-                                       ProgramFixture.AllControls(prnSelect.pnlHeader).OfType(Of RadioButton)().Single(Function(b) b.Text = place).Checked = True
-                                       WhenShownActivate(Of frmKPrnSyousai)()
-                                       prnSelect.cmdPreview.PerformClick()
-                                       Dim pv = System.Windows.Forms.Application.OpenForms.OfType(Of frmPreview)().Single()
-                                       places.Add(HeaderPlace(pv.CrView1.DocumentFileName))
-                                       pv.Close()
+                                   ' the list is a landscape page, the detail an upright one
+                                   For Each kind In {0, 1}
+                                       For Each place In {"中央", "左端", "右端"}
+                                           ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
+                                           ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(kind).PerformClick()
+                                           If kind = 0 Then
+                                               ProgramFixture.Forms.frmKSelPrnKeitou.cmdSelAll.PerformClick()
+                                               ProgramFixture.Forms.frmKSelPrnKeitou.cmdGoPrint.PerformClick()
+                                               WhenShownActivate(Of frmKPrnVKT)()
+                                           Else
+                                               ProgramFixture.Forms.frmKSelPrnRoom.cmdSelALL.PerformClick()
+                                               ProgramFixture.Forms.frmKSelPrnRoom.cmdGoPrint.PerformClick()
+                                               WhenShownActivate(Of frmKPrnSyousai)()
+                                           End If
+                                           ' ヘッダ on, its text and 表示位置 as the user sets them, then プレビュー
+                                           Dim prnSelect = ProgramFixture.Forms.frmPrnSelect
+                                           prnSelect._chkHF_0.Checked = True
+                                           prnSelect._txtHF_0.Text = "HEADER"
+                                           ProgramFixture.AllControls(prnSelect.pnlHeader).OfType(Of RadioButton)().Single(Function(b) b.Text = place).Checked = True
+                                           prnSelect.cmdPreview.PerformClick()
+                                           Dim pv = System.Windows.Forms.Application.OpenForms.OfType(Of frmPreview)().Single()
+                                           places.Add(HeaderPlace(pv.CrView1.DocumentFileName))
+                                           pv.Close()
+                                       Next
                                    Next
                                End Sub)
         Finally
@@ -308,7 +321,7 @@ Public Class VentPrintTests
             ' the jobs that other tests start past frmPrnSelect print no header
             GBL_PageSet_EXT.PAGESETData.HeadFlag = 0
         End Try
-        Assert.Equal({"中央", "左端", "右端"}, places)
+        Assert.Equal({"中央", "左端", "右端", "中央", "左端", "右端"}, places)
     End Sub
 
 End Class
