@@ -19,18 +19,6 @@ Public Class AirBalancePrintTests
         Next
     End Sub
 
-    Private Shared Function PutSystem(ByVal recNo As Short, ByVal syukei As Integer, ByVal kigou As String, ByVal rooms As Short) As Short
-        Dim k As typAck.KeitouInformRec = Nothing
-        k.DiscrimNo = -1
-        k.RecNo = recNo
-        k.Syukei = syukei
-        k.Kigou = kigou
-        k.Meisyou = "System " & kigou
-        k.RoomNum = rooms
-        Assert.Equal(0S, KeitouSub.WriteKeitouInf(k))
-        Return k.DiscrimNo
-    End Function
-
     Private Shared Sub PutRoom(ByVal recNo As Short, ByVal kigou As String, ByVal discrimNo As Short, ByVal sa As Integer, ByVal oa As Integer, Optional ByVal ea As Integer = 0)
         Dim rec As typAcr.RoomConditionRec = Nothing
         rec.Initialize()
@@ -61,17 +49,6 @@ Public Class AirBalancePrintTests
         Return keito
     End Function
 
-    ' frmAPrn works in its Activated event, which Mono under Xvfb with no window manager does not
-    ' raise: it is raised here as a window manager would, posted so that the answers queued after
-    ' this one are given while the form works.
-    Private Shared Sub WhenShownActivate(Of T As Form)()
-        ProgramFixture.WhenShown(Function(f)
-                                     If Not TypeOf f Is T Then Return False
-                                     f.BeginInvoke(Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
-                                     Return True
-                                 End Function)
-    End Sub
-
     ' The next save dialog (Mono's FileDialog form) gets this file name and Save.
     Private Shared Sub WhenSaveDialogShown(path As String)
         ' Mono's dialog starts in the Desktop folder and stops on a message when there is none.
@@ -84,32 +61,6 @@ Public Class AirBalancePrintTests
                                      Return True
                                  End Function)
     End Sub
-
-    ' The next message box is answered with the button of this text, and its text kept in seen.
-    Private Shared Sub AnswerMessageButton(text As String, Optional seen As List(Of String) = Nothing)
-        ProgramFixture.WhenShown(Function(f)
-                                     If Not f.GetType().Name.Contains("MessageBox") Then Return False
-                                     Dim msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                     If seen IsNot Nothing Then seen.Add(If(msg Is Nothing, f.Text, CStr(msg.GetValue(f))))
-                                     ProgramFixture.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
-                                     Return True
-                                 End Function)
-    End Sub
-
-    ' The pages of a PDF the report stand-in wrote, each as the texts laid on it (its invisible
-    ' text layer: UCS-2 hex strings), in the order laid.
-    Private Shared Function PdfPages(path As String) As List(Of List(Of String))
-        Dim pdf As String = Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(path))
-        Return Regex.Matches(pdf, "BT 3 Tr(.*?) ET").Cast(Of Match)().Select(
-            Function(p) Regex.Matches(p.Groups(1).Value, "<([0-9A-F]*)> Tj").Cast(Of Match)().Select(
-                Function(m) Text.Encoding.BigEndianUnicode.GetString(Enumerable.Range(0, m.Groups(1).Length \ 2).Select(Function(i) Convert.ToByte(m.Groups(1).Value.Substring(i * 2, 2), 16)).ToArray())).ToList()).ToList()
-    End Function
-
-    ' The value laid after a field's name on a page ("" when the field holds none).
-    Private Shared Function Field(page As List(Of String), name As String) As String
-        Dim i As Integer = page.IndexOf(name)
-        Return If(i < 0, "", Trim(page(i + 1)))
-    End Function
 
     Private Shared Sub CloseScreens()
         ProgramFixture.ClearAnswers()
@@ -124,18 +75,10 @@ Public Class AirBalancePrintTests
         Dim keito = SelectFirstSystem()
         ProgramFixture.Click(keito.cmdGoPrint)
         Assert.True(ProgramFixture.Forms.frmPrnSelect.Visible)
-        WhenShownActivate(Of frmAPrn)()
+        VentPrintTests.WhenShownActivate(Of frmAPrn)()
         WhenSaveDialogShown(path)
-        AnswerMessageButton("No")       ' 出力したPDFファイルを表示しますか？
+        VentPrintTests.AnswerMessageButton("No")       ' 出力したPDFファイルを表示しますか？
         keito.gExecPrint(2)
-    End Sub
-
-    ''' <summary>Types a value into a grid cell as the user does (the cell's Change event follows).</summary>
-    Private Shared Sub TypeInto(ByVal spd As FarPoint.Win.Spread.FpSpread, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
-        spd.ActiveSheet.SetActiveCell(row, col)
-        spd.EditMode = True
-        spd.EditingControl.Text = text
-        spd.StopCellEditing()
     End Sub
 
     <Fact>
@@ -143,7 +86,7 @@ Public Class AirBalancePrintTests
         ProgramFixture.Run(Sub()
                                Try
                                    NewDocument()
-                                   Dim no = PutSystem(1, 20001, "AC-1", 1)
+                                   Dim no = OtherJobsTests.PutSystem(1, 20001, "AC-1", 1)
                                    PutRoom(1, "101", no, 1000, 200)
                                    Dim keito = SelectFirstSystem()
                                    Assert.Equal("◎", keito.spdMSelKeitou_Sheet1.Cells(0, 6).Text)
@@ -153,7 +96,7 @@ Public Class AirBalancePrintTests
                                    ' the trial offers only プレビュー
                                    Assert.False(prnSelect.cmdStart.Enabled)
                                    Assert.False(prnSelect.cmdPDF.Enabled)
-                                   WhenShownActivate(Of frmAPrn)()
+                                   VentPrintTests.WhenShownActivate(Of frmAPrn)()
                                    prnSelect.cmdPreview.PerformClick()
                                    Dim pv = System.Windows.Forms.Application.OpenForms.OfType(Of frmPreview)().Single()
                                    Try
@@ -180,11 +123,11 @@ Public Class AirBalancePrintTests
         ProgramFixture.Run(Sub()
                                Try
                                    NewDocument()
-                                   Dim no = PutSystem(1, 20001, "AC-1", 2)
+                                   Dim no = OtherJobsTests.PutSystem(1, 20001, "AC-1", 2)
                                    PutRoom(1, "101", no, 1000, 200)
                                    PutRoom(2, "102", no, 500, 100, 50)
                                    ' a second system, not marked for print
-                                   Dim other = PutSystem(2, 20002, "AC-2", 1)
+                                   Dim other = OtherJobsTests.PutSystem(2, 20002, "AC-2", 1)
                                    PutRoom(3, "201", other, 800, 80)
                                    ' エアバランス設定: outdoor air 300 and a balance of 100 for room 101, OK
                                    ProgramFixture.Forms.frmACE._mnuEditAB_0.PerformClick()
@@ -192,8 +135,8 @@ Public Class AirBalancePrintTests
                                    keito.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
                                    ProgramFixture.Click(keito.cmdSYOZOKU)
                                    Dim a = ProgramFixture.Forms.frmASelRoom
-                                   TypeInto(a.spdARoom, 0, 4, "300")
-                                   TypeInto(a.spdARoom, 0, 9, "100")
+                                   OtherJobsTests.TypeInto(a.spdARoom, 0, 4, "300")
+                                   OtherJobsTests.TypeInto(a.spdARoom, 0, 9, "100")
                                    ProgramFixture.Click(a.cmdOK)
                                    ProgramFixture.Click(keito.cmdCLOSE)
 
@@ -202,36 +145,36 @@ Public Class AirBalancePrintTests
                                    CloseScreens()
                                End Try
                            End Sub)
-        Dim page = PdfPages(pdf).Single()
-        Assert.Equal("AC-1", Field(page, "KeitouKigou"))
-        Assert.Equal("System AC-1", Field(page, "KeitouMei"))
-        Assert.Equal("( 1/ 1)", Field(page, "Page"))
+        Dim page = VentPrintTests.PdfPages(pdf).Single()
+        Assert.Equal("AC-1", VentPrintTests.Field(page, "KeitouKigou"))
+        Assert.Equal("System AC-1", VentPrintTests.Field(page, "KeitouMei"))
+        Assert.Equal("( 1/ 1)", VentPrintTests.Field(page, "Page"))
         ' room 101 as set: OA 300, SA 1000, RA = SA - balance = 900, balance 100
-        Assert.Equal("101", Field(page, "RoomM1"))
-        Assert.Equal("Room 101", Field(page, "RoomN1"))
-        Assert.Equal("50.0", Field(page, "RoomA1"))
-        Assert.Equal("150.0", Field(page, "RoomY1"))
-        Assert.Equal("2", Field(page, "VN1"))
-        Assert.Equal("300", Field(page, "OA1"))
-        Assert.Equal("1000", Field(page, "SAA1"))
-        Assert.Equal("900", Field(page, "RA1"))
-        Assert.Equal("100", Field(page, "Bala1"))
+        Assert.Equal("101", VentPrintTests.Field(page, "RoomM1"))
+        Assert.Equal("Room 101", VentPrintTests.Field(page, "RoomN1"))
+        Assert.Equal("50.0", VentPrintTests.Field(page, "RoomA1"))
+        Assert.Equal("150.0", VentPrintTests.Field(page, "RoomY1"))
+        Assert.Equal("2", VentPrintTests.Field(page, "VN1"))
+        Assert.Equal("300", VentPrintTests.Field(page, "OA1"))
+        Assert.Equal("1000", VentPrintTests.Field(page, "SAA1"))
+        Assert.Equal("900", VentPrintTests.Field(page, "RA1"))
+        Assert.Equal("100", VentPrintTests.Field(page, "Bala1"))
         ' room 102: RA = SA - EA
-        Assert.Equal("102", Field(page, "RoomM2"))
-        Assert.Equal("50", Field(page, "EA2"))
-        Assert.Equal("450", Field(page, "RA2"))
-        Assert.Equal("", Field(page, "Bala2"))
-        Assert.Equal("", Field(page, "RoomM3"))
+        Assert.Equal("102", VentPrintTests.Field(page, "RoomM2"))
+        Assert.Equal("50", VentPrintTests.Field(page, "EA2"))
+        Assert.Equal("450", VentPrintTests.Field(page, "RA2"))
+        Assert.Equal("", VentPrintTests.Field(page, "Bala2"))
+        Assert.Equal("", VentPrintTests.Field(page, "RoomM3"))
         ' one page: no subtotal, the system's totals and the surplus OA total - balance total
-        Assert.Equal("", Field(page, "SYOUKEI"))
-        Assert.Equal("100.0", Field(page, "TALMEN"))
-        Assert.Equal("400", Field(page, "TALOA"))
-        Assert.Equal("1500", Field(page, "TALSA"))
-        Assert.Equal("1350", Field(page, "TALRA"))
-        Assert.Equal("50", Field(page, "TALEA"))
-        Assert.Equal("100", Field(page, "TALBA"))
-        Assert.Equal("300", Field(page, "YOJYOU"))
-        Assert.Equal("（令和３年版）", Field(page, "TAIOHNEN"))
+        Assert.Equal("", VentPrintTests.Field(page, "SYOUKEI"))
+        Assert.Equal("100.0", VentPrintTests.Field(page, "TALMEN"))
+        Assert.Equal("400", VentPrintTests.Field(page, "TALOA"))
+        Assert.Equal("1500", VentPrintTests.Field(page, "TALSA"))
+        Assert.Equal("1350", VentPrintTests.Field(page, "TALRA"))
+        Assert.Equal("50", VentPrintTests.Field(page, "TALEA"))
+        Assert.Equal("100", VentPrintTests.Field(page, "TALBA"))
+        Assert.Equal("300", VentPrintTests.Field(page, "YOJYOU"))
+        Assert.Equal("（令和３年版）", VentPrintTests.Field(page, "TAIOHNEN"))
         Assert.DoesNotContain("201", page)
     End Sub
 
@@ -242,7 +185,7 @@ Public Class AirBalancePrintTests
                                Try
                                    NewDocument()
                                    ' a package system; rooms written in reverse order of their symbols
-                                   Dim no = PutSystem(1, 30001, "PAC-1", 15)
+                                   Dim no = OtherJobsTests.PutSystem(1, 30001, "PAC-1", 15)
                                    For i As Short = 1 To 15
                                        PutRoom(i, "R" & Format(16 - i, "00"), no, 100 * (16 - i), 10)
                                    Next
@@ -251,27 +194,27 @@ Public Class AirBalancePrintTests
                                    CloseScreens()
                                End Try
                            End Sub)
-        Dim pages = PdfPages(pdf)
+        Dim pages = VentPrintTests.PdfPages(pdf)
         Assert.Equal(2, pages.Count)
         ' page 1: rooms R01..R14 in order, the package's rooms with no unit count, subtotals in parentheses, no total
-        Assert.Equal("( 1/ 2)", Field(pages(0), "Page"))
-        Assert.Equal("R01", Field(pages(0), "RoomM1"))
-        Assert.Equal("R14", Field(pages(0), "RoomM14"))
-        Assert.Equal("", Field(pages(0), "VN1"))
-        Assert.Equal("（小               計）", Field(pages(0), "SYOUKEI"))
-        Assert.Equal("(140)", Field(pages(0), "TALOA-2"))
-        Assert.Equal("(10500)", Field(pages(0), "TALSA-2"))
-        Assert.Equal("", Field(pages(0), "TALSA"))
-        Assert.Equal("", Field(pages(0), "YOJYOU"))
+        Assert.Equal("( 1/ 2)", VentPrintTests.Field(pages(0), "Page"))
+        Assert.Equal("R01", VentPrintTests.Field(pages(0), "RoomM1"))
+        Assert.Equal("R14", VentPrintTests.Field(pages(0), "RoomM14"))
+        Assert.Equal("", VentPrintTests.Field(pages(0), "VN1"))
+        Assert.Equal("（小               計）", VentPrintTests.Field(pages(0), "SYOUKEI"))
+        Assert.Equal("(140)", VentPrintTests.Field(pages(0), "TALOA-2"))
+        Assert.Equal("(10500)", VentPrintTests.Field(pages(0), "TALSA-2"))
+        Assert.Equal("", VentPrintTests.Field(pages(0), "TALSA"))
+        Assert.Equal("", VentPrintTests.Field(pages(0), "YOJYOU"))
         ' page 2: R15 alone, its subtotal, then the system's totals
-        Assert.Equal("( 2/ 2)", Field(pages(1), "Page"))
-        Assert.Equal("PAC-1", Field(pages(1), "KeitouKigou"))
-        Assert.Equal("R15", Field(pages(1), "RoomM1"))
-        Assert.Equal("", Field(pages(1), "RoomM2"))
-        Assert.Equal("(1500)", Field(pages(1), "TALSA-2"))
-        Assert.Equal("150", Field(pages(1), "TALOA"))
-        Assert.Equal("12000", Field(pages(1), "TALSA"))
-        Assert.Equal("150", Field(pages(1), "YOJYOU"))
+        Assert.Equal("( 2/ 2)", VentPrintTests.Field(pages(1), "Page"))
+        Assert.Equal("PAC-1", VentPrintTests.Field(pages(1), "KeitouKigou"))
+        Assert.Equal("R15", VentPrintTests.Field(pages(1), "RoomM1"))
+        Assert.Equal("", VentPrintTests.Field(pages(1), "RoomM2"))
+        Assert.Equal("(1500)", VentPrintTests.Field(pages(1), "TALSA-2"))
+        Assert.Equal("150", VentPrintTests.Field(pages(1), "TALOA"))
+        Assert.Equal("12000", VentPrintTests.Field(pages(1), "TALSA"))
+        Assert.Equal("150", VentPrintTests.Field(pages(1), "YOJYOU"))
     End Sub
 
 End Class

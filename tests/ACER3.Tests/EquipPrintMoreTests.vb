@@ -110,18 +110,6 @@ Public Class EquipPrintMoreTests
         Return keito
     End Function
 
-    ''' <summary>
-    ''' The report form works in its Activated event, which Mono does not raise for a dialog that
-    ''' takes the focus with no window manager; it is raised as the user's focus would raise it.
-    ''' </summary>
-    Private Shared Sub ActivateReport()
-        ProgramFixture.WhenShown(Function(f)
-                                     If Not f.Name.StartsWith("frmMPrn") Then Return False
-                                     f.BeginInvoke(Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
-                                     Return True
-                                 End Function)
-    End Sub
-
     ''' <summary>Answers the PDF save dialog with the given file.</summary>
     Private Shared Sub AnswerSaveDialog(file As String)
         IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
@@ -139,7 +127,7 @@ Public Class EquipPrintMoreTests
         If IO.File.Exists(file) Then IO.File.Delete(file)
         ProgramFixture.Click(keito.cmdGoPrint)
         Assert.True(ProgramFixture.Forms.frmPrnSelect.Visible)
-        ActivateReport()
+        EquipPrintTests.ActivateReport()
         AnswerSaveDialog(file)
         ProgramFixture.AnswerMessage(DialogResult.No)    ' 出力したPDFファイルを表示しますか？
         keito.gExecPrint(2)
@@ -182,21 +170,6 @@ Public Class EquipPrintMoreTests
         f.frmACE.EndChildForm()
     End Sub
 
-    ' The pages of a PDF the report stand-in wrote, each as the texts laid on it (its invisible
-    ' text layer: UCS-2 hex strings), in the order laid.
-    Private Shared Function PdfPages(file As String) As List(Of List(Of String))
-        Dim pdf As String = System.Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(file))
-        Return Regex.Matches(pdf, "BT 3 Tr(.*?) ET").Cast(Of Match)().Select(
-            Function(p) Regex.Matches(p.Groups(1).Value, "<([0-9A-F]*)> Tj").Cast(Of Match)().Select(
-                Function(m) System.Text.Encoding.BigEndianUnicode.GetString(Enumerable.Range(0, m.Groups(1).Length \ 2).Select(Function(i) Convert.ToByte(m.Groups(1).Value.Substring(i * 2, 2), 16)).ToArray())).ToList()).ToList()
-    End Function
-
-    ' The value laid after a field's name on a page ("" when the field holds none).
-    Private Shared Function Field(page As List(Of String), name As String) As String
-        Dim i As Integer = page.IndexOf(name)
-        Return If(i < 0, "", Trim(page(i + 1)))
-    End Function
-
     Private Shared Function Pdf(name As String) As String
         Return IO.Path.Combine(IO.Path.GetTempPath(), "ACER3-" & name & ".pdf")
     End Function
@@ -209,7 +182,7 @@ Public Class EquipPrintMoreTests
         Assert.Equal("◎", keito.spdMSelKeitou_Sheet1.Cells(0, 6).Text)
         PrintToPdf(keito, file)
         CloseScreens()
-        Return PdfPages(file).Single()
+        Return EquipPrintTests.PdfPages(file).Single()
     End Function
 
     ' ---- job 29: the reports of each family ----
@@ -225,32 +198,32 @@ Public Class EquipPrintMoreTests
             End Sub)
         ' 152 各室風量表 (MPrnRoomAirVol): the room with its loads and the air volume of the sized unit
         Dim p = pages(0)
-        Assert.Equal("空調系統", Field(p, "KeitouMei"))
-        Assert.Equal("事務室", Field(p, "C1"))
-        Assert.Equal("AHU-02", Field(p, "Kataban"))
-        Assert.Equal("8000", Field(p, "F1-3"))
-        Assert.Equal("1615", Field(p, "K1"))
-        Assert.Equal("1615", Field(p, "TOTAL7"))
+        Assert.Equal("空調系統", EquipPrintTests.Field(p, "KeitouMei"))
+        Assert.Equal("事務室", EquipPrintTests.Field(p, "C1"))
+        Assert.Equal("AHU-02", EquipPrintTests.Field(p, "Kataban"))
+        Assert.Equal("8000", EquipPrintTests.Field(p, "F1-3"))
+        Assert.Equal("1615", EquipPrintTests.Field(p, "K1"))
+        Assert.Equal("1615", EquipPrintTests.Field(p, "TOTAL7"))
         ' 153 一覧表 (ACUPrnSub): capacities, air volume and water flow of the unit
         p = pages(1)
-        Assert.Equal("空調系統", Field(p, "AB1"))
-        Assert.Equal("15.2", Field(p, "AI1"))
-        Assert.Equal("1615", Field(p, "BB1"))
-        Assert.Equal("43", Field(p, "BF1"))
-        Assert.Equal("形番  AHU-02", Field(p, "CH1"))
+        Assert.Equal("空調系統", EquipPrintTests.Field(p, "AB1"))
+        Assert.Equal("15.2", EquipPrintTests.Field(p, "AI1"))
+        Assert.Equal("1615", EquipPrintTests.Field(p, "BB1"))
+        Assert.Equal("43", EquipPrintTests.Field(p, "BF1"))
+        Assert.Equal("形番  AHU-02", EquipPrintTests.Field(p, "CH1"))
         ' 154 空気線図表 (MPrn4 and the print-side PlotSenzuSub): the 14時 state and the chart's scales
         p = pages(2)
-        Assert.Equal("１４時", Field(p, "HOUR"))
-        Assert.Equal("1615", Field(p, "C1"))
-        Assert.Equal("14481", Field(p, "F2"))
+        Assert.Equal("１４時", EquipPrintTests.Field(p, "HOUR"))
+        Assert.Equal("1615", EquipPrintTests.Field(p, "C1"))
+        Assert.Equal("14481", EquipPrintTests.Field(p, "F2"))
         Assert.Contains("0.028", p)
         ' 155 機器ごと (frmMPrn5 with the catalogue ACUSELDT): the coil rating read from the catalogue
         p = pages(3)
-        Assert.Equal("AHU-02", Field(p, "KATABAN"))
-        Assert.Equal("15.2", Field(p, "HCANS"))
-        Assert.Equal("20.0", Field(p, "NOURYOOKU-1"))
-        Assert.Equal("20.0×0.88×1.00＝17.600", Field(p, "CALREIKYAKU"))
-        Assert.Equal("6", Field(p, "RETUSUU"))
+        Assert.Equal("AHU-02", EquipPrintTests.Field(p, "KATABAN"))
+        Assert.Equal("15.2", EquipPrintTests.Field(p, "HCANS"))
+        Assert.Equal("20.0", EquipPrintTests.Field(p, "NOURYOOKU-1"))
+        Assert.Equal("20.0×0.88×1.00＝17.600", EquipPrintTests.Field(p, "CALREIKYAKU"))
+        Assert.Equal("6", EquipPrintTests.Field(p, "RETUSUU"))
     End Sub
 
     <Fact>
@@ -264,20 +237,20 @@ Public Class EquipPrintMoreTests
             End Sub)
         ' 156 各室風量表 (frmMPrn6)
         Dim p = pages(0)
-        Assert.Equal("P3-03", Field(p, "Kataban"))
-        Assert.Equal("ROOM1", Field(p, "C1"))
-        Assert.Equal("8000", Field(p, "I1"))
+        Assert.Equal("P3-03", EquipPrintTests.Field(p, "Kataban"))
+        Assert.Equal("ROOM1", EquipPrintTests.Field(p, "C1"))
+        Assert.Equal("8000", EquipPrintTests.Field(p, "I1"))
         ' 157 一覧表 (frmMPrn7)
         p = pages(1)
-        Assert.Equal("空気熱源ﾋｰﾄﾎﾟﾝﾌﾟ", Field(p, "CU1"))
-        Assert.Equal("1.87", Field(p, "ID1"))
-        Assert.Equal("形番  P3-03", Field(p, "RR1"))
+        Assert.Equal("空気熱源ﾋｰﾄﾎﾟﾝﾌﾟ", EquipPrintTests.Field(p, "CU1"))
+        Assert.Equal("1.87", EquipPrintTests.Field(p, "ID1"))
+        Assert.Equal("形番  P3-03", EquipPrintTests.Field(p, "RR1"))
         ' 159 熱負荷集計表 (frmMPrn9): one system total row (系統熱負荷集計) of the room's loads
         p = pages(2)
-        Assert.Equal("系統熱負荷集計", Field(p, "TK"))
-        Assert.Equal("", Field(p, "RMMEI01"))
-        Assert.Equal("8000", Field(p, "TZSFUKA3"))
-        Assert.Equal("4500", Field(p, "TZWFUKA"))
+        Assert.Equal("系統熱負荷集計", EquipPrintTests.Field(p, "TK"))
+        Assert.Equal("", EquipPrintTests.Field(p, "RMMEI01"))
+        Assert.Equal("8000", EquipPrintTests.Field(p, "TZSFUKA3"))
+        Assert.Equal("4500", EquipPrintTests.Field(p, "TZWFUKA"))
     End Sub
 
     <Fact>
@@ -291,19 +264,19 @@ Public Class EquipPrintMoreTests
             End Sub)
         ' 160 各室風量表 (frmMPrn10)
         Dim p = pages(0)
-        Assert.Equal("ROOM1", Field(p, "C1"))
-        Assert.Equal("840", Field(p, "K1"))
-        Assert.Equal("7000", Field(p, "TOTAL12"))
+        Assert.Equal("ROOM1", EquipPrintTests.Field(p, "C1"))
+        Assert.Equal("840", EquipPrintTests.Field(p, "K1"))
+        Assert.Equal("7000", EquipPrintTests.Field(p, "TOTAL12"))
         ' 161 空気線図 (MPrn11)
         p = pages(1)
-        Assert.Equal("840", Field(p, "C1"))
-        Assert.Equal("50%以下→OK", Field(p, "RH28"))
+        Assert.Equal("840", EquipPrintTests.Field(p, "C1"))
+        Assert.Equal("50%以下→OK", EquipPrintTests.Field(p, "RH28"))
         Assert.Contains("0.028", p)
         ' 162 機器ごと (frmMPrn12): sensible and latent coils
         p = pages(2)
-        Assert.Equal("7.4", Field(p, "HCANS"))
-        Assert.Equal("21", Field(p, "REISUIRYOU"))
-        Assert.Equal("：潜熱コイル冷水　　　出入口温度差", Field(p, "ONDOSAMEI1"))
+        Assert.Equal("7.4", EquipPrintTests.Field(p, "HCANS"))
+        Assert.Equal("21", EquipPrintTests.Field(p, "REISUIRYOU"))
+        Assert.Equal("：潜熱コイル冷水　　　出入口温度差", EquipPrintTests.Field(p, "ONDOSAMEI1"))
     End Sub
 
     <Fact>
@@ -317,15 +290,15 @@ Public Class EquipPrintMoreTests
             End Sub)
         ' 163 空気線図 (MPrn13): the rotor states, the hot water regeneration
         Dim p = pages(0)
-        Assert.Equal("S1", Field(p, "A1"))
-        Assert.Equal("60.0", Field(p, "T6C"))
-        Assert.Equal("温水", Field(p, "XX1"))
+        Assert.Equal("S1", EquipPrintTests.Field(p, "A1"))
+        Assert.Equal("60.0", EquipPrintTests.Field(p, "T6C"))
+        Assert.Equal("温水", EquipPrintTests.Field(p, "XX1"))
         Assert.Contains("80", p)
         ' 164 機器ごと (frmMPrn14 / SDUPrnSub)
         p = pages(1)
-        Assert.Equal("S1", Field(p, "KeitouKigou"))
-        Assert.Equal("：予冷コイル冷水出入口　温度差", Field(p, "ONDOSAMEI"))
-        Assert.Equal("39.0", Field(p, "DBS"))
+        Assert.Equal("S1", EquipPrintTests.Field(p, "KeitouKigou"))
+        Assert.Equal("：予冷コイル冷水出入口　温度差", EquipPrintTests.Field(p, "ONDOSAMEI"))
+        Assert.Equal("39.0", EquipPrintTests.Field(p, "DBS"))
     End Sub
 
     ' ---- job 30: 製造者情報 of a packaged unit, printed on its sheet (158) ----
@@ -366,9 +339,9 @@ Public Class EquipPrintMoreTests
                 Assert.True(keito.Visible)
                 PrintToPdf(keito, file)
             End Sub)
-        Dim p = PdfPages(file).Single()
-        Assert.Equal("P3-03", Field(p, "kataban"))
-        Assert.Equal("8.8", Field(p, "REIBOU"))
+        Dim p = EquipPrintTests.PdfPages(file).Single()
+        Assert.Equal("P3-03", EquipPrintTests.Field(p, "kataban"))
+        Assert.Equal("8.8", EquipPrintTests.Field(p, "REIBOU"))
         Assert.Contains("製造者Ａ", p)
     End Sub
 

@@ -83,7 +83,7 @@ Public Class EquipPrintTests
     ''' The report form works in its Activated event, which Mono does not raise for a dialog that
     ''' takes the focus with no window manager; it is raised as the user's focus would raise it.
     ''' </summary>
-    Private Shared Sub ActivateReport()
+    Friend Shared Sub ActivateReport()
         ProgramFixture.WhenShown(Function(f)
                                      If Not f.Name.StartsWith("frmMPrn") Then Return False
                                      f.BeginInvoke(Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
@@ -145,7 +145,7 @@ Public Class EquipPrintTests
 
     ' The pages of a PDF the report stand-in wrote, each as the texts laid on it (its invisible
     ' text layer: UCS-2 hex strings), in the order laid.
-    Private Shared Function PdfPages(file As String) As List(Of List(Of String))
+    Friend Shared Function PdfPages(file As String) As List(Of List(Of String))
         Dim pdf As String = System.Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(file))
         Return Regex.Matches(pdf, "BT 3 Tr(.*?) ET").Cast(Of Match)().Select(
             Function(p) Regex.Matches(p.Groups(1).Value, "<([0-9A-F]*)> Tj").Cast(Of Match)().Select(
@@ -153,7 +153,7 @@ Public Class EquipPrintTests
     End Function
 
     ' The value laid after a field's name on a page ("" when the field holds none).
-    Private Shared Function Field(page As List(Of String), name As String) As String
+    Friend Shared Function Field(page As List(Of String), name As String) As String
         Dim i As Integer = page.IndexOf(name)
         Return If(i < 0, "", Trim(page(i + 1)))
     End Function

@@ -144,7 +144,7 @@ Public Class EquipTests
                            End Sub)
     End Sub
 
-    Private Shared Function NewMessages(before As Integer) As String
+    Friend Shared Function NewMessages(before As Integer) As String
         Return String.Join(" / ", ProgramFixture.Messages.Skip(before))
     End Function
 

@@ -62,7 +62,7 @@ Public Class FileTests
     End Sub
 
     ''' <summary>The next open form of type T gets the action, run after the tick (so a modal dialog it opens is answered too).</summary>
-    Private Shared Sub Later(Of T As Form)(action As Action(Of T))
+    Friend Shared Sub Later(Of T As Form)(action As Action(Of T))
         ProgramFixture.WhenShown(Function(f)
                                      If Not TypeOf f Is T Then Return False
                                      f.BeginInvoke(Sub() action(CType(f, T)))

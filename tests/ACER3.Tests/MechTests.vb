@@ -54,18 +54,9 @@ Public Class MechTests
                                  End Function)
     End Sub
 
-    ''' <summary>The next open form of type T gets the action after the tick (a modal dialog it opens is answered too).</summary>
-    Private Shared Sub Later(Of T As Form)(action As Action(Of T))
-        ProgramFixture.WhenShown(Function(f)
-                                     If Not TypeOf f Is T Then Return False
-                                     f.BeginInvoke(Sub() action(CType(f, T)))
-                                     Return True
-                                 End Function)
-    End Sub
-
     ''' <summary>The conversion's error list (frmErrorLog): its lines are kept, then 閉じる.</summary>
     Private Shared Sub CloseErrorLog(lines As List(Of String))
-        Later(Of frmErrorLog)(Sub(f)
+        FileTests.Later(Of frmErrorLog)(Sub(f)
                                   For Each item In f.lstErrorLog.Items
                                       lines.Add(CStr(item))
                                   Next
@@ -185,7 +176,7 @@ Public Class MechTests
         ChooseFile(mech)
         ProgramFixture.AnswerMessage(DialogResult.Yes)
         CloseErrorLog(log)
-        Later(Of frmIppan)(Sub(f)
+        FileTests.Later(Of frmIppan)(Sub(f)
                                ippanShown = True
                                f.cmdOK.PerformClick()
                            End Sub)
@@ -235,7 +226,7 @@ Public Class MechTests
                                Dim other = MakeMechDocument("追加.apacm", "ＭＥＣＨの建物", {"事務室", "応接室", "未計算室"}, {"AHU-1", "PAC-2"}, {True, True, False})
                                Dim listed As New List(Of String)
                                ChooseFile(other)
-                               Later(Of frmUMASelRoom)(Sub(f)
+                               FileTests.Later(Of frmUMASelRoom)(Sub(f)
                                                            Dim sheet = f.spdUMASelRoom_Sheet1
                                                            For i = 0 To sheet.RowCount - 1
                                                                listed.Add(sheet.Cells(i, 2).Text.TrimEnd() & sheet.Cells(i, 5).Text.Trim())
@@ -279,7 +270,7 @@ Public Class MechTests
                                Try
                                    ProgramFixture.Click(f.frmACE.cmdKanki)
                                    Dim listed As New List(Of String)
-                                   Later(Of frmKSelMechRoom)(Sub(m)
+                                   FileTests.Later(Of frmKSelMechRoom)(Sub(m)
                                                                  Dim sheet = m.spdKSelMechRoom_Sheet1
                                                                  For i = 0 To sheet.RowCount - 1
                                                                      listed.Add(sheet.Cells(i, 2).Text.TrimEnd())
@@ -319,7 +310,7 @@ Public Class MechTests
                                    f.frmACE._mnuEditAC_0.PerformClick()
                                    ProgramFixture.Click(f.frmMSelKeito.cmdNEW)
                                    Dim listed As New List(Of String)
-                                   Later(Of frmSelMechKeitou)(Sub(m)
+                                   FileTests.Later(Of frmSelMechKeitou)(Sub(m)
                                                                   For Each item In m.lstKeitou.Items
                                                                       listed.Add(CStr(item))
                                                                   Next

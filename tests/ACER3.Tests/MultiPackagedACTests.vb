@@ -15,14 +15,6 @@ Public Class MultiPackagedACTests
         ProgramFixture.Click(target)
     End Sub
 
-    ''' <summary>Types a value into a grid cell as a user does (editor opened, text, editor closed).</summary>
-    Private Shared Sub TypeCell(spd As FpSpread, r As Integer, c As Integer, text As String)
-        spd.ActiveSheet.SetActiveCell(r, c)
-        spd.EditMode = True
-        spd.EditingControl.Text = text
-        spd.StopCellEditing()
-    End Sub
-
     ''' <summary>Runs the action once the form is shown, from the program's own wait loop (frmMInpRoom
     ''' pumps messages while it is open); an exception is kept for the test.</summary>
     Private Shared Sub WhenVisible(form As Form, action As Action, failures As List(Of Exception))
@@ -48,10 +40,6 @@ Public Class MultiPackagedACTests
         Return String.Join("|", Enumerable.Range(0, sheet.ColumnCount).Select(Function(c) sheet.Cells(r, c).Text.Trim()))
     End Function
 
-    Private Shared Function NewMessages(before As Integer) As String
-        Return String.Join(" / ", ProgramFixture.Messages.Skip(before))
-    End Function
-
     ''' <summary>A new document with one room (1F 101, 100 m2, 26 °C / 22 °C, 10 people at 25 m3/h of
     ''' outdoor air), its loads typed in 各室負荷入力 (cooling SH 9..16時 = 5000..7000 W, LH 1000 W, heating
     ''' 4000 W); then 空調機器算定 > 新規作成 of an EHP multi system with a fresh-air unit per room, and
@@ -67,11 +55,11 @@ Public Class MultiPackagedACTests
                         (RoomFukaInp.cl_FInp_Col_RSx, "0.0105"), (RoomFukaInp.cl_FInp_Col_RWDB, "22"),
                         (RoomFukaInp.cl_FInp_Col_RWx, "0.0065"), (RoomFukaInp.cl_FInp_Col_NHito, "10"),
                         (RoomFukaInp.cl_FInp_Col_Gaiki, "25")}
-            TypeCell(spd, 0, cv.Item1, cv.Item2)
+            EquipTests.TypeCell(spd, 0, cv.Item1, cv.Item2)
         Next
         Dim loads = {5000, 6000, sensible14, 6500, 1000, 1000, 1000, 1000, 4000, 500}
         For i = 0 To loads.Length - 1
-            TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_qcSH9_0 + i, CStr(loads(i)))
+            EquipTests.TypeCell(spd, 0, RoomFukaInp.cl_FInp_Col_qcSH9_0 + i, CStr(loads(i)))
         Next
         Click(f.frmEditRoom.cmdOK)
 
@@ -132,12 +120,6 @@ Public Class MultiPackagedACTests
         Return units
     End Function
 
-    Private Shared Function StoredSystem() As typAck.KeitouInformRec
-        Dim kei(10) As typAck.KeitouInformRec, n As Short
-        Assert.Equal(1S, KeitouSub.mtGetKeitouList(kei, n))
-        Return kei(1)
-    End Function
-
     ''' <summary>Leaves the equipment screens and gives the main menu back.</summary>
     Private Shared Sub CloseScreens()
         Dim f = ProgramFixture.Forms
@@ -193,7 +175,7 @@ Public Class MultiPackagedACTests
                 Assert.Equal("MI-05", inKataban)
                 Assert.Equal("内部|MI-05|CK-2|0|0.05|1|8.8|9.0|5.0|9.9", indoor)
                 Assert.StartsWith("外気|MC-02|", freshAir)
-                Assert.Equal("空調機外気量が送風量を上回っていますが終了してよろしいですか。", NewMessages(before))
+                Assert.Equal("空調機外気量が送風量を上回っていますが終了してよろしいですか。", EquipTests.NewMessages(before))
 
                 ' 屋外機の算定: the outdoor unit carries the indoor units, 8.8 + 2.9 kW → MO-01 (14 kW).
                 Assert.True(f.frmMSelRoom.cmdGoAC.Enabled)
@@ -208,7 +190,7 @@ Public Class MultiPackagedACTests
                 Dim units = StoredUnits()
                 Assert.Equal({"MC-02", "MI-05", "MO-01"}, units.Select(Function(u) u.Kataban).OrderBy(Function(k) k).ToArray())
                 Assert.Equal(14000, units.Single(Function(u) u.Kataban = "MO-01").CapaC)
-                Dim sys = StoredSystem()
+                Dim sys = PackagedACTests.StoredSystem()
                 Assert.Equal(1S, sys.MultiFlag)
                 Assert.Equal(1S, sys.SenteiFlag)
                 ' Maker information (W.MKI, read by the print jobs) is the print's own: the sizing
@@ -231,7 +213,7 @@ Public Class MultiPackagedACTests
                 Dim before = ProgramFixture.Messages.Count
                 ProgramFixture.AnswerMessage(DialogResult.OK)
                 Click(f.frmMSelRoom.cmdGoAC)
-                Assert.Contains("屋内機の設計仕様が確定していません。", NewMessages(before))
+                Assert.Contains("屋内機の設計仕様が確定していません。", EquipTests.NewMessages(before))
                 Assert.False(f.frmMACPMOut.Visible)
                 Assert.True(f.frmMSelRoom.Visible)
 
@@ -258,7 +240,7 @@ Public Class MultiPackagedACTests
                                                           Dim before = ProgramFixture.Messages.Count
                                                           ProgramFixture.AnswerMessage(DialogResult.Cancel)
                                                           Click(mi.cmdOK)
-                                                          asked = NewMessages(before)
+                                                          asked = EquipTests.NewMessages(before)
                                                           stillOpen = mi.Visible
                                                           ProgramFixture.AnswerMessage(DialogResult.OK)
                                                           Click(mi.cmdOK)

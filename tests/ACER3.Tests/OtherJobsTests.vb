@@ -32,7 +32,7 @@ Public Class OtherJobsTests
     End Sub
 
     ''' <summary>Types a value into a grid cell as the user does (the cell's Change event follows).</summary>
-    Private Shared Sub TypeInto(ByVal spd As FarPoint.Win.Spread.FpSpread, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
+    Friend Shared Sub TypeInto(ByVal spd As FarPoint.Win.Spread.FpSpread, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
         spd.ActiveSheet.SetActiveCell(row, col)
         spd.EditMode = True
         spd.EditingControl.Text = text
@@ -40,7 +40,7 @@ Public Class OtherJobsTests
     End Sub
 
     ''' <summary>An air-conditioning system of the work file .KEI, written as frmMInpKeito writes it.</summary>
-    Private Shared Function PutSystem(ByVal recNo As Short, ByVal syukei As Integer, ByVal kigou As String, ByVal rooms As Short) As Short
+    Friend Shared Function PutSystem(ByVal recNo As Short, ByVal syukei As Integer, ByVal kigou As String, ByVal rooms As Short) As Short
         Dim k As typAck.KeitouInformRec = Nothing
         k.DiscrimNo = -1
         k.RecNo = recNo

@@ -95,7 +95,7 @@ Public Class PackagedACTests
     End Function
 
     ''' <summary>The system record as stored in W.KEI.</summary>
-    Private Shared Function StoredSystem() As typAck.KeitouInformRec
+    Friend Shared Function StoredSystem() As typAck.KeitouInformRec
         Dim kei(10) As typAck.KeitouInformRec, n As Short
         Assert.Equal(1S, KeitouSub.mtGetKeitouList(kei, n))
         Return kei(1)

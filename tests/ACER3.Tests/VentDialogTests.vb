@@ -12,25 +12,13 @@ Public Class VentDialogTests
         VentTests.WatchErrorBoxes()
     End Sub
 
-    Private Shared Sub Raise(c As Control, method As String, args As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
-    End Sub
-
-    Private Shared Sub TypeCell(spd As Control, row As Integer, col As Integer, text As String)
-        Dim s = CType(spd, FpSpread)
-        s.ActiveSheet.SetActiveCell(row, col)
-        s.EditMode = True
-        s.EditingControl.Text = text
-        s.StopCellEditing()
-    End Sub
-
     ''' <summary>Presses the space bar on a grid's cell (button cells click).</summary>
     Private Shared Sub PressCell(spd As Control, row As Integer, col As Integer)
         CType(spd, FpSpread).ActiveSheet.SetActiveCell(row, col)
-        Raise(spd, "OnKeyDown", New KeyEventArgs(Keys.Space))
+        VentTests.Raise(spd, "OnKeyDown", New KeyEventArgs(Keys.Space))
     End Sub
 
-    Private Shared Function Ctl(f As Form, name As String) As Control
+    Friend Shared Function Ctl(f As Form, name As String) As Control
         Return ProgramFixture.AllControls(f).Single(Function(c) c.Name = name)
     End Function
 
@@ -38,20 +26,14 @@ Public Class VentDialogTests
         Return CType(Ctl(f, grid), FpSpread).ActiveSheet
     End Function
 
-    Private Shared Sub CloseAll()
-        For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
-            If f.Name.StartsWith("frmK") Then f.Close()
-        Next
-    End Sub
-
     ''' <summary>Runs a test body on the UI thread; no error box may show, and nothing is left open.</summary>
-    Private Shared Sub Check(body As Action)
+    Friend Shared Sub Check(body As Action)
         Try
             ProgramFixture.Run(Sub()
                                    Try
                                        body()
                                    Finally
-                                       CloseAll()
+                                       VentTests.CloseAll()
                                    End Try
                                End Sub)
             Assert.Empty(VentTests.errors)
@@ -68,7 +50,7 @@ Public Class VentDialogTests
         ProgramFixture.Click(ProgramFixture.Forms.frmKSelRoom.cmdNEW)
         Dim f = ProgramFixture.Forms.frmKInpRoom
         For Each t In {"1", "101", "室", "50", "3"}.Select(Function(s, i) New With {s, i})
-            TypeCell(f.spdKRoom, 0, t.i, t.s)
+            VentTests.TypeCell(f.spdKRoom, 0, t.i, t.s)
         Next
         f.cboKankiSyubetsu.SelectedIndex = syubetu - 1
         Dim index = -1
@@ -105,8 +87,8 @@ Public Class VentDialogTests
         Check(Sub()
                   Dim k = Method(11, 1)
                   Dim sh = Sheet(k)
-                  TypeCell(Ctl(k, "spdTable"), 1, 1, "20")
-                  TypeCell(Ctl(k, "spdTable"), 1, 2, "10")
+                  VentTests.TypeCell(Ctl(k, "spdTable"), 1, 1, "20")
+                  VentTests.TypeCell(Ctl(k, "spdTable"), 1, 2, "10")
                   ' q1 (frmKRq1), q2 (frmKRq2) and QG (frmKRQG): a cell of the table
                   Dim picked As String = Nothing
                   For Each c In {New With {.dlg = "frmKRq1", .btn = 4}, New With {.dlg = "frmKRq2", .btn = 6}, New With {.dlg = "frmKRQG", .btn = 11}}
@@ -124,7 +106,7 @@ Public Class VentDialogTests
                   OnDialog("frmKRQE", Sub(d)
                                           Dim t = Ctl(d, "txtPS")
                                           t.Text = "1000"
-                                          Raise(t, "OnLeave", EventArgs.Empty)
+                                          VentTests.Raise(t, "OnLeave", EventArgs.Empty)
                                       End Sub)
                   PressCell(Ctl(k, "spdTable"), 1, 9)
                   Assert.Equal("150", Trim(sh.Cells(1, 8).Text))
@@ -159,14 +141,14 @@ Public Class VentDialogTests
     Public Sub FireRoom_Hood_MadeInTheDialog_CopiedPastedAndDeletedAsAPair()
         Check(Sub()
                   Dim k = Method(6, 1)
-                  TypeCell(Ctl(k, "spdTable"), 0, 0, "コンロ")
-                  TypeCell(Ctl(k, "spdTable"), 0, 4, "10")
+                  VentTests.TypeCell(Ctl(k, "spdTable"), 0, 0, "コンロ")
+                  VentTests.TypeCell(Ctl(k, "spdTable"), 0, 4, "10")
                   Sheet(k).SetActiveCell(0, 0)
                   Dim shown As String = Nothing
                   OnDialog("frmKHood", Sub(d)
                                            For Each t In {New With {.c = Ctl(d, "_txtA_0"), .v = "1.0"}, New With {.c = Ctl(d, "_txtA_1"), .v = "0.6"}, New With {.c = Ctl(d, "txtS"), .v = "0.3"}}
                                                t.c.Text = t.v
-                                               Raise(t.c, "OnKeyDown", New KeyEventArgs(Keys.Return))
+                                               VentTests.Raise(t.c, "OnKeyDown", New KeyEventArgs(Keys.Return))
                                            Next
                                            shown = Trim(Sheet(d).Cells(0, 1).Text) & "|" & Trim(Sheet(d).Cells(0, 2).Text)
                                        End Sub)
@@ -188,8 +170,8 @@ Public Class VentDialogTests
                   OnDialog("frmKHood", Sub(d)
                                            shown = Trim(Ctl(d, "_txtA_0").Text) & "|" & Trim(Ctl(d, "_txtA_1").Text)
                                            Ctl(d, "txtS").Text = "0.5"
-                                           Raise(Ctl(d, "txtS"), "OnKeyDown", New KeyEventArgs(Keys.Return))
-                                           TypeCell(Ctl(d, "spdTable"), 0, 2, "1200")
+                                           VentTests.Raise(Ctl(d, "txtS"), "OnKeyDown", New KeyEventArgs(Keys.Return))
+                                           VentTests.TypeCell(Ctl(d, "spdTable"), 0, 2, "1200")
                                            shown &= "|" & Trim(Sheet(d).Cells(0, 2).Text)
                                        End Sub)
                   PressCell(Ctl(k, "spdTable"), 1, 1)
@@ -218,20 +200,15 @@ Public Class VentDialogTests
               End Sub)
     End Sub
 
-    Private Shared Sub Enter(c As Control, text As String)
-        c.Text = text
-        Raise(c, "OnKeyDown", New KeyEventArgs(Keys.Return))
-    End Sub
-
     ''' <summary>frmKankiNo3 (CO2): the 発生量 picked in frmKRCO2Hassei (the upper end of the chosen column's
     ''' range) goes into the CO2 box and the flow is recalculated with it.</summary>
     <Fact>
     Public Sub CO2_GenerationPicked_TheFlowIsRecalculated()
         Check(Sub()
                   Dim k = Method(3)
-                  Enter(Ctl(k, "txtMitsudo"), "0.2")
-                  Enter(Ctl(k, "_txtCO2_1"), "0.001")
-                  Enter(Ctl(k, "_txtCO2_2"), "0.0004")
+                  VentTests.Enter(Ctl(k, "txtMitsudo"), "0.2")
+                  VentTests.Enter(Ctl(k, "_txtCO2_1"), "0.001")
+                  VentTests.Enter(Ctl(k, "_txtCO2_2"), "0.0004")
                   For Each c In {New With {.col = 1, .co2 = "0.0184", .v = "307"}, New With {.col = 0, .co2 = "0.0230", .v = "383"}}
                       OnDialog("frmKRCO2Hassei", Sub(d) Sheet(d, "vaSpread1").SetActiveCell(0, c.col))
                       ProgramFixture.Click(Ctl(k, "_cmdREF_0"))

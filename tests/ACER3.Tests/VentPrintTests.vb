@@ -59,7 +59,7 @@ Public Class VentPrintTests
     ' The report forms start their work when activated. Under Xvfb with no window manager no
     ' window is ever activated, so the next such form shown is activated here as a window manager
     ' would; posted, so that the answers queued after this one are given while the form works.
-    Private Shared Sub WhenShownActivate(Of T As Form)()
+    Friend Shared Sub WhenShownActivate(Of T As Form)()
         ProgramFixture.WhenShown(Function(f)
                                      If Not TypeOf f Is T Then Return False
                                      f.BeginInvoke(Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
@@ -80,7 +80,7 @@ Public Class VentPrintTests
 
     ' The next message box is answered with the button of this text, and its text kept in seen.
     ' (Mono's Yes/No box gives its No button DialogResult.Cancel, so AnswerMessage(No) finds none.)
-    Private Shared Sub AnswerMessageButton(text As String, Optional seen As List(Of String) = Nothing)
+    Friend Shared Sub AnswerMessageButton(text As String, Optional seen As List(Of String) = Nothing)
         ProgramFixture.WhenShown(Function(f)
                                      If Not f.GetType().Name.Contains("MessageBox") Then Return False
                                      Dim msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -92,7 +92,7 @@ Public Class VentPrintTests
 
     ' The pages of a PDF the report stand-in wrote, each as the texts laid on it (its invisible
     ' text layer: UCS-2 hex strings), in the order laid.
-    Private Shared Function PdfPages(path As String) As List(Of List(Of String))
+    Friend Shared Function PdfPages(path As String) As List(Of List(Of String))
         Dim pdf As String = Text.Encoding.GetEncoding(28591).GetString(IO.File.ReadAllBytes(path))
         Return Regex.Matches(pdf, "BT 3 Tr(.*?) ET").Cast(Of Match)().Select(
             Function(p) Regex.Matches(p.Groups(1).Value, "<([0-9A-F]*)> Tj").Cast(Of Match)().Select(
@@ -100,7 +100,7 @@ Public Class VentPrintTests
     End Function
 
     ' The value laid after a field's name on a page ("" when the field holds none).
-    Private Shared Function Field(page As List(Of String), name As String) As String
+    Friend Shared Function Field(page As List(Of String), name As String) As String
         Dim i As Integer = page.IndexOf(name)
         Return If(i < 0, "", Trim(page(i + 1)))
     End Function

@@ -64,14 +64,14 @@ Public Class VentTests
     End Sub
 
     ''' <summary>Types text into a grid cell: the editor opens, takes the text and closes (Change).</summary>
-    Private Shared Sub TypeCell(spd As FpSpread, row As Integer, col As Integer, text As String)
+    Friend Shared Sub TypeCell(spd As FpSpread, row As Integer, col As Integer, text As String)
         spd.ActiveSheet.SetActiveCell(row, col)
         spd.EditMode = True
         spd.EditingControl.Text = text
         spd.StopCellEditing()
     End Sub
 
-    Private Shared Sub Raise(c As Control, method As String, args As EventArgs)
+    Friend Shared Sub Raise(c As Control, method As String, args As EventArgs)
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
     End Sub
 
@@ -81,13 +81,13 @@ Public Class VentTests
     End Sub
 
     ''' <summary>Types text into a box and presses Enter.</summary>
-    Private Shared Sub Enter(c As Control, text As String)
+    Friend Shared Sub Enter(c As Control, text As String)
         c.Text = text
         Raise(c, "OnKeyDown", New KeyEventArgs(Keys.Return))
     End Sub
 
     ''' <summary>Types text into a box and leaves it.</summary>
-    Private Shared Sub Leave(c As Control, text As String)
+    Friend Shared Sub Leave(c As Control, text As String)
         c.Text = text
         Raise(c, "OnLeave", EventArgs.Empty)
     End Sub
@@ -110,7 +110,7 @@ Public Class VentTests
     End Function
 
     ''' <summary>A new document, the room list open, and 新規 pressed: the room input form.</summary>
-    Private Shared Function NewRoom(kai As String, kigou As String, name As String, area As String, height As String) As frmKInpRoom
+    Friend Shared Function NewRoom(kai As String, kigou As String, name As String, area As String, height As String) As frmKInpRoom
         Assert.Equal(0S, GBL_Appli.NewDocEvent())
         Click(ProgramFixture.Forms.frmACE.cmdKanki)
         Click(ProgramFixture.Forms.frmKSelRoom.cmdNEW)
@@ -123,7 +123,7 @@ Public Class VentTests
         Return f
     End Function
 
-    Private Shared Sub CloseAll()
+    Friend Shared Sub CloseAll()
         For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
             If f.Name.StartsWith("frmK") Then f.Close()
         Next
