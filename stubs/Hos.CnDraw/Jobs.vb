@@ -111,7 +111,7 @@ Namespace Hos.CnDraw
 
     ''' <summary>A page laid out: the fields with a value and the shapes drawn, in 0.01 mm.</summary>
     Friend Class CnPage
-        ' Fields are listed from the top left in lines of this height.
+        ' Fields are listed from the top left of the form, at its offset, in lines of this height.
         Private Const Margin As Integer = 1000
         Private Const LineHeight As Integer = 450
         Private Const FontHeight As Integer = 300
@@ -121,6 +121,7 @@ Namespace Hos.CnDraw
         Friend ReadOnly Laid As New List(Of Tuple(Of String, Single, Single, Single))
         Private ReadOnly fields As New List(Of KeyValuePair(Of String, List(Of String)))
         Private ReadOnly shapes As New List(Of Tuple(Of CnObject, Integer, Integer))
+        Private fieldOffset As Point
 
         Friend Sub New(ByVal pageSize As Size)
             Size = pageSize
@@ -128,6 +129,7 @@ Namespace Hos.CnDraw
 
         Friend Sub Add(ByVal fieldValues As List(Of KeyValuePair(Of String, List(Of String))), ByVal drawn As List(Of CnObject), ByVal dx As Integer, ByVal dy As Integer)
             fields.AddRange(fieldValues)
+            fieldOffset = New Point(dx, dy)
             For Each o In drawn
                 shapes.Add(Tuple.Create(o, dx, dy))
             Next
@@ -141,14 +143,14 @@ Namespace Hos.CnDraw
                 ' As many columns as the lines need.
                 Dim perColumn As Integer = Math.Max((Size.Height - 2 * Margin) \ LineHeight, 1)
                 Dim columns As Integer = Math.Max(CInt(Math.Ceiling(fields.Sum(Function(e) e.Value.Count) / perColumn)), 2)
-                Dim x As Single = Margin
-                Dim y As Single = Margin
+                Dim x As Single = Margin + fieldOffset.X
+                Dim y As Single = Margin + fieldOffset.Y
                 For Each entry In fields
                     Dim label As String = entry.Key & ": "
                     Dim indent As Single = g.MeasureString(label, f).Width + FontHeight \ 3
                     For i As Integer = 0 To entry.Value.Count - 1
                         If y + LineHeight > Size.Height - Margin Then
-                            y = Margin
+                            y = Margin + fieldOffset.Y
                             x += (Size.Width - 2 * Margin) / columns
                         End If
                         If i = 0 Then g.DrawString(label, f, Brushes.Black, x, y) : Laid.Add(Tuple.Create(entry.Key, x, y, CSng(FontHeight)))

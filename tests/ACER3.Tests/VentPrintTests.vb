@@ -105,14 +105,17 @@ Public Class VentPrintTests
         Return If(i < 0, "", Trim(page(i + 1)))
     End Function
 
-    ' Where the header of a previewed page (the PNG the preview shows) lies along its edge: across the top strip of
-    ' an upright page, above the fields (which start 10 mm down), or down the right strip of a landscape page,
-    ' right of the fields (its last twelfth), where it runs top to bottom. Its ink is before, about or past the middle of that edge.
-    Private Shared Function HeaderPlace(png As String) As String
+    ' Where the header or footer of a previewed page (the PNG the preview shows) lies along its edge. An upright page
+    ' has its header across the top strip and its footer across the bottom strip; a landscape page has its header down
+    ' the right strip and its footer down the left strip, both running top to bottom. A strip is the last or first
+    ' 25th of the page, past the fields and lines of the form, which sits the 余白 in from the header's edge. Its ink is
+    ' before, about or past the middle of that edge, or there is none.
+    Private Shared Function EdgePlace(png As String, footer As Boolean) As String
         Using page As New Drawing.Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(png)))
             Dim upright = page.Width < page.Height
             Dim edge = If(upright, page.Width, page.Height)
-            Dim inked = Enumerable.Range(0, edge).Where(Function(i) Enumerable.Range(0, If(upright, page.Height \ 30, page.Width \ 12)).Any(Function(j) If(upright, page.GetPixel(i, j), page.GetPixel(page.Width - 1 - j, i)).R < 128)).ToList()
+            Dim strip = If(upright, page.Height, page.Width) \ 25
+            Dim inked = Enumerable.Range(0, edge).Where(Function(i) Enumerable.Range(0, strip).Any(Function(j) If(upright, page.GetPixel(i, If(footer, page.Height - 1 - j, j)), page.GetPixel(If(footer, j, page.Width - 1 - j), i)).R < 128)).ToList()
             If inked.Count = 0 Then Return "なし"
             Dim middle As Double = (inked.First() + inked.Last()) / 2 / edge
             Return If(middle < 0.4, "左端", If(middle > 0.6, "右端", "中央"))
@@ -285,7 +288,7 @@ Public Class VentPrintTests
     End Sub
 
     <Fact>
-    Public Sub VentListAndDetail_Preview_PrintTheHeaderAtThePlaceSet()
+    Public Sub VentListAndDetail_Preview_PrintTheHeaderAndFooterAtThePlaceSet()
         Dim places As New List(Of String)
         Try
             ProgramFixture.Run(Sub()
@@ -304,24 +307,29 @@ Public Class VentPrintTests
                                                ProgramFixture.Forms.frmKSelPrnRoom.cmdGoPrint.PerformClick()
                                                WhenShownActivate(Of frmKPrnSyousai)()
                                            End If
-                                           ' ヘッダ on, its text and 表示位置 as the user sets them, then プレビュー
+                                           ' ヘッダ and フッタ on, their text and 表示位置 as the user sets them, then プレビュー
                                            Dim prnSelect = ProgramFixture.Forms.frmPrnSelect
                                            prnSelect._chkHF_0.Checked = True
                                            prnSelect._txtHF_0.Text = "HEADER"
-                                           ProgramFixture.AllControls(prnSelect.pnlHeader).OfType(Of RadioButton)().Single(Function(b) b.Text = place).Checked = True
+                                           prnSelect._chkHF_1.Checked = True
+                                           prnSelect._txtHF_1.Text = "FOOTER"
+                                           For Each panel In {prnSelect.pnlHeader, prnSelect.pnlFooter}
+                                               ProgramFixture.AllControls(panel).OfType(Of RadioButton)().Single(Function(b) b.Text = place).Checked = True
+                                           Next
                                            prnSelect.cmdPreview.PerformClick()
                                            Dim pv = System.Windows.Forms.Application.OpenForms.OfType(Of frmPreview)().Single()
-                                           places.Add(HeaderPlace(pv.CrView1.DocumentFileName))
+                                           places.Add(EdgePlace(pv.CrView1.DocumentFileName, False) & "/" & EdgePlace(pv.CrView1.DocumentFileName, True))
                                            pv.Close()
                                        Next
                                    Next
                                End Sub)
         Finally
             ProgramFixture.ClearAnswers()
-            ' the jobs that other tests start past frmPrnSelect print no header
+            ' the jobs that other tests start past frmPrnSelect print no header or footer
             GBL_PageSet_EXT.PAGESETData.HeadFlag = 0
+            GBL_PageSet_EXT.PAGESETData.FootFlag = 0
         End Try
-        Assert.Equal({"中央", "左端", "右端", "中央", "左端", "右端"}, places)
+        Assert.Equal({"中央/中央", "左端/左端", "右端/右端", "中央/中央", "左端/左端", "右端/右端"}, places)
     End Sub
 
 End Class
