@@ -60,7 +60,12 @@ Module ACPInpRoom
             If GBL_KEITOU.SenteiFlag = 0 Then
                 ACPDATA(ACPNum).Plan.hour_Renamed = -1
             End If
-            Call Getqmqh(ACPDATA(ACPNum))
+            ret = Getqmqh(ACPDATA(ACPNum))
+            If ret < 0 Then
+                AceMPac = ret                               '戻り値設定
+                GBLDebugTrace.ZZExit("AceMPac " & CStr(AceMPac))
+                Exit Function
+            End If
             '
             AcpAryNo = ACPNum
             AcType = 2                                          '空調機サブ(戻り)
@@ -190,6 +195,7 @@ Module ACPInpRoom
         rRece = SelRoomSub.RdWtRoom(3, 10, fs2, GBL_SELROOM(rRet).RecNo, room, zone)
         If rRece < 0 Then
             Getqmqh = rRece
+            FileClose(fs1)
             GoTo Getqmqh_Exit
         End If
         '
@@ -237,11 +243,15 @@ Module ACPInpRoom
                 rRece = SelRoomSub.RdWtRoom(2, 1, fs1, GBL_SELROOM(i).RecNo, room, zone)
                 If rRece < 0 Then
                     Getqmqh = rRece
+                    FileClose(fs1)
+                    FileClose(fs2)
                     GoTo Getqmqh_Exit
                 End If
                 rRece = SelRoomSub.RdWtRoom(3, 1, fs2, room.ZoneRecNo, room, zone)
                 If rRece < 0 Then
                     Getqmqh = rRece
+                    FileClose(fs1)
+                    FileClose(fs2)
                     GoTo Getqmqh_Exit
                 End If
                 ' OA処理 個別空調機の外気有なし　20/04/23
