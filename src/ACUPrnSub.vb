@@ -72,6 +72,9 @@ EXIT_PROC:
 ERR_RTN:
         stat = ACE_FILEREADERR
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ACU")
+        If KFILE > 0 Then
+            FileClose(KFILE)
+        End If
         ' The error goes on to the caller with the working-file message, so the caller gets an
         ' error rather than a status value.
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -190,6 +193,9 @@ EXIT_PROC:
 ERR_RTN:
         stat = ACE_FILEREADERR
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル KEI")
+        If LFILE > 0 Then
+            FileClose(LFILE)
+        End If
         Err.Raise(Err.Number, Err.Source, Err.Description)
         ReadACUKei = stat
         GoTo EXIT_PROC
