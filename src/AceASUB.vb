@@ -127,6 +127,10 @@ GETAirBalance_Err:
 		ret = -2
 		Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ROM")
 
+		If ROMFileNum > 0 Then
+			FileClose(ROMFileNum)
+		End If
+
 		Err.Raise(Err.Number, Err.Source, Err.Description)
 
 	End Function
@@ -298,6 +302,14 @@ PUTAirBalance_Err:
 		ret = -2
 
 		Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ROM")
+
+		If ROMFileNum > 0 Then
+			FileClose(ROMFileNum)
+		End If
+
+		If ZONEFileNum > 0 Then
+			FileClose(ZONEFileNum)
+		End If
 
 		Err.Raise(Err.Number, Err.Source, Err.Description)
 
