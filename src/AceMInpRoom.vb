@@ -124,8 +124,8 @@ Module AceMInpRoom
     ''' closes the form.
     ''' </summary>
     Sub MInpRoom(ByVal lblFlg As Boolean, ByVal phsArea() As Single)
-        ' Error 91 resumes at the next statement. Any other error leaves at once, which skips
-        ' Close and the trace exit.
+        ' Error 91 resumes at the next statement. Any other error closes the form, re-enables the
+        ' main window and is raised again to the caller.
         On Error GoTo L_Exit
         GBLDebugTrace.ZZEnt("MInpRoom")
 
@@ -162,6 +162,13 @@ L_Exit:
         If Err.Number = 91 Then
             Resume Next
         End If
+        Dim errNum As Integer = Err.Number
+        Dim errSrc As String = Err.Source
+        Dim errDesc As String = Err.Description
+        frmACE.MDIEnabled = True
+        Call frmMInpRoom.Close()
+        GBLDebugTrace.ZZExit("MInpRoom")
+        Err.Raise(errNum, errSrc, errDesc)
     End Sub
 
     ''' <summary>
