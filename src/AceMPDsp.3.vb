@@ -437,6 +437,9 @@ NormalExit:
 
 ErrorHandler: 
 		iRet = -2
+		If l > 0 Then
+			FileClose(l)
+		End If
 		' The error is raised again with a message naming the master file, so callers see an
 		' exception rather than a return value.
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, "マスターファイル ACPSELDT.ACE")
