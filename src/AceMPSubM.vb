@@ -181,6 +181,7 @@ ACPReadMT_2:
 ACPReadMT_1:
         ACPReadMT = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ACP")
+        If flno > 0 Then FileClose(flno)
         Err.Raise(Err.Number, Err.Source, Err.Description)
         Exit Function
 
@@ -432,6 +433,7 @@ ACPWriteMTK_1:
                     RCD = SelRoomSub.RdWtRoom(2, 1, flno, gblAce.GBL_SELROOM(Rindex).RecNo, RCR, RZR)
                     If RCD < 0 Then
                         GetDBWBMT = RCD
+                        FileClose(flno)
                         GoTo GetDBWBMT_1
                     End If
                     If RCR.RoomIn.RSDB = ACPI.Plan.AcCDB And RCR.RoomIn.RSWB = ACPI.Plan.AcCWB Then
