@@ -227,7 +227,7 @@ Module AceUMA
                 EF4ALL(RoomCnt) = ROOM(0).MECHRecNo
                 ' MKODATA is DiscrimNo divided by 1000 and converted to Short. For example,
                 ' DiscrimNo 3012 gives 3 and DiscrimNo 0 gives 0.
-                MKODATA(RoomCnt) = CShort(ROOM(0).ACN.DiscrimNo / 1000)
+                MKODATA(RoomCnt) = CShort(Fix(ROOM(0).ACN.DiscrimNo / 1000))
                 ROOMPNT8(RoomCnt) = kcnt
             Next kcnt
 
@@ -366,6 +366,8 @@ Module AceUMA
                         Else
                             frmErrorLog.ElgAddMessage("『" & tranbuk.RMD1.ROOMM & " " & _
                                                       wname & "』を追加しました。")
+                            ROOM(FF) = New typAcr.RoomConditionRec
+                            ROOM(FF).Initialize()
                             ROOM(FF).Cond = 1
                         End If
                         ROOM(FF).MECHRecNo = ODPnt
@@ -1574,6 +1576,7 @@ TransferMtoA:
         frmErrorLog.ShowDialog()
 
 TransferMtoA:
+        FileClose()
         DodFlg = DelFileExceptCID(GBL_Appli.GetHomePath() & "Work")
         If DodFlg >= 8 Then
             GoTo TransferMtoA

@@ -528,9 +528,8 @@ COK:
 			GBL_KEITOU.Meisyou = ""
 			FileGet(SelFile, GBL_KEITOU, i)
 			
-			' The division is floating point, and assigning it to a Short rounds to even. So
-			' DiscrimNo 2499 and 2500 both give 2, while 2501 gives 3 and 3500 gives 4.
-			syukei = GBL_KEITOU.DiscrimNo / 1000
+			' The thousands of DiscrimNo are the system type, e.g. DiscrimNo 2501 gives 2.
+			syukei = GBL_KEITOU.DiscrimNo \ 1000
 			' Only systems with PrintFG 1 and a syukei of 2 or 3 are printed. Skipped systems
 			' still advance the progress bar below.
 			If GBL_KEITOU.PrintFG = 1 And (syukei = 2 Or syukei = 3) Then

@@ -190,8 +190,8 @@ ErrorHandler:
         GBLDebugTrace.ZZEnt("LoadAirBalance")
 
         '吹出風量表自動設定では,ユニット形空気調和機、パッケージ空調のみ
-        ChkKEI = GBL_KEITOU.DiscrimNo / 1000
-        ' DiscrimNo / 1000, rounded into a Short, must be 2 or 3. Any other system shows a message
+        ChkKEI = GBL_KEITOU.DiscrimNo \ 1000
+        ' The thousands of DiscrimNo must be 2 or 3. Any other system shows a message
         ' and returns 1 without loading rooms.
         If ChkKEI <> 2 And ChkKEI <> 3 Then
             MsgBox("ユニット形空気調和機 又は " + "パッケージ形空気調和機以外の" + vbCr + "系統が選択されました。", vbExclamation, My.Application.Info.ProductName)

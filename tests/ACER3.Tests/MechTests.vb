@@ -252,6 +252,40 @@ Public Class MechTests
     End Sub
 
     <Fact>
+    Public Sub ImportMechRooms_PastFiftyRooms_TheNewRoomsOfTheSecondBatchBelongToNoSystem()
+        ProgramFixture.Run(Sub()
+                               NewDocument("開いている建物")
+                               OpenMech(MakeMechDocument("元.apacm", "ＭＥＣＨの建物", {"事務室"}, {"AHU-1"}), New List(Of String))
+                               ' room 1 as the room of a system (DiscrimNo 2001)
+                               Dim r As typAcr.RoomConditionRec = Nothing
+                               r.Initialize()
+                               Dim n = FreeFile()
+                               FileOpen(n, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, , , 251)
+                               FileGet(n, r, 1)
+                               r.ACN.DiscrimNo = 2001
+                               r.setDataForFilePut()
+                               FilePut(n, r, 1)
+                               FileClose(n)
+                               ' the same MECH project with 52 rooms: room 1 is updated, 2 to 52 are added (51 and 52 in the second batch of 50)
+                               Dim names = Enumerable.Range(1, 52).Select(Function(i) "室" & i).ToArray()
+                               ChooseFile(MakeMechDocument("追加.apacm", "ＭＥＣＨの建物", names, {"AHU-1"}))
+                               FileTests.Later(Of frmUMASelRoom)(Sub(f)
+                                                           Dim sheet = f.spdUMASelRoom_Sheet1
+                                                           sheet.ClearSelection()
+                                                           sheet.AddSelection(0, 0, sheet.RowCount, sheet.ColumnCount)
+                                                           ProgramFixture.Click(f.cmdSel)
+                                                           ProgramFixture.Click(f.cmdOK)
+                                                       End Sub)
+                               CloseErrorLog(New List(Of String))
+                               ProgramFixture.Forms.frmACE.mnuFileFromMech_Click(Nothing, Nothing)
+                               Dim list = Rooms()
+                               Assert.Equal(names, list.Select(Function(x) RTrim(x.ROOM.Meisyou)).ToArray())
+                               Assert.Equal(2001S, list(0).ACN.DiscrimNo)
+                               Assert.Equal(Enumerable.Repeat(0S, 51).ToArray(), list.Skip(1).Select(Function(x) x.ACN.DiscrimNo).ToArray())
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ImportMechRooms_IsRefusedForADocumentMadeInAce()
         ProgramFixture.Run(Sub()
                                NewDocument("ＡＣＥの建物")
