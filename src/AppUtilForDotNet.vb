@@ -796,9 +796,9 @@ Module AppUtilForDotNet
         Dim resultStr As String = sjisEncoding.GetString(bytes)
 
 
-        ' A trailing NUL character is dropped. So is the last character when the decoded text,
-        ' measured from Start the same way as num, comes to exactly one byte more than Length.
-        Dim resultStrLen As Integer = System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(resultStr) - Start + 1
+        ' A trailing NUL character is dropped. So is the last character when the decoded text
+        ' comes to exactly one byte more than Length.
+        Dim resultStrLen As Integer = System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(resultStr)
 
         If Asc(Right(resultStr, 1)) = 0 Then
             Return resultStr.Substring(0, resultStr.Length - 1)
@@ -939,7 +939,7 @@ Module AppUtilForDotNet
         Dim w_SearchStartIndex As Short : w_SearchStartIndex = Nothing
 
         'DebugTrace开始点
-        GBLDebugTrace.ZZEnt("spdKSelKeitou_SelectionChanged")
+        GBLDebugTrace.ZZEnt("UpDateSelOrderArray")
 
         SelRange = poSpd.ActiveSheet.GetSelections()
 
@@ -952,7 +952,7 @@ Module AppUtilForDotNet
         w_Loop2 = 1
 
         ' First pass: keep only the entries whose row is still selected, compacted in their
-        ' original order. Each entry found on an unselected row lowers MaxSel by one.
+        ' original order. Each entry on an unselected row, or no longer found, lowers MaxSel by one.
         For w_Loop = 1 To MaxSel
             poSpd.Search(0, SelArray(w_Loop), False, True, True, False, 0, piRecCol, poSpd.ActiveSheet.RowCount - 1, piRecCol, w_Index, w_SearchStartIndex)
             If w_Index > -1 Then
@@ -962,6 +962,8 @@ Module AppUtilForDotNet
                     SelArrayTmp(w_Loop2) = SelArray(w_Loop)
                     w_Loop2 = w_Loop2 + 1
                 End If
+            Else
+                MaxSel -= 1
             End If
         Next
 
@@ -1002,6 +1004,9 @@ Module AppUtilForDotNet
                 Next
             End If
         Next
+
+        'DebugTrace终点
+        GBLDebugTrace.ZZExit("UpDateSelOrderArray")
 
     End Sub
 
@@ -1892,8 +1897,8 @@ Module AppUtilForDotNet
                 End If
             Next
 
-            If(   _tabPageInfos(liOldTabIndex ).Visible     ) Then
-                  _tabControl.SelectedIndex = liOldTabIndex      
+            If(   liOldTabIndex >= 0 AndAlso _tabPageInfos(liOldTabIndex ).Visible     ) Then
+                  _tabControl.SelectedIndex = _tabControl.TabPages.IndexOf(_tabPageInfos(liOldTabIndex ).TabPage)
             End If
             _tabControl.ResumeLayout   ()
             _tabControl.Visible =  True
