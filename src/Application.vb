@@ -60,7 +60,7 @@ Friend Class Application
 
         With OpenDialog1
             ' The dialog starts at the latest history entry.
-            .InitialDirectory = GetMemorysPath(0)
+            .InitialDirectory = Left(GetMemorysPath(0), InStrRev(GetMemorysPath(0), "\"))
             .CheckFileExists = True
             .Title = " 物件データの削除"
             .FileName = System.IO.Path.GetFileName(GetMemorysPath(0))
