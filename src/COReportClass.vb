@@ -223,12 +223,14 @@ ErrorHandler:
                     PVTCnJob = New Hos.CnDraw.CnPrintOutJob    '印刷用ジョブインスタンス生成
                     PVTCnJob.CnPrinter = PVTPrinterInfo    '前処理で指定されたプリンタ情報
                     ' The job is started before the form is opened. If the form then fails to
-                    ' open, the started job stays in PVTCnJob while PVTCoInitFlag stays False.
+                    ' open, the started job is aborted and PVTCnJob is cleared.
                     PVTCnDraw.StartJob(PVTCnJob)       '印刷用ジョブ実行開始
                     Try
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     ' Exit Select skips the offset and default setup. rtn stays -3, which becomes
                     ' error 1001 with the form-open message.
@@ -260,6 +262,8 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -288,6 +292,8 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -312,6 +318,8 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -337,6 +345,8 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -462,6 +472,8 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -487,6 +499,8 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -512,6 +526,8 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -536,6 +552,8 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -560,6 +578,8 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
+                        PVTCnJob = Nothing
+                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -1168,6 +1188,7 @@ ErrorHandler:
                 ' The old form is closed before the new one opens, so only one form is ever open.
                 If PVTCnForm IsNot Nothing Then
                     PVTCnDraw.CloseForm(PVTCnForm)
+                    PVTCnForm = Nothing
                 End If
 
                 PVTCnForm = PVTCnDraw.OpenForm(fname)
@@ -1396,10 +1417,10 @@ ErrorHandler:
         ElseIf rtn = -1 Then
             ErrDispMsg = "初期化処理未実行"
         ElseIf rtn = -5 Then
-            ' A CnException from CloseForm or EndJob is not reported: -5 becomes 0 and the method
-            ' returns 0. The flag was only cleared in the rtn = 0 branch above, so in this case
-            ' PVTCoInitFlag stays True and PVTCnJob may still be set.
-            rtn = 0
+            ' A CnException from CloseForm or EndJob is reported as error 1007. The flag was only
+            ' cleared in the rtn = 0 branch above, so in this case PVTCoInitFlag stays True and
+            ' PVTCnJob may still be set.
+            ErrDispMsg = "印刷エラー"
         End If
 
         If rtn >= 0 Then
@@ -1730,7 +1751,7 @@ ErrorHandler:
                     PVTCnText.Bold = False
                 End If
 
-                rtn = 0
+                If rtn <> -2 Then rtn = 0
             Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                 rtn = -3
             End Try
@@ -3027,6 +3048,7 @@ ErrorHandler:
                 ' produces Infinity, and CInt then throws an OverflowException, which is not
                 ' caught here.
                 Dim siz As New Drawing.Size(CInt(tempFile.Width / imgDpi * 2540), CInt(tempFile.Height / imgDpi * 2540))
+                tempFile.Dispose()
                 ' The same (sx, sy) is given both as the constructor location and through StartX
                 ' and StartY.
                 Dim Object1 As New Hos.CnDraw.Object.CnImage(fname, loc, siz)
@@ -3889,6 +3911,7 @@ CoPreviewFinishERR:
                 ' sy.
                 If ww > tempFile.Width * imgratio Then cx = CInt((ww - tempFile.Width * imgratio) / 2)
                 If hh > tempFile.Height * imgratio Then cy = CInt((hh - tempFile.Height * imgratio) / 2)
+                tempFile.Dispose()
                 Object1.StartX = sx + cx
                 Object1.StartY = sy + cy
                 Object1.Visible = True
