@@ -35,7 +35,7 @@ Module ExistFile_
         End If
         ExistFile = retExistFile
 DebugTrace:
-        GBLDebugTrace.ZZEnt("ExistFile")
+        GBLDebugTrace.ZZExit("ExistFile")
         Exit Function
 
 ' Jumping past the assignment to ExistFile leaves the function at its default, so any GetAttr
@@ -99,7 +99,7 @@ Module DPIUtil
     Public Function SetDPIFactor(ByRef form As System.Windows.Forms.Form) As Boolean
 
         If (form IsNot Nothing) Then
-            Dim g As Graphics = Graphics.FromHwnd(form.Handle)
+            Using g As Graphics = Graphics.FromHwnd(form.Handle)
             ' At standard DPI the factors keep their previous values and False is returned, so
             ' callers resize nothing. For example, at 144 DPI both factors become 1.5.
             If ((g.DpiX <> PVTStandardDPI) Or (g.DpiY <> PVTStandardDPI)) Then
@@ -116,6 +116,7 @@ Module DPIUtil
             Else
                 Return False
             End If
+            End Using
         Else
             Return False
         End If
@@ -350,6 +351,7 @@ Module FILPGS
         Exit Function
 
 ErrPGSGET:
+        If fno <> 0 Then FileClose(fno)
         Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
     End Function
 
@@ -381,6 +383,7 @@ ErrPGSGET:
         Exit Function
 
 ErrPGSPUT:
+        If fno <> 0 Then FileClose(fno)
         Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
     End Function
 
