@@ -49,6 +49,7 @@ Module Compress
         End If
 
         ''//読み書き用のファイルをオープン
+        Try
         compFileNo = FreeFile()
         FileOpen(compFileNo, CompFln, OpenMode.Binary)
         tempFileNo = FreeFile()
@@ -82,8 +83,10 @@ Module Compress
             End If
         Next i
 
-        ''//close
-        FileClose()
+        Finally
+            ''//close
+            FileClose()
+        End Try
 
     End Sub
     Private Sub combine(ByRef CompFln As String, ByRef TempFln As String, ByRef CompFile_cntl As CompFile_control)
@@ -121,6 +124,7 @@ Module Compress
         fileleng = temp_file_size
 
         ''//Put/Get用ファイルを開く
+        Try
         compFileNo = FreeFile()
         FileOpen(compFileNo, CompFln, OpenMode.Binary)
         tempFileNo = FreeFile()
@@ -160,8 +164,10 @@ Module Compress
         Next
         System.Windows.Forms.Application.DoEvents()
 
-        ''//close
-        FileClose()
+        Finally
+            ''//close
+            FileClose()
+        End Try
 
         ''//圧縮ファイル内のstartposとfileleng
         CompFile_cntl.startpos = startpos
