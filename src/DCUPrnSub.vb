@@ -17,6 +17,7 @@ Module DCUPrnSub
         '   備考　：
         '--------------------------------------------------------------------------------
         Dim errcheck As Short ' ファイルエラーチェック用
+        Dim fl As Short
 
         Dim procname As String
 
@@ -28,7 +29,6 @@ Module DCUPrnSub
             errcheck = 0
 
             Dim filen As String
-            Dim fl As Short
             Dim lflag As Short
             Dim lrec As Short, Lcnt As Short   'レコード長,レコード数
 
@@ -74,6 +74,9 @@ errRead:
             ' file, so no return code is produced.
             errcheck = -2
             Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル DCU")
+            If fl > 0 Then
+                FileClose(fl)
+            End If
             Err.Raise(Err.Number, Err.Source, Err.Description)
             Exit Function
     End Function
@@ -93,6 +96,7 @@ errRead:
         '--------------------------------------------------------------------------------------------
         Dim keitoWork As typAck.KeitouInformRec
         Dim errcheck As Short   ' ファイルエラーチェック用
+        Dim fl As Short
 
         Dim procname As String
 
@@ -106,7 +110,6 @@ errRead:
             KCNT = 0
 
             Dim filen As String
-            Dim fl As Short
             Dim Lcnt As Short   'レコード数
 
             filen = gblAce.GBL_WorkingDirectory & ".KEI"
@@ -183,6 +186,9 @@ errRead:
             ' Errors are re-raised with a message naming the KEI work file.
             errcheck = -2
             Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル KEI")
+            If fl > 0 Then
+                FileClose(fl)
+            End If
             Err.Raise(Err.Number, Err.Source, Err.Description)
             Exit Function
     End Function
