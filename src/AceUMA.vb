@@ -925,14 +925,10 @@ Module AceUMA
             frmErrorLog.ShowDialog()
         End If
 
-' Common exit: all files are closed, and the work folder is emptied except for .RSI files. This is
-' repeated until the deletion returns 0.
+' Common exit: all files are closed, and the work folder is emptied except for .RSI files.
 TransferMtoA:
         FileClose()
         DodFlg = DelFileExceptCID(GBL_Appli.GetHomePath() & "Work")
-        If DodFlg >= 8 Then
-            GoTo TransferMtoA
-        End If
 
         ' Returns 0 normally and -1 when a file could not be opened.
         TransferMtoA_Room = RetNum
@@ -1578,9 +1574,6 @@ TransferMtoA:
 TransferMtoA:
         FileClose()
         DodFlg = DelFileExceptCID(GBL_Appli.GetHomePath() & "Work")
-        If DodFlg >= 8 Then
-            GoTo TransferMtoA
-        End If
 
         TransferMtoA_All = RetNum
         GBLDebugTrace.ZZExit("TransferMtoA_All " & RetNum)

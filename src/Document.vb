@@ -425,6 +425,9 @@ ErrorHandler:
             GoTo ErrorHandler
         End If
         '----------------------------------------------------------------
+        Dim OldDATA As String = PVTtheDoc.DataFileName
+        Dim OldPRIM As String = PVTtheDoc.PrimName
+        Dim OldWORK As String = PVTtheDoc.WorkingDirectory
         PVTtheDoc.DataFileName = PATHNAME
         For i As Short = Len(PVTtheDoc.DataFileName) To 1 Step -1
             If Mid(PVTtheDoc.DataFileName, i, 1) = System.IO.Path.DirectorySeparatorChar Then
@@ -440,6 +443,9 @@ ErrorHandler:
         '
         rc = DeletePath(workdir)
         If rc >= 8 Then
+            PVTtheDoc.DataFileName = OldDATA
+            PVTtheDoc.PrimName = OldPRIM
+            PVTtheDoc.WorkingDirectory = OldWORK
             GoTo ErrorHandler
         End If
         MkDir(workdir)
@@ -451,6 +457,9 @@ ErrorHandler:
             '
             rc = DelFileExceptCID(workdir)
             If rc >= 8 Then
+                PVTtheDoc.DataFileName = OldDATA
+                PVTtheDoc.PrimName = OldPRIM
+                PVTtheDoc.WorkingDirectory = OldWORK
                 GoTo ErrorHandler
             End If
             SetAttr(workdir, FileAttribute.Hidden)
@@ -478,6 +487,9 @@ ErrorHandler:
         res = ReadOldFile_ACE() ' Also CalcAllHikiate
         If res = -1 Then
             PVTtheDoc.HaveADataMode = False
+            PVTtheDoc.DataFileName = OldDATA
+            PVTtheDoc.PrimName = OldPRIM
+            PVTtheDoc.WorkingDirectory = OldWORK
             rc = -1
         Else
             PVTtheDoc.HaveADataMode = True
@@ -500,6 +512,7 @@ ErrorHandler:
         GBLDebugTrace.ZZExit(loc)
         Exit Function
 ErrorTrap:
+        FileClose()
         termFormObject(GBL_Appli.GetMainForm)
         GBL_Appli.GetMainForm.MDIEnabled = True
         If Err.Number >= 0 Then
@@ -745,6 +758,10 @@ ErrorTrap:
         '-----------------------------------------------
 
 ErrorHandler:
+        If OldDATA IsNot Nothing Then
+            PVTtheDoc.DataFileName = OldDATA
+            PVTtheDoc.PrimName = OldPRIM
+        End If
         termFormObject(GBL_Appli.GetMainForm)
         GBL_Appli.GetMainForm.MDIEnabled = True
 
@@ -755,7 +772,8 @@ ErrorHandler:
         '
         ret = DelFileExceptCID(workdir) '2003.03.08
         If ret >= 8 Then
-            GoTo ErrorHandler
+            GBLDebugTrace.ZZExit(loc)
+            Exit Function
         End If
 
         GBL_Appli.GetMainForm.MDIEnabled = True
@@ -764,6 +782,11 @@ ErrorHandler:
         GBLDebugTrace.ZZExit(loc)
         Exit Function
 ErrorTrap:
+        FileClose()
+        If OldDATA IsNot Nothing Then
+            PVTtheDoc.DataFileName = OldDATA
+            PVTtheDoc.PrimName = OldPRIM
+        End If
         termFormObject(GBL_Appli.GetMainForm)
         GBL_Appli.GetMainForm.MDIEnabled = True
         If Err.Number >= 0 Then
