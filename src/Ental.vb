@@ -729,7 +729,7 @@ Module Ental
         Dim sX, sY, xw, yw As Single
         Dim moji As String
         Dim DB As Single
-        DB = 9.8 + IIf(pifrm = 0, 1, 2)
+        DB = 9.8 + IIf(pifrm = 1, 1, 2)
         sY = 0.019
         Call Aircd.CalENTAL(DB, sY, sX)
         SetWin.AirToScr(sY, sX, xw, yw)
@@ -1000,6 +1000,7 @@ Module Ental
             End If
             fontln = New Font("ＭＳ ゴシック", IIf(frm1.outkind = 1, 10, 11))
             size = PVTGraphics.MeasureString(txt, fontln)
+            fontln.Dispose()
             ' Labels from 2600 to 3800 start half the text width before the band midpoint; the
             ' others start half a width past it.
             If atag >= 2600 And atag <= 3800 Then
@@ -1068,7 +1069,7 @@ Module Ental
                             n4 = 5
                         Else
                             txt = "水気化式"
-                            n4 = 5
+                            n4 = 4
                         End If
                     End If
                 Else
@@ -1109,6 +1110,7 @@ Module Ental
 
         fontln = New Font("ＭＳ ゴシック", IIf(frm1.outkind = 1, 10, 11))
         size = PVTGraphics.MeasureString(txt, fontln)
+        fontln.Dispose()
         If atag >= 700 And atag <= 3800 Then
             x1t = (xt + xb - size.Width) / 2
         Else
