@@ -91,6 +91,7 @@ RETUSBTN:
         End With
 
 errRead:
+            If fl > 0 Then FileClose(fl)
             ret = -2
             Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル AUA")
             Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -155,6 +156,7 @@ errRead:
         End With
 
 errWrite:
+            If fl > 0 Then FileClose(fl)
             ret = -2
             Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル AUA")
             Err.Raise(Err.Number, Err.Source, Err.Description)
