@@ -26,6 +26,7 @@ Module FILJNL
         Dim BW As String
         ' * メ イ ン 処 理 *
         On Error GoTo ErrorHandle
+        PVTFileNumber = 0
 
         GBLDebugTrace.ZZEnt("JNLGET")
 
@@ -68,6 +69,7 @@ EndSub:
         Exit Function
 
 ErrorHandle:
+        If PVTFileNumber > 0 Then FileClose(PVTFileNumber)
         Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
 
         Exit Function
@@ -84,6 +86,7 @@ ErrorHandle:
 
         ' * メ イ ン 処 理 *
         On Error GoTo ErrorHandle
+        PVTFileNumber = 0
 
         GBLDebugTrace.ZZEnt("JNLPUT")
 
@@ -132,6 +135,7 @@ ErrorHandle:
         Exit Function
 
 ErrorHandle:
+        If PVTFileNumber > 0 Then FileClose(PVTFileNumber)
         Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
 
         Exit Function
