@@ -71,11 +71,11 @@ ReturnMKIGET:
         Exit Function
 
 ErrorHandler:
-        Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
-
         If 0 < liFileNo Then
             FileClose(liFileNo)
         End If
+
+        Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
 
     End Function
 
@@ -134,11 +134,11 @@ ReturnMKIGET:
         Exit Function
 
 ErrorHandler:
-        Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
-
         If 0 < liFileNo Then
             FileClose(liFileNo)
         End If
+
+        Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
 
     End Function
 
@@ -260,6 +260,7 @@ ErrorHandler:
         Else
             'ファイルが存在しないならレコード番号をセット
             piRecNo = 1
+            MKIEmptyRecNoGet = 0
         End If
 
 ReturnEmptyRecNoGet:
@@ -267,11 +268,11 @@ ReturnEmptyRecNoGet:
         Exit Function
 
 ErrorHandler:
-        Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
-
         If 0 < liFileNo Then
             FileClose(liFileNo)
         End If
+
+        Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
 
     End Function
 
@@ -336,6 +337,7 @@ ReturnProcess:
 ErrorHandler:
         liRtn = -2
         With Err() : lsMsg = "作業用ファイル ACP" : .Description = FILOPEN.FileErrorMessage(.Number, lsMsg) : End With
+        If liInFileNo > 0 Then FileClose(liInFileNo)
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
 
