@@ -40,11 +40,14 @@ Module FILOND
         ' Only record 1 is used.
         FileGet(PVTFileNumber, Gbl_OND.Gbl_Mech_PlanCondMan, 1)         'レコード取り出し
         FileClose(PVTFileNumber)
+        PVTFileNumber = 0
 
         GBLDebugTrace.ZZExit("ONDGET")
         Exit Sub
 
 ErrorHandle:
+        If PVTFileNumber <> 0 Then FileClose(PVTFileNumber)
+        PVTFileNumber = 0
         Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
         Exit Sub
 
@@ -72,11 +75,14 @@ ErrorHandle:
         Gbl_OND.Gbl_Mech_PlanCondMan.setDataForFilePut()
         FilePut(PVTFileNumber, Gbl_OND.Gbl_Mech_PlanCondMan, 1)         'レコード書き込み
         FileClose(PVTFileNumber)
+        PVTFileNumber = 0
 
         GBLDebugTrace.ZZExit("ONDPUT")
         Exit Sub
 
 ErrorHandle:
+        If PVTFileNumber <> 0 Then FileClose(PVTFileNumber)
+        PVTFileNumber = 0
         Err.Raise(Err.Number, Err.Source, Err.Description, Err.HelpFile, Err.HelpContext)
         Exit Sub
 
