@@ -56,6 +56,9 @@ ErrorHandle:
         ' Because the error is raised again, callers get an exception rather than -2.
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ROM")
         ' * エラーの場合の後始末
+        If Filno > 0 Then
+            FileClose(Filno)              'ファイルクローズ
+        End If
         Err.Raise(Err.Number, Err.Source, Err.Description)                             'ｴﾗｰの再発生
 
         Exit Function
