@@ -59,6 +59,9 @@ ErrorHandle:
         ' The message is replaced with a readable one naming the file. The error is raised again
         ' with the same number, so callers still see the original code.
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "マスターファイル ROUND.DAT")
+        If Filno > 0 Then
+            FileClose(Filno)
+        End If
 
         Err.Raise(Err.Number, Err.Source, Err.Description)
         Exit Sub
@@ -112,6 +115,9 @@ EndSub:
 ErrorHandle:
         Ans = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "マスターファイル ROUND.DAT")
+        If Filno > 0 Then
+            FileClose(Filno)
+        End If
 
         Err.Raise(Err.Number, Err.Source, Err.Description)
         Exit Sub
