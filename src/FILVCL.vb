@@ -73,6 +73,7 @@ Module FILVCL
 ' -2.
 DELVCL_ERR:
         wRtnCode = -2
+        If wFileNO > 0 Then FileClose(wFileNO)
 
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル VCL")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -147,6 +148,7 @@ DELVCL_ERR:
 
 REDVCL_ERR:
         wRtnCode = -2
+        If wFileNO > 0 Then FileClose(wFileNO)
 
         Err.Description = FileErrorMessage(Err.Number, gblAce.GBL_WorkingDirectory & ".VCL")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -241,7 +243,7 @@ REDVCL_ERR:
 
                 If VCLREC.ID = WriteRec(1).ID Then '   該当レコード
                     VCLREC.ID = -1                   '履歴番号クリア
-                    WriteRec(VCLJ).setDataForFilePut()
+                    VCLREC.setDataForFilePut()
                     FilePut(wFileNO, VCLREC, VCLI)                      '   クリアレコードの書込み
                 End If
             Loop
@@ -258,6 +260,7 @@ REDVCL_ERR:
 
 WRTVCL_ERR:
         wRtnCode = -2
+        If wFileNO > 0 Then FileClose(wFileNO)
 
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル VCL")
         Err.Raise(Err.Number, Err.Source, Err.Description)
