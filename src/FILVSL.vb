@@ -51,6 +51,7 @@ READVSL_ERR:
         wRtnCode = -2
 
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル VSL")
+        If wFileNO > 0 Then FileClose(wFileNO)
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
 
@@ -102,6 +103,7 @@ WRTVSL_ERR:
         wRtnCode = -2
 
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル VSL")
+        If wFileNO > 0 Then FileClose(wFileNO)
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
 
