@@ -328,10 +328,10 @@ Module TabResize
         Dim llSpdHg As Integer
         Dim llSpdRowLine As Short
         Dim llHeaderH As Integer
-        Dim llColHeaderCount As Short
+        Dim llColHeaderCount As Integer
         Dim lbBScroll As Boolean
         Dim liBscrollHg As Integer
-        Dim liVisibleRowCount As Short
+        Dim liVisibleRowCount As Integer
 
         With poSpd.ActiveSheet
 
@@ -362,13 +362,13 @@ Module TabResize
             ' default height.
             For llColHeaderCount = 0 To .RowCount - 1
                 If .Rows(llColHeaderCount).Visible = True Then
-                    liVisibleRowCount = CShort(liVisibleRowCount + 1)
+                    liVisibleRowCount = liVisibleRowCount + 1
                 End If
             Next llColHeaderCount
 
             ' 全行が表示できる行数の場合、実rowより1行大きくならない様チェック
             If llSpdRowLine > liVisibleRowCount Then
-                llSpdRowLine = liVisibleRowCount
+                llSpdRowLine = CShort(liVisibleRowCount)
             End If
 
             ' 表示行数に再度表示エリアを計算
