@@ -60,8 +60,8 @@ Module InputManSub
             RtnCode = 2
         End If
 
-        ' The final format uses MOJILEN as width, not the wider value used above.
-        textboxObj.text = strform(tmpNum, MOJILEN, KEISU)
+        ' The final format uses the same width as the format above.
+        textboxObj.text = strform(tmpNum, MOJILEN + KEISU + 1, KEISU)
 
         TextBoxNumInvalidRange = RtnCode
     End Function
