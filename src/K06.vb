@@ -509,6 +509,7 @@ Module K06
             N += 1
             Worki = 0
             WorkSU = 0
+            Work2 = 0
             Do
 
                 Work1 += 1
@@ -526,9 +527,9 @@ Module K06
                     ' The page normally ends just after the last RecATR 2 row counted (Work2), so
                     ' a group and the RecATR 2 row that closes it stay on one page. The full count
                     ' is kept instead when the final row counted is a data row with DAT4 = 0, or a
-                    ' RecATR 2 row directly after another. Work2 is not reset per page, so a page
-                    ' with no RecATR 2 row reuses the previous page's value.
-                    If (Keh(Work1).RecATR = 1 And Keh(Work1).DAT4 = 0) Or (Keh(Work1).RecATR = 2 And Keh(Work1 - 1).RecATR = 2) Then
+                    ' RecATR 2 row directly after another. Work2 is reset per page, so a page
+                    ' with no RecATR 2 row keeps the full count.
+                    If (Keh(Work1).RecATR = 1 And Keh(Work1).DAT4 = 0) Or (Keh(Work1).RecATR = 2 And Keh(Work1 - 1).RecATR = 2) Or Work2 = 0 Then
                         WorkSU_Renamed(N) = WorkSU
                     Else
                         WorkSU_Renamed(N) = Work2
@@ -721,7 +722,11 @@ Module K06
                         RtnCod = GBLCoRep.ISEC_CoPrintDataField(PVTFieldNames(K, 0), Moji1, 0)               ''000
 
                         ' DAT2 indexes PVT_Riron, which RIHAIGET fills for ids 0 to 16.
-                        Moji1 = PVT_Riron(Keh(I).DAT2)
+                        If Keh(I).DAT2 = 99 Then
+                            Moji1 = ""
+                        Else
+                            Moji1 = PVT_Riron(Keh(I).DAT2)
+                        End If
                         RtnCod = GBLCoRep.ISEC_CoPrintDataField(PVTFieldNames(K, 1), Moji1, 0)               ''000
 
                         ' Column C format depends on DAT2: 16 prints a dash, values up to 14 use
