@@ -159,6 +159,7 @@ Exit Function
 
 Err_Exit:
     W_RTN = -2
+    If IX > 0 Then FileClose(IX)
     ' Err.Raise leaves the function, so callers receive an exception carrying the file-specific
     ' message instead of -2.
     Err.Description = FILOPEN.FileErrorMessage(Err.Number, "マスターファイル KIKI.ACE")
@@ -232,6 +233,7 @@ Exit Function
 
 Err_Exit:
     W_RTN = -2
+    If IX > 0 Then FileClose(IX)
     Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル KEI")
     Err.Raise(Err.Number, Err.Source, Err.Description)
     FileClose()
@@ -285,6 +287,7 @@ Exit Function
 
 Err_Exit:
     W_RTN = -2
+    If IX > 0 Then FileClose(IX)
     Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル KSL")
     Err.Raise(Err.Number, Err.Source, Err.Description)
 End Function
@@ -366,6 +369,7 @@ Exit Function
 
 Err_Exit:
     W_RTN = -2
+    If IX > 0 Then FileClose(IX)
     Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル KSL")
     Err.Raise(Err.Number, Err.Source, Err.Description)
 End Function
@@ -491,7 +495,7 @@ End Function
 
         IX = FILOPEN.FileOpenMan(W_FILE, "RAND_R", Len(WKeitou))
         If IX < 0 Then
-            W_STS = -1 : GoTo Exit_Function
+            W_STS = -1 : W_RTN = -1 : GoTo Exit_Function
         End If
     Else
         '作業用ファイルがなければ、重複チェックは不要。
