@@ -168,6 +168,7 @@ gcp_err:
         ' --------------------------------------------------
 
         nerr = CalcACUSHF(GBL_KEITOU.DiscrimNo, DCUDATA.Ventirate.Hour, SHF)
+        If nerr < 0 Then GoTo gcp_Exit
         Vent_Qs = DCUDATA.Ventirate.OAtot
 
         ' Kashitsu goes in as kst, and KeisanKubun goes in as piCalc. A nonzero result, including
@@ -350,6 +351,8 @@ gcp_Exit:
 gcp_err:
         CalcACUSHF = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
+        If ROMREC > 0 Then FileClose(ROMREC)
+        If ZONEREC > 0 Then FileClose(ZONEREC)
         Err.Raise(Err.Number, Err.Source, Err.Description)
         Exit Function
     End Function
@@ -377,7 +380,7 @@ gcp_err:
         ' Every early exit still prints the TAIOHNEN field and calls CoPrintOut before
         ' ExceptionTerm.
         If nerr Then
-            nerr = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）")
+            ret = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）")
             ret = GBLCoRep.ISEC_CoPrintOut()
             Call MPrn11_ExceptionTerm()
             ret = nerr
@@ -397,7 +400,7 @@ gcp_err:
             ' A negative result aborts the whole print, and a positive result skips only this
             ' system.
             If nerr < 0 Then
-                nerr = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）")
+                ret = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）")
                 ret = GBLCoRep.ISEC_CoPrintOut()
                 Call MPrn11_ExceptionTerm()
                 ret = nerr
@@ -417,7 +420,7 @@ gcp_err:
             nerr = GBLCoRep.ISEC_COChangeForm(GBL_SYSD & "NM10.CFX", WorkBuffer(0))
             GBLPrintingFormName = "NM10.CFX"
             If nerr < 0 Then
-                nerr = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）")
+                ret = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）")
                 ret = GBLCoRep.ISEC_CoPrintOut()
                 Call MPrn11_ExceptionTerm()
                 ret = nerr
@@ -429,7 +432,7 @@ gcp_err:
 
             nerr = PrnSENZU(i, KCNT, DCUDATA)
             If nerr < 0 Then
-                nerr = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）")
+                ret = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）")
                 ret = GBLCoRep.ISEC_CoPrintOut()
                 Call MPrn11_ExceptionTerm()
                 ret = nerr
@@ -660,7 +663,7 @@ gcp_err:
             If wx >= -50 Then
                 ' Every tick runs n units from the scale-line point back toward the grid point,
                 ' along the unit direction.
-                If lhsub Mod 5 = 0 Then
+                If wx Mod 5 = 0 Then
                     n = 25
                 Else
                     n = 15
@@ -1525,6 +1528,7 @@ gcp_Exit:
                 wy0 = fdy * (iri - 6) + wy
                 x1 = wx
                 y1 = wy
+                Call gline(wx0, wy0, x1, y1)
                 ret = GBLCoRep.ISEC_CoSetLine(0, LINE_WIDTH_1)
             End If
 
@@ -2028,9 +2032,9 @@ gcp_Exit:
         ret = GBLCoRep.ISEC_CoPrintDataField("WBH4", Strf(wVal, 5, 1))
 
         '全熱交換器出口空気
-        wVal = DCUDATA.AirPicture.Airh(0).t
+        wVal = DCUDATA.AirPicture.Airh(4).t
         ret = GBLCoRep.ISEC_CoPrintDataField("DBH5", Strf(wVal, 5, 1))
-        ret = Aircd.CalxWB(DCUDATA.AirPicture.Airh(0).t, DCUDATA.AirPicture.Airh(4).X, wVal)
+        ret = Aircd.CalxWB(DCUDATA.AirPicture.Airh(4).t, DCUDATA.AirPicture.Airh(4).X, wVal)
         wVal = AROUND(wVal, 10)
         ret = GBLCoRep.ISEC_CoPrintDataField("WBH5", Strf(wVal, 5, 1))
 

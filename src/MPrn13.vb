@@ -128,7 +128,7 @@ Partial Module MPrn13
 		' PVTPrnKindFlag is filled by ReadSDUKei and is the number of systems to print.
 		rtn = SDUPrnSub.ReadSDUKei(PVTPrnKindFlag, KEITOU)
 		If rtn Then
-			rtn = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+			printResult = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 			printResult = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 			Call MPrn13_ExceptionTerm()
 			printResult = rtn
@@ -148,7 +148,7 @@ Partial Module MPrn13
 			rtn = SDUPrnSub.ReadSDUDT(szindex, SDUDATA, KEITOU)
 			' A positive result from ReadSDUDT skips that system without ending the job.
 			If rtn < 0 Then
-				rtn = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+				printResult = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 				printResult = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 				Call MPrn13_ExceptionTerm()
 				printResult = rtn
@@ -168,7 +168,7 @@ Partial Module MPrn13
 			AceSanteiDspSub.GBLPrintingFormName = "NM11.CFX"
 			
 			If rtn < 0 Then
-				rtn = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+				printResult = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 				printResult = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 				Call MPrn13_ExceptionTerm()
 				printResult = rtn
@@ -183,7 +183,7 @@ Partial Module MPrn13
 			' cancel check below.
 			rtn = PrnSENZU(szindex, PVTPrnKindFlag, SDUDATA)
 			If rtn < 0 Then
-				rtn = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+				printResult = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 				printResult = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 				Call MPrn13_ExceptionTerm()
 				printResult = rtn
@@ -2220,6 +2220,8 @@ ERR_RTN:
 ERR_RTN: 
 		rtn = -2
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
+		If FnoRom > 0 Then FileClose(FnoRom)
+		If FnoZon > 0 Then FileClose(FnoZon)
 		Err.Raise(Err.Number, Err.Source, Err.Description)
 	End Function
 	

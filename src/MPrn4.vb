@@ -1019,7 +1019,7 @@ LocalERR:
 				End If
 			End If
 			If y0 >= -50 Then
-				If i Mod 5 = 0 Then
+				If y0 Mod 5 = 0 Then
 					PX = 25
 				Else
 					PX = 15

@@ -280,6 +280,20 @@ Public Class EquipPrintMoreTests
     End Sub
 
     <Fact>
+    Public Sub DoubleCoil_Chart_HeatingHeatExchangerOutlet_IsState5()
+        Dim p As List(Of String) = Nothing
+        Job(Sub()
+                SizedDoubleCoilDocument()
+                p = PrintKind(10)
+            End Sub)
+        ' 161 空気線図 (MPrn11), heating: the total heat exchanger outlet (state ⑤) gets the dry
+        ' bulb of that state, the outlet temperature T5H, and the wet bulb of that same state
+        Assert.Equal("14.3", EquipPrintTests.Field(p, "T5H"))
+        Assert.Equal("14.3", EquipPrintTests.Field(p, "DBH5"))
+        Assert.Equal("2.8", EquipPrintTests.Field(p, "WBH5"))
+    End Sub
+
+    <Fact>
     Public Sub Desiccant_Chart_AndUnitSheet()
         Dim pages As New List(Of List(Of String))
         Job(Sub()
