@@ -477,7 +477,7 @@ ERR_RTN:
 				End If
 			End If
 			If rx >= -50 Then
-				If iwk1 Mod 5 = 0 Then
+				If rx Mod 5 = 0 Then
 					RRR = 25
 				Else
 					RRR = 15
@@ -1323,6 +1323,7 @@ EXIT_RTN:
 				rxy = jy * (lenx - 6) + yy1
 				rx1 = Xx1
 				ry1 = yy1
+				Call gline(rxx, rxy, rx1, ry1)
 				rtn = AppMain.GBLCoRep.ISEC_CoSetLine(0, LINE_WIDTH_1, 0)
 			End If
 			
@@ -1593,6 +1594,8 @@ EXIT_RTN:
 		Loop 
 		
 		bmp.Save(gblAce.GBL_WorkingDirectory & ".gif", System.Drawing.Imaging.ImageFormat.Gif)
+		gr.Dispose()
+		bmp.Dispose()
 		
 	End Sub
 	
@@ -1970,7 +1973,7 @@ ERR_RTN:
 	Private Function PrnSENZU(ByRef ILP As Short, ByRef KCNT As Short, ByRef SDUDATA As TypAcsdu.SDUInformRec) As Short
 		
 		' Draws one system's chart page and fills its tables. Returns 0 when done, 9 when
-		' cancelled, or a nonzero code from the baseline drawing.
+		' cancelled, or a nonzero code from CalcACUSHF or the baseline drawing.
 		Dim P As Short
 		Dim rtn, k As Short
 		Dim Y1 As Double
@@ -2009,6 +2012,7 @@ ERR_RTN:
 		kst(2) = SDUDATA.Ventirate.Kashitsu
 		
 		rtn = CalcACUSHF(gblAce.GBL_KEITOU.DiscrimNo, SDUDATA.Ventirate.Hour, SHF)
+		If rtn Then GoTo ERR_EXIT
 		Dim iOA As Integer
 		
 		iOA = SDUDATA.Ventirate.OAtot
@@ -2493,6 +2497,7 @@ ERR_EXIT:
 			End If
 			
 			Call bmtext(g, fnt, xo * gblSenzu.HCscaleX, yo * gblSenzu.HCscaleY + szo, TH, inString)
+			fnt.Dispose()
 			
 		Else
 			buf = 0
@@ -2517,6 +2522,7 @@ ERR_EXIT:
 				Call bmtext(g, fnt, sfx, sfy, TH, WorkBuffer)
 				buf = buf + CInt(250 * sx) / 2
 			Next 
+			fnt.Dispose()
 			
 		End If
 		
