@@ -391,6 +391,7 @@ LocalError:
 		
 		' SHF feeds both the cooling plot and the SHF field in PrnFOOTN.
 		prc = CalcACUSHF(gblAce.GBL_KEITOU.DiscrimNo, ACUDATA.Ventirate.hour_Renamed, SHF)
+		If prc <> 0 Then GoTo LocalERR
 		
 		OA = ACUDATA.Ventirate.OAtot + ACUDATA.Ventirate.OArev
 		
@@ -593,6 +594,8 @@ LocalERR:
 LocalError: 
 		prc = -2
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
+		If ROMf > 0 Then FileClose(ROMf)
+		If ZONEf > 0 Then FileClose(ZONEf)
 		'----- V4.0.0.0-71
 		Err.Raise(Err.Number, Err.Source, Err.Description)
 		'----- V4.0.0.0-71
@@ -630,7 +633,7 @@ LocalError:
 		prc = ReadACUKei(KCNT, keitou)
 		
 		If prc <> 0 Then
-			prc = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+			rc = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 			rc = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 			Call MPrn4_ExceptionTerm()
 			prc2 = prc
@@ -648,7 +651,7 @@ LocalError:
 		For i = 1 To KCNT
 			prc = ReadACUDT(i, ACUDT, keitou)
 			If prc < 0 Then
-				prc = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+				rc = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 				rc = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 				Call MPrn4_ExceptionTerm()
 				prc2 = prc
@@ -756,7 +759,8 @@ LocalError:
 			End If
 			'2019/10/04 forn.base.cfxへの出力を追記 end
 			If rc < 0 Then
-				prc = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+				prc = rc
+				rc = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 				rc = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 				Call MPrn4_ExceptionTerm()
 				prc2 = prc
@@ -771,7 +775,7 @@ LocalError:
 			
 			prc = PrnSENZU(i, KCNT, ACUDT)
 			If prc < 0 Then
-				prc = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+				rc = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 				rc = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 				Call MPrn4_ExceptionTerm()
 				prc2 = prc
