@@ -105,6 +105,7 @@ Module MPrnACP
             Select Case ACPI.Syurui
                 Case 1, 2, 3 'TERMINALCAV, CAS, TEAC
                     For k2 = 1 To Len2
+                        If ii > Len(KCUN) Then Exit For
                         If k2 = Len2 Then
                             ' The last character gets no following space. For a one-character type
                             ' this is the only write.
