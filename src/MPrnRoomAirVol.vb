@@ -17,6 +17,7 @@ Module MPrnRoomAirVol
         ' A jmax of 0 means no underline: returns 0 without touching the report.
         If jmax = 0 Then
             gDrawUnderLine = 0
+            GBLDebugTrace.ZZExit("gDrawUnderLine")
             Exit Function
         End If
         i = GBLCoRep.ISEC_CoGetFieldInfo(3, lwork, LPos, WorkBuffer(0))
@@ -33,6 +34,7 @@ Module MPrnRoomAirVol
         If i <> 0 Then GoTo gDrawUnderLine_ERR
 
         gDrawUnderLine = 0
+        GBLDebugTrace.ZZExit("gDrawUnderLine")
         Exit Function
 gDrawUnderLine_ERR:
         gDrawUnderLine = i
@@ -47,7 +49,7 @@ gDrawUnderLine_ERR:
     Public Function gGetHourFromTotalC(ByRef PVTTOTALC(,,) As Double, ByVal i As Short, ByVal j As Short) As Short
         Dim hour As Short
         Dim k As Short
-        Dim MaxV As Integer
+        Dim MaxV As Double
 
         GBLDebugTrace.ZZEnt("gGetHourFromTotalC")
         hour = 1
