@@ -507,6 +507,7 @@ Module MakerInfo
 
 ErrExitCreateRSI:
         liRtn = -2
+        giCreateRSI = liRtn
         Exit Function
     End Function
 
