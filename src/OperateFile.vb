@@ -91,7 +91,7 @@ Module OperateFile
         ' concerns.
         Select Case errno
             Case 82
-                strMsg = FROMFILENAME + vbCr + "が、作成できません。"
+                strMsg = TOFILENAME + vbCr + "が、作成できません。"
             Case 1393
                 ' The drive letter is the path's first character widened to full-width; a UNC path
                 ' yields a backslash here.
