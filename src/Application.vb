@@ -107,6 +107,7 @@ Friend Class Application
                 End If
             End If
         End With
+        OpenDialog1.Dispose()
         OpenDialog1 = Nothing
 
         AppMain.GBLDebugTrace.ZZExit("DeleteDocFileEvent")
@@ -464,6 +465,7 @@ Friend Class Application
             End If
             SelectFilePath_forLoad = DlgAns
         End With
+        OpenDialog1.Dispose()
         OpenDialog1 = Nothing
         AppMain.GBLDebugTrace.ZZExit("SelectFilePath_forLoad")
     End Function
@@ -552,6 +554,7 @@ Friend Class Application
                 SelectFilePath_forAliasWrite = 1
             End If
         End With
+        SaveDialog1.Dispose()
         SaveDialog1 = Nothing
         AppMain.GBLDebugTrace.ZZExit("SelectFilePath_forAliasWrite")
     End Function

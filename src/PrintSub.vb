@@ -181,6 +181,7 @@ Module PrintSub
                 ' passed them.
                 intRet = 999
             End If
+            dlgSave.Dispose()
 
         End If
 

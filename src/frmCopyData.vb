@@ -293,6 +293,7 @@ CmdCopyGOCLick_err:
 
         End If
 
+        wSOLDEVOFileName.Dispose()
         wSOLDEVOFileName = Nothing   'ダイアログボックスを閉じる
 
 cmdFileSetCLick_exit: 

@@ -299,6 +299,7 @@ EXIT_Renamed:
         frmACE.MDIEnabled = True
         Me.Enabled = True
         Me.spdEditRoom.ResumeLayout()
+        ofd.Dispose()
 
         Exit Sub
 
@@ -311,6 +312,7 @@ ERROR_Renamed:
         frmACE.MDIEnabled = True
         Me.Enabled = True
         Call Me.spdEditRoom.ResumeLayout()
+        ofd.Dispose()
         FrmActivateFlag = 1
 
     End Sub
