@@ -58,7 +58,7 @@ Module ReformStr
             ' and nothing is converted.
             For i = mk To Num Step 2
                 mx = m(i)
-                If mx > 456976 Then mx = 456976
+                If mx > 456975 Then mx = 456975
                 m(i) = MKIK(CInt(mx))
             Next i
         End If
