@@ -39,6 +39,7 @@ ReadSDUDT_END:
         GBLDebugTrace.ZZExit("ReadSDUDT" & " " & CStr(ReadSDUDT))
         Exit Function
 ReadSDUDT_ERR:
+        If FileNo > 0 Then FileClose(FileNo)
         ReadSDUDT = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル SDU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -118,6 +119,7 @@ ReadSDUKei_END:
         GBLDebugTrace.ZZExit("ReadSDUKei" & " " & CStr(ReadSDUKei))
         Exit Function
 ReadSDUKei_ERR:
+        If FILENO > 0 Then FileClose(FILENO)
         ReadSDUKei = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル KEI")
         Err.Raise(Err.Number, Err.Source, Err.Description)
