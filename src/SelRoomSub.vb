@@ -912,6 +912,7 @@ ACURecGet_Exit:
             FileClose(FiNO)
         End If
 
+        ACURecGet = rc
         GBLDebugTrace.ZZExit("ACURecGet " & CStr(rc))
         Exit Function
 
