@@ -150,6 +150,9 @@ Proc_exit:
 ErrorHandler:
         Read_ACC_AirRev = -2
         Err.Description = FileErrorMessage(Err.Number, "マスターファイル ACCREV.ACE")
+        If h > 0 Then
+            FileClose(h)
+        End If
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
 
@@ -349,6 +352,9 @@ Proc_exit:
 ErrorHandler:
         SelectACC = -2
         Err.Description = FileErrorMessage(Err.Number, "マスターファイル ACCSELDT.ACE")
+        If Syascnt > 0 Then
+            FileClose(Syascnt)
+        End If
         Err.Raise(Err.Number, Err.Source, Err.Description)
 
 
@@ -552,6 +558,9 @@ Proc_exit:
 ErrorHandler:
         lastpos = -2
         Err.Description = FileErrorMessage(Err.Number, "マスターファイル ACCSELDT.ACE")
+        If Syascnt > 0 Then
+            FileClose(Syascnt)
+        End If
         Err.Raise(Err.Number, Err.Source, Err.Description)
 
 
