@@ -22,15 +22,14 @@ Module SelectACUSub
 
         ' Stops at the first zero in ACUD.motor, and j is then its index. Psmin always comes from
         ' row 1 of column nk.
-        j = 0
+        j = 34
         For ii = 1 To 34
-            j = ACUD.motor(ii - 1)
-            If j = 0 Then
+            If ACUD.motor(ii - 1) = 0 Then
                 j = ii - 1
                 Exit For
             End If
         Next
-        motor = ACUD.motor(j)
+        If j > 0 Then motor = ACUD.motor(j - 1) Else motor = 0
         Psmin = PSDAT(1, nk)
         Psmax = PSDAT(j, nk)
 
@@ -106,6 +105,7 @@ Exit_ACURead:
 ErrorHandle:
         ' The -2 is set, but the error is raised again, so callers receive the exception rather
         ' than the return value.
+        If fn > 0 Then FileClose(fn)
         ACURead = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ACU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -151,6 +151,7 @@ Exit_ACUWrite:
 
 
 ErrorHandle:
+        If fn > 0 Then FileClose(fn)
         ACUWrite = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ACU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -416,6 +417,7 @@ Exit_Read_ACU_AirRevise:
         Exit Function
 
 ErrorHandle:
+        If fn > 0 Then FileClose(fn)
         reply = -2
         Err.Description = FileErrorMessage(Err.Number, "マスターファイル ACUREV.ACE")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -650,6 +652,7 @@ Exit_SELECTACU:
         Exit Function
 
 ErrorHandle:
+        If fn > 0 Then FileClose(fn)
         SelectACU = -2
         Err.Description = FileErrorMessage(Err.Number, "マスターファイル ACUSELDT.ACE")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -715,14 +718,14 @@ ErrorHandle:
 
         SelectACU_UPDOWN = 0
         LC = -1
-        Water = 14.3 * ACUI.Capacity.Hc / ACUI.Capacity.dtwc
+        Water = 14.3 * ACUI.Capacity.Hc / 1000 / ACUI.Capacity.dtwc
         Water = Round.AROUND(Water, 1)
         If Water > 0 And (ACUI.Syurui <> 1) And (ACUI.Capacity.KeisanKubun <> 3) Then
             ACUI.Machine.Water = Water
-            Rc = 14.3 * ACUI.Capacity.hh / Water
+            Rc = 14.3 * ACUI.Capacity.hh / 1000 / Water
             ACUI.Capacity.dtwh = Round.DROUND(Rc, 10)
         Else
-            Water = 14.3 * ACUI.Capacity.hh / ACUI.Capacity.dtwh
+            Water = 14.3 * ACUI.Capacity.hh / 1000 / ACUI.Capacity.dtwh
             Water = Round.AROUND(Water, 1)
             ACUI.Machine.Water = Water
         End If
@@ -866,6 +869,7 @@ Exit_SELECTACU:
         Exit Function
 
 ErrorHandle:
+        If fn > 0 Then FileClose(fn)
         SelectACU_UPDOWN = -2
         Err.Description = FileErrorMessage(Err.Number, "マスターファイル ACUSELDT.ACE")
         Err.Raise(Err.Number, Err.Source, Err.Description)
