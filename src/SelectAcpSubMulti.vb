@@ -314,7 +314,7 @@ Module SelectAcpSubMulti
         If ACPI(0).Plan.EG = 0 Then            '//商用機
             Call Calc_ACPM_EHP_REVh1(Ahr(1))                                           'Change 2009/04/02
         Else
-            Call Calc_ACPM_REV5(ACPI(0).Plan.hour_Renamed, Acr(1), Ahr(1))
+            Call Calc_ACPM_REV5(ACPI(0).Plan.hour_Renamed, Acr(0), Ahr(1))
         End If
 
         ' ringCh is reused here; its earlier value was needed only for the default above.
@@ -790,7 +790,7 @@ ErrorHandle:                       '***** エラー時の処理 *****
             tDmy = Round.DROUND(tDmy, 1)
             rHH = RoundAce.RoundExtention(Int(tDmy), 1)
             rMHh = rMHh + rHH * ACPI(i).Plan.n
-            If KTMAX < Abs(ACPI(i).Plan.Kouteisa) Then
+            If Abs(KTMAX) < Abs(ACPI(i).Plan.Kouteisa) Then
                 KTMAX = ACPI(i).Plan.Kouteisa
             End If
         Next i

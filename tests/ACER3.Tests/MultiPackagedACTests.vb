@@ -201,6 +201,35 @@ Public Class MultiPackagedACTests
     End Sub
 
     <Fact>
+    Public Sub IndoorUnitBelowTheOutdoorUnit_OutdoorUnitTakesItsHeightDifference()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                OpenRoomsOfMultiSystem(7000)
+                InputRoom(Sub()
+                              ' 内部: the indoor unit stands 10 m below the outdoor unit (高低差 -10), OK
+                              Detail(4, f.frmMACPMIn, Sub()
+                                                          Dim mi = f.frmMACPMIn
+                                                          mi.txtKouteisa.Text = "-10"
+                                                          GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mi.txtKouteisa, {New KeyEventArgs(Keys.Return)})
+                                                          Click(mi.cmdOK)
+                                                      End Sub)
+                              Detail(9, f.frmMACPMGU, Sub()
+                                                          ProgramFixture.AnswerMessage(DialogResult.OK)
+                                                          Click(f.frmMACPMGU.cmdOK)
+                                                      End Sub)
+                              Click(f.frmMInpRoom.cmdOK)
+                          End Sub)
+                ' 屋外機の算定: the outdoor unit takes the indoor units' height difference farthest from 0 (-10, not the 0 of 外気)
+                Click(f.frmMSelRoom.cmdGoAC)
+                Dim mo = f.frmMACPMOut
+                Assert.True(mo.Visible)
+                mo.tabMACPM.SelectedIndex = 1      ' 設計仕様
+                Assert.Equal("-10.0", mo.txtKouteisa.Text.Trim())
+                Click(mo.cmdCANCEL)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OutdoorUnit_WaitsUntilEveryUnitOfTheRoomIsConfirmed()
         Job(Sub()
                 Dim f = ProgramFixture.Forms
