@@ -227,6 +227,7 @@ SelectFCUChart_EXIT:
 ' Any runtime error in the body, including a failed record read, returns -2 after the message.
 SelectFCUChart_ERR:
         SelectFCUChart = -2
+        If FCUSs > 0 Then FileClose(FCUSs)
 
         MsgBox(FileErrorMessage(Err.Number, "マスターファイル FCUSELDT.ACE"))
 
@@ -361,6 +362,7 @@ SelectFCUChart_EXIT:
 
 SelectFCUChart_ERR:
         SelectFCUChart_bak = -2
+        If FCUSs > 0 Then FileClose(FCUSs)
 
         MsgBox(FileErrorMessage(Err.Number, "マスターファイル FCUSELDT.ACE"))
 
@@ -388,11 +390,12 @@ SelectFCUChart_ERR:
         If piCalc = 1 Or piCalc = 2 Then
             Xmin = 0
             Xmax = 2.5
-            ' Bisects the flow ratio X over 0 to 2.5 and ends only when the rounded corrected
-            ' capacity equals the target exactly. The target must therefore be reachable on the
-            ' curve, which tops out near 1.27 times hCTH at X = 2.5.
+            ' Bisects the flow ratio X over 0 to 2.5 and ends when the rounded corrected
+            ' capacity equals the target exactly, or when the interval can no longer be halved.
+            ' The curve tops out near 1.27 times hCTH at X = 2.5, so a higher target ends at the cap.
             Do
                 X = (Xmin + Xmax) / 2
+                If X = Xmin Or X = Xmax Then Exit Do
                 Call Cal水量比to能力比(X, Yc, Yh)
                 Ch1 = CInt(Round.AROUND(Yc * hCTH, "1"))
                 If Ch1 < CTH Then Xmin = X
@@ -406,6 +409,7 @@ SelectFCUChart_ERR:
             Xmax = 2.5
             Do
                 X = (Xmin + Xmax) / 2
+                If X = Xmin Or X = Xmax Then Exit Do
                 Call Cal水量比to能力比(X, Yc, Yh)
                 cSH1 = CInt(Round.AROUND(Yc * hCSH, "1"))
                 If cSH1 < cSH Then Xmin = X
@@ -426,6 +430,7 @@ SelectFCUChart_ERR:
             Xmax = 2.5
             Do
                 X = (Xmin + Xmax) / 2
+                If X = Xmin Or X = Xmax Then Exit Do
                 Call Cal水量比to能力比(X, Yc, Yh)
                 HTH1 = CInt(Round.AROUND(Yh * hHTH, "1"))
                 If HTH1 < HTH Then Xmin = X
@@ -582,6 +587,7 @@ SelectFCUStd_EXIT:
 
 SelectFCUStd_ERR:
         SelectFCUStd = -2
+        If FCUSs > 0 Then FileClose(FCUSs)
 
         MsgBox(FileErrorMessage(Err.Number, "マスターファイル FCUSELDT.ACE"))
     End Function
