@@ -50,7 +50,7 @@ Module SelectSDUSub
         End With
     End Sub
     ''' <summary>
-    ''' Reads the SDU record of system plDiscrimNo. A system with no record past the end of the file
+    ''' Reads the SDU record of system plDiscrimNo. A system with no record in the file
     ''' gets default values in SDUDATA, and nothing is written to the file. Returns 0, or -1 when
     ''' the lookup or the file open fails.
     ''' </summary>
@@ -85,15 +85,18 @@ Module SelectSDUSub
                 wTotal = CShort((FileSystem.LOF(SduFileNo) / 494))
                 If RecNo <= wTotal Then
                     FileGet(SduFileNo, SDUDATA, RecNo)
-                Else
+                End If
+                If RecNo > wTotal OrElse SDUDATA.DiscrimNo <> plDiscrimNo Then
                     '新規のSDUならデータ初期化
                     IinitSDUDATA(SDUDATA)
+                    SDUDATA.DiscrimNo = plDiscrimNo
                 End If
             End If
         End If
 
         If (SduFileNo > 0) Then
             FileSystem.FileClose(SduFileNo)
+            SduFileNo = 0
         End If
 
         SDUReadByParentNo = ErrCode
@@ -102,6 +105,9 @@ Module SelectSDUSub
         Exit Function
 
 ErrorHandler:
+        If (SduFileNo > 0) Then
+            FileSystem.FileClose(SduFileNo)
+        End If
         ErrCode = -2
         ' The error is raised again with a message naming the SDU work file, so the caller
         ' receives an exception.
@@ -325,9 +331,9 @@ ErrorHandler:
 
 Exit_MODULE:
         '作業用ファイルクローズ処理
-        If SYSTEMFILE > 0 Then FileSystem.FileClose(SYSTEMFILE)
-        If ROMFILE > 0 Then FileSystem.FileClose(ROMFILE)
-        If ZONEFILE > 0 Then FileSystem.FileClose(ZONEFILE)
+        If SYSTEMFILE > 0 And piKeiFileNo = -1 Then FileSystem.FileClose(SYSTEMFILE)
+        If ROMFILE > 0 And piRomFileNo = -1 Then FileSystem.FileClose(ROMFILE)
+        If ZONEFILE > 0 And piZonFileNo = -1 Then FileSystem.FileClose(ZONEFILE)
 
         gResetSDUSanteiFlg = RtnCode
 
@@ -386,6 +392,7 @@ ErrorHandler:
 
         If (SduFileNo > 0) Then
             FileSystem.FileClose(SduFileNo)
+            SduFileNo = 0
         End If
 
         SDURead = ErrCode
@@ -394,6 +401,9 @@ ErrorHandler:
         Exit Function
 
 ErrorHandler:
+        If (SduFileNo > 0) Then
+            FileSystem.FileClose(SduFileNo)
+        End If
         ErrCode = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル SDU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -467,6 +477,7 @@ Exit_MODULE:
         Exit Function
 
 ErrorHandler:
+        If SduFileNo > 0 Then FileSystem.FileClose(SduFileNo)
         ErrCode = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル SDU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -494,6 +505,7 @@ ErrorHandler:
         End If
         If SduFileNo > 0 Then
             FileSystem.FileClose(SduFileNo)
+            SduFileNo = 0
         End If
         SDUWrite = ErrCode
 
@@ -502,6 +514,9 @@ ErrorHandler:
         Exit Function
 
 ErrorHandler:
+        If SduFileNo > 0 Then
+            FileSystem.FileClose(SduFileNo)
+        End If
         ErrCode = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル DCU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
