@@ -705,7 +705,7 @@ Module TYP_RoomDataRec
             ReDim RecNo(49)
         End Sub
         Public Function getLen() As Integer
-            Return 100
+            Return 200
         End Function
         <VBFixedArray(49)> Public RecNo() As Integer
         Public Function Clone() As RMDTYPE0
@@ -1481,6 +1481,7 @@ Module TYP_RoomDataRec
             r.ExistFlag = Me.ExistFlag
             r.YOUTO = Me.YOUTO
             r.NewRoomFlag = Me.NewRoomFlag
+            r.STDRMD = Me.STDRMD.Clone()
             For i As Short = 0 To 15
                 r.STDRMS(i) = Me.STDRMS(i)
             Next i
