@@ -124,6 +124,7 @@ Module TypAcdcu
             For j As Short = 0 To 9
                 Clone.Airh(j) = Me.Airh(j)
             Next
+            Clone.Cdt = Me.Cdt
         End Function
     End Structure
     ''' <summary>
