@@ -79,6 +79,8 @@ Partial Friend Class frmACPHpInsetDialog
 		' With KeisanKubun 2 the heater is forced off and both heater options are locked. The flag
 		' is still 0 here, so no handler runs.
 		If PVT_ACPDATA.Plan.KeisanKubun = 2 Then
+			PVT_heater = 0
+			PVT_ACPDATA.Plan.Hojo = PVT_heater
 			Me.optHeater(0).Checked = True
 			Me.optHeater(1).Checked = False
 			Me.txtSHkW.Enabled = False

@@ -80,8 +80,9 @@ Public Class PackagedACTests
         Click(f.frmMSelRoom.cmdGoAC)
     End Sub
 
-    ''' <summary>The system's unit as stored in W.ACP, read back through AceMPDsp.ACPRead.</summary>
-    Private Shared Function StoredUnit() As typAcp.ACPInformRec
+    ''' <summary>The system's unit (of room record roomRecNo for a per-room system) as stored in W.ACP, read
+    ''' back through AceMPDsp.ACPRead.</summary>
+    Private Shared Function StoredUnit(Optional roomRecNo As Short = 0) As typAcp.ACPInformRec
         Dim acp(5) As typAcp.ACPInformRec, recNo(5) As Short, houi(5) As Short
         For i = 1 To 5
             acp(i).Initialize()
@@ -89,6 +90,7 @@ Public Class PackagedACTests
             acp(i).houi = -1
         Next
         acp(1).DiscrimNo = gblAce.GBL_KEITOU.DiscrimNo
+        acp(1).RoomRecNo = roomRecNo
         acp(1).houi = 0
         Assert.Equal(0S, AceMPDsp.ACPRead(acp, recNo, houi))
         Return acp(1)
@@ -214,6 +216,72 @@ Public Class PackagedACTests
                                    hp.cboOAHour.SelectedIndex = 0
                                    Assert.Equal("3.0", Trim(hp.lblHc2.Text))
                                    Click(hp.cmdCANCEL)
+                               End Sub)
+        Finally
+            ProgramFixture.Run(AddressOf CloseAll)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HeatPumpPerRoom_CoolingOnlyRoom_InstallDialogOK_TakesTheHeaterOff()
+        Try
+            ProgramFixture.Run(Sub()
+                                   Dim f = ProgramFixture.Forms
+                                   NewDocWithRoom(3000, 2500)
+                                   Click(f.frmACE.cmdAC)
+                                   Click(f.frmMSelKeito.cmdNEW)
+                                   f.frmMInpKeito.txtKeitouKigou.Text = "PAC-1"
+                                   f.frmMInpKeito.txtKeitouMeisyou.Text = "PAC"
+                                   f.frmMInpKeito.optKind(9).Checked = True       ' 30203
+                                   Click(f.frmMInpKeito.cmdOK)
+                                   f.frmMSelKeito.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
+                                   Click(f.frmMSelKeito.cmdSYOZOKU)
+                                   ' 各室負荷の修正 of the room: 設置形 with the auxiliary heater, OK
+                                   Dim heater As String = Nothing
+                                   f.frmMSelRoom.spdMRoom_Sheet1.AddSelection(0, 0, 1, 1)
+                                   EquipTests.WhenVisible(f.frmMInpRoom,
+                                       Sub()
+                                           ProgramFixture.WhenShown(Function(d)
+                                                                        If d IsNot f.frmACPHpInsetDialog Then Return False
+                                                                        f.frmACPHpInsetDialog._optHeater_1.Checked = True
+                                                                        f.frmACPHpInsetDialog._cmdOK_2.PerformClick()
+                                                                        Return True
+                                                                    End Function)
+                                           f.frmMInpRoom.spdMZone_Sheet1.SetActiveCell(0, 10)
+                                           Click(f.frmMInpRoom.cmdSetti)
+                                           heater = f.frmMInpRoom.spdACPDetails_Sheet1.Cells(4, 3).Text.Trim()
+                                           Click(f.frmMInpRoom.cmdOK)
+                                       End Sub)
+                                   Click(f.frmMSelRoom.cmdInpRoom)
+                                   Assert.Equal("付", heater)
+                                   Assert.NotEqual(0S, StoredUnit(1).Plan.Hojo)
+                                   ' the room is made cooling only (計算区分 2)
+                                   Dim room As typAcr.RoomConditionRec
+                                   Dim zone As typAcz.RoomZoneRec
+                                   room.Initialize()
+                                   zone.Initialize()
+                                   Assert.Equal(0S, SelRoomSub.RdWtRoom(1, 11, 0, 1, room, zone))
+                                   room.ACN.Calc = 2
+                                   Assert.Equal(0S, SelRoomSub.RdWtRoom(1, 12, 0, 1, room, zone))
+                                   ' 設置形 again: the heater is shown off and locked; OK
+                                   Dim shownOff As Boolean
+                                   f.frmMSelRoom.spdMRoom_Sheet1.AddSelection(0, 0, 1, 1)
+                                   EquipTests.WhenVisible(f.frmMInpRoom,
+                                       Sub()
+                                           ProgramFixture.WhenShown(Function(d)
+                                                                        If d IsNot f.frmACPHpInsetDialog Then Return False
+                                                                        shownOff = f.frmACPHpInsetDialog._optHeater_0.Checked And Not f.frmACPHpInsetDialog._optHeater_1.Enabled
+                                                                        f.frmACPHpInsetDialog._cmdOK_2.PerformClick()
+                                                                        Return True
+                                                                    End Function)
+                                           f.frmMInpRoom.spdMZone_Sheet1.SetActiveCell(0, 10)
+                                           Click(f.frmMInpRoom.cmdSetti)
+                                           Click(f.frmMInpRoom.cmdOK)
+                                       End Sub)
+                                   Click(f.frmMSelRoom.cmdInpRoom)
+                                   Assert.True(shownOff)
+                                   ' OK stores the unit of the room without the heater
+                                   Assert.Equal(0S, StoredUnit(1).Plan.Hojo)
                                End Sub)
         Finally
             ProgramFixture.Run(AddressOf CloseAll)
