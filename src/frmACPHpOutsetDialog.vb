@@ -110,6 +110,8 @@ Friend Class frmACPHpOutsetDialog
                 ' Plan.Hojo.
                 optHeater(0).Checked = True   ''２　補助ヒータ無にする
                 optHeater(1).Checked = False
+                PVT_heater = 0
+                PVT_ACPDATA.Plan.Hojo = PVT_heater
                 txtSHkW.Enabled = False
                 optHeater(0).Enabled = False
                 optHeater(1).Enabled = False
