@@ -91,9 +91,12 @@ Friend Class frmAPrn
 		
 		ret = GBLCoRep.ISEC_CoSetPrinterDriver(2, WorkBuffer(0))
 		
-		' Each later call overwrites ReturnCode, so only the last one decides what Prn_Initialize
-		' returns.
+		' A failed ISEC_COINITNAME ends initialization with its code. After it, each later call
+		' overwrites ReturnCode, so only the last one decides what Prn_Initialize returns.
 		ReturnCode = GBLCoRep.ISEC_COINITNAME(HeadLine, RowOffset, RowLine, LineOffset, TopLimit, FooterOffset, PrinterCount, Spacing, ColOffset, PageOffset, FormFileName, FormName, 0, "ACE エアバランス")
+		If ReturnCode <> 0 Then
+			GoTo Prn_Init_Exit
+		End If
 		
 		ReturnCode = GBLCoRep.ISEC_COSetLong(2, 60, 0)
 		
@@ -223,11 +226,11 @@ Prn_Init_Exit:
 				
 				wrk = SELAIR(idx).OA
 				' OA is printed, zero included, when any of OA, SA or RA is nonzero. When all
-				' three are zero the inner test is false as well, so the field is not written.
+				' three are zero the field is cleared to a space.
 				If wrk <> 0 Or SELAIR(idx).SA <> 0 Or SELAIR(idx).RA <> 0 Then
 					rtn = GBLCoRep.ISEC_CoPrintDataField(RowName(RowIdx, 6), Strf_.Strf(wrk, 7, 0), 0)
 				Else
-					If wrk <> 0 Then
+					If wrk = 0 Then
 						rtn = GBLCoRep.ISEC_CoPrintDataField(RowName(RowIdx, 6), " ", 0)
 					End If
 				End If
@@ -236,7 +239,7 @@ Prn_Init_Exit:
 				If wrk <> 0 Or SELAIR(idx).OA <> 0 Or SELAIR(idx).RA <> 0 Then
 					rtn = GBLCoRep.ISEC_CoPrintDataField(RowName(RowIdx, 7), Strf_.Strf(wrk, 7, 0), 0)
 				Else
-					If wrk <> 0 Then
+					If wrk = 0 Then
 						rtn = GBLCoRep.ISEC_CoPrintDataField(RowName(RowIdx, 7), " ", 0)
 					End If
 				End If
@@ -245,7 +248,7 @@ Prn_Init_Exit:
 				If wrk <> 0 Or SELAIR(idx).OA <> 0 Or SELAIR(idx).SA <> 0 Then
 					rtn = GBLCoRep.ISEC_CoPrintDataField(RowName(RowIdx, 8), Strf_.Strf(wrk, 7, 0), 0)
 				Else
-					If wrk <> 0 Then
+					If wrk = 0 Then
 						rtn = GBLCoRep.ISEC_CoPrintDataField(RowName(RowIdx, 8), " ", 0)
 					End If
 				End If
@@ -891,7 +894,9 @@ ORI_VB6_EXEC_PRINT_EXIT:
 				GoTo NextForms
 			End If
 			
-			ret = ExecPrint()
+			If ret = 0 Then
+				ret = ExecPrint()
+			End If
 			If ret > 4 Then
 				GoTo NextForms
 			End If
