@@ -116,6 +116,7 @@ Friend Class frmASelKankiRoom
 
         If FileNo < 0 Then
             rsts = -1
+            spdKSelRoom.ResumeLayout()
         Else
             ' Record length is 251 bytes, so this is the record count. For example, a 2510-byte
             ' file gives 10 records, read as records 1 to 10.
@@ -213,6 +214,10 @@ NextRecSkip:
 ' The error is raised again with a file-specific message, so the caller gets an exception, not -2.
 J_Open_Err:
         rsts = -2
+        spdKSelRoom.ResumeLayout()
+        If FileNo > 0 Then
+            FileClose(FileNo)
+        End If
 
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ROM")
         Err.Raise(Err.Number, Err.Source, Err.Description)

@@ -636,6 +636,7 @@ L1:
         filenumb = FILOPEN.FileOpenMan(dirsym, "RAND_RW", 251)
         If filenumb < 0 Then
             retnum = -1
+            spdKSelRoom.ResumeLayout()
             GoTo L9
         End If
 

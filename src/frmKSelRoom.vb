@@ -425,6 +425,7 @@ ERR_Renamed:
         FNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_RW", 251))
         If FNO < 0 Then
             a_LastCond = -1
+            spdKSelRoom.ResumeLayout()
             GoTo EXT
         End If
 
@@ -533,6 +534,8 @@ EXT:
 
 ERR_Renamed:
         a_LastCond = -2
+        spdKSelRoom.ResumeLayout()
+        If FNO > 0 Then FileClose(FNO)
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ROM")
         Err.Raise(Err.Number, Err.Source, Err.Description)
 
