@@ -344,8 +344,8 @@ Exit_Renamed:
 
         ' If the visible window would run past the last row, move the top row up so the grid shows
         ' no empty space at the bottom.
-        If iRows + Me.spdARoom.GetViewportTopRow(0) - 1 > Me.spdARoom_Sheet1.RowCount Then
-            Me.spdARoom.SetViewportTopRow(0, Me.spdARoom_Sheet1.RowCount - iRows + 1)
+        If iRows + Me.spdARoom.GetViewportTopRow(0) > Me.spdARoom_Sheet1.RowCount Then
+            Me.spdARoom.SetViewportTopRow(0, Me.spdARoom_Sheet1.RowCount - iRows)
         End If
 
         Me.spdARoom.SuspendLayout()
@@ -385,13 +385,6 @@ Exit_Renamed:
         If bFlag = True Then
             RoomNum = RoomNum + 1
 
-            ' An empty grid means the grid and Delete were disabled. Adding the first row turns
-            ' them back on.
-            If spdARoom_Sheet1.RowCount = 0 Then
-                spdARoom.Enabled = True
-                cmdDELETE.Enabled = True
-            End If
-
             u = 1
             ' SELAIR(0) acts as the blank template for a new slot. Condition 2 marks it as an
             ' added ventilation-only room.
@@ -399,17 +392,29 @@ Exit_Renamed:
             SELAIR(RoomNum).Condition = 2
 
             iRtn = AttachKankiRoom(RoomNum, RecNo)
-            spdARoom.SuspendLayout()
-            spdARoom_Sheet1.RowCount = RoomNum
-            spdARoom_Sheet1.SetMultipleRowHeights(RoomNum - 1, 1, 16)
-            ' The new row is appended at the end and is not re-sorted.
-            Call DispRoom1(RoomNum, RoomNum)
-            spdARoom.ResumeLayout()
-            Call DispTotal()
+            If iRtn < 0 Then
+                RoomNum = RoomNum - 1
+            Else
+                ' An empty grid means the grid and Delete were disabled. Adding the first row turns
+                ' them back on.
+                If spdARoom_Sheet1.RowCount = 0 Then
+                    spdARoom.Enabled = True
+                    cmdDELETE.Enabled = True
+                End If
 
-            s = Picture1.Height
-            Call ResizeSpd(s)
-            System.Windows.Forms.Application.DoEvents()
+                spdARoom.SuspendLayout()
+                spdARoom_Sheet1.RowCount = RoomNum
+                spdARoom_Sheet1.SetMultipleRowHeights(RoomNum - 1, 1, 16)
+                ' The new row is appended at the end and is not re-sorted.
+                Call DispRoom1(RoomNum, RoomNum)
+                spdARoom.ResumeLayout()
+                yojo = TALOA - TALBA
+                Call DispTotal()
+
+                s = Picture1.Height
+                Call ResizeSpd(s)
+                System.Windows.Forms.Application.DoEvents()
+            End If
         End If
 
         frmACE.MDIEnabled = True

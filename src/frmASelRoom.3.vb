@@ -75,6 +75,7 @@ Partial Friend Class frmASelRoom
                 Next
                 spdARoom.ResumeLayout()
 
+                yojo = TALOA - TALBA
                 Call DispTotal()
                 Call ResizeSpd(Picture1.Height)
                 System.Windows.Forms.Application.DoEvents()

@@ -172,6 +172,33 @@ Public Class OtherJobsTests
     End Sub
 
     <Fact>
+    Public Sub AirBalance_AddedVentilationRoom_ItsOutdoorAirGoesIntoTheSurplus()
+        ProgramFixture.Run(Sub()
+                               NewDocument()
+                               Dim no = PutSystem(1, 20001, "AC-1", 1)
+                               PutRoom(1, "101", 0, no, 1000, 200)
+                               PutRoom(2, "102", 2, 0, 0, 100)
+                               Dim a = OpenAirBalance()
+                               Try
+                                   Assert.Equal(200, CInt(a.spdTotal_Sheet1.Cells(1, 8).Text))     ' OA total - balance total
+                                   ProgramFixture.WhenShown(Function(f)
+                                                                If Not TypeOf f Is frmASelKankiRoom Then Return False
+                                                                DirectCast(f, frmASelKankiRoom).cmdOK.PerformClick()
+                                                                Return True
+                                                            End Function)
+                                   Click(a.cmdAddKanki)
+                                   Assert.Equal(2, a.spdARoom_Sheet1.RowCount)
+                                   Assert.Equal(300, CInt(a.spdTotal_Sheet1.Cells(0, 3).Text))     ' OA total
+                                   Assert.Equal(300, CInt(a.spdTotal_Sheet1.Cells(1, 8).Text))     ' the added room's 100 counts too
+                                   Click(a.cmdCANCEL)
+                               Finally
+                                   ProgramFixture.ClearAnswers()
+                                   CloseSystemList()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AirBalance_OffersOnlyUnitAndPackageSystems()
         ProgramFixture.Run(Sub()
                                NewDocument()
