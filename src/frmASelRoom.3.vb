@@ -96,7 +96,7 @@ Partial Friend Class frmASelRoom
 
 ErrorHandler:
         Call GBLDebugTrace.TraceBack()
-        Me.Enabled = True
+        frmACE.MDIEnabled = True
     End Sub
 
     Private Sub cmdOK_Click(ByVal EventSender As System.Object, ByVal EventArgs As System.EventArgs) Handles cmdOK.Click
@@ -456,8 +456,8 @@ ErrorHandler:
             If SELAIR(roomNo).RA < 0 Then
                 SELAIR(roomNo).RA = 0
             End If
+            TALRA = TALRA + SELAIR(roomNo).RA
         End If
-        TALRA = TALRA + SELAIR(roomNo).RA
 
         yojo = TALOA - TALBA
 
