@@ -78,6 +78,7 @@ Partial Friend Class frmCalcH
             Option1(0).Focus()
             Option1(0).Checked = True
         End If
+        AppMain.GBLDebugTrace.ZZExit(PROCEDURE_NAME)
     End Sub
 
 
