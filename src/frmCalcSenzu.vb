@@ -26,9 +26,12 @@ Friend Class frmCalcSenzu
             PVTDPIResize = True
         End If
         '----ピクチャボックス用バッファのためにbitmap使用
+        If PVT_bmp IsNot Nothing Then PVT_bmp.Dispose()
         PVT_bmp = New System.Drawing.Bitmap(picUNIT.Width, picUNIT.Height)
         Dim g As Graphics = Graphics.FromImage(PVT_bmp)
-        SmartPrint_.SmartPrint("[m^3@/kg]", picUNIT, g, New Font("ＭＳ Ｐゴシック", 10), 5)
+        Dim fnt As New Font("ＭＳ Ｐゴシック", 10)
+        SmartPrint_.SmartPrint("[m^3@/kg]", picUNIT, g, fnt, 5)
+        fnt.Dispose()
         picUNIT.BorderStyle = BorderStyle.None
 
         picUNIT.BringToFront()
@@ -153,6 +156,13 @@ Friend Class frmCalcSenzu
 
     Private Sub frmCalcSenzu_FormClosed(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
+    End Sub
+
+    Private Sub frmCalcSenzu_Disposed(ByVal sender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Disposed
+        If PVT_bmp IsNot Nothing Then
+            PVT_bmp.Dispose()
+            PVT_bmp = Nothing
+        End If
     End Sub
 
     Private Sub frmCalcSenzu_Shown(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Shown
