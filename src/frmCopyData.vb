@@ -288,7 +288,9 @@ CmdCopyGOCLick_err:
             '-------
             
 
-            cmdFileSet(1).Enabled = True
+            If Me.lblFileName(0).Text <> "" Or Me.lblFileName(1).Text <> "" Then
+                cmdFileSet(1).Enabled = True
+            End If
 
 
         End If
