@@ -182,6 +182,7 @@ ErrorHandler:
                 ' DeleteVRoom updates the VKT entries in the passed arrays and clears the VRM
                 ' fields of this record before it is written.
                 rtn = DeleteVRoom(tRoomRec, LOC_VKT, LOC_VKTINDEX)
+                If rtn <> 0 Then Exit Function
                 tRoomRec.Cond = -1
 
         End Select
@@ -336,6 +337,9 @@ ErrorHandler:
 ErrorHandler:
         errno = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ROM または VKT")
+        If iFileNo > 0 Then
+            FileClose(iFileNo)
+        End If
         Err.Raise(Err.Number, Err.Source, Err.Description)
         Exit Function
 
