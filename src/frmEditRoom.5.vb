@@ -245,6 +245,7 @@ Partial Friend Class frmEditRoom
                 ' rejected lines. Layout and the MDI frame are suspended again because DoEvents
                 ' lets the UI run.
                 If iCorrectNumber Mod 50 = 0 Then
+                    spdEditRoom.ResumeLayout()
                     Application.DoEvents()
                     spdEditRoom.SuspendLayout()
                     frmACE.MDIEnabled = False
