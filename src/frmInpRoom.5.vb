@@ -441,8 +441,8 @@ ErrorHandler:
     ''' </summary>
     Private Sub tabRoomData_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tabRoomData.SelectedIndexChanged
         ' Static, so the value survives between calls; it is set only once, on the first event,
-        ' from the index already selected at that moment.
-        Static PrevIndex As Int16 = tabRoomData.SelectedIndex
+        ' from the tab recorded before this change.
+        Static PrevIndex As Int16 = PVTCurrentTab
         On Error GoTo ErrorHandler
         AppMain.GBLDebugTrace.ZZStart("frmInpRoom.tabRoomData_Click")
 
