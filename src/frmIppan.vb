@@ -428,6 +428,7 @@ Friend Class frmIppan
                     Else
                         ' A room without a zone link uses its own record number in the .ZON file.
                         ZoneRecNo = [iS]
+                        FileGet(ZoneFp, ZONE, ZoneRecNo)
                     End If
 
                     Call AceUMA.ResetMResultFlag(ROOM, False)

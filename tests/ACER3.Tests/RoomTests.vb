@@ -185,6 +185,28 @@ Public Class RoomTests
     End Sub
 
     <Fact>
+    Public Sub Ippan_ChangedLocation_KeepsTheZoneOfARoomWithoutAZoneLink()
+        ProgramFixture.Run(Sub()
+                               SaveOneRoom()
+                               ' a room of an older file: no zone link, so its zone is the record of its own number
+                               Dim r = ReadRooms()(0)
+                               r.ZoneRecNo = 0
+                               Assert.Equal(0S, FILROM.PutROM(1, r))
+                               Dim z = ReadZone(1)
+                               Assert.Equal(1S, z.RoomRecNo)
+                               z.SenteiFlag(0) = 1
+                               WriteZone(1, z)
+                               EditIppan(Sub(ip)
+                                             ip.cboChimei(0).SelectedIndex = 10
+                                             ip.cmdOK.PerformClick()
+                                         End Sub)
+                               z = ReadZone(1)
+                               Assert.Equal(0S, z.SenteiFlag(0))
+                               Assert.Equal(1S, z.RoomRecNo)
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Ippan_Cancel_WritesNothing()
         ProgramFixture.Run(Sub()
                                Assert.Equal(0S, GBL_Appli.NewDocEvent())
