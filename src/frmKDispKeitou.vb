@@ -38,15 +38,18 @@ Friend Class frmKDispKeitou
         'ソート用変数初期化
         '-------------------------------------------------------------------------------
         Dim i As Short
-        ' Slot 0, used for the corner click, is not reset here.
-        For i = 1 To 4
+        ' Slot 0, used for the corner click, is reset too.
+        For i = 0 To 4
             sortflag(i) = -1
         Next i
         bakcol = -1
         ' The DPI scaling must run first so the bitmap matches the scaled label size.
+        If PVT_bmp IsNot Nothing Then PVT_bmp.Dispose()
         PVT_bmp = New System.Drawing.Bitmap(picUNIT.Width, picUNIT.Height)
         Dim gr As System.Drawing.Graphics = Graphics.FromImage(PVT_bmp)
-        SmartPrint_.SmartPrint("[m^3@/h]", picUNIT, gr, New Font("ＭＳ Ｐ明朝", 11.0!), 5)
+        Using fnt As New Font("ＭＳ Ｐ明朝", 11.0!)
+            SmartPrint_.SmartPrint("[m^3@/h]", picUNIT, gr, fnt, 5)
+        End Using
         picUNIT.BorderStyle = System.Windows.Forms.BorderStyle.None
         picUNIT.BringToFront()
         ' Only the drawing surface is released; picUNIT_Paint keeps using PVT_bmp.
@@ -72,6 +75,7 @@ Friend Class frmKDispKeitou
         With spdKSelKeitou_Sheet1
             .ClearRange(0, 0, spdKSelKeitou_Sheet1.RowCount, spdKSelKeitou_Sheet1.ColumnCount, True)
         End With
+        spdKSelKeitou.ResumeLayout()
     End Sub
 
     Private Sub spdKSelKeitou_CellClick(ByVal sender As Object, ByVal eventArgs As FarPoint.Win.Spread.CellClickEventArgs) Handles spdKSelKeitou.CellClick
