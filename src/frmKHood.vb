@@ -153,10 +153,13 @@ Friend Class frmKHood
         spdTable_Sheet1.LockBackColor = ColorTranslator.FromOle(CType(&H80FFFF, Integer))
 
         ' The unit text is drawn once into a bitmap, which picUNIT_Paint repaints.
+        If PVT_bmp IsNot Nothing Then PVT_bmp.Dispose()
         PVT_bmp = New Bitmap(picUNIT.Width, picUNIT.Height)
         Dim PVT_G As System.Drawing.Graphics
         PVT_G = Graphics.FromImage(PVT_bmp)
-        SmartPrint_.SmartPrint("m^3@/h", picUNIT, PVT_G, New System.Drawing.Font("ＭＳ Ｐゴシック", 11), 5)
+        Using PVT_Font As New System.Drawing.Font("ＭＳ Ｐゴシック", 11)
+            SmartPrint_.SmartPrint("m^3@/h", picUNIT, PVT_G, PVT_Font, 5)
+        End Using
         picUNIT.BorderStyle = System.Windows.Forms.BorderStyle.None
         picUNIT.BringToFront()
         PVT_G.Dispose()
@@ -205,8 +208,8 @@ Friend Class frmKHood
             GBLDebugTrace.ZZStart("frmKHood:spdTable_Change")
             With Me
                 dVal = Strf_.ChgVal((spdTable_Sheet1.Cells(eventArgs.Row, eventArgs.Column).Text))
-                If (syusei <= 0) Then dVal = 0.0#
-                If (syusei > 99999) Then dVal = 99999.0#
+                If (dVal <= 0) Then dVal = 0.0#
+                If (dVal > 99999) Then dVal = 99999.0#
                 syusei = Round.DROUND(dVal, 1)
                 ' An entry of zero or less falls back to the same default as calc.
                 If (syusei <= 0) Then
