@@ -426,7 +426,7 @@ ErrorHandler:
         If FP < 0 Then
             GetVRoom = -1
         Else
-            ROMREC = EMPTYROMREC.Clone()
+            RoomRec = EMPTYROMREC.Clone()
             FileSystem.FileGet(FP, RoomRec, RecNo)
         End If
         If FP > 0 Then FileSystem.FileClose(FP)
