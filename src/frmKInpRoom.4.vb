@@ -99,9 +99,9 @@ Partial Friend Class frmKInpRoom
 
         cboKeitouKigou(0).Items.Clear()
         cboKeitouKigou(1).Items.Clear()
-        For i = 1 To 100
+        For i = 1 To gblACVind.GBL_NUMVKT
             ' Type 1 goes to list 0 (exhaust) and type 2 to list 1 (supply); other types are
-            ' skipped. At most 100 index entries are scanned.
+            ' skipped. At most GBL_NUMVKT index entries are scanned.
             If gblACVind.GBL_VKT(gblACVind.GBL_VKTINDEX(i)).Syubetu = 1 Or gblACVind.GBL_VKT(gblACVind.GBL_VKTINDEX(i)).Syubetu = 2 Then
                 cboKeitouKigou(gblACVind.GBL_VKT(gblACVind.GBL_VKTINDEX(i)).Syubetu - 1).Items.Add(RTrim(gblACVind.GBL_VKT(gblACVind.GBL_VKTINDEX(i)).Kigou))
                 If cboKeitouKigou(gblACVind.GBL_VKT(gblACVind.GBL_VKTINDEX(i)).Syubetu - 1).Items.Count = gblACVind.GBL_NUMVKT Then Exit For
@@ -535,11 +535,12 @@ ERR_Renamed:
                 End If
             Next
 
-            ' The saved data becomes the new baseline, and change flags 1 to 16 are cleared.
+            ' The saved data becomes the new baseline, and change flags 1 to 16 and 20 are cleared.
             ROMREC = EDT
             For Index = 1 To 16
                 SetEnabledKoushin(Index, False)
             Next
+            SetEnabledKoushin(20, False)
         End If
 		Exit Sub
 		
@@ -624,6 +625,10 @@ ERR_Renamed:
             GBLDebugTrace.ZZStart("frmKInpRoom:Init")
 
             ret = KInpRoomSubMain()
+            If ret <> 0 Then
+                frmACE.MDIEnabled = True
+                Exit Sub
+            End If
 
             DispRoomDataBack(EDT, EXKigou, EXMeisyou, SAKigou, SAMeisyou)
             Call Resize_Renamed()
