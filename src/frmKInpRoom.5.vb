@@ -37,13 +37,14 @@ Partial Friend Class frmKInpRoom
         '--- 単位を表示する場合 ---
         Dim UnitG(4) As System.Drawing.Graphics
         Dim i As Integer
+        Dim unitFont As Font = New Font("ＭＳ Ｐ明朝", 10)
 
         ' Slots 0 to 3 get the airflow unit and slot 4 gets the volume unit. Only the Graphics is
         ' disposed. The bitmap is kept in PVT_bmp so that picUNIT_Paint can redraw it.
         For i = 0 To 3
             PVT_bmp(i) = New System.Drawing.Bitmap(picUNIT(i).Width, picUNIT(i).Height)
             UnitG(i) = System.Drawing.Graphics.FromImage(PVT_bmp(i))
-            SmartPrint("m^3@/h", picUNIT(i), UnitG(i), New Font("ＭＳ Ｐ明朝", 10), 5)
+            SmartPrint("m^3@/h", picUNIT(i), UnitG(i), unitFont, 5)
             picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None
             UnitG(i).Dispose()
             picUNIT(i).Invalidate()
@@ -51,11 +52,12 @@ Partial Friend Class frmKInpRoom
 
         PVT_bmp(4) = New System.Drawing.Bitmap(picUNIT(4).Width, picUNIT(4).Height)
         UnitG(4) = System.Drawing.Graphics.FromImage(PVT_bmp(4))
-        SmartPrint("[m^3@]", picUNIT(4), UnitG(4), New Font("ＭＳ Ｐ明朝", 10), 5)
+        SmartPrint("[m^3@]", picUNIT(4), UnitG(4), unitFont, 5)
         picUNIT(4).BorderStyle = System.Windows.Forms.BorderStyle.None
         ' The volume unit is brought to the front so it stays visible above overlapping controls.
         picUNIT(4).BringToFront()
         UnitG(4).Dispose()
+        unitFont.Dispose()
         picUNIT(4).Invalidate()
 
         ' 60.1 吹出し部負荷計算を表示 追加
