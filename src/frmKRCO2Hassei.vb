@@ -96,7 +96,9 @@ LocalErr:
         PVT_bmp(i) = New System.Drawing.Bitmap(PVT_CO2(i).Width, PVT_CO2(i).Height)
         g(0) = System.Drawing.Graphics.FromImage(PVT_bmp(i))
 
-        SmartPrint_.SmartPrint("CO_2", PVT_CO2(i), g(0), New System.Drawing.Font("ＭＳ Ｐ明朝", 11), 5)
+        Using fnt As New System.Drawing.Font("ＭＳ Ｐ明朝", 11)
+            SmartPrint_.SmartPrint("CO_2", PVT_CO2(i), g(0), fnt, 5)
+        End Using
 
         PVT_CO2(i).BorderStyle = System.Windows.Forms.BorderStyle.None
         PVT_CO2(i).BringToFront()
