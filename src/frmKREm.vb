@@ -110,11 +110,14 @@ ErrorHandler:
         ReDim g(0)
         ' The bitmap takes the picture box size after the DPI resize, so mInitCtrlArray and
         ' AllResizeByDPI must run first. Before mInitCtrlArray, picUNIT(0) is Nothing.
+        If PVT_bmp(0) IsNot Nothing Then PVT_bmp(0).Dispose()
         PVT_bmp(0) = New Bitmap(Me.picUNIT(0).Width, Me.picUNIT(0).Height)
         g(0) = Graphics.FromImage(PVT_bmp(0))
 
         '単位セット
-        SmartPrint_.SmartPrint("[μg/(m^2@･h)]", Me.picUNIT(0), g(0), New Font("ＭＳ Ｐ明朝", 11), 5)
+        Dim wFont As New Font("ＭＳ Ｐ明朝", 11)
+        SmartPrint_.SmartPrint("[μg/(m^2@･h)]", Me.picUNIT(0), g(0), wFont, 5)
+        wFont.Dispose()
 
         Me.picUNIT(0).BorderStyle = BorderStyle.None
         Me.picUNIT(0).BringToFront()
