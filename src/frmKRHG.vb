@@ -63,10 +63,10 @@ ZZErrorHandler:
                 Call SetNum(vaSpread1_Sheet1.ActiveColumnIndex)
                 Call spdSub.spdDrawColor(vaSpread1, vaSpread1_Sheet1.ActiveColumnIndex + 1, 1, 1, 1, 1)
                 vaSpread1.Focus()
-                Me.Close()
-                ' The flag is set after Close so that the LeaveCell raised by closing neither
+                ' The flag is set before Close so that the LeaveCell raised by closing neither
                 ' recolours nor cancels. Activate_Renamed clears it again.
                 PVT_DblClicked = True
+                Me.Close()
             End If
         End With
     End Sub
@@ -142,6 +142,7 @@ ZZErrorHandler:
         'データ出力及び入力時背景色設定
         Call spdSub.spdDrawColor(vaSpread1, 1, 1, 1, 1, 1)
         '空気量単位作表
+        If PVT_bmp IsNot Nothing Then PVT_bmp.Dispose()
         PVT_bmp = New Bitmap(picUNIT.Width, picUNIT.Height)
         ' The unit label is drawn into PVT_bmp once, and picUNIT_Paint repaints from it.
         Dim GR As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(PVT_bmp)
