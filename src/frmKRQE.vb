@@ -33,12 +33,15 @@ Friend Class frmKRQE
 		Call txtPS_Leave(txtPS, New System.EventArgs())
 
 		'回帰例縦軸の単位印字
+		If Not PVT_bmp Is Nothing Then PVT_bmp.Dispose()
 		PVT_bmp = New Bitmap(picUNIT.Width, picUNIT.Height)
 		Dim grp As Graphics = Graphics.FromImage(PVT_bmp)
-		SmartPrint_.SmartPrint("[m^3" & "/min]", picUNIT, grp, New System.Drawing.Font("ＭＳ Ｐ明朝", 11), PointsToTwips(picUNIT.Font.SizeInPoints))
+		Dim unitFont As New System.Drawing.Font("ＭＳ Ｐ明朝", 11)
+		SmartPrint_.SmartPrint("[m^3" & "/min]", picUNIT, grp, unitFont, PointsToTwips(picUNIT.Font.SizeInPoints))
 		picUNIT.BorderStyle = System.Windows.Forms.BorderStyle.None
 		picUNIT.BringToFront()
 		grp.Dispose()
+		unitFont.Dispose()
 		' Paint draws PVT_bmp, so the border is removed and a repaint forced only after the bitmap
 		' is complete.
 		picUNIT.Invalidate()
