@@ -46,7 +46,9 @@ Friend Class frmKRQc
 		'
 		PVT_bmp = New System.Drawing.Bitmap(picUNIT.Width, picUNIT.Height)
         Dim g As System.Drawing.Graphics = Graphics.FromImage(PVT_bmp)
-        SmartPrint_.SmartPrint("[m^3@/s]", picUNIT, g, New System.Drawing.Font("ＭＳ Ｐ明朝", 11), 5)
+        Using fnt As New System.Drawing.Font("ＭＳ Ｐ明朝", 11)
+            SmartPrint_.SmartPrint("[m^3@/s]", picUNIT, g, fnt, 5)
+        End Using
         picUNIT.BorderStyle = Windows.Forms.BorderStyle.None
         g.Dispose()
 		picUNIT.Invalidate()
