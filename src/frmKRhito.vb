@@ -105,7 +105,7 @@ Err_:
 	Private Sub vaSpread1_KeyDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles vaSpread1.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 
-		If KeyCode = System.Windows.Forms.Keys.Enter Then
+		If KeyCode = System.Windows.Forms.Keys.Enter AndAlso vaSpread1_Sheet1.ActiveRowIndex >= 0 Then
 			SetNum(vaSpread1_Sheet1.ActiveRowIndex + 1)
 			vaSpread1.Focus()
 			Me.Close()
