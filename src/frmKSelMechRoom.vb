@@ -69,9 +69,9 @@ Friend Class frmKSelMechRoom
             PVTDPIResize = True
         End If
 
-        ' Starts as True and only the Cancel handler sets it to False, so any other way of closing
-        ' reports OK.
-        LastCond = True
+        ' Starts as False and only the OK handler sets it to True, so any other way of closing
+        ' reports Cancel.
+        LastCond = False
 
         AppUtilForDotNet.setSPDDefaultCursor(spdKSelMechRoom)
 
