@@ -72,6 +72,7 @@ Friend Class frmKSelNenKigu
 FileOpenErr: 
 		RetCode = -2
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, "マスターファイル NENKIGU.ACE")
+		If FileSysNo > 0 Then FileClose(FileSysNo)
 		' The error is re-raised with a message naming the file, so callers get an exception
 		' rather than a return code.
 		Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -113,6 +114,7 @@ FileOpenErr:
 FileOpenErr: 
 		RetCode = -2
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, "マスターファイル NENKIGU.ACE")
+		If FileSysNo > 0 Then FileClose(FileSysNo)
 		Err.Raise(Err.Number, Err.Source, Err.Description)
 	End Function
 	
@@ -163,7 +165,7 @@ FileOpenErr:
 		Dim r As Short
 		
 		'''削除確認メッセージを表示
-		ans = MsgBox("燃焼器具を削除します。いいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "燃焼器具削除") 'メッセージを表示
+		ans = MsgBox("燃焼器具を削除します。いいですか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "燃焼器具削除") 'メッセージを表示
 		If ans = MsgBoxResult.Ok Then
 			spdNenKigu.SuspendLayout()
 			
@@ -216,6 +218,7 @@ FileOpenErr:
 		
 		Dim RetCode As Short
 		RetCode = SaveMaster()
+		If RetCode < 0 Then Exit Sub
 		
 		Beep()
 		
