@@ -682,7 +682,7 @@ ErrorHandler:
 		End If
 
 		Dim i As Short
-		For i = 1 To 13
+		For i = 0 To 13
 			sortflag(i) = -1
 		Next i
 		bakcol = -1
