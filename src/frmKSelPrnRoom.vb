@@ -736,7 +736,12 @@ L1:
         ' the error reaches the one in Activate_Renamed.
         retnum = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ROM")
-        Err.Raise(Err.Number, Err.Source, Err.Description)
+        Dim errNum As Integer = Err.Number
+        Dim errSrc As String = Err.Source
+        Dim errDesc As String = Err.Description
+        If filenumb > 0 Then FileClose(filenumb)
+        spdKSelRoom.ResumeLayout()
+        Err.Raise(errNum, errSrc, errDesc)
     End Function
 
     Private Function PrnSubMain() As Short
@@ -884,6 +889,7 @@ L5:
                     PVT_SpreadSort.SpreadSortkeySet(10, (sortflag(Col) <> 0))
                     PVT_SpreadSort.SpreadSortkeySet(3, (sortflag(Col) <> 0))
                     PVT_SpreadSort.SpreadSort()
+                    spdKSelRoom.ResumeLayout()
                     PVT_SpreadSort.SpreadSortkeySet(8, (sortflag(Col) <> 0))
                     PVT_SpreadSort.SpreadSortkeySet(9, (sortflag(Col) <> 0))
                     PVT_SpreadSort.SpreadSortkeySet(10, (sortflag(Col) <> 0))

@@ -394,6 +394,7 @@ EXT:
 ERR_Renamed:
         ret = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ROM")
+        If FNO > 0 Then FileClose(FNO)
         Err.Raise(Err.Number, Err.Source, Err.Description)
         DispMechRoom = ret
     End Function
