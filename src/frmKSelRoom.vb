@@ -854,8 +854,8 @@ ERR_Renamed:
             '無条件にソートする。
             bakcol = -1
 
-            ' The click is replayed on the active column with the column-header flag set.
-            Call spdKSelRoom_CellClick(spdKSelRoom, New FarPoint.Win.Spread.CellClickEventArgs(New FarPoint.Win.Spread.SpreadView(spdKSelRoom), 0, spdKSelRoom.ActiveSheet.ActiveColumnIndex, 0, 0, MouseButtons.Left, True, False))
+            ' The click is replayed on the last sorted column with the column-header flag set.
+            Call spdKSelRoom_CellClick(spdKSelRoom, New FarPoint.Win.Spread.CellClickEventArgs(New FarPoint.Win.Spread.SpreadView(spdKSelRoom), 0, w_Point - 1, 0, 0, MouseButtons.Left, True, False))
         End If
 
         GroupID = -1
