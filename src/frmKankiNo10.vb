@@ -381,7 +381,9 @@ ErrorHandler:
             ' Each label is drawn once into a bitmap that picUNIT_Paint copies on every repaint.
             PVT_bmp(j) = New System.Drawing.Bitmap(Me.picUNIT(j).Width, Me.picUNIT(j).Height)
             hGrpGrf(j) = Graphics.FromImage(PVT_bmp(j))
-            SmartPrint_.SmartPrint("m^3@/h", Me.picUNIT(j), hGrpGrf(j), New System.Drawing.Font("ＭＳ Ｐ明朝", 11), 5)
+            Using unitFont As New System.Drawing.Font("ＭＳ Ｐ明朝", 11)
+                SmartPrint_.SmartPrint("m^3@/h", Me.picUNIT(j), hGrpGrf(j), unitFont, 5)
+            End Using
             Me.picUNIT(j).BorderStyle = System.Windows.Forms.BorderStyle.None
             Me.picUNIT(j).BringToFront()
             hGrpGrf(j).Dispose()
@@ -392,7 +394,9 @@ ErrorHandler:
             PVT_bmp(j) = New System.Drawing.Bitmap(Me.picUNIT(j).Width, Me.picUNIT(j).Height)
             hGrpGrf(j) = Graphics.FromImage(PVT_bmp(j))
             Dim FontSize As Short = IIf(j < 7, 10, 11)
-            SmartPrint_.SmartPrint("[m^3@/h]", Me.picUNIT(j), hGrpGrf(j), New System.Drawing.Font("ＭＳ Ｐ明朝", FontSize), 5)
+            Using unitFont As New System.Drawing.Font("ＭＳ Ｐ明朝", FontSize)
+                SmartPrint_.SmartPrint("[m^3@/h]", Me.picUNIT(j), hGrpGrf(j), unitFont, 5)
+            End Using
             Me.picUNIT(j).BorderStyle = System.Windows.Forms.BorderStyle.None
             Me.picUNIT(j).BringToFront()
             hGrpGrf(j).Dispose()
