@@ -387,7 +387,9 @@ ErrorHandler:
             myGrp(sx) = Graphics.FromImage(PVT_bmp(sx))
 
             stb = "m^3@/h"
-            Call ACE_R3.SmartPrint_.SmartPrint(stb, picUNIT(sx), myGrp(sx), New System.Drawing.Font("ＭＳ Ｐ明朝", 11), ACE_R3.APMode.AP_WorldUnit)
+            Using fnt As New System.Drawing.Font("ＭＳ Ｐ明朝", 11)
+                Call ACE_R3.SmartPrint_.SmartPrint(stb, picUNIT(sx), myGrp(sx), fnt, ACE_R3.APMode.AP_WorldUnit)
+            End Using
             picUNIT(sx).BorderStyle = System.Windows.Forms.BorderStyle.None
             myGrp(sx).Dispose()
             picUNIT(sx).Invalidate()
@@ -396,7 +398,9 @@ ErrorHandler:
         sx = 5
         PVT_bmp(sx) = New Bitmap(picUNIT(sx).Width, picUNIT(sx).Height) : myGrp(sx) = Graphics.FromImage(PVT_bmp(sx))
         stb = "[kg/m^3@]"
-        Call ACE_R3.SmartPrint_.SmartPrint(stb, picUNIT(sx), myGrp(sx), New System.Drawing.Font("ＭＳ Ｐ明朝", 11), ACE_R3.APMode.AP_WorldUnit)
+        Using fnt As New System.Drawing.Font("ＭＳ Ｐ明朝", 11)
+            Call ACE_R3.SmartPrint_.SmartPrint(stb, picUNIT(sx), myGrp(sx), fnt, ACE_R3.APMode.AP_WorldUnit)
+        End Using
         picUNIT(sx).BorderStyle = System.Windows.Forms.BorderStyle.None
         picUNIT(sx).BringToFront() : myGrp(sx).Dispose() : picUNIT(sx).Invalidate()
 
@@ -429,6 +433,7 @@ ErrorHandler:
         spdTable.SuspendLayout()
         ' The sheet is emptied on close so stale values do not show when the form is reused.
         spdTable_Sheet1.ClearRange(0, 0, spdTable_Sheet1.RowCount, spdTable_Sheet1.ColumnCount, True)
+        spdTable.ResumeLayout()
 
         eventArgs.Cancel = Cancel
     End Sub
