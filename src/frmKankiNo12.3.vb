@@ -100,6 +100,7 @@ Partial Friend Class frmKankiNo12
 		
 ErrorHandler: 
 		Call GBLDebugTrace.TraceBack()
+		Me.Enabled = True
 	End Sub
 	
 	Private Sub txtV_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
