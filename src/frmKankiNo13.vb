@@ -387,7 +387,9 @@ ErrorHandler:
             g(i) = Graphics.FromImage(PVT_bmp(i))
 
             With picUNIT(i)
-                Call SmartPrint("m^3@/h", picUNIT(i), g(i), New Font("ＭＳ Ｐ明朝", 11), 5)
+                Using fnt As New Font("ＭＳ Ｐ明朝", 11)
+                    Call SmartPrint("m^3@/h", picUNIT(i), g(i), fnt, 5)
+                End Using
                 picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None
             End With
 
@@ -527,7 +529,7 @@ errHandler:
         If msgTemp <> "" Then
             Beep()
         End If
-        lblMessage.Text = "t2の値はt1の値より小さい値でなければなりません"
+        lblMessage.Text = msgTemp
         calc()
 
         Disp()

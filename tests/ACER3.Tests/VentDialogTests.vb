@@ -219,4 +219,14 @@ Public Class VentDialogTests
               End Sub)
     End Sub
 
+    ''' <summary>frmKankiNo13: a t1 above t2 is taken and no warning is shown under the table.</summary>
+    <Fact>
+    Public Sub Method13_AValidT1_ShowsNoWarning()
+        Check(Sub()
+                  Dim k = Method(13)
+                  VentTests.Enter(Ctl(k, "_txtt_0"), CStr(Val(Ctl(k, "_txtt_1").Text) + 5))
+                  Assert.Equal("", Trim(Ctl(k, "lblMessage").Text))
+              End Sub)
+    End Sub
+
 End Class
