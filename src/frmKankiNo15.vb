@@ -190,7 +190,9 @@ SkipError: ' エラー発生時のジャンプ先
 			' every repaint.
 			PVT_bmp(i) = New Bitmap(picUNIT(i).Width, picUNIT(i).Height)
 			g(i) = Graphics.FromImage(PVT_bmp(i))
-			SmartPrint_.SmartPrint("m^3@/h", picUNIT(i), g(i), New Font("ＭＳ Ｐ明朝", 11), 5)
+			Using fnt As New Font("ＭＳ Ｐ明朝", 11)
+				SmartPrint_.SmartPrint("m^3@/h", picUNIT(i), g(i), fnt, 5)
+			End Using
 			'枠線を描画しない
 			picUNIT(i).BorderStyle = BorderStyle.None
 			g(i).Dispose()
