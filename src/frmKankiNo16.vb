@@ -558,7 +558,7 @@ ErrorHandler:
 			End If
 			
 		Else 
-			wkRoomRec.ACN.MITSUDO = 0.2
+			If wkRoomRec.ACN.MITSUDO <= 0.0# Then wkRoomRec.ACN.MITSUDO = 0.2
 		End If
 		' Head count is zeroed once density is set. Under MECH = 0 the zero is saved with the
 		' record.

@@ -229,4 +229,19 @@ Public Class VentDialogTests
               End Sub)
     End Sub
 
+    ''' <summary>frmKankiNo16: the density entered in the table is kept when the room's method form opens
+    ''' again.</summary>
+    <Fact>
+    Public Sub Method16_TheDensityEntered_IsKeptWhenTheFormOpensAgain()
+        Check(Sub()
+                  Dim k = Method(16)
+                  VentTests.TypeCell(Ctl(k, "spdTable"), 0, 0, "0.5")
+                  Assert.Equal("0.50", Trim(Sheet(k).Cells(0, 0).Text))
+                  ProgramFixture.Click(Ctl(k, "cmdOK"))
+                  ProgramFixture.Click(ProgramFixture.Forms.frmKInpRoom.cmdGoKanki)
+                  k = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Name = "frmKankiNo16")
+                  Assert.Equal("0.50", Trim(Sheet(k).Cells(0, 0).Text))
+              End Sub)
+    End Sub
+
 End Class
