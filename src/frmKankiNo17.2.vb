@@ -440,18 +440,20 @@ Activate_Renamed_Error:
 		Me.Frame1.Visible = False
 
 		Dim grap(5) As System.Drawing.Graphics
+		Dim unitFont As New Font("ＭＳ Ｐ明朝", 11)
 		For j = 0 To 3
 			PVT_bmp(j) = New System.Drawing.Bitmap(picUNIT(j).Width, picUNIT(j).Height)
 			grap(j) = System.Drawing.Graphics.FromImage(PVT_bmp(j))
-			Call SmartPrint("m^3@/h", picUNIT(j), grap(j), New Font("ＭＳ Ｐ明朝", 11), PrnPrtPos4)
+			Call SmartPrint("m^3@/h", picUNIT(j), grap(j), unitFont, PrnPrtPos4)
 		Next j
 		PVT_bmp(5) = New System.Drawing.Bitmap(picUNIT(5).Width, picUNIT(5).Height)
 		grap(5) = System.Drawing.Graphics.FromImage(PVT_bmp(5))
-		Call SmartPrint("[m^3@(N)/h]", picUNIT(5), grap(5), New Font("ＭＳ Ｐ明朝", 11), PrnPrtPos4)
+		Call SmartPrint("[m^3@(N)/h]", picUNIT(5), grap(5), unitFont, PrnPrtPos4)
 
 		PVT_bmp(4) = New System.Drawing.Bitmap(picUNIT(4).Width, picUNIT(4).Height)
 		grap(4) = System.Drawing.Graphics.FromImage(PVT_bmp(4))
-		Call SmartPrint("[kJ/m^3@(N)]", picUNIT(4), grap(4), New Font("ＭＳ Ｐ明朝", 11), PrnPrtPos4)
+		Call SmartPrint("[kJ/m^3@(N)]", picUNIT(4), grap(4), unitFont, PrnPrtPos4)
+		unitFont.Dispose()
 
 		For i = 0 To 5
 			picUNIT(i).BorderStyle = BorderStyle.None
