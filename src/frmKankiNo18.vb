@@ -315,24 +315,25 @@ ErrorHandler:
 		
 		Dim i As Short
 		Dim gra(5) As System.Drawing.Graphics
+		Dim fnt As New System.Drawing.Font("ＭＳ Ｐ明朝", 11)
 		' Indexes 0 to 2 are the Q, exhaust and supply unit boxes, all in m³/h.
 		For i = 0 To 2
 			PVT_bmp(i) = New Bitmap(picUNIT(i).Width, picUNIT(i).Height)
 			gra(i) = Graphics.FromImage(PVT_bmp(i))
-			Call SmartPrint_.SmartPrint("m^3@/h", picUNIT(i), gra(i), New System.Drawing.Font("ＭＳ Ｐ明朝", 11), 5)
+			Call SmartPrint_.SmartPrint("m^3@/h", picUNIT(i), gra(i), fnt, 5)
 		Next 
 		
 		PVT_bmp(3) = New Bitmap(picUNIT(3).Width, picUNIT(3).Height)
 		gra(3) = Graphics.FromImage(PVT_bmp(3))
-		Call SmartPrint_.SmartPrint("μg/(m^2@･h)", picUNIT(3), gra(3), New System.Drawing.Font("ＭＳ Ｐ明朝", 11), 5)
+		Call SmartPrint_.SmartPrint("μg/(m^2@･h)", picUNIT(3), gra(3), fnt, 5)
 		
 		PVT_bmp(4) = New Bitmap(picUNIT(4).Width, picUNIT(4).Height)
 		gra(4) = Graphics.FromImage(PVT_bmp(4))
-        Call SmartPrint_.SmartPrint("μg/m^3", picUNIT(4), gra(4), New System.Drawing.Font("ＭＳ Ｐ明朝", 11), 5)
+        Call SmartPrint_.SmartPrint("μg/m^3", picUNIT(4), gra(4), fnt, 5)
 
         PVT_bmp(5) = New Bitmap(picUNIT(5).Width, picUNIT(5).Height)
         gra(5) = Graphics.FromImage(PVT_bmp(5))
-        Call SmartPrint_.SmartPrint("m^2", picUNIT(5), gra(5), New System.Drawing.Font("ＭＳ Ｐ明朝", 11), 5)
+        Call SmartPrint_.SmartPrint("m^2", picUNIT(5), gra(5), fnt, 5)
 
         ' The unit text is drawn once into bitmaps and repainted from them in picUNIT_Paint. The
         ' Graphics objects are no longer needed after that.
@@ -341,6 +342,7 @@ ErrorHandler:
             gra(i).Dispose()
             picUNIT(i).Invalidate()
         Next i
+        fnt.Dispose()
 
         ' The Em reference form is loaded and hidden here so the reference button can show it
         ' straight away. It is closed when this form closes.
