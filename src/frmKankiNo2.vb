@@ -276,18 +276,24 @@ ErrorHandler:
         ' The unit text is drawn once into a bitmap per box, and picUNIT_Paint copies it on every
         ' repaint. Boxes 0 to 2 show the flow unit and box 3 the per-person unit.
         For i = 0 To 2
+            If PVT_bmp(i) IsNot Nothing Then PVT_bmp(i).Dispose()
             PVT_bmp(i) = New Bitmap(picUNIT(i).Width, picUNIT(i).Height)
             graph(i) = System.Drawing.Graphics.FromImage(PVT_bmp(i))
-            SmartPrint_.SmartPrint("m^3@/h", picUNIT(i), graph(i), New Font("ＭＳ Ｐ明朝", 11), 5)
+            Using unitFont As New Font("ＭＳ Ｐ明朝", 11)
+                SmartPrint_.SmartPrint("m^3@/h", picUNIT(i), graph(i), unitFont, 5)
+            End Using
             ' The border is removed after the bitmap has been sized from the box.
             picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None
             graph(i).Dispose()
             picUNIT(i).Invalidate()
         Next i
 
+        If PVT_bmp(3) IsNot Nothing Then PVT_bmp(3).Dispose()
         PVT_bmp(3) = New Bitmap(picUNIT(3).Width, picUNIT(3).Height)
         graph(3) = System.Drawing.Graphics.FromImage(PVT_bmp(3))
-        SmartPrint_.SmartPrint("m^3@/(h・人)", picUNIT(3), graph(3), New Font("ＭＳ Ｐ明朝", 11), 5)
+        Using unitFont As New Font("ＭＳ Ｐ明朝", 11)
+            SmartPrint_.SmartPrint("m^3@/(h・人)", picUNIT(3), graph(3), unitFont, 5)
+        End Using
         picUNIT(3).BorderStyle = System.Windows.Forms.BorderStyle.None
         graph(3).Dispose()
         picUNIT(3).Invalidate()
@@ -339,7 +345,11 @@ ErrorHandler:
             If wkRoomRec.ACN.MITSUDO <= 0 Then
                 ' 初めての時
                 If (RoomRec_Renamed.Cond = 1) Then wkRoomRec.VRM.Calckind = 0
-                wkRoomRec.ACN.MITSUDO = AROUND(wkRoomRec.ACN.NHITO / wkRoomRec.ROOM.MENSEKI, 100)
+                If (wkRoomRec.ROOM.MENSEKI <= 0) Then
+                    wkRoomRec.ACN.MITSUDO = 0
+                Else
+                    wkRoomRec.ACN.MITSUDO = AROUND(wkRoomRec.ACN.NHITO / wkRoomRec.ROOM.MENSEKI, 100)
+                End If
             Else
                 If (RoomRec_Renamed.Cond = 1) Then wkRoomRec.VRM.Calckind = 1
                 wkRoomRec.ACN.NHITO = AROUND(wkRoomRec.ACN.MITSUDO * wkRoomRec.ROOM.MENSEKI, 1)
