@@ -48,10 +48,14 @@ Module SmartPrint_
 
             If strMoji = "^" Then
                 sngSize = Convert.ToSingle(fntObj.Size * 0.8) 'スモールサイズ
-                lngY = lwBas - (g.MeasureString("1", New Font(fntObj.Name, sngSize)).Height * 0.1)
+                fntSmall = New Font(fntObj.Name, sngSize)
+                lngY = lwBas - (g.MeasureString("1", fntSmall).Height * 0.1)
+                fntSmall.Dispose()
             ElseIf strMoji = "_" Then
                 sngSize = Convert.ToSingle(fntObj.Size * 0.8) 'スモールサイズ
-                lngY = lwBas + (g.MeasureString("1", New Font(fntObj.Name, sngSize)).Height * 0.4)
+                fntSmall = New Font(fntObj.Name, sngSize)
+                lngY = lwBas + (g.MeasureString("1", fntSmall).Height * 0.4)
+                fntSmall.Dispose()
             ElseIf strMoji = "@" Then
                 sngSize = fntObj.Size '通常サイズ
                 lngY = lwBas 'ベースライン
@@ -62,6 +66,7 @@ Module SmartPrint_
                 g.DrawString(strMoji, fntSmall, Brushes.Black, lngX, lngY)
 
                 lngX = CInt(lngX + g.MeasureString(strMoji, fntSmall).Width - piInterval)
+                fntSmall.Dispose()
             End If
         Next
     End Sub

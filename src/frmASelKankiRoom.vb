@@ -313,7 +313,9 @@ CmdOK_Err:
             Me.PVT_bmp(i) = New Bitmap(picUNIT(i).Width, picUNIT(i).Height)
             g(i) = System.Drawing.Graphics.FromImage(Me.PVT_bmp(i))
             '***** 単位表記 *****
-            SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(i), g(i), New Font("ＭＳ Ｐゴシック", 9), 5)
+            Using fnt As New Font("ＭＳ Ｐゴシック", 9)
+                SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(i), g(i), fnt, 5)
+            End Using
             Me.picUNIT(i).BringToFront()
             Me.picUNIT(i).BorderStyle = BorderStyle.None
             g(i).Dispose()

@@ -171,11 +171,13 @@ Friend Class frmIppan
 
         Next i
 
+        Dim unitFont As New Font("ＭＳ Ｐ明朝", 11)
         strUnit = "m^3@/m^3"
-        SmartPrint_.SmartPrint(strUnit, picUNIT(0), GR(0), New Font("ＭＳ Ｐ明朝", 11), 5)
+        SmartPrint_.SmartPrint(strUnit, picUNIT(0), GR(0), unitFont, 5)
 
         strUnit = "CO_2"
-        SmartPrint_.SmartPrint(strUnit, picUNIT(1), GR(1), New Font("ＭＳ Ｐ明朝", 11), 5)
+        SmartPrint_.SmartPrint(strUnit, picUNIT(1), GR(1), unitFont, 5)
+        unitFont.Dispose()
 
         For i As Short = 0 To 1
             picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None

@@ -409,27 +409,29 @@ Err_Renamed:
         ReDim grp(7)
 
         ' The bitmaps are kept in PVT_bmp after the Graphics objects are disposed below.
+        Dim unitFont As New Font("ＭＳ Ｐ明朝", 11)
         For i = 0 To 3
             PVT_bmp(i) = New Bitmap(picUNIT(i).Width, picUNIT(i).Height)
             grp(i) = Graphics.FromImage(PVT_bmp(i))
-            SmartPrint(("m^3@/h"), picUNIT(i), grp(i), (New Font("ＭＳ Ｐ明朝", 11)), 5)
+            SmartPrint(("m^3@/h"), picUNIT(i), grp(i), unitFont, 5)
         Next i
 
         For i = 4 To 6
             PVT_bmp(i) = New Bitmap(picUNIT(i).Width, picUNIT(i).Height)
             grp(i) = Graphics.FromImage(PVT_bmp(i))
-            SmartPrint(("[m^3@/min]"), picUNIT(i), grp(i), (New Font("ＭＳ Ｐ明朝", 11)), 5)
+            SmartPrint(("[m^3@/min]"), picUNIT(i), grp(i), unitFont, 5)
         Next i
 
         PVT_bmp(7) = New Bitmap(picUNIT(7).Width, picUNIT(7).Height)
         grp(7) = Graphics.FromImage(PVT_bmp(7))
-        SmartPrint(("[m^3@/s]"), picUNIT(7), grp(7), (New Font("ＭＳ Ｐ明朝", 11)), 5)
+        SmartPrint(("[m^3@/s]"), picUNIT(7), grp(7), unitFont, 5)
 
         For i = 0 To 7
             picUNIT(i).BorderStyle = BorderStyle.None
             grp(i).Dispose()
             picUNIT(i).Invalidate()
         Next i
+        unitFont.Dispose()
 
 
         spdTable_Sheet1.Cells(0, 0, 3, 0).BackColor = System.Drawing.SystemColors.Control

@@ -400,6 +400,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
         Dim work_PicG(5) As System.Drawing.Graphics
         Dim work_PicG2(2) As System.Drawing.Graphics
+        Dim work_Font As New Font("ＭＳ Ｐ明朝", 11)
         '-------------------------------------------------------------------------------
         ' トレース情報保存(ZZStart)
         ' モジュール/ルーチン名 = "frmKankiNo3:Form_Load"
@@ -426,25 +427,25 @@ ErrorHandler:
             ' disposed below.
             PVT_bmp1(i) = New Bitmap(picUNIT(i).Width, picUNIT(i).Height)   '#1063
             work_PicG(i) = Graphics.FromImage(PVT_bmp1(i))                  '#1063
-            SmartPrint("m^3@/h", Me.picUNIT(i), work_PicG(i), New Font("ＭＳ Ｐ明朝", 11), 5)
+            SmartPrint("m^3@/h", Me.picUNIT(i), work_PicG(i), work_Font, 5)
         Next
 
         PVT_bmp1(3) = New Bitmap(picUNIT(3).Width, picUNIT(3).Height)           '#1063
         work_PicG(3) = Graphics.FromImage(PVT_bmp1(3))                          '#1063
-        SmartPrint("m^3@/(h・人)", Me.picUNIT(3), work_PicG(3), New Font("ＭＳ Ｐ明朝", 11), 5)
+        SmartPrint("m^3@/(h・人)", Me.picUNIT(3), work_PicG(3), work_Font, 5)
 
         '単位
         For i = 4 To 5
             PVT_bmp1(i) = New Bitmap(picUNIT(i).Width, picUNIT(i).Height)           '#1063
             work_PicG(i) = Graphics.FromImage(PVT_bmp1(i))                          '#1063
-            SmartPrint("m^3@/m^3", Me.picUNIT(i), work_PicG(i), New Font("ＭＳ Ｐ明朝", 11), 5)
+            SmartPrint("m^3@/m^3", Me.picUNIT(i), work_PicG(i), work_Font, 5)
         Next
 
         '  pic
         For i = 0 To 2
             PVT_bmp2(i) = New Bitmap(picCO2(i).Width, picCO2(i).Height)                     '#1063
             work_PicG2(i) = Graphics.FromImage(PVT_bmp2(i))                                 '#1063
-            SmartPrint("CO_2", Me.picCO2(i), work_PicG2(i), New Font("ＭＳ Ｐ明朝", 11), 5)
+            SmartPrint("CO_2", Me.picCO2(i), work_PicG2(i), work_Font, 5)
             Me.picCO2(i).BorderStyle = System.Windows.Forms.BorderStyle.None
             work_PicG2(i).Dispose()
             Me.picCO2(i).Invalidate()
@@ -455,6 +456,7 @@ ErrorHandler:
             work_PicG(i).Dispose()
             Me.picUNIT(i).Invalidate()
         Next
+        work_Font.Dispose()
         '-------------------------------------------------------------------------------
         ' 子画面 Load
         '-------------------------------------------------------------------------------
