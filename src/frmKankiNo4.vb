@@ -282,7 +282,9 @@ ErrorHandler:
             ' them.
             PVT_bmp(ctr) = New System.Drawing.Bitmap(picUNIT(ctr).Width, picUNIT(ctr).Height)
             g(ctr) = System.Drawing.Graphics.FromImage(PVT_bmp(ctr))
-            SmartPrint_.SmartPrint("m^3@/h", picUNIT(ctr), g(ctr), New Font("ＭＳ Ｐ明朝", 11), 5)
+            Using fnt As New Font("ＭＳ Ｐ明朝", 11)
+                SmartPrint_.SmartPrint("m^3@/h", picUNIT(ctr), g(ctr), fnt, 5)
+            End Using
             picUNIT(ctr).BorderStyle = BorderStyle.None
             g(ctr).Dispose()
             picUNIT(ctr).Invalidate()
@@ -290,7 +292,9 @@ ErrorHandler:
         '
         PVT_bmp(3) = New System.Drawing.Bitmap(picUNIT(3).Width, picUNIT(3).Height)
         g(3) = System.Drawing.Graphics.FromImage(PVT_bmp(3))
-        SmartPrint_.SmartPrint("[kg/m^3@]", picUNIT(3), g(3), New Font("ＭＳ Ｐ明朝", 11), 5)
+        Using fnt3 As New Font("ＭＳ Ｐ明朝", 11)
+            SmartPrint_.SmartPrint("[kg/m^3@]", picUNIT(3), g(3), fnt3, 5)
+        End Using
         picUNIT(3).BorderStyle = BorderStyle.None
         ' This unit box overlaps the density label, so it has to be drawn on top of it.
         picUNIT(3).BringToFront()
