@@ -338,8 +338,8 @@ Err_Renamed:
 
         Data = CDbl(Strf_.ChgVal((txtW.Text)))
         ' Keeps W within the range shown on screen, 0.01 to 999.00, rounded to two decimals.
-        If Data <= 0 Then Data = 0.01
         Data = Round.DROUND(Data, 100)
+        If Data <= 0 Then Data = 0.01
         If Data > 999 Then Data = 999
 
         wkKEISANREC.DAT5 = Data

@@ -69,6 +69,20 @@ Public Class VentMethodTests
     End Sub
 
     <Fact>
+    Public Sub Humidity_AMoistureBelowTheSmallestStepCountsAsTheSmallestStep()
+        VentDialogTests.Check(Sub()
+                  Dim f = Method(4)
+                  VentTests.Enter(VentDialogTests.Ctl(f, "_txtx_0"), "0.012")
+                  VentTests.Enter(VentDialogTests.Ctl(f, "_txtx_1"), "0.011")
+                  ' W 0.004 rounds to 0.00, below the 0.01 minimum, so 0.01 is taken
+                  VentTests.Enter(VentDialogTests.Ctl(f, "txtW"), "0.004")
+                  Assert.Equal("0.01", Trim(VentDialogTests.Ctl(f, "txtW").Text))
+                  ' 0.01 / (1.2 x (0.012 - 0.011))
+                  Assert.Equal("8", Trim(VentDialogTests.Ctl(f, "lblQ").Text))
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FormaldehydeAndParking_FlowFollowsTheArea()
         VentDialogTests.Check(Sub()
                   Dim f = Method(5)
