@@ -222,7 +222,7 @@ DisplayMonovalue_err:
 22:             If Keh(Row).DAT2 = 99 Then
 23:                 If IntMax < 1 Then IntMax = 1
 24:                 If IntMax > 999999 Then IntMax = 999999
-25:                 If Keh(Row).DAT3 <> DBLval Then
+25:                 If Keh(Row).DAT3 <> IntMax Then
 26:                     Keh(Row).DAT3 = IntMax
 27:                     DecLine = True
                     End If
@@ -231,7 +231,7 @@ DisplayMonovalue_err:
 31:                 IntMax = SngMax
 32:                 If IntMax < 1 Then IntMax = 1
 33:                 If IntMax > 999999 Then IntMax = 999999
-34:                 If Keh(Row).DAT3 <> DBLval Then
+34:                 If Keh(Row).DAT3 <> IntMax Then
 35:                     Keh(Row).DAT3 = IntMax
 36:                     DecLine = True
                     End If
