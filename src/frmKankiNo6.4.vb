@@ -163,7 +163,7 @@ Partial Friend Class frmKankiNo6
 
 
                 'スプレッドの行を二行減らす
-                spdTable_Sheet1.RemoveRows(nowrec - 1, 2)
+                spdTable_Sheet1.RemoveRows(nowrec - 2, 2)
                 ' Two blank rows are added so RowCount stays constant.
                 spdTable_Sheet1.AddRows(spdTable_Sheet1.RowCount, 2)		'２行追加する
                 '器具名称行の初期表示
