@@ -68,13 +68,16 @@ ErrorHandler:
 
 		'unit picture box のペイントイベント
 		Dim GRP(6) As System.Drawing.Graphics
+		Dim fnt As System.Drawing.Font
 		Dim i As Short
 		' Each unit label is drawn once into a kept bitmap. picUNIT_Paint copies that bitmap on
-		' every repaint, and only the Graphics is disposed.
+		' every repaint. The Graphics and font are disposed here, and the bitmap when the form closes.
 		For i = 1 To 4
 			PVT_bmp(i) = New System.Drawing.Bitmap(Me.picUNIT(i).Width, Me.picUNIT(i).Height)
 			GRP(i) = System.Drawing.Graphics.FromImage(PVT_bmp(i))
-			SmartPrint("m^3@/h", Me.picUNIT(i), GRP(i), New System.Drawing.Font("ＭＳ Ｐ明朝", 11), 5)
+			fnt = New System.Drawing.Font("ＭＳ Ｐ明朝", 11)
+			SmartPrint("m^3@/h", Me.picUNIT(i), GRP(i), fnt, 5)
+			fnt.Dispose()
 			Me.picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None
 			GRP(i).Dispose()
 			Me.picUNIT(i).Invalidate()
@@ -83,7 +86,9 @@ ErrorHandler:
 		'unit picture box のペイントイベント
 		PVT_bmp(0) = New System.Drawing.Bitmap(Me.picUNIT(0).Width, Me.picUNIT(0).Height)
 		GRP(0) = System.Drawing.Graphics.FromImage(PVT_bmp(0))
-		SmartPrint("[m^3@/h]", Me.picUNIT(0), GRP(0), New System.Drawing.Font("ＭＳ Ｐ明朝", 9), 5)
+		fnt = New System.Drawing.Font("ＭＳ Ｐ明朝", 9)
+		SmartPrint("[m^3@/h]", Me.picUNIT(0), GRP(0), fnt, 5)
+		fnt.Dispose()
 		Me.picUNIT(0).BorderStyle = System.Windows.Forms.BorderStyle.None
 		GRP(0).Dispose()
 		Me.picUNIT(0).Invalidate()
@@ -92,7 +97,9 @@ ErrorHandler:
 		For i = 5 To 6
 			PVT_bmp(i) = New System.Drawing.Bitmap(Me.picUNIT(i).Width, Me.picUNIT(i).Height)
 			GRP(i) = System.Drawing.Graphics.FromImage(PVT_bmp(i))
-			SmartPrint(IIf(i = 5, "[kg/m^3@](=1.2)", "(m^3@/h、L/h)"), Me.picUNIT(i), GRP(i), New System.Drawing.Font("ＭＳ Ｐ明朝", 9), 5)
+			fnt = New System.Drawing.Font("ＭＳ Ｐ明朝", 9)
+			SmartPrint(IIf(i = 5, "[kg/m^3@](=1.2)", "(m^3@/h、L/h)"), Me.picUNIT(i), GRP(i), fnt, 5)
+			fnt.Dispose()
 			Me.picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None
 			GRP(i).Dispose()
 			Me.picUNIT(i).Invalidate()
@@ -126,6 +133,13 @@ ErrorHandler:
 		spdTable.SuspendLayout()
 		spdTable_Sheet1.ClearRange(0, 0, spdTable_Sheet1.RowCount, spdTable_Sheet1.ColumnCount, True)
 		spdTable.ResumeLayout()
+		Dim i As Short
+		For i = 0 To 6
+			If Not PVT_bmp(i) Is Nothing Then
+				PVT_bmp(i).Dispose()
+				PVT_bmp(i) = Nothing
+			End If
+		Next
 	End Sub
 
 	Private Sub spdTable_GotFocus(ByVal sender As Object, ByVal eventArgs As System.EventArgs) Handles spdTable.GotFocus
