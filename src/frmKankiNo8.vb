@@ -312,8 +312,10 @@ Form_Load_ERR:
         For i = 0 To 4
             PVT_bmp(i) = New Bitmap(picUNIT(i).Width, picUNIT(i).Height)
             g(i) = Graphics.FromImage(PVT_bmp(i))
-            SmartPrint_.SmartPrint("m^3@/h", picUNIT(i), g(i), _
-            New Font("ＭＳ Ｐ明朝", 11), 5)
+            Using fnt As New Font("ＭＳ Ｐ明朝", 11)
+                SmartPrint_.SmartPrint("m^3@/h", picUNIT(i), g(i), _
+                fnt, 5)
+            End Using
             picUNIT(i).BorderStyle = BorderStyle.None
             g(i).Dispose()
             picUNIT(i).Invalidate()
@@ -322,8 +324,10 @@ Form_Load_ERR:
         ' is brought to the front so the sheet does not cover it.
         PVT_bmp(5) = New Bitmap(picUNIT(5).Width, picUNIT(5).Height)
         g(5) = Graphics.FromImage(PVT_bmp(5))
-        SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(5), g(5), _
-        New Font("ＭＳ Ｐ明朝", 10), 5)
+        Using fnt As New Font("ＭＳ Ｐ明朝", 10)
+            SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(5), g(5), _
+            fnt, 5)
+        End Using
         picUNIT(5).BorderStyle = BorderStyle.None
         picUNIT(5).BringToFront()
         g(5).Dispose()
