@@ -41,7 +41,7 @@ Partial Class frmMACPHp
 				strMsg = "形番が選定されていませんが終了してよろしいですか。"
 			End If
 			' Cancel leaves the form open with nothing written back.
-			iRet = MsgBox(strMsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, Me.Text)
+			iRet = MsgBox(strMsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Exclamation, Me.Text)
 			If iRet = MsgBoxResult.Ok Then
 				exitFlag = 1
 			End If
@@ -299,7 +299,9 @@ L0:
 		Dim grpUnit(0) As System.Drawing.Graphics
 		PVT_bmp(0) = New System.Drawing.Bitmap(_picUNIT_0.Width, _picUNIT_0.Height)
 		grpUnit(0) = System.Drawing.Graphics.FromImage(PVT_bmp(0))
-		SmartPrint_.SmartPrint("[m^3@/h]", _picUNIT_0, grpUnit(0), New System.Drawing.Font("ＭＳ Ｐゴシック", 11), 5)
+		Dim fntUnit As New System.Drawing.Font("ＭＳ Ｐゴシック", 11)
+		SmartPrint_.SmartPrint("[m^3@/h]", _picUNIT_0, grpUnit(0), fntUnit, 5)
+		fntUnit.Dispose()
 		grpUnit(0).Dispose()
 		_picUNIT_0.Invalidate()
 		_picUNIT_0.BorderStyle = System.Windows.Forms.BorderStyle.None
@@ -534,7 +536,7 @@ L0:
 						ACPDATA.Machine.Kataban = "********"
 						ACPDATA.Machine.CompreskW = 0
 					Else
-						If itype = itype = 3 Or 4 Then
+						If (itype = 3 Or itype = 4) And iFlag = 1 Then
 							ACPDATA.Machine.hekW = 0
 						End If
 						If itype = 4 Then

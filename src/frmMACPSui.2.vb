@@ -295,7 +295,7 @@ ErrorHandler:
             Else
                 ErrMsg = "形番が選定されていませんが終了してよろしいですか。"
             End If
-            answer = MsgBox(ErrMsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, Me.Text)
+            answer = MsgBox(ErrMsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Exclamation, Me.Text)
             If answer = MsgBoxResult.Ok Then
                 ansFlg = 1
             End If
