@@ -78,6 +78,7 @@ ErrorHandler:
 
         Dim IH As Short
 
+        On Error GoTo ErrorHandler
         IH = TextBoxNumInvalidRange(imnKasitsuki(index))
 
         Select Case index
@@ -87,6 +88,9 @@ ErrorHandler:
                 ACPDATA.Machine.StkW = CSng(imnKasitsuki(index).Text)
         End Select
 
+        Exit Sub
+ErrorHandler:
+        AppMain.GBLDebugTrace.TraceBack()
     End Sub
 #End Region
 #Region "部分負荷　湿度設定"
@@ -188,6 +192,7 @@ ErrorHandler:
         Dim IC As Integer
 
         If PVT_FrmActivateFlag <> 1 Then Exit Sub
+        On Error GoTo ErrorHandler
         AppMain.GBLDebugTrace.ZZStart("frmMACPHp:txtPlanK_InvalidRange")
 
         TempPOFamp = TextBoxNumInvalidRange(txtPlanK(index))
@@ -252,6 +257,9 @@ ErrorHandler:
         ' load.
         ACPKDisp(ACPDATA)
         cmdSantei_Click(cmdSantei, New System.EventArgs())
+        Exit Sub
+ErrorHandler:
+        AppMain.GBLDebugTrace.TraceBack()
     End Sub
 #End Region
     Private Sub txtSHkW_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSHkW.Enter
