@@ -302,7 +302,6 @@ ErrorHandler:
             '加湿水量
             imnKasitsuki(1).Text = Strf_.strform(a_ACPDATA.MachineM.StkW, 5, 2)
 
-        End If
         ' By humidifier kind: 0 hides both boxes, 1 shows only the amount, 2 to 4 show both; this
         ' overrides the visibility set above.
         Select Case a_ACPDATA.Plan.StSyurui
@@ -319,6 +318,7 @@ ErrorHandler:
                 imnKasitsuki(0).Visible = True
                 imnKasitsuki(1).Visible = True
         End Select
+        End If
 
         '無効な項目をグレー表示する
         AceSanteiDspSub.gDisableDispByCalc(Me, System.Reflection.MethodBase.GetCurrentMethod.Name, ACPDATA.Plan.KeisanKubun, -1)
