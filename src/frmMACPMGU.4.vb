@@ -563,6 +563,7 @@ LeaveErr:
             '
             pnlMACP(PVT_OLD_PAGE).Enabled = False
             pnlMACP(Me.tabMACPM.SelectedIndex).Enabled = True
+            PVT_OLD_PAGE = Me.tabMACPM.SelectedIndex
             ' Panel1 is shown only on page 1 and brought to the front there.
             If Me.tabMACPM.SelectedIndex = 1 Then
                 Me.Panel1.Visible = True
