@@ -50,6 +50,7 @@ ACPRead_2:
 
 ACPRead_1:
         ACPRead = -2
+        If flno > 0 Then FileClose(flno)
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ACP")
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
@@ -107,6 +108,7 @@ ACPWrite_2:
 
 ACPWrite_1:
         ACPWrite = -2
+        If flno > 0 Then FileClose(flno)
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ACP")
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function

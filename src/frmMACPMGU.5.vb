@@ -190,6 +190,7 @@ ACPReadMTKGUK_Err:
         ' Err.Raise rethrows, so the caller gets the exception carrying the FileErrorMessage text
         ' rather than this -2.
         ACPReadMTKGUK = -2
+        If FileNum > 0 Then FileClose(FileNum)
 
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ACP")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -428,6 +429,8 @@ nextroom:
         Next roomrec
         Call FileClose(Reckei)
         Call FileClose(TAIKIFLAG)
+        Reckei = 0
+        TAIKIFLAG = 0
 
         ' KeisanKubun is 2 when only rooms of the cooling set were found and 3 when only rooms of
         ' the heating set were found. It is 1 when both were found, or neither, such as when no
@@ -522,6 +525,8 @@ nextroom:
         a_ACPDATA.Plan.Gs = CSng(Round.DROUND(dTmpGs, 10))
 
 GetqmqhMT_Exit:
+        If Reckei > 0 Then Call FileClose(Reckei)
+        If TAIKIFLAG > 0 Then Call FileClose(TAIKIFLAG)
         GetqmqhMT = sts
         GBLDebugTrace.ZZExit("GetqmqhMT " & CStr(sts))
     End Function
@@ -693,6 +698,7 @@ DelACP_Exit:
         Exit Function
 DelACP_Err:
         DelACP = -2
+        If FileNum > 0 Then Call FileClose(FileNum)
 
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ACP")
         Err.Raise(Err.Number, Err.Source, Err.Description)

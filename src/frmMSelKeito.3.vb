@@ -250,6 +250,7 @@ NextProcess:
         Exit Function
 ErrorHandler:
         rCnt = -2
+        If iRec > 0 Then FileClose(iRec)
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ACP")
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
