@@ -274,8 +274,9 @@ ErrorHandler:
 
         End If
 
-        ' This runs after the hh block, so for kinds 0 to 4 it decides the final visibility of the
-        ' two value boxes. Steam shows only the first box; water spray kinds 2 to 4 show both.
+        ' This runs after the hh block when hh is nonzero, so for kinds 0 to 4 it decides the final
+        ' visibility of the two value boxes. Steam shows only the first box; water spray kinds 2 to 4 show both.
+        If a_ACPDATA.Plan.hh <> 0 Then
         Select Case a_ACPDATA.Plan.StSyurui
             Case 0
                 imnKasitsuki(0).Visible = False
@@ -290,6 +291,7 @@ ErrorHandler:
                 imnKasitsuki(1).Visible = True
 
         End Select
+        End If
 
         Call gDisableDispByCalc(Me, System.Reflection.MethodBase.GetCurrentMethod().Name, ACPDATA.Plan.KeisanKubun, -1)
 
