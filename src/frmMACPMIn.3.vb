@@ -694,6 +694,7 @@ ErrorHandler:
         Dim Res As Short
 
         If FrmActivateFlag = CShort(1) Then
+            On Error GoTo ErrorHandler
             AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:imnKasitsuki_LostFocus")
 
             lblErrMessage.Text = ""
@@ -728,6 +729,10 @@ ErrorHandler:
             ' Index 0 maps to item 6 and index 1 maps to item 7.
             Ect = Me.ACPKeyInMTI2(Index + 6, ErrFlag)
         End If
+
+        Exit Sub
+ErrorHandler:
+        AppMain.GBLDebugTrace.TraceBack()
     End Sub
 
     Private Sub imnVeP_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles imnVeP.KeyDown
