@@ -766,8 +766,8 @@ TextLeaveErr:
         Else
             Select Case ikno
                 Case 2
-                    wK = DROUND(ACPSDRM.kW(ikata - 1), 100)  'ﾒｶｶﾀﾛｸﾞ
-                    erdat(1) = 0.01  '最小値
+                    wK = DROUND(ACPSDRM.kW(ikata - 1), 1000)  'ﾒｶｶﾀﾛｸﾞ
+                    erdat(1) = 0.001  '最小値
                     erdat(2) = wK  '最大値
                 Case 3
                     wK = DROUND(ACPSDRM.qe(ikata - 1), 1000)  'ﾒｶｶﾀﾛｸﾞ

@@ -236,6 +236,7 @@ NextSub:
 		Dim i As Short
 		Dim strz As String
 		Dim pic_g() As System.Drawing.Graphics
+		Dim unitFont As System.Drawing.Font
 		On Error GoTo ERR_Renamed
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:Form_Load")
 
@@ -272,11 +273,13 @@ NextSub:
 		pic_g(0) = System.Drawing.Graphics.FromImage(PVT_bmp(0))
 
 		strz = "[m^3@/h]"
-		Call SmartPrint_.SmartPrint(strz, Me.picUNIT(0), pic_g(0), (New System.Drawing.Font("ＭＳ Ｐゴシック", 11)), 5)
+		unitFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 11)
+		Call SmartPrint_.SmartPrint(strz, Me.picUNIT(0), pic_g(0), (unitFont), 5)
 
 		picUNIT(0).BorderStyle = System.Windows.Forms.BorderStyle.None '  //‚±‚±‚Å‚â‚ç‚È‚¢‚ئپAھژو‚ٌ‚È‚¢(’··°‚ھ‚¢)
 		' The Graphics is released once the text is drawn. The bitmap is kept for painting.
 		pic_g(0).Dispose()
+		unitFont.Dispose()
 		picUNIT(0).Invalidate()
 
 		'اهڈˆ–@
@@ -374,6 +377,8 @@ NextSub:
 		Exit Sub
 
 ERR_Renamed:
+		If Not unitFont Is Nothing Then unitFont.Dispose()
+		If Not pic_g Is Nothing AndAlso Not pic_g(0) Is Nothing Then pic_g(0).Dispose()
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 
@@ -534,6 +539,7 @@ ERR_Renamed:
 		End If
 
 		Me.lblErrMessage.Text = ""
+		bf_index = Me.tabMACPM.SelectedIndex
 
 
 		Exit Sub
@@ -727,8 +733,8 @@ ERR_Renamed:
 			Select Case ikno
 				Case 2
 					wk = ACPSDRM.kW(iKata - 1)
-					wk = Round.DROUND(wk, 100.0#)
-					erdat(1) = 0.01
+					wk = Round.DROUND(wk, 1000.0#)
+					erdat(1) = 0.001
 					erdat(2) = wk
 				Case 3
 					wk = ACPSDRM.qe(iKata - 1)
