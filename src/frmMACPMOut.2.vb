@@ -60,6 +60,7 @@ Partial Friend Class frmMACPMOut
 		ret = RdWtRoom(3, 10, ZoneRecNo, GBL_SELROOM(DMnum).RecNo, RoomConditionData, RoomZoneData)
 		If ret < 0 Then
 			iRet = ret
+			FileClose(RmRecNoFg)
 			GoTo GetqmqhMT_Exit
 		End If
 
@@ -83,12 +84,16 @@ Partial Friend Class frmMACPMOut
 				ret = RdWtRoom(2, 1, RmRecNoFg, GBL_SELROOM(DMnum).RecNo, RoomConditionData, RoomZoneData)
 				If ret < 0 Then
 					iRet = ret
+					FileClose(RmRecNoFg)
+					FileClose(ZoneRecNo)
 					GoTo GetqmqhMT_Exit
 				End If
 
 				ret = RdWtRoom(3, 1, ZoneRecNo, RoomConditionData.ZoneRecNo, RoomConditionData, RoomZoneData)
 				If ret < 0 Then
 					iRet = ret
+					FileClose(RmRecNoFg)
+					FileClose(ZoneRecNo)
 					GoTo GetqmqhMT_Exit
 				End If
 
