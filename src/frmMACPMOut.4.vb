@@ -136,13 +136,17 @@ Partial Friend Class frmMACPMOut
         Dim pct() As Graphics = {Nothing}
 
         ' Created after the DPI resize so the bitmap matches the scaled picture size.
+        Dim oldBmp As Image = PVT_bmp(0)
         PVT_bmp(0) = New Bitmap(picUNIT(0).Width, picUNIT(0).Height)
         pct(0) = Graphics.FromImage(PVT_bmp(0))
 
-        Call SmartPrint("[kW]", picUNIT(0), pct(0), New Font("ＭＳ Ｐゴシック", 9), 5)
+        Dim unitFont As New Font("ＭＳ Ｐゴシック", 9)
+        Call SmartPrint("[kW]", picUNIT(0), pct(0), unitFont, 5)
         picUNIT(0).BorderStyle = BorderStyle.None
-        ' Only the Graphics is released; the bitmap stays in PVT_bmp(0).
+        ' The Graphics, the font and any earlier bitmap are released; the new bitmap stays in PVT_bmp(0).
         pct(0).Dispose()
+        unitFont.Dispose()
+        If oldBmp IsNot Nothing Then oldBmp.Dispose()
         picUNIT(0).Invalidate()
         Dim iCnt As Short
         '室内条件IＮタブ
