@@ -359,6 +359,7 @@ ErrHandler:
 
 		pnlMACP(pvtLastPage).Enabled = False
 		If Me.tabMACPM.SelectedIndex >= 0 Then pnlMACP(Me.tabMACPM.SelectedIndex).Enabled = True
+		pvtLastPage = Me.tabMACPM.SelectedIndex
 
 		If Me.tabMACPM.SelectedIndex = 0 Then
 			Panel1.Visible = True
