@@ -181,6 +181,9 @@ ErrorHandler:
                 M(i2) = ACPDATA(i2).Clone()
             Next
             iErr = SelectAcpSubMulti.SelectACPMTK(M, ACPNum, ACPSDR, outM2)
+            If iErr < 0 Then
+                iRet = iErr : GoTo procReturn
+            End If
             Call KatabanComp(M(0))
         End If
         Call ACPDispMTO1(ACPDATA)
