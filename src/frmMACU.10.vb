@@ -381,6 +381,7 @@ Partial Friend Class frmMACU
 		AirCond(1, 1 + 1).h = hw
 		
 		If gblIsSDU Then
+			Call SelectSDUSub.SDUReadByParentNo(sduDATA, GBL_KEITOU.ParentNo)
 			With AirCond(1 + 1, 2)
 				.t = sduDATA.Ventirate.t6hDB
 				.X = sduDATA.Ventirate.x6hX
@@ -432,7 +433,7 @@ Partial Friend Class frmMACU
 			Call CalENTAL(AirCond(1 + 4, 1 + 1).t, AirCond(1 + 4, 1 + 1).X, AirCond(1 + 4, 1 + 1).h)
 			' Unless the thousands digit is 2, point 10 comes from heat recovery; with 2, it takes
 			' AirH(9).t at the outdoor humidity.
-			If Int(ACUIDATA.AirPicture.FormH Mod 10000 \ 1000) <> 2 Then
+			If Int((ACUIDATA.AirPicture.FormH Mod 10000) \ 1000) <> 2 Then
 				Call CalGaikiKou(GAIKI:=Qr, Kouritsu:=ACUIDATA.Ventirate.KouritsuH, AirCond:=AirCond, kind:=1 + 1)
 			Else
 				AirCond(1 + 9, 1 + 1).t = ACUIDATA.AirPicture.AirH(1 + 8).t

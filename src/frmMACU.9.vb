@@ -138,7 +138,7 @@ Partial Friend Class frmMACU
         If AcuForm(Index) Mod 10000 > 1000 Then
             ABC(3) = 10  '外気コールドデッキ出口空気をセット
             mtitle(10) = "②’"
-            If AcuForm(Index) Mod 10000 \ 1000 = 2 Then
+            If (AcuForm(Index) Mod 10000) \ 1000 = 2 Then
                 TI(10, Index) = "予熱出口空気状態"
             Else
                 TI(10, Index) = "全熱交換器出口空気"
