@@ -45,9 +45,11 @@ Partial Friend Class frmMACU
             'ACUテーブルファイルオープン
             wint = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ACU", "RAND_W", 464)
             ' A negative handle means the open failed. All saving is then skipped, including
-            ' WriteHEYA and the flag updates, but the form still closes below.
+            ' WriteHEYA and the flag updates, and the form stays open after the message.
             If wint < 0 Then
                 f = -1
+                MsgBox("ACUテーブルファイルを開けません。" & gblAce.GBL_WorkingDirectory & ".ACU", MsgBoxStyle.Exclamation)
+                Exit Sub
             Else
 
                 'レコード出力
@@ -62,8 +64,7 @@ Partial Friend Class frmMACU
 
                 AppMain.GBL_Appli.GetActiveDocument.ModifiedFlag = True
 
-                ' Read after all saving steps but used by the window handling below, even when the
-                ' save was skipped.
+                ' Read after all saving steps and used by the window handling below.
                 sykei = CShort(gblAce.GBL_KEITOU.Syukei)
                 waprogaitoki = typAck.gblIsPacGaichoKi(gblAce.GBL_KEITOU) '# ADD 2007.UC-WA PAC->ガイチョキ変換時
 
@@ -229,17 +230,19 @@ Syori_Err:
                 GrApc(makeid) = Graphics.FromImage(PVT_bmp(makeid)) 'PufferGrafics
             Next
 
-            SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(0), GrApc(0), New System.Drawing.Font("ＭＳ Ｐゴシック", CType(11, Single)), 5)
-            SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(5), GrApc(5), New System.Drawing.Font("ＭＳ Ｐゴシック", CType(11, Single)), 5)
-            SmartPrint_.SmartPrint("m^3@/h", picUNIT(6), GrApc(6), New System.Drawing.Font("ＭＳ Ｐゴシック", CType(11, Single)), 5)
+            Dim unitFont As New System.Drawing.Font("ＭＳ Ｐゴシック", CType(11, Single))
+            SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(0), GrApc(0), unitFont, 5)
+            SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(5), GrApc(5), unitFont, 5)
+            SmartPrint_.SmartPrint("m^3@/h", picUNIT(6), GrApc(6), unitFont, 5)
             picUNIT(6).BringToFront()
 
             For makeid = 7 To 11
 
-                SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(makeid), GrApc(makeid), New System.Drawing.Font("ＭＳ Ｐゴシック", CType(11, Single)), 5)
+                SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(makeid), GrApc(makeid), unitFont, 5)
                 picUNIT(makeid).BringToFront()
 
             Next
+            unitFont.Dispose()
 
             picUNIT(0).BorderStyle = System.Windows.Forms.BorderStyle.None
 
