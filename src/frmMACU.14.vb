@@ -207,12 +207,14 @@ ErrorHandler:
         Dim w_wo As Single = 14.3 * ACUDATA.Capacity.hh / 1000 / ACUDATA.Capacity.dtwh
         w_wo = Round.AROUND(w_wo, 1)
 
-        ' A positive result is not stored; Machine.Water keeps its previous value and only dtwh
-        ' changes. Only a non-positive result resets dtwh to 5 and recomputes Water from hh.
+        ' A positive result is stored as Machine.Water. Only a non-positive result resets dtwh
+        ' to 5 and recomputes Water from hh.
         If w_wo <= 0 Then
             ACUDATA.Capacity.dtwh = 5
             w_wo = 14.3 * ACUDATA.Capacity.hh / 1000 / ACUDATA.Capacity.dtwh
             ACUDATA.Machine.Water = Round.AROUND(w_wo, 1)
+        Else
+            ACUDATA.Machine.Water = w_wo
         End If
         lblPlanWater.Text = Strf_.Strf(ACUDATA.Machine.Water, 5, 0)
 
