@@ -82,9 +82,9 @@ OnErr:
 30:     TNew = AROUND(TNew, 10)
 40:     AirCond(10, 2).t = TNew
 50:     opcode = 0 '2000.9.6 (負荷計算書から取り込まれるものは常に不飽和)
+70:     AirCond(10, 2).X = AirCond(2, 2).X 'made 2000.9.6 (OAのxと合わせる)
 60:     Call CalENTAL(AirCond(10, 2).t, AirCond(10, 2).X, Temp)
 65:     AirCond(10, 2).h = Temp
-70:     AirCond(10, 2).X = AirCond(2, 2).X 'made 2000.9.6 (OAのxと合わせる)
 
         'made 2006.2.13 AirPictureの更新が欠けていた
 149:    ACUDATA.AirPicture.AirH(9).t = AirCond(10, 2).t
@@ -117,9 +117,9 @@ OnErr:
         ' Never size the grid for more rows than exist, so no blank rows show.
         If spdSoufuu_Sheet1.RowCount < RowCnt Then RowCnt = spdSoufuu_Sheet1.RowCount
         ' If the view would run past the last row, pull the top row back. For example, 20 rows, 8
-        ' visible and a top row of 15 gives 22, which is over 20, so the top becomes 13.
-        If RowCnt + spdSoufuu.GetViewportTopRow(0) - 1 > spdSoufuu_Sheet1.RowCount Then
-            spdSoufuu.SetViewportTopRow(0, spdSoufuu_Sheet1.RowCount - RowCnt + 1)
+        ' visible and a 0-based top row of 15 gives 23, which is over 20, so the top becomes 12.
+        If RowCnt + spdSoufuu.GetViewportTopRow(0) > spdSoufuu_Sheet1.RowCount Then
+            spdSoufuu.SetViewportTopRow(0, spdSoufuu_Sheet1.RowCount - RowCnt)
         End If
         'UPGRADE_WARNING: オブジェクト spdSoufuu_Sheet1.Rows(). の既定プロパティが解決されました。 詳細についてはクリックしてください。 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         spdSoufuu_Sheet1.SetMultipleRowHeights(0, spdSoufuu_Sheet1.RowCount, fRowDef)

@@ -128,8 +128,8 @@ ErrorHandler:
 		End If
 		' Moves the top row back when the last page would run past the end, so the grid never
 		' shows blank rows below the data.
-		If nVision + spdSoufuu.GetViewportTopRow(0) - 1 > spdSoufuu_Sheet1.RowCount Then
-			spdSoufuu.SetViewportTopRow(0, spdSoufuu_Sheet1.RowCount - nVision + 1)
+		If nVision + spdSoufuu.GetViewportTopRow(0) > spdSoufuu_Sheet1.RowCount Then
+			spdSoufuu.SetViewportTopRow(0, spdSoufuu_Sheet1.RowCount - nVision)
 		End If
 
 		spdSoufuu_Sheet1.SetMultipleRowHeights(0, spdSoufuu_Sheet1.RowCount, 16)

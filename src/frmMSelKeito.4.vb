@@ -540,10 +540,10 @@ Err_Renamed:
             vh = spdMSelKeitou_Sheet1.RowCount
             scHeight = spdMSelKeitou_Sheet1.RowHeader.Rows(0).Height * vh + 2 * GBL_DPIFactorY
         End If
-        ' This keeps the viewport from running past the last row. With 20 rows, vh 12 and top 15,
-        ' 12+15-1 = 26 > 20, so the top becomes 20-12+1 = 9.
-        If vh + spdMSelKeitou.GetViewportTopRow(0) - 1 > spdMSelKeitou_Sheet1.RowCount Then
-            spdMSelKeitou.SetViewportTopRow(0, spdMSelKeitou_Sheet1.RowCount - vh + 1) '先頭に表示されていた行位置をセットする
+        ' This keeps the viewport from running past the last row. With 20 rows, vh 12 and 0-based
+        ' top 15, 12+15 = 27 > 20, so the top becomes 20-12 = 8.
+        If vh + spdMSelKeitou.GetViewportTopRow(0) > spdMSelKeitou_Sheet1.RowCount Then
+            spdMSelKeitou.SetViewportTopRow(0, spdMSelKeitou_Sheet1.RowCount - vh) '先頭に表示されていた行位置をセットする
         End If
         spdMSelKeitou.SetBounds(l, t, w - 2 * GBL_DPIFactorX, scHeight + spdMSelKeitou_Sheet1.ColumnHeader.Rows(0).Height)
         ' Only X and Y are applied, which pins the panel under the grid's bottom-right corner. The

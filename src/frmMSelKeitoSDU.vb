@@ -1136,8 +1136,8 @@ ReadKEITOU_Err:
 		
 		' If the visible rows would run past the last row, the top row is pulled back so the last
 		' page is full.
-		If ROWNG + spdMSelKeitou.GetViewportTopRow(0) - 1 > spdMSelKeitou_Sheet1.RowCount Then
-			spdMSelKeitou.SetViewportTopRow(0, spdMSelKeitou_Sheet1.RowCount - ROWNG + 1)
+		If ROWNG + spdMSelKeitou.GetViewportTopRow(0) > spdMSelKeitou_Sheet1.RowCount Then
+			spdMSelKeitou.SetViewportTopRow(0, spdMSelKeitou_Sheet1.RowCount - ROWNG)
 		End If
 		' The grid is 2 scaled pixels narrower than the given width. pnlUnderR is then placed
 		' under its right edge, so it moves with the grid.

@@ -502,8 +502,8 @@ ErrorExit:
             If spdMRoom_Sheet1.RowCount < dmy Then dmy = spdMRoom_Sheet1.RowCount
 
             ' This scrolls up when the current top row would leave blank space below the last row.
-            If (dmy + spdMRoom.GetViewportTopRow(0) - 1) > spdMRoom_Sheet1.RowCount Then
-                spdMRoom.SetViewportTopRow(0, spdMRoom_Sheet1.RowCount - dmy + 1)
+            If (dmy + spdMRoom.GetViewportTopRow(0)) > spdMRoom_Sheet1.RowCount Then
+                spdMRoom.SetViewportTopRow(0, spdMRoom_Sheet1.RowCount - dmy)
             End If
 
             spdMRoom.SetBounds(spdMRoom.Left, spdMRoom.Top, spdMRoom.Width, spdMRoom_Sheet1.Rows(0).Height * dmy + 2)

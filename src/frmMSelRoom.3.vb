@@ -82,8 +82,8 @@ Partial Friend Class frmMSelRoom
 
             ' When the visible rows would run past the last row, the top row is moved back so the
             ' last row stays at the bottom.
-            If (ReSizeH + spdMRoom.GetViewportTopRow(0) - 1) > spdMRoom_Sheet1.RowCount Then
-                spdMRoom.SetViewportTopRow(0, spdMRoom_Sheet1.RowCount - ReSizeH + 1)
+            If (ReSizeH + spdMRoom.GetViewportTopRow(0)) > spdMRoom_Sheet1.RowCount Then
+                spdMRoom.SetViewportTopRow(0, spdMRoom_Sheet1.RowCount - ReSizeH)
             End If
 
             Call TabResize.gResizeSpreadV(Me.spdMRoom, ViewHeight)
