@@ -168,6 +168,7 @@ Partial Friend Class frmMACU
 				pn.Color = MCol   'CORF
 				Dim myBrush As New System.Drawing.SolidBrush(MCol)
 				Ental.EllipseFill(myBrush, PtX(jj) - 4, PtY(jj) + 4, 8, 8)
+				myBrush.Dispose()
 			End If
 		Next ii
 		' Labels are drawn in a second pass so that their white discs cover every marker drawn in
@@ -236,6 +237,8 @@ Partial Friend Class frmMACU
 
 
 		Next ii
+		pn.Dispose()
+		fnt.Dispose()
 		GBLDebugTrace.ZZExit("PlotSenzuSub")
 	End Sub
 
@@ -313,6 +316,7 @@ Partial Friend Class frmMACU
 
 L0:
 		' The error is raised again to the caller with a message naming the ACU working file.
+		If f > 0 Then FileClose(f)
 		ReadACUrec = -2
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ACU")
 		Err.Raise(Err.Number, Err.Source, Err.Description)
