@@ -111,6 +111,10 @@ Partial Friend Class frmMACU
                                 D(8) = ROOMZONE.Zone(1).Qr.qcLH16
                                 D(9) = ROOMZONE.Zone(1).Qr.qhSH
                                 D(10) = ROOMZONE.Zone(1).Qr.qhLH
+                            Else
+                                For KN = 1 To UBound(D)
+                                    D(KN) = 0
+                                Next KN
                             End If
                         ElseIf GBL_KEITOU.Syukei = 20103 Or gblIsPacGaichoKi(GBL_KEITOU) Then
                             ' パッケージ型は全負荷合算(FAC.Zone(0)に入っている)
@@ -281,6 +285,8 @@ Err_Renamed:
         ' The message is replaced with a file-specific one, so error 57 (file) and error 7
         ' (memory) can be told apart, then the error is raised to the caller.
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")  'ファイルのERR：57とメモリのERR：7を判別するため
+        If FP > 0 Then FileClose(FP)
+        If FP_ZON > 0 Then FileClose(FP_ZON)
         Err.Raise(Err.Number, Err.Source, Err.Description)
 Exit_ReadHEYA:
         If FP > 0 Then FileClose(FP)
