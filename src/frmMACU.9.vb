@@ -213,7 +213,13 @@ Partial Friend Class frmMACU
                     End If
                 End If
                 'definedspread
-                spdAirCond_1_Sheet1.Rows(MaxRow - 1).StyleName = spdAirCond_1_Sheet1.Rows(0).StyleName
+                If MaxRow > 0 Then
+                    If (frm.name = "frmMACU") Then
+                        spdAirCond_1_Sheet1.Rows(MaxRow - 1).StyleName = spdAirCond_1_Sheet1.Rows(0).StyleName
+                    Else
+                        frmMSenzu.spdAirCond_1_Sheet1.Rows(MaxRow - 1).StyleName = frmMSenzu.spdAirCond_1_Sheet1.Rows(0).StyleName
+                    End If
+                End If
         End Select
 
         For k = 0 To spdAirCond_0_Sheet1.ColumnCount - 1
