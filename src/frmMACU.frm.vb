@@ -65,6 +65,8 @@ Partial Friend Class frmMACU
                 EventArgs.Graphics.ResetTransform()
             Next
         End If
+        MSFONT10.Dispose()
+        MSFONT9.Dispose()
     End Sub
 
     Private Sub spdTitle_CellClick(ByVal EventSender As System.Object, ByVal EventArgs As FarPoint.Win.Spread.CellClickEventArgs) Handles spdTitle.CellClick
