@@ -163,7 +163,8 @@ Partial Friend Class frmMDCU
 
                 ' An unchanged value (within 0.1) or one of 0.01 or less falls back to the cooling
                 ' air volume Qrc.
-                If System.Math.Abs(dth_r - dth_r2) <= 0.1 Or dth_r2 <= 0.01 Then
+                Dim QrhDefault As Boolean = System.Math.Abs(dth_r - dth_r2) <= 0.1 Or dth_r2 <= 0.01
+                If QrhDefault Then
 
                     dth_rt = RoomBuf(RowRoom).ShH / (PVT_fsk2 * (RoomBuf(RowRoom).ACV.Qr - RoomBuf(RowRoom).OAV))
                     dth_rt = Round.AROUND(dth_rt, 10)
@@ -186,7 +187,7 @@ Partial Friend Class frmMDCU
                     RoomBuf(RowRoom).ACV.Qr = RoundAce.RoundExtention(Qr_r, 2)
                     RoomBuf(RowRoom).ACV.dth = Round.AROUND(dth_rt, 10)
 
-                    If System.Math.Abs(dth_r - dth_r2) <= 0.1 Or dth_r2 <= 0.01 Then
+                    If QrhDefault Then
                         RoomBuf(RowRoom).InpFlag = 0
                         RoomBuf(RowRoom).QrhInp = 0
                     Else
@@ -254,12 +255,12 @@ Partial Friend Class frmMDCU
             Else
                 dthr_dcu = (qm(9)) / (PVT_fsk2 * RoomBuf(0).ACV.qv)
             End If
-            If RoomBuf(0).ACV.Qr = 0 Then
+            If QSUM = 0 Then
                 dthr = 0
             Else
                 ' This equals dthr_dcu * (1 - OAtot / Qr). For example, dthr_dcu 10, OAtot 500 and
                 ' Qr 2000 give 10 - 2.5 = 7.5.
-                dthr = CSng(dthr_dcu - DCUDATA.Ventirate.OAtot / RoomBuf(0).ACV.Qr * dthr_dcu)
+                dthr = CSng(dthr_dcu - DCUDATA.Ventirate.OAtot / QSUM * dthr_dcu)
             End If
 
             ' The totals row is written only after every room is summed, so CalAirCond and
