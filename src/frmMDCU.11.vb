@@ -80,6 +80,8 @@ Partial Friend Class frmMDCU
                 EventArgs.Graphics.ResetTransform()
             Next
         End If
+        myFont1.Dispose()
+        myFont2.Dispose()
 
     End Sub
 
