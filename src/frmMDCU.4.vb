@@ -69,6 +69,7 @@ Partial Friend Class frmMDCU
 ErrorHandler:
         ii = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ROM")
+        If fn > 0 Then FileClose(fn)
         Err.Raise(Err.Number, Err.Source, Err.Description)
 
     End Function
@@ -413,6 +414,7 @@ ErrorHandler:
             ' Draw a dot.
             Dim bsh_black As New SolidBrush(col2Color)
             Call EllipseFill(bsh_black, X(Cno) - 4, Y(Cno) + 4, 8, 8)
+            bsh_black.Dispose()
         Next i
 
 
@@ -501,6 +503,8 @@ ErrorHandler:
         Next i
 
 
+        p_drawing.Dispose()
+        font.Dispose()
         AppMain.GBLDebugTrace.ZZExit("PlotSenzuSub")
 
     End Sub
@@ -577,6 +581,7 @@ ErrorHandler:
 ErrorHandler:
         ii = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル DCU")
+        If fn > 0 Then FileClose(fn)
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
 #End Region
