@@ -34,6 +34,7 @@ Partial Friend Class frmMDCU
 		RoomBuf(0).ACV.Qrc = 0
 		RoomBuf(0).ACV.Qrh = 0
 		RoomBuf(0).ACV.Qr = 0
+		RoomBuf(0).SHc = 0
 
 		CalSw = 0   '送風量が変わった時にセットする
 		For N = 1 To RoomNum   ' 室負荷処理のメインルーチン
@@ -75,8 +76,12 @@ Partial Friend Class frmMDCU
             RoomBuf(0).ACV.qv = RoomBuf(0).ACV.qv + RoomBuf(N).ACV.qv
 
             ''    室負荷送風量
-            A = RoomBuf(N).SHc / (PVT_fsk2 * DT)
-            IQr = CInt(Round.AROUND(A, 1))
+            If System.Math.Abs(DT) < 0.001 Then
+                IQr = 0
+            Else
+                A = RoomBuf(N).SHc / (PVT_fsk2 * DT)
+                IQr = CInt(Round.AROUND(A, 1))
+            End If
 
             ' V1 acts as a floor on the supply airflow. CHAR1 is stored in mq to record which
             ' value won (1 = load, 2 = V1).
@@ -373,9 +378,9 @@ Partial Friend Class frmMDCU
 
         Else   ''混合空気処理
 
-            TEMP = AirCond(1, 2).t
-            X(1) = AirCond(1, 2).X
-            H(1) = AirCond(1, 2).h
+            TEMP = AirCond(4, 2).t
+            X(1) = AirCond(4, 2).X
+            H(1) = AirCond(4, 2).h
 
             Q(1) = tq0
 
@@ -653,6 +658,7 @@ ErrorHandle: '上層でエラー表示するのでここでは不要
 
         ' The error is re-raised with a file message, and the caller shows it.
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ACU")
+        If ERRCOD > 0 Then FileClose(ERRCOD)
         Err.Raise(Err.Number, Err.Source, Err.Description)
 
         frmACE.MDIEnabled = True

@@ -369,6 +369,30 @@ Public Class EquipTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub DoubleCoil_HeatingMixedAir_TakesInTheOutdoorAir()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                ' the room's winter air 22 °C / 0.0065 kg/kg, and outdoor air for 10 persons at 30 m3/h
+                ProgramFixture.Click(f.frmACE.cmdFuka)
+                For Each cv In {(RoomFukaInp.cl_FInp_Col_RWDB, "22"), (RoomFukaInp.cl_FInp_Col_RWx, "0.0065"),
+                                (RoomFukaInp.cl_FInp_Col_NHito, "10"), (RoomFukaInp.cl_FInp_Col_Gaiki, "30")}
+                    TypeCell(f.frmEditRoom.spdEditRoom, 0, cv.Item1, cv.Item2)
+                Next
+                ProgramFixture.Click(f.frmEditRoom.cmdOK)
+                NewSystem("D2", Function(k) k.optDCU)
+                AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() ProgramFixture.Click(f.frmMInpRoom.cmdOK))
+                ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
+                ' 空気状態 暖房: the mixed air takes in the drier outdoor air, so its x is below the room's
+                Dim tab = f.frmMDCU.tabMACU
+                tab.SelectedIndex = tab.TabPages.Cast(Of TabPage)().ToList().FindIndex(Function(p) p.Text = "空気状態 暖房")
+                Dim sheet = f.frmMDCU.spdAirCond_1_Sheet1
+                Dim r = Enumerable.Range(0, sheet.RowCount).First(Function(i) sheet.Cells(i, 0).Text.Trim() = "混合空気")
+                Assert.InRange(Val(sheet.Cells(r, 4).Text), 0.0001, 0.0063)
+                ProgramFixture.Click(f.frmMDCU.cmdOK)
+            End Sub)
+    End Sub
+
     ' ---- job 28: desiccant system ----
 
     <Fact>
