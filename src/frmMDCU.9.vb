@@ -223,6 +223,13 @@ ErrorHandler:
             FileClose(fileNo)
         End If
 
+        If fileErr < 0 Then
+            MsgBox("ファイルを開けませんでした。", MsgBoxStyle.Exclamation)
+            Me.Enabled = True
+            frmACE.MDIEnabled = True
+            Exit Sub
+        End If
+
         frmMSelRoom.Close()
         frmMSelKeito.EndChildForm(True)
 
@@ -232,6 +239,11 @@ ErrorHandler:
 
 ErrorHandler:
         GBLDebugTrace.TraceBack()
+
+        If fileNo > 0 Then
+            FileClose(fileNo)
+            fileNo = 0
+        End If
 
         Me.Enabled = True
         frmACE.MDIEnabled = True
