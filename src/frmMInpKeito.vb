@@ -504,7 +504,10 @@ Form_Resize_Err:
         System.Windows.Forms.Application.DoEvents()
         check = CheckInpKeitou() 'データのチェック
         If check = 0 Then
-            Modify_Keitou() '追加･修正
+            If Modify_Keitou() < 0 Then '追加･修正
+                MsgBox("系統情報の書き込みに失敗しました。", MsgBoxStyle.Exclamation, "系統情報の入力")
+                Exit Sub
+            End If
             frmMSelKeito.SetKeitou()
             GBL_Appli.GetActiveDocument.ModifiedFlag = True
             LastCond = True
