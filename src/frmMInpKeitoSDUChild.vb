@@ -298,7 +298,7 @@ ErrorHandler:
         Dim iRet As Short
         iRet = CheckInpKeitou()
         If iRet = 0 Then
-            Call Modify_Keitou()
+            If Modify_Keitou() < 0 Then Exit Sub
             ' Refreshes the parent's list after the save.
             frmMSelKeitoSDU.SetKeitou()
             GBL_Appli.GetActiveDocument.ModifiedFlag = True
