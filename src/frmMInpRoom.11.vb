@@ -194,7 +194,7 @@ SysError:
             ' Set only after MoveFuka has run with the previous key.
             a_Rkey = 13
             ' After a restore, the loads are recomputed with the routine for this equipment type.
-            ' Syukei Mod 100 values other than 1 to 5 leave type 3 without a recompute.
+            ' Syukei Mod 100 values below 1 leave type 3 without a recompute.
             Select Case PVT_Itype
                 Case 1 To 2
                     FUKA_RESULT = ComputeFCU(X, Y)
@@ -203,7 +203,7 @@ SysError:
                         Case 1 To 4
                             FUKA_RESULT = ComputeACP(X, Y)
 
-                        Case 5
+                        Case Is >= 5
                             FUKA_RESULT = ComputeACPM(X, Y)
 
                     End Select
@@ -571,7 +571,7 @@ SysError:
                 ' the stored pair. For example, 20.0 × 2.70 = 54.0.
                 KK1 = ROOMDATA.ROOM.MENSEKI * ROOMDATA.ROOM.TAKASA
                 ROOMDATA.ROOM.Youseki = Round.DROUND(KK1, 10)
-                spdMRoom_Sheet1.Cells(0, 5).Text = Strf_.strform(ROOMDATA.ROOM.Youseki, 6, 1)
+                spdMRoom_Sheet1.Cells(0, 5).Text = Strf_.strform(ROOMDATA.ROOM.Youseki, 8, 1)
                 PVT_SpdError = False
 
             Case 5
@@ -583,7 +583,7 @@ SysError:
                 spdMRoom_Sheet1.Cells(0, 4).Text = Strf_.strform(kk, 6, 2)
                 ROOMDATA.ROOM.TAKASA = kk
                 KK1 = ROOMDATA.ROOM.MENSEKI * ROOMDATA.ROOM.TAKASA
-                ROOMDATA.ROOM.Youseki = Round.DROUND(KK1, 100)
+                ROOMDATA.ROOM.Youseki = Round.DROUND(KK1, 10)
                 spdMRoom_Sheet1.Cells(0, 5).Text = Strf_.strform(ROOMDATA.ROOM.Youseki, 8, 1)
                 PVT_SpdError = False
 

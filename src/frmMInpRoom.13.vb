@@ -100,7 +100,7 @@ ErrorHandler:
         Call InpCtrl_負荷修正(PVT_Itype, MaxG, Area, Dat, Zone, qm, grp1dt, grp3dt, grp4dt, SKATA, G, Z, qmo, qmg, a_Rkey)
 
         ' Capacity is recalculated only for equipment types 1 to 3. For type 3 it also depends on
-        ' Syukei Mod 100: 1 to 4 use ComputeACP, 5 uses ComputeACPM, and any other value
+        ' Syukei Mod 100: 1 to 4 use ComputeACP, 5 and above use ComputeACPM, and any other value
         ' recalculates nothing.
         If a_Rkey > 10 And a_Rkey < 100 Then
             Select Case PVT_Itype
@@ -111,7 +111,7 @@ ErrorHandler:
                     Select Case gblAce.GBL_KEITOU.Syukei Mod 100
                         Case 1, 2, 3, 4
                             K1 = ComputeACP(G, Z)
-                        Case 5
+                        Case Is >= 5
                             K1 = ComputeACPM(G, Z)
                     End Select
 
@@ -347,7 +347,7 @@ ErrorHandler:
                 Select Case gblAce.GBL_KEITOU.Syukei Mod 100
                     Case 1, 2, 3, 4
                         Cancel = ComputeACP()
-                    Case 5
+                    Case Is >= 5
                         Cancel = ComputeACPM()
                 End Select
 

@@ -671,12 +671,12 @@ L0:
         Case 1, 2
           rtn = ComputeFCU(ZoneFromIdx, ZoneWhereIdx)
         Case 3
-          ' A Syukei remainder other than 1 to 5 leaves rtn unset and recalculates nothing, yet
-          ' flags are still cleared.
+          ' A Syukei remainder below 1 leaves rtn unset and recalculates nothing, yet flags are
+          ' still cleared.
           Select Case (gblAce.GBL_KEITOU.Syukei Mod 100)
             Case 1, 2, 3, 4
               rtn = ComputeACP(ZoneFromIdx, ZoneWhereIdx)
-            Case 5
+            Case Is >= 5
               rtn = ComputeACPM(ZoneFromIdx, ZoneWhereIdx)
           End Select
       End Select
