@@ -54,23 +54,26 @@ Partial Friend Class frmMInpRoom
             graph(i) = System.Drawing.Graphics.FromImage(PVT_bmp(i))
         Next
 
-        Call SmartPrint("[m^3@/h]", Me.picUNIT(0), graph(0), New Font("ＭＳ Ｐ明朝", 11), 5)
+        Dim fntMincho11 As New Font("ＭＳ Ｐ明朝", 11)
+        Dim fntGothic11 As New Font("ＭＳ Ｐゴシック", 11)
+        Dim fntGothic105 As New Font("ＭＳ Ｐゴシック", 10.5)
+        Call SmartPrint("[m^3@/h]", Me.picUNIT(0), graph(0), fntMincho11, 5)
         Me.picUNIT(0).BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.picUNIT(0).BringToFront()
         For i = 1 To 4
-            Call SmartPrint("m^3@/h", Me.picUNIT(i), graph(i), New Font("ＭＳ Ｐゴシック", 11), 5)
+            Call SmartPrint("m^3@/h", Me.picUNIT(i), graph(i), fntGothic11, 5)
             Me.picUNIT(i).BorderStyle = System.Windows.Forms.BorderStyle.None
         Next i
-        Call SmartPrint("[m^3@]", Me.picUNIT(5), graph(5), New Font("ＭＳ Ｐゴシック", 10.5), 5)
+        Call SmartPrint("[m^3@]", Me.picUNIT(5), graph(5), fntGothic105, 5)
         Me.picUNIT(5).BorderStyle = System.Windows.Forms.BorderStyle.None
 
-        Call SmartPrint("m^3@/h", Me.picUNIT(7), graph(7), New Font("ＭＳ Ｐゴシック", 11), 5)
+        Call SmartPrint("m^3@/h", Me.picUNIT(7), graph(7), fntGothic11, 5)
         Me.picUNIT(7).BorderStyle = System.Windows.Forms.BorderStyle.None
 
-        Call SmartPrint("%", Me.picUNIT(8), graph(8), New Font("ＭＳ Ｐゴシック", 11), 5)
+        Call SmartPrint("%", Me.picUNIT(8), graph(8), fntGothic11, 5)
         Me.picUNIT(8).BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.picUNIT(5).BringToFront()                  '３次元立体表示
-        Call SmartPrint("[m^3@/h]", Me.picUNIT(6), graph(6), New Font("ＭＳ Ｐ明朝", 11), 5)
+        Call SmartPrint("[m^3@/h]", Me.picUNIT(6), graph(6), fntMincho11, 5)
         Me.picUNIT(6).BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.picUNIT(6).BringToFront()                '３次元立体表示
         ' Each Graphics is disposed once its text is drawn, and Invalidate makes the picture box
@@ -79,6 +82,9 @@ Partial Friend Class frmMInpRoom
             graph(i).Dispose()
             Call Me.picUNIT(i).Invalidate()
         Next i
+        fntMincho11.Dispose()
+        fntGothic11.Dispose()
+        fntGothic105.Dispose()
 
         PVT_ISSDUSantei = False
         'システムに変更あり、かつ負荷計算してる場合
@@ -479,7 +485,7 @@ ErrorHandler:
                 Dim wRowCnt As Short = CShort(Row - 3)
                 Call ACEMP(wRowCnt)                   'MPAC入力画面を開く
             End If
-        ElseIf PVT_IsMPacGUnitR = True And Me.spdACPMDetails_Sheet1.ActiveRowIndex = PVT_GRows + 3 Then
+        ElseIf PVT_IsMPacGUnitR = True And Row = PVT_GRows + 3 Then
             wDirection2 = Me.spdACPMDetails_Sheet1.Cells(CInt(Row), 0).Text
             wDirection = Me.spdACPMDetails_Sheet1.Cells(CInt(Row), 1).Text
             If Microsoft.VisualBasic.Left(wDirection, 1) = "-" Then
@@ -488,10 +494,12 @@ ErrorHandler:
                 Exit Sub
             End If
 
-            Me.Hide()
-            ' PVT_GRows is 6 here, so ACEMP takes its MPacMultiGU branch, which opens only for
-            ' ACPNum of 6 or more.
-            Call ACEMP(PVT_GRows)
+            If Me.spdACPMDetails_Sheet1.Cells(CInt(Row), CInt(Col)).Locked = False Then
+                Me.Hide()
+                ' PVT_GRows is 6 here, so ACEMP takes its MPacMultiGU branch, which opens only for
+                ' ACPNum of 6 or more.
+                Call ACEMP(PVT_GRows)
+            End If
         End If
     End Sub
     'UPGRADE_WARNING: イベント spdACPMDetails.KeyUp に対するハンドラーの宣言が更新されました。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="A9E4979A-37FA-4718-9994-97DD76ED70A7"' をクリックしてください。
