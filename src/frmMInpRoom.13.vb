@@ -393,6 +393,7 @@ ErrorHandler:
         gblAce.GBL_KEITOU.SenteiFlagGU = 0
         ROOMZONE.SenteiFlagGU = 0
 
+        Call AppMain.GBLDebugTrace.ZZExit("SanteiFlagClearAll")
         Exit Sub
 ErrorHandler:
         Call AppMain.GBLDebugTrace.ZZExit("SanteiFlagClearAll")
