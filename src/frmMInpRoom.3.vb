@@ -296,6 +296,7 @@ ST:
                             neckno = neckno - 1
                         End If
                         '使用先の負荷計算
+                        qmosum = 0
                         If (Zone(j).UseNo < 1) Or (Zone(j).UseNo >= 90) Then
                             qmosum = qmo(k, j)
 
