@@ -453,12 +453,11 @@ Partial Friend Class frmMInpRoom
             Zone(inum2).UseNo = 90 + a_itype
             For j = 1 To 12
                 If j <> 5 Then
+                    ' Only the envelope part moved from inum2 and rZone is added to column 1.
+                    qm(j, 1) = qm(j, 1) + qmg(j, inum2) + qmg(j, rZone)
                     qmg(j, 1) = qmg(j, 1) + qmg(j, inum2) + qmg(j, rZone)
                     qmg(j, inum2) = 0
                     qmg(j, rZone) = 0
-                    ' Uses qmg(j, 1) after it has been updated, so the pooled envelope total is
-                    ' added to column 1.
-                    qm(j, 1) = qm(j, 1) + qmg(j, 1)
                     ' The restored zone gets its share of the original load, rounded: qmo 800 at
                     ' PRShare 100 gives 800. The same amount is taken from rZone.
                     qm(j, inum2) = CInt(Round.DROUND(qmo(j, inum2) * Zone(inum2).PRShare / 100.0, 1))
