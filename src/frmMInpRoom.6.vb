@@ -465,7 +465,7 @@ EDTZONE_MT_End:
             a_LastCond = -1
         Else
             For i = 1 To frmMSelRoom.spdMRoom_Sheet1.RowCount
-                If i <> frmMSelRoom.spdMRoom_Sheet1.GetSelection(0).Row - 1 Then
+                If i <> frmMSelRoom.spdMRoom_Sheet1.GetSelection(0).Row + 1 Then
                     ' Both sides are right-trimmed, so "A1 " matches "A1", but leading spaces
                     ' still count. The search stops at the first match.
                     If RTrim(frmMSelRoom.spdMRoom_Sheet1.Cells(i - 1, 1).Text) = RTrim(tmp) Then
