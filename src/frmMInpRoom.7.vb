@@ -202,7 +202,7 @@ Partial Friend Class frmMInpRoom
                     dKanki = 1.2 * ACPI(i).Plan.OaforGs2 * (ACPI(i).Plan.xi - ACPI(i).Plan.woX)             ' 当該機械器具の換気吹出量(冷房)??
                 Else
                     dKasitsu = 1.2 * ACPI(i).Plan.OA(1) * (ACPI(i).Plan.xi - gsGetKasitsuX(ACPI(i).Plan))     ' 当該機械器具の換気多数室か吹出量(冷房)
-                    dKasitsu = 0
+                    dKanki = 0
                 End If
 
                 If ACPI(i).Plan.Kata <> grp4dt(2, i) Then ACPI(i).MachineM.Kataban = "********"  ': 台数変更データ用を初期化する。
