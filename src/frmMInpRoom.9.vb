@@ -252,11 +252,11 @@ L0:
       Zone(5).OAShare = 0
     End If
 
-    ' A zone among 2 to 5 whose UseNo is 0 to 16 is folded into the first zone whose direction
+    ' A zone among 2 to 5 whose UseNo is 1 to 16 is folded into the first zone whose direction
     ' equals that UseNo. All load rows except 5 are moved and zeroed there, and so are area and
     ' outside-air share. Row 5 is skipped because the loop below rebuilds it from the merged rows.
     For i = 2 To 5
-      If Zone(i).UseNo >= 0 And Zone(i).UseNo <= 16 Then
+      If Zone(i).UseNo >= 1 And Zone(i).UseNo <= 16 Then
         For nn = 1 To 5
           If grp4dt(1, nn) = Zone(i).UseNo Then
             For j = 1 To 12
