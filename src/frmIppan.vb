@@ -283,7 +283,7 @@ Friend Class frmIppan
         PVT_Bukken.sngTo8 = Round.AROUND(CSng(Strf_.ChgVal((txtTo8.Text))), 10)              '室負荷計算用温度
         '地名                                                                    19/01/04
         PVT_Mech_Bukken.CHIMEInum = CShort(cboChimei(0).SelectedIndex + 1)
-        PVT_Mech_Bukken.NDIR = cboChimei(0).Items.Item(PVT_Mech_Bukken.CHIMEInum - 1).ToString    '19/01/04
+        If PVT_Mech_Bukken.CHIMEInum > 0 Then PVT_Mech_Bukken.NDIR = cboChimei(0).Items.Item(PVT_Mech_Bukken.CHIMEInum - 1).ToString    '19/01/04
 
         '軽量計算     19/03/09
         If CBool(chkFuryo.Checked) Then

@@ -214,7 +214,7 @@ cmdCANCEL_Click_Error:
 		frmACE.MDIEnabled = False
 		
         PVT_Mech_Bukken.CHIMEInum = cboChimei(0).SelectedIndex + 1
-        PVT_Mech_Bukken.NDIR = cboChimei(0).Items(PVT_Mech_Bukken.CHIMEInum - 1).ToString
+        If PVT_Mech_Bukken.CHIMEInum > 0 Then PVT_Mech_Bukken.NDIR = cboChimei(0).Items(PVT_Mech_Bukken.CHIMEInum - 1).ToString
 
         ' sngTo is the highest of the four summer hourly DB values. For 30.7, 33.7, 34.3 and 33.4
         ' it is 34.3.
@@ -303,6 +303,7 @@ cmdRESET_Click_Error:
 		If state = True Then
             For ChimeiRec = 1 To 4
                 PVT_Mech_PlanCondMan.soDB(ChimeiRec - 1) = hourDB(ChimeiRec)
+                PVT_Mech_PlanCondMan.soInpFlg(ChimeiRec - 1) = 1
             Next ChimeiRec
             PVT_Mech_Bukken.sDB2 = odbParam(2)
 			Call Recalc_oh()

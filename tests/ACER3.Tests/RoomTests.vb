@@ -417,6 +417,31 @@ Public Class RoomTests
                            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OutdoorConditions_WithNoPlaceChosen_OkClosesAndKeepsTheTypedDB()
+        VentTests.WatchErrorBoxes()
+        ProgramFixture.Run(Sub()
+                               Assert.Equal(0S, GBL_Appli.NewDocEvent())
+                               ' no place (地名) chosen, as AceUMA leaves a project read from an older file
+                               Gbl_DRATELIN.Gbl_Mech_Bukken.CHIMEInum = 0
+                               FILJNL.JNLPUT()
+                               Click(ProgramFixture.Forms.frmACE.cmdFuka)
+                               Dim f = ProgramFixture.Forms.frmEditRoom
+                               Click(f.cmdOnd)
+                               Dim mi = ProgramFixture.Forms.frmMIppan
+                               Assert.Equal(-1, mi.cboChimei(0).SelectedIndex)
+                               TypeCell(mi.spdOnshitudo, 0, 0, "32")
+                               Click(mi.cmdOK)
+                               Assert.Empty(VentTests.errors)
+                               Assert.False(mi.Visible)
+                               TypeRoom(f, 0, "1", "101", "Office")
+                               Click(f.cmdOK)
+                               Gbl_OND.Gbl_Mech_PlanCondMan.soDB(0) = 0
+                               FILOND.ONDGET()
+                               Assert.Equal(32.0F, Gbl_OND.Gbl_Mech_PlanCondMan.soDB(0))
+                           End Sub)
+    End Sub
+
     ' ---- job 16: ファイルから読み込み ----
 
     <Fact>
