@@ -226,6 +226,7 @@ ExecPrintEND:
                                                 PortraitHead, PortraitTop, PortraitBottom, _
                                                     PortraitFoot, ReportFieldName, PrintFieldData, _
                                                         WorkBuffer(0), "ACE ＦＣＵ一覧")
+        If RT <> 0 Then GoTo Prn_Initialize_END
         ' --- 罫線印字モードセット --------------------------------------------------------
         RT = GBLCoRep.ISEC_COSetLong( 2, 60, 0)
 
@@ -483,6 +484,7 @@ NextFCU:
 		Next
 		'-- 終了処理
 ReadFCUChk_END: 
+		ReadFCUChk = ResURN
 		If KILENUM > 0 Then FileClose( KILENUM)
 
         GBLDebugTrace.ZZExit( "ReadFCUChk " & CStr(ResURN))
@@ -540,7 +542,7 @@ ReadFCUChk_ERR:
         FileName = gblAce.GBL_WorkingDirectory & ".FCC"
         KILENUM = FILOPEN.FileOpenMan( FileName, "RAND_R", Len(PVTfcudata))
         If KILENUM < 0 Then
-            RET = -1
+            ResURN = -1
             GoTo ReadFCUDT_END
         End If
 
@@ -586,7 +588,7 @@ ReadFCUDT_ERR:
         FileName = gblAce.GBL_WorkingDirectory & ".KEI"
         KILENUM = FILOPEN.FileOpenMan( FileName, "RAND_R", Len(KEITOU))
         If KILENUM < 0 Then
-            RET = -1
+            ResURN = -1
             GoTo ReadKeiFCU_END
         End If
 
@@ -869,6 +871,7 @@ ReadROOM_ERR:
             ' Codes above 4 end quietly and are still passed to gDispPreviewOrPDF. ExecPrint codes
             ' from 1 to 4, and negative codes, show the error dialog.
             If RetIntValue > 4 Then GoTo GBL_ExitProc
+            If RetIntValue <> 0 Then GoTo GoErr
 			RetIntValue = ExecPrint()
             If RetIntValue > 4 Then GoTo GBL_ExitProc
             If RetIntValue <> 0 Then GoTo GoErr
