@@ -1177,6 +1177,9 @@ ExitPart:
         'UPGRADE_WARNING: オブジェクト GBLCoRep.ISEC_COINITNAME の既定プロパティを解決できませんでした クリックしてください: https://go.microsoft.com/fwlink/?LinkId=506529
 
         IRC = GBLCoRep.ISEC_COINITNAME(wPprL, wPprT, wPgmMODE, wPAGEX, wDirX, wDirY, wPrnStartPageNum, wCanPrnEnd, wOBJScaleX, wOBJScaleY, wPARAM, wOBJ, 0, "ACE ダブルコイル空調システム 各室風量")
+        If IRC <> 0 Then
+            GoTo ExitPart
+        End If
 
         'UPGRADE_WARNING: オブジェクト GBLCoRep.ISEC_COSetLong の既定プロパティを解決できませんでした クリックしてください: https://go.microsoft.com/fwlink/?LinkId=506529
         IRC = GBLCoRep.ISEC_COSetLong(2, 60, 0)
@@ -1206,7 +1209,8 @@ ExitPart:
 
 
 ExitPart:
-        ' Only the last ISEC call's result is returned. Earlier return codes are overwritten.
+        ' A failed ISEC_COINITNAME result is returned as is. Otherwise only the last ISEC call's
+        ' result is returned, and earlier return codes are overwritten.
         Prn_Initialize = IRC
         'UPGRADE_WARNING: オブジェクト GBLDebugTrace.ZZExit の既定プロパティを解決できませんでした クリックしてください: https://go.microsoft.com/fwlink/?LinkId=506529
         GBLDebugTrace.ZZExit("Prn_Initialize")
@@ -1444,7 +1448,7 @@ BreakPart:
                 ' room, and ZoneRecNo selects the record.
                 ZoneFNO = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", 544)
 
-                If ZoneINO <> 0 Then
+                If ZoneFNO < 0 Then
                     IRC = -3
                     Exit Sub
                 End If
@@ -1692,6 +1696,9 @@ ErrorPointIRC1:
             ' go straight to closing and display.
             If ret > 4 Then
                 GoTo ExitExec
+            End If
+            If ret <> 0 Then
+                GoTo ErrorPart
             End If
 
             '印刷処理実行
