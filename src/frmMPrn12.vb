@@ -44,7 +44,8 @@ Friend Class frmMPrn12
 	End Function
 	
 	''' <summary>
-	''' Returns CANCEL when giSetObjFileName gives 999. Otherwise each setup call overwrites the
+	''' Returns CANCEL when giSetObjFileName gives 999. A failed printer driver or report
+	''' initialization call is returned as is. Otherwise each later setup call overwrites the
 	''' result, so the caller sees only the status of the final ISEC_CoSetString call.
 	''' </summary>
 	Private Function Prn_Initialize() As Short
@@ -114,7 +115,8 @@ Friend Class frmMPrn12
 			Prn_Initialize = GBLCoRep.ISEC_CoSetPrinterDriver(1, VB_v4x.WorkBuffer(0))
 			
 			'帳票初期設定(ファイル名指定）
-			Prn_Initialize = GBLCoRep.ISEC_COINITNAME(XMARGIN, YMARGIN, h, SSCnt, PagesHeight, PagesWidth, HeaderHeight, HeaderWidth, FooterHeight, FooterWidth, LoadFileName, DoFileName, 0, "ACE ダブルコイル空調システム 機器ごと")
+			If Prn_Initialize = FUNCTION_RETURN_SUCCESS Then Prn_Initialize = GBLCoRep.ISEC_COINITNAME(XMARGIN, YMARGIN, h, SSCnt, PagesHeight, PagesWidth, HeaderHeight, HeaderWidth, FooterHeight, FooterWidth, LoadFileName, DoFileName, 0, "ACE ダブルコイル空調システム 機器ごと")
+			If Prn_Initialize <> FUNCTION_RETURN_SUCCESS Then GBLDebugTrace.ZZExit(FUNCTION_NAME) : Exit Function
 			
 			'改ページモード（あらかじめ改ページを設定しておく）
 			Prn_Initialize = GBLCoRep.ISEC_COSetLong(2, 60)
@@ -171,9 +173,11 @@ Friend Class frmMPrn12
 		For i = 1 To KCNT
 			
 			'機器テーブルの読込み
-			Call DCUPrnSub.ReadDCUDT(i, pRec, PVTKEITO)
+			ReadRet = DCUPrnSub.ReadDCUDT(i, pRec, PVTKEITO)
 			
-			If ReadRet <> FUNCTION_RETURN_SUCCESS Then GoTo ExecPrint_ExceptionExit
+			' A system with no DCU record (5) is skipped; a failed read (negative) ends the job.
+			If ReadRet > FUNCTION_RETURN_SUCCESS Then Continue For
+			If ReadRet <> FUNCTION_RETURN_SUCCESS Then IRC = ReadRet : GoTo ExecPrint_ExceptionExit
 			
 			lblKeitou(0).Text = PVTKEITO(i).Kigou
 			lblKeitou(2).Text = PVTKEITO(i).Meisyou
@@ -221,7 +225,7 @@ Friend Class frmMPrn12
 ' This is the normal end, using ISEC_COTerm. Cancel and error paths use ISEC_ExceptionTerm
 ' instead. FileClose with no arguments closes every file opened through FileOpen.
 ExecPrint_Term: 
-		IRC = GBLCoRep.ISEC_COTerm()
+		If IRC = FUNCTION_RETURN_SUCCESS Then IRC = GBLCoRep.ISEC_COTerm() Else Call GBLCoRep.ISEC_COTerm()
 		FileClose()
 		
 		ExecPrint = IRC
@@ -332,6 +336,7 @@ ExecPrint_ExceptionExit:
 			' skips printing. It still reaches gDispPreviewOrPDF with that code.
 			If LL_Reside > 4 Then GoTo FormActivate_EXT
 			
+			If LL_Reside <> FUNCTION_RETURN_SUCCESS Then GoTo FormActivate_ERR
 			LL_Reside = ExecPrint()
 			
 			'キャンセルそれ以外は印刷終了
