@@ -149,8 +149,11 @@ Friend Class frmMPrn14
         '主処理 全ての建物を設定順に印刷===============================================================================
         For ILP = 1 To KCNT
             '構造体への退避
-            Call SDUPrnSub.ReadSDUDT(ILP, SDUDATA, PVTKEITO)
+            iRcDT = SDUPrnSub.ReadSDUDT(ILP, SDUDATA, PVTKEITO)
+            ' A system with no SDU record (5) is skipped; a failed read (negative) ends the job.
+            If iRcDT > 0 Then Continue For
             If iRcDT <> 0 Then
+                iRc = iRcDT
                 GoTo EndSub
             End If
             ' PVTKEITO is indexed from 1 to KCNT and has 150 as its upper bound. lblKeitou is only
