@@ -747,8 +747,7 @@ EXT:
 
 		Call GBLDebugTrace.ZZEnt("Prn_Initialize")
 
-		' Each call below overwrites Prn_Initialize, so the caller sees only the status of the
-		' last call made.
+		' The setup calls below stop at the first non-zero status, so the caller sees that status.
 		Prn_Initialize = 0
 
 		Call AppMain.GBL_Appli.GetPrintMargin(PMLEFT, PMRIGHT)
@@ -791,17 +790,24 @@ EXT:
         'プリンタの状態を取得し、印刷設定してから追加
         iRet = AppMain.GBLCoRep.ISEC_CoSetPrinterDriver(2, WorkBuffer(0))
         Prn_Initialize = GBLCoRep.ISEC_COINITNAME(LMAG, LWID, PrtKind2, TMAG, POrientation, PaperSize, M_PageSetkind, M_PageSetWidth, M_PageSetHeight, M_NewPaper, fName, BUF, 0, "ACE ﾕﾆｯﾄ形空調機 各室風量")
+        If Prn_Initialize <> 0 Then GoTo EXT
         ' ModelPrintでは、Preview,Printに共用
 
         Prn_Initialize = GBLCoRep.ISEC_COSetLong(2, 60)
+        If Prn_Initialize <> 0 Then GoTo EXT
 
         Prn_Initialize = GBLCoRep.ISEC_COSetLong(4, 1)
+        If Prn_Initialize <> 0 Then GoTo EXT
         Prn_Initialize = GBLCoRep.ISEC_COSetLong(10, -2147483630)
+        If Prn_Initialize <> 0 Then GoTo EXT
         Prn_Initialize = GBLCoRep.ISEC_COSetLong(11, -2147483643)
+        If Prn_Initialize <> 0 Then GoTo EXT
 
         ''True/False
         Prn_Initialize = GBLCoRep.ISEC_COSetLong(5, 1)
+        If Prn_Initialize <> 0 Then GoTo EXT
         Prn_Initialize = GBLCoRep.ISEC_CoSetString(6, "x")
+        If Prn_Initialize <> 0 Then GoTo EXT
 
         '拾形（式０）非表示
         Prn_Initialize = GBLCoRep.ISEC_CoLayerVisible("式0", False)
@@ -1381,6 +1387,7 @@ ErrorHandle:
         If IRC > 4 Then
             GoTo EXT
         End If
+        If IRC <> 0 Then GoTo ErrorHandle
 
         '印刷実行
         IRC = ExecPrint()
