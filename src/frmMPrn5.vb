@@ -222,7 +222,7 @@ Friend Class frmMPrn5
 
 		'*****　風量
 		If j = 0 Then
-			CDSDT = ACUDATA.Ventirate.Qs
+			CDSDT = ACUDATA.Machine.Q
 			I = GBLCoRep.ISEC_CoPrintDataField("FUURYOU", Strf_.Strf(CDSDT, 6, 0))
 
 			'*****　能力0
