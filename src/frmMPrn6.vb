@@ -130,7 +130,7 @@ Friend Class frmMPrn6
 			PVTTOTAL(1, C) = 0
 		Next C
 		'系統データ
-		ACP9_ReadACPDT(ISEQ, ACPDATA, PVTKEITO)
+		IRC = ACP9_ReadACPDT(ISEQ, ACPDATA, PVTKEITO)
 		If IRC <> 0 Then
 			Exit Sub
 		End If
@@ -615,7 +615,7 @@ ErrorHandler:
         IRC = 0
 
         '系統レコード
-        Call ACP9_ReadACPKei(KCNT, PVTKEITO)
+        IRC = ACP9_ReadACPKei(KCNT, PVTKEITO)
         If IRC <> 0 Then
             GoTo ExecPrint_ERR                                       '集計表用
         End If
@@ -625,7 +625,7 @@ ErrorHandler:
 		MaxG = 5                                                            '機器表単位(MaxG = 5)
 		Call PageCount(KCNT, MaxG, TPAG, IRC)
 		If IRC <> 0 Then
-            IRC = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+            Iret = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
             Iret = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 			GoTo ExecPrint_ERR
 		End If
@@ -634,7 +634,7 @@ ErrorHandler:
 				'判別条件
 				Call ACP9_ReadACPChk(ISEQ, HCNT, IRC)
 				If IRC <> 0 Then
-                    IRC = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+                    Iret = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
                     Iret = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
 					GoTo ExecPrint_ERR
 				End If
@@ -661,7 +661,7 @@ ErrorHandler:
 						GoTo ExecPrint_ERR
 					End If
                     If IRC <> 0 Then
-                        IRC = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+                        Iret = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
                         Iret = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
                         GoTo ExecPrint_ERR
                     End If
@@ -669,7 +669,7 @@ ErrorHandler:
             Next
 		Else
             IRC = 5
-            IRC = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+            Iret = AppMain.GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
             Iret = AppMain.GBLCoRep.ISEC_CoPrintOut(0)
             GoTo ExecPrint_ERR
         End If

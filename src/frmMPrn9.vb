@@ -138,7 +138,7 @@ Friend Class frmMPrn9
 		'//////////////////////////////////////////////////////////////////////////////////////////
 		'   データ読み込み
 		'//////////////////////////////////////////////////////////////////////////////////////////
-		Call ACP9_ReadACPDT(ISEQ, ACPDATA, PVTKEITO)
+		IRC = ACP9_ReadACPDT(ISEQ, ACPDATA, PVTKEITO)
 		If IRC = 0 Then
 			'//////////////////////////////////////////////////////////////////////////////////////////
 			
@@ -622,7 +622,7 @@ ErrorHandler:
 		Dim KLF As Short
 		
 		IRC = 0
-		ACP9_ReadACPKei(KeiH, PVTKEITO)
+		IRC = ACP9_ReadACPKei(KeiH, PVTKEITO)
 		If IRC = 0 Then
 			
 			PVTcount = 0
@@ -636,7 +636,7 @@ ErrorHandler:
 			'//////////////////////////////////////////////////////////////////////////////////////////
 			PageCount(KeiH, SebG, TPAG, IRC)
 			If IRC <> 0 Then
-				IRC = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+				KLF = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 				KLF = GBLCoRep.ISEC_CoPrintOut(0)
 				GoTo Bye
 			End If
@@ -652,7 +652,7 @@ ErrorHandler:
 					'読込み
 					ACP9_ReadACPChk(CSEL, SebH, IRC)
 					If IRC <> 0 Then
-						IRC = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+						KLF = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 						KLF = GBLCoRep.ISEC_CoPrintOut(0)
 						GoTo Bye
 					End If
@@ -673,7 +673,7 @@ ErrorHandler:
 							GoTo Bye
 							
 						ElseIf IRC <> 0 Then 
-							IRC = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+							KLF = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 							KLF = GBLCoRep.ISEC_CoPrintOut(0)
 							GoTo Bye
 						End If
@@ -682,7 +682,7 @@ ErrorHandler:
 			Else
 				
 				IRC = 5
-				IRC = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
+				KLF = GBLCoRep.ISEC_CoPrintDataField("TAIOHNEN", "（令和３年版）", 0)
 				KLF = GBLCoRep.ISEC_CoPrintOut(0)
 				GoTo Bye
 			End If
