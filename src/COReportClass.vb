@@ -223,14 +223,12 @@ ErrorHandler:
                     PVTCnJob = New Hos.CnDraw.CnPrintOutJob    '印刷用ジョブインスタンス生成
                     PVTCnJob.CnPrinter = PVTPrinterInfo    '前処理で指定されたプリンタ情報
                     ' The job is started before the form is opened. If the form then fails to
-                    ' open, the started job is aborted and PVTCnJob is cleared.
+                    ' open, the started job is aborted below and PVTCnJob is cleared.
                     PVTCnDraw.StartJob(PVTCnJob)       '印刷用ジョブ実行開始
                     Try
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     ' Exit Select skips the offset and default setup. rtn stays -3, which becomes
                     ' error 1001 with the form-open message.
@@ -262,8 +260,6 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -292,8 +288,6 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -318,8 +312,6 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -345,8 +337,6 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -378,6 +368,9 @@ ErrorHandler:
         ElseIf rtn = -2 Then
             ErrDispMsg = "フォームファイル名レングスエラー "
         ElseIf rtn = -3 Then
+            ' The job started before the form failed to open is aborted.
+            PVTCnJob = Nothing
+            PVTCnDraw.AbortJob()
             ErrDispMsg = "フォームファイル名オープンエラー "
         ElseIf rtn = -4 Then
             ErrDispMsg = "プリンタデバイスコンテキスト取得エラー "
@@ -472,8 +465,6 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -499,8 +490,6 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -526,8 +515,6 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -552,8 +539,6 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -578,8 +563,6 @@ ErrorHandler:
                         PVTCnForm = PVTCnDraw.OpenForm(fname)
                     Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                         rtn = -3
-                        PVTCnJob = Nothing
-                        PVTCnDraw.AbortJob()
                     End Try
                     If rtn = -3 Then Exit Select
                     PVTCnForm.OffsetX = mx
@@ -609,6 +592,9 @@ ErrorHandler:
         ElseIf rtn = -2 Then
             ErrDispMsg = "フォームファイル名レングスエラー "
         ElseIf rtn = -3 Then
+            ' The job started before the form failed to open is aborted.
+            PVTCnJob = Nothing
+            PVTCnDraw.AbortJob()
             ErrDispMsg = "フォームファイル名オープンエラー "
         ElseIf rtn = -4 Then
             ErrDispMsg = "プリンタデバイスコンテキスト取得エラー "

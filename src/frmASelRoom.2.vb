@@ -116,6 +116,7 @@ ErrorHandler:
     End Sub
 
     Private Sub DispTotal()
+        yojo = TALOA - TALBA
         Dim WORK As String
 
         WORK = strform(TALMEN, 7, 1) & vbTab
@@ -204,7 +205,6 @@ ErrorHandler:
                 LoadAirBalance = iRtn
             Else
                 '
-                yojo = TALOA - TALBA
                 Call DispRoom()
                 Call DispTotal()
             End If
@@ -408,7 +408,6 @@ Exit_Renamed:
                 ' The new row is appended at the end and is not re-sorted.
                 Call DispRoom1(RoomNum, RoomNum)
                 spdARoom.ResumeLayout()
-                yojo = TALOA - TALBA
                 Call DispTotal()
 
                 s = Picture1.Height

@@ -75,7 +75,6 @@ Partial Friend Class frmASelRoom
                 Next
                 spdARoom.ResumeLayout()
 
-                yojo = TALOA - TALBA
                 Call DispTotal()
                 Call ResizeSpd(Picture1.Height)
                 System.Windows.Forms.Application.DoEvents()
@@ -458,8 +457,6 @@ ErrorHandler:
             End If
             TALRA = TALRA + SELAIR(roomNo).RA
         End If
-
-        yojo = TALOA - TALBA
 
         DispRoom1(Row, roomNo)
         DispTotal()
