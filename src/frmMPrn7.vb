@@ -489,6 +489,7 @@ ErrorHandler:
                                 If SEIJYO = 1 Then
                                     SEIJYO = PrnACP24(DACPI, IPSTS, DKEIT, DROOMK, PacCommon)
                                     If SEIJYO <> 0 Then
+                                        Rtn = SEIJYO
                                         GoTo LAST
                                     End If
                                     DCNT += 1
@@ -501,6 +502,7 @@ ErrorHandler:
                     If iRec = KCNT And IPSTS <> 0 Then
                         SEIJYO = PrnACP24(DACPI, IPSTS, DKEIT, DROOMK, PacCommon)
                         If SEIJYO <> 0 Then
+                            Rtn = SEIJYO
                             GoTo LAST
                         End If
                         DCNT += 1
@@ -644,7 +646,7 @@ LAST:
             '系統記号
             strDate = "A" & I
             iPos = InStr(DKEIT(I), "^,^")
-            Rtn = GBLCoRep.ISEC_CoPrintDataField(strDate, Strings.Left(DKEIT(I), iPos), 0)
+            Rtn = GBLCoRep.ISEC_CoPrintDataField(strDate, Strings.Left(DKEIT(I), iPos - 1), 0)
             '系統名称
             strDate = "B" & I
             ' The name starts three characters past the start of the marker.

@@ -254,6 +254,17 @@ Public Class EquipPrintMoreTests
     End Sub
 
     <Fact>
+    Public Sub Package_List_PrintsTheSystemCodeAlone()
+        Dim p As List(Of String) = Nothing
+        Job(Sub()
+                SizedPackageDocument()
+                p = PrintKind(6)
+            End Sub)
+        ' 157 一覧表 (frmMPrn7): the system code ends before the "^,^" that joins it to the name
+        Assert.Equal("P1", EquipPrintTests.Field(p, "A1"))
+    End Sub
+
+    <Fact>
     Public Sub DoubleCoil_AirVolumes_Chart_AndUnitSheet()
         Dim pages As New List(Of List(Of String))
         Job(Sub()
