@@ -458,7 +458,7 @@ Friend Class frmMPrn8
 				
 				' Each summary page takes 17 rows. With ACPNum 40, TPCNT is 3 and the pages cover
 				' rows 1-17, 18-34 and 35-40.
-				TPCNT = Int(gblAcps.ACPNum / 17) + 1
+				TPCNT = Int(gblAcps.ACPNum / 17 + 0.999)
 				
 				While (GPrecordnum < gblAcps.ACPNum)
 					If KEITFLGNUM + 16 > gblAcps.ACPNum Then
