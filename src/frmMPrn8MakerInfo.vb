@@ -830,12 +830,12 @@ SOLDEVO_ERR:
         Dim wInp As String
         For wRow = 0 To spdMakerInfo_Sheet1.RowCount - 1
             For wCol = 0 To spdMakerInfo_Sheet1.ColumnCount - 1
-                If spdMakerInfo_Sheet1.Rows(wRow).Visible Then
-                    ' Fills each visible cell with text cut to the same 32 and 16 byte limits as
+                If spdMakerInfo_Sheet1.Rows(wRow).Visible AndAlso (GBL_OldStyle Or wCol > 0) Then
+                    ' Fills each visible maker cell with text cut to the same 32 and 16 byte limits as
                     ' the Change handler.
                     wInp = AppUtilForDotNet.MidB(CStr(PVTMakerRecNo) & "_" & wRow & "_" & wCol & "_123456789012345678901234567890", 1, IIf(CBool(wRow = 0) Or CBool(wRow = 2), 32, 16))
                     spdMakerInfo_Sheet1.Cells(wRow, wCol).Text = wInp
-                    PVTMKIData.MakerInfo(wCol, wRow) = wInp
+                    PVTMKIData.MakerInfo(If(GBL_OldStyle, wCol, wCol - 1), wRow) = wInp
                 End If
             Next wCol
         Next wRow
