@@ -37,6 +37,8 @@ Partial Friend Class frmMSDU
                 EventArgs.Graphics.ResetTransform()
             Next cnt
         End If
+        R6.Dispose()
+        R7.Dispose()
     End Sub
 
     Private Sub spdTitle_CellClick(ByVal EventSender As System.Object, ByVal EventArgs As FarPoint.Win.Spread.CellClickEventArgs) Handles spdTitle.CellClick
