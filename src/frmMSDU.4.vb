@@ -232,6 +232,7 @@ Partial Friend Class frmMSDU
 			' And binds tighter than Or, so the pen turns dashed at segment 4 for cooling or
 			' segment 5 for heating, and it stays dashed for every later segment of this plot.
 			If kind = 1 And n = 4 Or kind = 2 And n = 5 Then
+                pen.Dispose()
                 pen = New System.Drawing.Pen(C1, 1)
                 pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash
             End If
@@ -290,6 +291,7 @@ Partial Friend Class frmMSDU
             pen.Color = C1
             Dim fillBrush As New SolidBrush(C1)
             Call EllipseFill(fillBrush, x(ich) - 4, y(ich) + 4, 8, 8)
+            fillBrush.Dispose()
 NEXT_N2:
         Next 
 
@@ -363,6 +365,8 @@ NEXT_N2:
 
 NEXT_N4:
         Next 
+        pen.Dispose()
+        fnt.Dispose()
         Call AppMain.GBLDebugTrace.ZZExit("PlotSenzuSub")
 	End Sub
 	
@@ -437,6 +441,9 @@ FileOpenError:
         Call AppMain.GBLDebugTrace.ZZExit("ReadSDUrec " & CStr(BufferMaxRecNumber))
         Exit Function
 ReadSDUrecErr: 
+		If FileN > 0 Then
+            FileClose(FileN)
+		End If
 		BufferMaxRecNumber = - 2
         ' The error number is kept and raised again with a file-specific message.
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル SDU")
