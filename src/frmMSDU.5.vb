@@ -213,6 +213,8 @@ Partial Friend Class frmMSDU
 ErrorHandler:
         ReadHEYA = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
+        If ROMint > 0 Then FileClose(ROMint)
+        If ZON_FileNum > 0 Then FileClose(ZON_FileNum)
         Err.Raise(Err.Number, Err.Source, Err.Description)
 
     End Function
