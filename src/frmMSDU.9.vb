@@ -455,6 +455,7 @@ ERR_RTN:
 
 		Dim curText As Single
 
+		On Error GoTo ERR_RTN
 		'if between
 		Dim retCODE As Short = InputManSub.TextBoxNumInvalidRange(txtKashiKou)
 		curText = CSng(txtKashiKou.Text)
@@ -467,6 +468,11 @@ ERR_RTN:
 
 		SDUDATA.Ventirate.Kashikou = curText
 		txtKashiKou.Text = Strf_.strform(curText, 4, 2)
+		Exit Sub
+ERR_RTN:
+		GBLDebugTrace.TraceBack()
+		Me.Enabled = True
+		frmACE.MDIEnabled = True
 	End Sub
 
 	Private Sub txtPlanK4_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPlancK4r.Enter, txtPlanhK4r.Enter
