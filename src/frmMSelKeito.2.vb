@@ -156,6 +156,7 @@ Exit_Renamed:
 		
 		If spdMSelKeitou_Sheet1.RowCount > 0 Then
 			CellRange = spdMSelKeitou_Sheet1.GetSelection(0)
+			If IsNothing(CellRange) Then GoTo スキップ
 			' Grid rows are 0-based but iRecN is 1-based, so row 0 maps to iRecN(1). The value is
 			' a record number into SelKeitou, not a row index.
 			nowrec = iRecN(CellRange.Row + 1)
@@ -178,7 +179,7 @@ Exit_Renamed:
 							' If the deleted row was not the last, select the same row index
 							' again. Otherwise keep the current selection, or fall back to the
 							' last row when there is none.
-							If CellPos < spdMSelKeitou_Sheet1.RowCount Then
+							If CellPos <= spdMSelKeitou_Sheet1.RowCount Then
 								spdMSelKeitou_Sheet1.SetActiveCell(CellPos - 1, 0)
 								spdMSelKeitou_Sheet1.AddSelection(CellPos - 1, 0, 1, 1)
 							Else
