@@ -176,7 +176,7 @@ Partial Friend Class frmMSelKeito
             ' the seventh field, which lands in column 6; PrnCancelKEITOU clears that column.
             wTMP = wTMP & vbTab & vbTab & CStr(SelKeitou(wKeitouNum).RecNo) & vbTab & CStr(SelKeitou(wKeitouNum).DiscrimNo)
 
-            AppUtilForDotNet.setSPDClip(Me.spdMSelKeitou_Sheet1, i - 1, 0, 1, 9, wTMP)
+            AppUtilForDotNet.setSPDClip(Me.spdMSelKeitou_Sheet1, i - 1, 0, 1, 10, wTMP)
 
         Next i
         ' Resets the active cell to the first row, which handlers reading ActiveRowIndex then use.
@@ -597,6 +597,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        Call GBLDebugTrace.TraceBack()
         Call GBLDebugTrace.ZZExit(cFuncName)
 
     End Sub
