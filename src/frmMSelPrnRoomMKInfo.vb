@@ -337,6 +337,7 @@ ProcExit:
 		
 ErrorHandler: 
 		ReadACPDT = -2
+		If iFileNo > 0 Then FileClose(iFileNo)
         Call Err.Raise(Err.Number, Err.Source, Err.Description)
 	End Function
 	
@@ -425,6 +426,7 @@ ProcExit:
 		
 ErrorHandler: 
 		ReadACPMTDT = -2
+		If iFileNo > 0 Then FileClose(iFileNo)
 		Err.Description = FileErrorMessage(Err.Number, "作業ファイル ACP")
         Call Err.Raise(Err.Number, Err.Source, Err.Description)
 	End Function
@@ -499,6 +501,7 @@ ProcExit:
 
 ErrorHandler:
         RetValue = -2
+        If iFileNo > 0 Then FileClose(iFileNo)
         Call Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
 	
@@ -960,6 +963,7 @@ ErrorHandler:
 		' The cursor is reset here because an error inside mDispMPrn8MakerInfo can leave the wait
 		' cursor on.
 		Me.Cursor = System.Windows.Forms.Cursors.Default
+		spdMRoom.Enabled = True
 		GBLDebugTrace.TraceBack()
 	End Sub
 	
