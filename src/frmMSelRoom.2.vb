@@ -419,6 +419,9 @@ RTN:
 		Exit Function
 DbErr: 
 		ReadSelRoomData = -2
+		If RC > 0 Then
+			FileClose(RC)
+		End If
 		' The error is re-raised with a file-specific message, so callers receive an exception
 		' rather than the -2.
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
