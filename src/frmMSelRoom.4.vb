@@ -118,6 +118,7 @@ Keitou_Cancel_Room_Exit:
 ' return value.
 ErrorHandler:
         returnVal = -2
+        If walkfile > 0 Then FileClose(walkfile)
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
@@ -264,7 +265,7 @@ ERROR_DOUBLE_CLICK:
     End Sub
     Private Sub spdMRoom_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles spdMRoom.KeyPress
         Dim active As FarPoint.Win.Spread.Model.CellRange = Me.spdMRoom_Sheet1.GetSelection(0)
-        If eventArgs.KeyChar = Chr(13) And active.Row >= 0 Then Call Me.cmdInpRoom_Click(Me.cmdInpRoom, New System.EventArgs())
+        If eventArgs.KeyChar = Chr(13) AndAlso active IsNot Nothing AndAlso active.Row >= 0 Then Call Me.cmdInpRoom_Click(Me.cmdInpRoom, New System.EventArgs())
     End Sub
     Private Sub spdMRoom_CellClick(ByVal eventSender As Object, ByVal eventArgs As FarPoint.Win.Spread.CellClickEventArgs) Handles spdMRoom.CellClick
         Dim Row As Long = eventArgs.Row
