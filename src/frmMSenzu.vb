@@ -365,6 +365,9 @@ Friend Class frmMSenzu
                 EventArgs.Graphics.ResetTransform()
             Next i
         End If
+        f.Dispose()
+        f2.Dispose()
+        f3.Dispose()
     End Sub
 
     '********************************************************************************
