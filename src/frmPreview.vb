@@ -72,7 +72,7 @@ Friend Class frmPreview
 
 		'ボタン位置
 		If (Me.Width - (108 * GBL_DPIFactorX)) > 0 Then Command1.Left = CInt(Me.Width - (108 * GBL_DPIFactorX))
-		If (Me.Height - (56 * GBL_DPIFactorY)) > 0 Then Command1.Top = CInt(Me.Height - (64 * GBL_DPIFactorY))
+		If (Me.Height - (64 * GBL_DPIFactorY)) > 0 Then Command1.Top = CInt(Me.Height - (64 * GBL_DPIFactorY))
 	End Sub
 
 	Private Sub frmPreview_FormClosed(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
