@@ -385,8 +385,8 @@ LocalError:
 
         'ページ番号
         chkPrintPageNo.Checked = IIf(poPageSet.PageFlag = 1, True, False)
-        spnStartNo.Value = 1
-        spnPitch.Value = 1
+        spnStartNo.Value = poPageSet.PageStart
+        spnPitch.Value = poPageSet.PagePitch
         _txtPrePost_0.Text = RTrim(poPageSet.PreText)
         _txtPrePost_1.Text = RTrim(poPageSet.PostText)
 

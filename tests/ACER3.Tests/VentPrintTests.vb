@@ -287,6 +287,41 @@ Public Class VentPrintTests
         Assert.Equal({"印刷する系統を選択してください。"}, seen)
     End Sub
 
+    ''' <summary>The ページ番号 start and step set for one preview are shown again when the print screen opens next.</summary>
+    <Fact>
+    Public Sub VentList_PageNumberStartAndStep_AreKeptForTheNextPrint()
+        Dim shown As String = Nothing
+        Try
+            ProgramFixture.Run(Sub()
+                                   NewDocumentWithOneRoom()
+                                   For Each pass In {1, 2}
+                                       ProgramFixture.Forms.frmACE.cmdKankiPrn.PerformClick()
+                                       ProgramFixture.Forms.frmKSelPrint.cmdPrintKind(0).PerformClick()
+                                       ProgramFixture.Forms.frmKSelPrnKeitou.cmdSelAll.PerformClick()
+                                       ProgramFixture.Forms.frmKSelPrnKeitou.cmdGoPrint.PerformClick()
+                                       WhenShownActivate(Of frmKPrnVKT)()
+                                       Dim prnSelect = ProgramFixture.Forms.frmPrnSelect
+                                       If pass = 1 Then
+                                           prnSelect.chkPrintPageNo.Checked = True
+                                           prnSelect.spnStartNo.Value = 5
+                                           prnSelect.spnPitch.Value = 2
+                                       Else
+                                           shown = prnSelect.spnStartNo.Value & "/" & prnSelect.spnPitch.Value
+                                       End If
+                                       prnSelect.cmdPreview.PerformClick()
+                                       System.Windows.Forms.Application.OpenForms.OfType(Of frmPreview)().Single().Close()
+                                   Next
+                               End Sub)
+        Finally
+            ProgramFixture.ClearAnswers()
+            ' the jobs that other tests start past frmPrnSelect print no page number
+            GBL_PageSet_EXT.PAGESETData.PageFlag = 0
+            GBL_PageSet_EXT.PAGESETData.PageStart = 1
+            GBL_PageSet_EXT.PAGESETData.PagePitch = 1
+        End Try
+        Assert.Equal("5/2", shown)
+    End Sub
+
     <Fact>
     Public Sub VentListAndDetail_Preview_PrintTheHeaderAndFooterAtThePlaceSet()
         Dim places As New List(Of String)
