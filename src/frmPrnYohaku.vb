@@ -49,7 +49,9 @@ Friend Class frmPrnYohaku
 
 		Dim sai As Short ' ループカウンタ
 
+		Dim oldBmp As Bitmap = PVTbmp
 		PVTbmp = New Bitmap(picPage.ClientRectangle.Width, picPage.ClientRectangle.Height)
+		If Not oldBmp Is Nothing Then oldBmp.Dispose()
 		Dim bmpGr As Graphics = Graphics.FromImage(PVTbmp)
 
 		' 定数位置
@@ -69,6 +71,7 @@ Friend Class frmPrnYohaku
 
 		bmpGr.DrawRectangle(bmpPen, x, y, w, h)
 		bmpGr.Dispose()
+		bmpPen.Dispose()
 
 		picPage.Invalidate()
 
