@@ -173,6 +173,7 @@ ErrorHandler:
 
 ErrorHandler:
         'エラーが発生しました
+        If FNO > 0 Then FileClose(FNO)
         Err.Raise(Err.Number, Err.Source, Err.Description)
 
         Exit Function
