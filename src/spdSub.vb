@@ -10,8 +10,8 @@ Module spdSub
                 ' on black.
                 .Cells(Row - 1, Col - 1).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFFFFF)
                 .Cells(Row - 1, Col - 1).ForeColor = System.Drawing.ColorTranslator.FromOle(&H0)
-                ' A NewRow below -1 skips the highlight, so only the old cell is restored.
-                If Not (NewRow < -1) Then
+                ' A NewRow below 1 skips the highlight, so only the old cell is restored.
+                If Not (NewRow < 1) Then
                     .Cells(NewRow - 1, NewCol - 1).BackColor = System.Drawing.ColorTranslator.FromOle(&H0)
                     .Cells(NewRow - 1, NewCol - 1).ForeColor = System.Drawing.ColorTranslator.FromOle(&HFFFFFF)
                 End If
