@@ -369,7 +369,7 @@ Partial Friend Class frmKankiNo6
         Next iii
         If nFound = 1 Then
             '13.フードを作った数をSFSUに１を加える
-            If (MaxKiguRec + 1 <= KIKIMAX And SFSU < 15) Then '< 9 and 16ヶ
+            If (MaxKiguRec + 2 <= KIKIMAX And SFSU < 15) Then '< 9 and 16ヶ
                 ' 燃アタッチメントの何個目かを算出、括弧内の１は自分が入る分
                 PNM = 0
                 ' PNM counts the hoods at or before nowrec, so the new hood gets the next number.
