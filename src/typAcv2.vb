@@ -76,6 +76,7 @@ Module typAcv2
         Exit Function
 
 ReadExGas_Err:
+        If InputFn > 0 Then FileClose(InputFn)
         ReadExGas = -2
         Err.Description = FileErrorMessage(Err.Number, "マスターファイル RIRON.ACE")
         Err.Raise(Err.Number, Err.Source, Err.Description)
