@@ -345,6 +345,9 @@ DispRefresh_Exit:
 		Exit Function
 ErrorHandler: 
 		ret = -2
+		If fnum > 0 Then
+			FileClose(fnum)
+		End If
 		With Err()
 			' ret is not returned here. The error is raised again with the working-file message.
 			.Description = FileErrorMessage(.Number, "作業用ファイル ROM")
