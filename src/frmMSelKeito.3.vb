@@ -200,6 +200,7 @@ NextProcess:
         End With
         Exit Function
 ErrorHandler:
+        If iRec > 0 Then FileClose(iRec)
         rCnt = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ACU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -295,6 +296,7 @@ NextProcess:
         End With
         Exit Function
 ErrorHandler:
+        If iRec > 0 Then FileClose(iRec)
         rCnt = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル FCC")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -340,6 +342,7 @@ NextProcess:
         End With
         Exit Function
 ErrorHandler:
+        If iRec > 0 Then FileClose(iRec)
         rCnt = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル DCU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -384,6 +387,7 @@ NextProcess:
         End With
         Exit Function
 ErrorHandler:
+        If iRec > 0 Then FileClose(iRec)
         rCnt = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル SDU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -543,6 +547,7 @@ ErrorHandler:
                     cZOData.SenteiFlagGU = 0
                     FilePut(kRec, cZOData, .ZoneRecNo)
                     FileClose(kRec)
+                    kRec = 0
                     ' Reset so the next room is written only if it matches.
                     bChange = 0
                 End If
@@ -556,6 +561,8 @@ NextProcess:
         End With
         Exit Function
 ErrorHandler:
+        If kRec > 0 Then FileClose(kRec)
+        If iRec > 0 Then FileClose(iRec)
         rCnt = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
         Err.Raise(Err.Number, Err.Source, Err.Description)
