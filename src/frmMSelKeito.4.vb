@@ -31,7 +31,7 @@ Partial Friend Class frmMSelKeito
         spdMSelKeitou_Sheet1.AddSelection(SelectRow - 1, 0, 1, 1) 'アクティブなセルおよび開始点のセルと終了点のセルを含む範囲を選別します。
 
         If SelectRow - 1 > spdMSelKeitou.GetViewportBottomRow(0) Then
-            spdMSelKeitou.SetViewportTopRow(spdMSelKeitou.GetViewportBottomRow(0) - spdMSelKeitou.GetViewportTopRow(0), SelectRow - 1) '先頭に表示されていた行位置をセットする
+            spdMSelKeitou.SetViewportTopRow(0, SelectRow - 1) '先頭に表示されていた行位置をセットする
         End If
         If SelectRow - 1 < spdMSelKeitou.GetViewportTopRow(0) Then
             spdMSelKeitou.SetViewportTopRow(0, SelectRow - 1) '先頭に表示されていた行位置をセットする
@@ -469,6 +469,7 @@ ReadKEITOUExit:
 ' The -2 is set, but Err.Raise rethrows with a file-specific message, so callers receive an
 ' exception rather than the return value.
 Err_Renamed:
+        If Fn > 0 Then FileClose(Fn)
         ReadKEITOU = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル KEI")
         Err.Raise(Err.Number, Err.Source, Err.Description)
