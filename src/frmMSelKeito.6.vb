@@ -762,12 +762,11 @@ ErrorHandler:
             If EventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Dim sels() As CellRange = spdMSelKeitou_Sheet1.GetSelections()
                 SelNum = spdMSelKeitou_Sheet1.SelectionCount
+                PVT_SelectRowNum = 0
                 For k = 1 To SelNum
                     RowNum = sels(k - 1).RowCount 'ブロック行数の取得
                     For l = 1 To RowNum
-                        ' PVT_SelectRowNum is not reset here, so these rows add to those from
-                        ' earlier right-clicks. Stored rows count from 1: the sheet row plus l,
-                        ' with l starting at 1.
+                        ' Stored rows count from 1: the sheet row plus l, with l starting at 1.
                         PVT_SelectRowNum = PVT_SelectRowNum + 1
                         PVT_SelectRow(PVT_SelectRowNum) = CInt(sels(k - 1).Row) + l
                     Next

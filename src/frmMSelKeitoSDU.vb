@@ -121,6 +121,7 @@ ErrorHandler:
         AppMain.GBLDebugTrace.ZZEnt("CtrlDeleteKeitou")
         If spdMSelKeitou_Sheet1.RowCount > 0 Then
             blsel = spdMSelKeitou_Sheet1.GetSelection(0)
+            If IsNothing(blsel) Then GoTo CtrlDeleteKeitou_Exit
             ' Here nowrec holds a record number taken from iRecN, not a display row as in
             ' ModifyKEITOU and BelongingRoom.
             nowrec = iRecN(blsel.Row + 1)
@@ -139,8 +140,11 @@ ErrorHandler:
                     gblAce.GBL_KEITOU_SDUP.SenteiFlag = False
                     flsel = spdMSelKeitou_Sheet1.GetSelection(0)
                     posi = flsel.Row + 1
-                    i = DeleteKEITOU(gblAce.GBL_KEITOU, nowrec)
-                    gblAce.GBL_KEITOU = tmpKeitou
+                    Try
+                        i = DeleteKEITOU(gblAce.GBL_KEITOU, nowrec)
+                    Finally
+                        gblAce.GBL_KEITOU = tmpKeitou
+                    End Try
 
                     If i = 0 Then
                         ReadKEITOU()
@@ -150,7 +154,7 @@ ErrorHandler:
                             ' The selection stays on the same row number when that row still
                             ' exists; otherwise it falls back to the grid's current selection or
                             ' the last row.
-                            If posi < spdMSelKeitou_Sheet1.RowCount Then
+                            If posi <= spdMSelKeitou_Sheet1.RowCount Then
                                 spdMSelKeitou_Sheet1.SetActiveCell((posi - 1), 0)
                                 spdMSelKeitou_Sheet1.AddSelection((posi - 1), 0, 1, 1)
                             Else
@@ -519,6 +523,9 @@ DeleteKEITOU_Err:
         ' エラー発生時の対処  2007.02.23
         '---------------------------------------------------------
 DelACU_Err:
+        If acung > 0 Then
+            FileClose(acung)
+        End If
         DelACU = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ACU")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -583,6 +590,9 @@ DelACU_Err:
         ' エラー発生時の対処  2007.02.23
         '---------------------------------------------------------
 DelFCU_Err:
+        If fccng > 0 Then
+            FileClose(fccng)
+        End If
         DelFCU = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル FCC")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -716,6 +726,7 @@ DelFCU_Err:
 
                     'ファイルクローズ
                     FileClose(ZONENG)
+                    ZONENG = 0
 
                     is_ukizon_zone = 0
                 End If
@@ -735,6 +746,12 @@ DelFCU_Err:
         ' エラー発生時の対処  2007.02.23
         '---------------------------------------------------------
 CancelROOM_Err:
+        If ZONENG > 0 Then
+            FileClose(ZONENG)
+        End If
+        If ROOMNG > 0 Then
+            FileClose(ROOMNG)
+        End If
         CancelROOM = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -1082,6 +1099,9 @@ ReadKEITOU_Exit:
 ReadKEITOU_Err:
         ' As in DeleteKEITOU, the file error is raised again with a message naming the .KEI work
         ' file.
+        If KEITOUNG > 0 Then
+            FileClose(KEITOUNG)
+        End If
         ReadKEITOU = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル KEI")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -1222,7 +1242,7 @@ ReadKEITOU_Err:
 			' negative flag.
 			ssData = SelKeitou(pnt).Kigou & vbTab & SelKeitou(pnt).Meisyou & vbTab & KeitouSub.GetKeitouKikimei(SelKeitou(pnt).Syukei, SelKeitou(pnt).EG, True) & vbTab & IIf(typAck.gblIsPacGaichoKi(SelKeitou(pnt)), "○", "") & vbTab & IIf(SelKeitou(pnt).OndosaFlag <> 0, "○", "") & vbTab & Mid("　済", SelKeitou(pnt).SenteiFlag + 1, 1) & vbTab & Mid("　◎", SelKeitou(pnt).PrintFG + 1, 1)
 			ssData = ssData & vbTab & vbTab & CStr(SelKeitou(pnt).RecNo) & vbTab & SelKeitou(pnt).DiscrimNo
-			AppUtilForDotNet.setSPDClip(spdMSelKeitou_Sheet1, Kcnt - 1, PVT_SEL_KEITOU_KIGO, 1, 9, ssData)
+			AppUtilForDotNet.setSPDClip(spdMSelKeitou_Sheet1, Kcnt - 1, PVT_SEL_KEITOU_KIGO, 1, 10, ssData)
 		Next Kcnt
 		spdMSelKeitou_Sheet1.SetActiveCell(0, 0)
 		spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
@@ -1676,6 +1696,7 @@ ErrorHandler:
 			If EventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 blsel = spdMSelKeitou_Sheet1.GetSelections()
                 pselc = spdMSelKeitou_Sheet1.SelectionCount
+                PVT_SelectRowNum = 0
                 For Scnt = 1 To pselc
                     pRowCount = blsel(Scnt - 1).RowCount
                     For Rcnt = 1 To pRowCount
@@ -2085,6 +2106,9 @@ End Function
         ' エラー発生時の対処  2007.02.23
         '---------------------------------------------------------
 ReadSelRoomData_Err:
+        If roomng > 0 Then
+            FileClose(roomng)
+        End If
         temp = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
         Err.Raise(Err.Number, Err.Source, Err.Description)

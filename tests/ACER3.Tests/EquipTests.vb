@@ -424,4 +424,30 @@ Public Class EquipTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Desiccant_DeleteTheSecondToLastChild_KeepsItsRowSelected()
+        Job(Sub()
+                Dim f = ProgramFixture.Forms
+                NewSystem("S1", Function(k) k.optSDU)
+                ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
+                For Each kigou In {"SC1", "SC2", "SC3"}
+                    ProgramFixture.Click(f.frmMSelKeitoSDU.cmdNEW)
+                    f.frmMInpKeitoSDUChild.txtKeitouKigou.Text = kigou
+                    f.frmMInpKeitoSDUChild.txtKeitouMeisyou.Text = "CHILD"
+                    f.frmMInpKeitoSDUChild._optKind_1.Checked = True
+                    ProgramFixture.Click(f.frmMInpKeitoSDUChild.cmdOK)
+                Next
+                Dim list = f.frmMSelKeitoSDU.spdMSelKeitou_Sheet1
+                Assert.Equal(3, list.RowCount)
+
+                ' 削除 of SC2: the row it leaves is SC3's, and that row stays selected
+                list.SetActiveCell(1, 0)
+                list.AddSelection(1, 0, 1, 1)
+                ProgramFixture.AnswerMessage(DialogResult.Yes)
+                ProgramFixture.Click(f.frmMSelKeitoSDU.cmdDELETE)
+                Assert.Equal("SC1|SC3", RowText(list, 0, 0) & "|" & RowText(list, 1, 0))
+                Assert.Equal(1, list.GetSelection(0).Row)
+            End Sub)
+    End Sub
+
 End Class
