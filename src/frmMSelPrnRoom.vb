@@ -407,6 +407,7 @@ ExitProc:
 ErrorExit:
         ret = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
+        If KeiRec > 0 Then FileClose(KeiRec)
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
 
