@@ -863,6 +863,8 @@ ErrorHandler:
         ' of a return code.
         ret = -2
         Err.Description = FileErrorMessage(Err.Number, "作業用ファイル ZON または ROM")
+        If fd_rom > 0 Then FileClose(fd_rom)
+        If fd_zon > 0 Then FileClose(fd_zon)
         Err.Raise(Err.Number, Err.Source, Err.Description)
 
         Exit Function
