@@ -90,13 +90,10 @@ ErrorHandle:
         Ans = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル FCC")
         ' * エラーの場合の後始末
-        Dim ErrNum As Integer = Err.Number
-        Dim ErrSrc As String = Err.Source
-        Dim ErrDesc As String = Err.Description
         If Filno > 0 Then
             FileClose(Filno)              'ファイルクローズ
         End If
-        Err.Raise(ErrNum, ErrSrc, ErrDesc)                             'ｴﾗｰの再発生
+        Err.Raise(Err.Number, Err.Source, Err.Description)                             'ｴﾗｰの再発生
 
         Exit Function
 
@@ -185,13 +182,10 @@ ErrorHandle:
         Ans = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル FCC")
         ' * エラーの場合の後始末
-        Dim ErrNum As Integer = Err.Number
-        Dim ErrSrc As String = Err.Source
-        Dim ErrDesc As String = Err.Description
         If Filno > 0 Then
             FileClose(Filno)              'ファイルクローズ
         End If
-        Err.Raise(ErrNum, ErrSrc, ErrDesc)                             'ｴﾗｰの再発生
+        Err.Raise(Err.Number, Err.Source, Err.Description)                             'ｴﾗｰの再発生
 
         Exit Function
 

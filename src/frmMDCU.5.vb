@@ -261,19 +261,13 @@ ErrRtn:
 		' The error is raised to the caller, so -2 is not returned from here.
 		retCode = -2
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, ("作業用ファイル ZON または ROM"))
-		Dim ErrNum As Integer
-		Dim ErrSrc As String
-		Dim ErrDesc As String
-		ErrNum = Err.Number
-		ErrSrc = Err.Source
-		ErrDesc = Err.Description
 		If RoomHand > 0 Then
 			FileClose(RoomHand)
 		End If
 		If ZoneHand > 0 Then
 			FileClose(ZoneHand)
 		End If
-		Err.Raise(ErrNum, ErrSrc, ErrDesc)
+		Err.Raise(Err.Number, Err.Source, Err.Description)
 		
 	End Function
 	
