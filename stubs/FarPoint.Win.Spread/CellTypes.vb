@@ -325,12 +325,12 @@ Namespace FarPoint.Win.Spread.CellType
 
         Protected Overrides ReadOnly Property Minimum As Double
             Get
-                Return CDbl(MinimumValue)
+                Return MinimumValue
             End Get
         End Property
         Protected Overrides ReadOnly Property Maximum As Double
             Get
-                Return CDbl(MaximumValue)
+                Return MaximumValue
             End Get
         End Property
 
