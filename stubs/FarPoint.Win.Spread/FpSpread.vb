@@ -1535,7 +1535,7 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private Sub EditorKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
-            If e.KeyChar = ControlChars.Cr OrElse e.KeyChar = ControlChars.Tab OrElse e.KeyChar = ChrW(27) Then
+            If e.KeyChar = ControlChars.Cr OrElse e.KeyChar = ControlChars.Tab OrElse e.KeyChar = ChrW(Keys.Escape) Then
                 e.Handled = True
                 Return
             End If
