@@ -153,7 +153,7 @@ Namespace Hos.CnDraw.Object
         ''' <summary>The field's value as lines of text: its text, its list rows, its image file.</summary>
         Friend Function ValueLines() As List(Of String)
             Dim lines As New List(Of String)
-            If Not String.IsNullOrEmpty(textValue) Then lines.AddRange(textValue.Replace(vbCrLf, vbLf).Split(ChrW(10)))
+            If Not String.IsNullOrEmpty(textValue) Then lines.AddRange(textValue.Replace(vbCrLf, vbLf).Split(ControlChars.Lf))
             Dim rows = cellOrder.Select(Function(k) k \ MaxColumns).Distinct().OrderBy(Function(r) r)
             For Each r In rows
                 Dim cols = cellOrder.Where(Function(k) k \ MaxColumns = r).OrderBy(Function(k) k)
