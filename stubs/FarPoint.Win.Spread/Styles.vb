@@ -199,7 +199,7 @@ Namespace FarPoint.Win.Spread
         Public Border As Object
         Public Locked As Boolean
         Public CanFocus As Boolean = True
-        Private hasH, hasV, hasLocked, hasFocus As Boolean
+        Private hasHAlign, hasVAlign, hasLocked, hasCanFocus As Boolean
 
         ''' <summary>Takes from s every value not yet found.</summary>
         Public Sub Merge(ByVal s As StyleInfo)
@@ -207,12 +207,12 @@ Namespace FarPoint.Win.Spread
             If BackColor.IsEmpty AndAlso Not s.mBackColor.IsEmpty Then BackColor = s.mBackColor
             If ForeColor.IsEmpty AndAlso Not s.mForeColor.IsEmpty Then ForeColor = s.mForeColor
             If Font Is Nothing Then Font = s.mFont
-            If Not hasH AndAlso s.mHAlign.HasValue Then HAlign = s.mHAlign.Value : hasH = True
-            If Not hasV AndAlso s.mVAlign.HasValue Then VAlign = s.mVAlign.Value : hasV = True
+            If Not hasHAlign AndAlso s.mHAlign.HasValue Then HAlign = s.mHAlign.Value : hasHAlign = True
+            If Not hasVAlign AndAlso s.mVAlign.HasValue Then VAlign = s.mVAlign.Value : hasVAlign = True
             If CellType Is Nothing Then CellType = s.mCellType
             If Border Is Nothing Then Border = s.mBorder
             If Not hasLocked AndAlso s.mLocked.HasValue Then Locked = s.mLocked.Value : hasLocked = True
-            If Not hasFocus AndAlso s.mCanFocus.HasValue Then CanFocus = s.mCanFocus.Value : hasFocus = True
+            If Not hasCanFocus AndAlso s.mCanFocus.HasValue Then CanFocus = s.mCanFocus.Value : hasCanFocus = True
         End Sub
 
         ''' <summary>Takes s and then its Parent chain from the spread's named styles.</summary>
