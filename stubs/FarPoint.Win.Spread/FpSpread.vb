@@ -14,7 +14,7 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly mSheets As SheetViewCollection
         Private ReadOnly mNamedStyles As New NamedStyleCollection()
         Private mActiveSheetIndex As Integer
-        Private mInit As Integer
+        Private mInitDepth As Integer
         Private mTopRow As Integer
         Private mLeftColumn As Integer
         Private ReadOnly mVScroll As New VScrollBar()
@@ -198,11 +198,11 @@ Namespace FarPoint.Win.Spread
         End Function
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
-            mInit += 1
+            mInitDepth += 1
         End Sub
 
         Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
-            If mInit > 0 Then mInit -= 1
+            If mInitDepth > 0 Then mInitDepth -= 1
             RelayoutAndPaint()
         End Sub
 
@@ -214,13 +214,13 @@ Namespace FarPoint.Win.Spread
             If sheet IsNot ActiveSheet Then Return
             If layout Then
                 RelayoutAndPaint()
-            ElseIf mInit = 0 Then
+            ElseIf mInitDepth = 0 Then
                 Invalidate()
             End If
         End Sub
 
         Private Sub RelayoutAndPaint()
-            If mInit > 0 Then Return
+            If mInitDepth > 0 Then Return
             UpdateScrollBars()
             If mEditor IsNot Nothing Then PlaceEditor()
             Invalidate()

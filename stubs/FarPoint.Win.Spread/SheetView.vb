@@ -17,7 +17,7 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly mSelections As New List(Of CellRange)
         Private mActiveRow As Integer
         Private mActiveColumn As Integer
-        Private mInit As Integer
+        Private mInitDepth As Integer
         Private mFrozenRows As Integer
         Private mFrozenColumns As Integer
 
@@ -65,20 +65,20 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
-            mInit += 1
+            mInitDepth += 1
         End Sub
 
         Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
-            If mInit > 0 Then mInit -= 1
+            If mInitDepth > 0 Then mInitDepth -= 1
             LayoutChanged()
         End Sub
 
         Friend Sub Invalidate()
-            If mInit = 0 AndAlso Owner IsNot Nothing Then Owner.SheetChanged(Me, False)
+            If mInitDepth = 0 AndAlso Owner IsNot Nothing Then Owner.SheetChanged(Me, False)
         End Sub
 
         Friend Sub LayoutChanged()
-            If mInit = 0 AndAlso Owner IsNot Nothing Then Owner.SheetChanged(Me, True)
+            If mInitDepth = 0 AndAlso Owner IsNot Nothing Then Owner.SheetChanged(Me, True)
         End Sub
 
 #Region "Parts"
