@@ -358,17 +358,17 @@ Namespace Hos.CnDraw.Object
         Friend Overrides Sub Paint(ByVal g As Graphics, ByVal dx As Integer, ByVal dy As Integer)
             If Not Visible OrElse RadiusX <= 0 OrElse RadiusY <= 0 Then Return
             Dim rect As New RectangleF(CenterX - RadiusX + dx, CenterY - RadiusY + dy, RadiusX * 2, RadiusY * 2)
-            Dim a0 As Single = StartAngle / 100.0F
+            Dim start As Single = StartAngle / 100.0F
             Dim sweep As Single = (EndAngle - StartAngle) / 100.0F
             If sweep <= 0 Then sweep += 360
             Using path As New GraphicsPath()
                 Select Case ArcType
-                    Case ConArcType.ConPie : path.AddPie(rect.X, rect.Y, rect.Width, rect.Height, a0, sweep)
+                    Case ConArcType.ConPie : path.AddPie(rect.X, rect.Y, rect.Width, rect.Height, start, sweep)
                     Case ConArcType.ConChord
-                        path.AddArc(rect, a0, sweep)
+                        path.AddArc(rect, start, sweep)
                         path.CloseFigure()
                     Case Else
-                        path.AddArc(rect, a0, sweep)
+                        path.AddArc(rect, start, sweep)
                         Using p = MakePen(LineStyle, LineWidth)
                             g.DrawPath(p, path)
                         End Using
