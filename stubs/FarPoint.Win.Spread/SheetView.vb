@@ -486,8 +486,7 @@ Namespace FarPoint.Win.Spread
         ''' <summary>Pastes clipboard text at the active cell.</summary>
         Public Sub ClipboardPaste()
             Try
-                Dim t = Clipboard.GetText()
-                SetClip(mActiveRow, mActiveColumn, Data.RowCount - mActiveRow, Data.ColumnCount - mActiveColumn, t.TrimEnd(ControlChars.Cr, ControlChars.Lf))
+                SetClip(mActiveRow, mActiveColumn, Data.RowCount - mActiveRow, Data.ColumnCount - mActiveColumn, Clipboard.GetText().TrimEnd(ControlChars.Cr, ControlChars.Lf))
             Catch
             End Try
         End Sub
@@ -588,8 +587,7 @@ Namespace FarPoint.Win.Spread
         ''' <summary>Evaluates + - * / ( ), numbers, SUM(range) and cell references (R1C1 or A1).</summary>
         Friend Function Evaluate(ByVal formula As String, ByVal row As Integer, ByVal column As Integer) As Object
             Try
-                Dim p As New FormulaParser(Me, formula, row, column)
-                Return p.Run()
+                Return New FormulaParser(Me, formula, row, column).Run()
             Catch
                 Return Nothing
             End Try
