@@ -340,8 +340,7 @@ Namespace FarPoint.Win.Spread
 
         ''' <summary>How many scrollable rows fit from row 'fromRow' (at least one).</summary>
         Private Function RowsThatFit(ByVal s As SheetView, ByVal fromRow As Integer) As Integer
-            Dim vr = ViewRect()
-            Dim avail = vr.Height - HeaderHeight(s)
+            Dim avail = ViewRect().Height - HeaderHeight(s)
             For r = 0 To FrozenRows(s) - 1
                 avail -= s.Rows.HeightOf(r)
             Next
@@ -358,8 +357,7 @@ Namespace FarPoint.Win.Spread
         End Function
 
         Private Function ColumnsThatFit(ByVal s As SheetView, ByVal fromColumn As Integer) As Integer
-            Dim vr = ViewRect()
-            Dim avail = vr.Width - HeaderWidth(s)
+            Dim avail = ViewRect().Width - HeaderWidth(s)
             For c = 0 To FrozenColumns(s) - 1
                 avail -= s.Columns.WidthOf(c)
             Next
@@ -378,8 +376,7 @@ Namespace FarPoint.Win.Spread
         ''' <summary>The largest top row that still fills the view.</summary>
         Private Function MaxTopRow(ByVal s As SheetView) As Integer
             Dim f = FrozenRows(s)
-            Dim vr = ViewRect()
-            Dim avail = vr.Height - HeaderHeight(s)
+            Dim avail = ViewRect().Height - HeaderHeight(s)
             For r = 0 To f - 1
                 avail -= s.Rows.HeightOf(r)
             Next
@@ -396,8 +393,7 @@ Namespace FarPoint.Win.Spread
 
         Private Function MaxLeftColumn(ByVal s As SheetView) As Integer
             Dim f = FrozenColumns(s)
-            Dim vr = ViewRect()
-            Dim avail = vr.Width - HeaderWidth(s)
+            Dim avail = ViewRect().Width - HeaderWidth(s)
             For c = 0 To f - 1
                 avail -= s.Columns.WidthOf(c)
             Next
@@ -941,8 +937,7 @@ Namespace FarPoint.Win.Spread
         Private Function ColumnEdgeAt(ByVal s As SheetView, ByVal x As Integer) As Integer
             For Each b In VisibleColumns(s)
                 If Math.Abs(x - (b.Pos + b.Size)) <= 2 Then
-                    Dim col = s.Columns.Get(b.Index)
-                    If col.Resizable Then Return b.Index
+                    If s.Columns.Get(b.Index).Resizable Then Return b.Index
                 End If
             Next
             Return -1
@@ -1085,8 +1080,7 @@ Namespace FarPoint.Win.Spread
             RaiseEvent CellDoubleClick(Me, args)
             If args.Cancel Then Return
             If part = 1 AndAlso mEditor Is Nothing AndAlso s.OperationMode = OperationMode.Normal AndAlso CanEdit(s, r, c) Then
-                Dim ct = EffectiveType(s, r, c)
-                If ct.IsEditable Then StartEdit(Nothing, False)
+                If EffectiveType(s, r, c).IsEditable Then StartEdit(Nothing, False)
             End If
         End Sub
 
@@ -1112,8 +1106,7 @@ Namespace FarPoint.Win.Spread
 
 #Region "Active cell and keys"
         Private Function EffectiveType(ByVal s As SheetView, ByVal r As Integer, ByVal c As Integer) As CellType.BaseCellType
-            Dim ct = TryCast(s.Data.Resolve(r, c).CellType, CellType.BaseCellType)
-            Return If(ct, GeneralType)
+            Return If(TryCast(s.Data.Resolve(r, c).CellType, CellType.BaseCellType), GeneralType)
         End Function
 
         Private Function EffectiveLocked(ByVal s As SheetView, ByVal r As Integer, ByVal c As Integer) As Boolean
@@ -1270,10 +1263,8 @@ Namespace FarPoint.Win.Spread
                     End If
                     Return False
                 Case Keys.F4, Keys.Alt Or Keys.Down
-                    Dim ct = EffectiveType(s, s.ActiveRowIndex, s.ActiveColumnIndex)
-                    If TypeOf ct Is CellType.NumberCellType Then
-                        Dim a As New SubEditorOpeningEventArgs(New SpreadView(Me), s.ActiveRowIndex, s.ActiveColumnIndex)
-                        RaiseEvent SubEditorOpening(Me, a)
+                    If TypeOf EffectiveType(s, s.ActiveRowIndex, s.ActiveColumnIndex) Is CellType.NumberCellType Then
+                        RaiseEvent SubEditorOpening(Me, New SubEditorOpeningEventArgs(New SpreadView(Me), s.ActiveRowIndex, s.ActiveColumnIndex))
                         Return True
                     End If
                     Return False
