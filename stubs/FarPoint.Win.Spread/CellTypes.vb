@@ -106,9 +106,8 @@ Namespace FarPoint.Win.Spread.CellType
                 If Not wrap Then sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.NoWrap
                 If vertical Then sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.DirectionVertical
                 sf.Trimming = StringTrimming.None
-                Dim rr As New RectangleF(r.X + 1, r.Y, r.Width - 2, r.Height)
                 Using b As New SolidBrush(appearance.ForeColor)
-                    g.DrawString(text, f, b, rr, sf)
+                    g.DrawString(text, f, b, New RectangleF(r.X + 1, r.Y, r.Width - 2, r.Height), sf)
                 End Using
             End Using
         End Sub
@@ -463,8 +462,7 @@ Namespace FarPoint.Win.Spread.CellType
             If TypeOf value Is Boolean Then Return CBool(value)
             Dim d As Double
             If ToDouble(value, d) Then Return d <> 0
-            Dim s = CStr(value).Trim().ToLowerInvariant()
-            Return s = "true"
+            Return CStr(value).Trim().ToLowerInvariant() = "true"
         End Function
 
         Public Overrides Function FormatValue(ByVal value As Object) As String

@@ -106,8 +106,7 @@ Namespace FarPoint.Win
 
         Friend Sub DrawLine(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
             If Not Visible OrElse Style = ComplexBorderSideStyle.None Then Return
-            Dim c As Color = If(Color.IsEmpty, Color.Black, Color)
-            Using p As New Pen(c, Math.Max(1, Width))
+            Using p As New Pen(If(Color.IsEmpty, Color.Black, Color), Math.Max(1, Width))
                 If Style = ComplexBorderSideStyle.Dotted Then
                     p.DashStyle = DashStyle.Dot
                 ElseIf DashStyle <> DashStyle.Custom Then
