@@ -4125,7 +4125,7 @@ CoPreviewFinishERR:
         Else
             Try
                 Try
-                    ISEC_CoPrintControl = CType(PVTCnForm.CnObjects(datafield), Object)
+                    ISEC_CoPrintControl = PVTCnForm.CnObjects(datafield)
                     rtn = 0
                 Catch ex As Hos.CnDraw.ExceptionInfo.CnException
                     rtn = -3

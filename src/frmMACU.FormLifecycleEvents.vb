@@ -230,7 +230,7 @@ Syori_Err:
                 GrApc(makeid) = Graphics.FromImage(PVT_bmp(makeid)) 'PufferGrafics
             Next
 
-            Dim unitFont As New System.Drawing.Font("ＭＳ Ｐゴシック", CType(11, Single))
+            Dim unitFont As New System.Drawing.Font("ＭＳ Ｐゴシック", 11)
             SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(0), GrApc(0), unitFont, 5)
             SmartPrint_.SmartPrint("[m^3@/h]", picUNIT(5), GrApc(5), unitFont, 5)
             SmartPrint_.SmartPrint("m^3@/h", picUNIT(6), GrApc(6), unitFont, 5)
