@@ -96,12 +96,12 @@ Module AceVSub3
         With ROM
             Call ROM.Initialize()
             On Error GoTo KYOTO_ERR
-            GRM = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+            GRM = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
             If GRM < 0 Then
                 SYORI_STATUS = -1
                 GoTo MakeIndex_Exit2
             End If
-            LastI = CType(LOF(GRM) / 251, Short)
+            LastI = CType(LOF(GRM) / typAcr.RoomConditionRecLength, Short)
             For LoopR = 1 To LastI
                 .ROOM.Kai = ""
                 .ROOM.Kigou = ""

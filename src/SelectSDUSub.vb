@@ -246,7 +246,7 @@ ErrorHandler:
         SYSTEMTOTAL = CShort(FileSystem.LOF(SYSTEMFILE) / Len(KEIWork))
 
         If piRomFileNo = -1 Then
-            ROMFILE = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+            ROMFILE = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", TypAcr.RoomConditionRecLength)
             If ROMFILE < 0 Then
                 RtnCode = -1
                 GoTo Exit_MODULE
@@ -255,7 +255,7 @@ ErrorHandler:
             ROMFILE = piRomFileNo
         End If
 
-        ROMTOTAL = CShort(FileSystem.LOF(ROMFILE) / 251)
+        ROMTOTAL = CShort(FileSystem.LOF(ROMFILE) / TypAcr.RoomConditionRecLength)
 
         If piZonFileNo = -1 Then
             ZONEFILE = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)

@@ -63,7 +63,7 @@ Module constAce
     Public Const ACE_CNOTFIND As Short = 1
 
     'frmMACU.WriteHEYA: .ROM record length (typAcr.RoomConditionRec), no name suffix, FileOpenMan mode
-    Public Const FL_BYTES_HEYA As Integer = 251
+    Public Const FL_BYTES_HEYA As Integer = typAcr.RoomConditionRecLength
     Public Const FSEX_RAND As String = ""
     Public Const FMOD_RAND_RW As String = "RAND_RW"
 

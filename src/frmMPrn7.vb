@@ -258,7 +258,7 @@ ErrorHandler:
         '前回読み込んでいるデータでなければﾚｺｰﾄﾞ読み込み
         If RoomRecNo <> SaveRecNo Then
 
-            FileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", 251)
+            FileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength)
             If FileNo < 0 Then
                 M24_ReadZone = -1
                 Exit Function

@@ -968,7 +968,7 @@ ERR_Renamed:
 		' start each call with 0, so the first record always reads.
 		If RoomRecNo <> SaveRecNo Then
 			' Room File Open
-			RomFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", 251)
+			RomFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength)
 			If RomFileNo < 0 Then
 				'UPGRADE_WARNING: オブジェクト ReadZone の既定プロパティを解決するには、1 つ以上の割り当てが必要です。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"' をクリックしてください。
 				ReadZone = -1
