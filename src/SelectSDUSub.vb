@@ -258,7 +258,7 @@ ErrorHandler:
         ROMTOTAL = CShort(FileSystem.LOF(ROMFILE) / TypAcr.RoomConditionRecLength)
 
         If piZonFileNo = -1 Then
-            ZONEFILE = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+            ZONEFILE = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", TypAcz.RoomZoneRecLength)
             If ZONEFILE < 0 Then
                 RtnCode = -1
                 GoTo Exit_MODULE
@@ -267,7 +267,7 @@ ErrorHandler:
             ZONEFILE = piZonFileNo
         End If
 
-        ZONETOTAL = CShort(FileSystem.LOF(ZONEFILE) / 544)
+        ZONETOTAL = CShort(FileSystem.LOF(ZONEFILE) / TypAcz.RoomZoneRecLength)
 
         '系統作業用ファイルの読込み
         For Sys = 1 To SYSTEMTOTAL

@@ -273,7 +273,7 @@ ErrorHandler:
 
             FileClose(FileNo)
 
-            FileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", 544)
+            FileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", typAcz.RoomZoneRecLength)
             If FileNo < 0 Then
                 M24_ReadZone = -1
                 Exit Function

@@ -981,7 +981,7 @@ ERR_Renamed:
 			FileClose(RomFileNo)
 			
 			' Zone File Open
-			ZonFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", 544)
+			ZonFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", typAcz.RoomZoneRecLength)
 			If ZonFileNo < 0 Then
 				'UPGRADE_WARNING: オブジェクト ReadZone の既定プロパティを解決するには、1 つ以上の割り当てが必要です。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"' をクリックしてください。
 				ReadZone = -1
