@@ -76,13 +76,13 @@ Module SelectSDUSub
             ErrCode = InitFlg
         Else
 
-            SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", 494)
+            SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", TypAcsdu.SDUInformRecLength)
             If SduFileNo < 0 Then
                 ErrCode = -1
             Else
                 ' Record count is file length over record length. For example, a 600-byte file of
                 ' 200-byte records holds 3, and a RecNo of 4 means the system is new.
-                wTotal = CShort((FileSystem.LOF(SduFileNo) / 494))
+                wTotal = CShort((FileSystem.LOF(SduFileNo) / TypAcsdu.SDUInformRecLength))
                 If RecNo <= wTotal Then
                     FileGet(SduFileNo, SDUDATA, RecNo)
                 End If
@@ -377,11 +377,11 @@ ErrorHandler:
             ErrCode = InitFlg
         Else
 
-            SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", 494)
+            SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", TypAcsdu.SDUInformRecLength)
             If SduFileNo < 0 Then
                 ErrCode = -1
             Else
-                wTotal = CShort((FileSystem.LOF(SduFileNo) / 494))
+                wTotal = CShort((FileSystem.LOF(SduFileNo) / TypAcsdu.SDUInformRecLength))
                 If RecNo <= wTotal Then
                     FileGet(SduFileNo, SDUDATA, RecNo)
                 Else
@@ -433,13 +433,13 @@ ErrorHandler:
         SDUDATA.Initialize()
 
         ErrCode = 0
-        SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", 494)
+        SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", TypAcsdu.SDUInformRecLength)
         If SduFileNo < 0 Then
             ErrCode = -1
             GoTo Exit_MODULE
         End If
 
-        totalRec = CShort(FileSystem.LOF(SduFileNo) / 494)
+        totalRec = CShort(FileSystem.LOF(SduFileNo) / TypAcsdu.SDUInformRecLength)
 
         RecNo = -1
         FreeRec = -1
@@ -497,7 +497,7 @@ ErrorHandler:
         Call AppMain.GBLDebugTrace.ZZEnt("SDUWrite")
 
         ErrCode = 0
-        SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_W", 494)
+        SduFileNo = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_W", TypAcsdu.SDUInformRecLength)
         If SduFileNo < 0 Then
             ErrCode = -1
         Else
