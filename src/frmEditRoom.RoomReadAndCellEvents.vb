@@ -5,7 +5,7 @@ Partial Friend Class frmEditRoom
 
     Inherits System.Windows.Forms.Form
 
-    'spdEditRoom の列 (frmEditRoom.2.Designer.vb の列見出し, RoomFukaInp.cl_FInp_Col_*)
+    'spdEditRoom の列 (frmEditRoom.InitializeComponentPart2.Designer.vb の列見出し, RoomFukaInp.cl_FInp_Col_*)
     Private Enum spdId
         Kai = 0
         Kigou = 1
