@@ -21,7 +21,7 @@ Module ACUPrnSub
         Dim FileNameStr As String
 
         stat = 0
-        LRECS = 464
+        LRECS = typAcu.ACUInformRecLength
 
         '-------< オープン >-------------------------------------------------------------
         FileNameStr = gblAce.GBL_WorkingDirectory & ".ACU"

@@ -28,7 +28,7 @@ Module AceASub
 		ROM.Initialize() '//2003/10/01
 
 
-		ROMFileNum = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+		ROMFileNum = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 		If ROMFileNum < 0 Then
 			ret = -1
 			GoTo GETAirBalance_QUIT
@@ -36,7 +36,7 @@ Module AceASub
 
 
 		' Each room record is 251 bytes, so this is the record count.
-		ROMEND = LOF(ROMFileNum) / 251
+		ROMEND = LOF(ROMFileNum) / typAcr.RoomConditionRecLength
 		RecCnt = 0
 		' Reset only after the file opens, so a -1 return leaves the totals and Num as the caller
 		' had them.
@@ -227,14 +227,14 @@ GETAirBalance_Err:
 		ZONER.Initialize() '//2003/10/01
 
 
-		ROMFileNum = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+		ROMFileNum = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 		If ROMFileNum < 0 Then
 			ret = -1
 			GoTo PUTAirBalance_QUIT
 		End If
 
 
-		ZONEFileNum = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+		ZONEFileNum = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
 		If ZONEFileNum < 0 Then
 			ret = -1
 			GoTo PUTAirBalance_QUIT

@@ -44,13 +44,13 @@ Partial Module AceSanteiDspSub
         lFlg = False
         hFlg = False
         tRooms.setDataForFilePut()
-        iRand = CShort(FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251))
+        iRand = CShort(FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength))
         ' A failed open falls back to 1.
         If iRand < 0 Then
             giGetPacCalc = 1
         Else
             ' 251-byte records, so 753 bytes gives 3.
-            kLen = CShort(LOF(iRand) / 251)
+            kLen = CShort(LOF(iRand) / typAcr.RoomConditionRecLength)
             For i = 1 To kLen
                 FileGet(iRand, tRooms, i)
                 If (tRooms.Cond = 1 Or tRooms.Cond = 3) And tRooms.ACN.DiscrimNo = ptKeitou.DiscrimNo Then

@@ -206,11 +206,11 @@ Module AceUMA
         Else
             ' ROM records are 251 bytes, so a 2510-byte file holds 10 rooms. A length that is not
             ' a whole multiple is rounded by the Short conversion.
-            ACE_RCNT = CType(FileLen(ZFILE & ".ROM") / 251, Short)
+            ACE_RCNT = CType(FileLen(ZFILE & ".ROM") / typAcr.RoomConditionRecLength, Short)
         End If
 
         'ルームデータの更新
-        ACEP1 = FileOpenMan(ZFILE & ".ROM", "RAND_RW", 251)
+        ACEP1 = FileOpenMan(ZFILE & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
         If ACEP1 < 0 Then
             RetNum = -1
         Else
@@ -237,7 +237,7 @@ Module AceUMA
             Else
                 ' ZON records are 544 bytes. TFL is the last zone record in use, and new zones are
                 ' appended after it.
-                TFL = CType(FileLen(ZFILE & ".ZON") / 544, Short)
+                TFL = CType(FileLen(ZFILE & ".ZON") / typAcz.RoomZoneRecLength, Short)
             End If
 
             wstr = "APAC-MECHの室データを読み込み中です。" & Chr(13) & "しばらくお待ちください。"
@@ -718,7 +718,7 @@ Module AceUMA
                 FileClose(sREAD1)
                 FileClose(ODP1)
                 'zonファイルを開く
-                ODPZ = FileOpenMan(ZFILE & ".ZON", "RAND_RW", 544)
+                ODPZ = FileOpenMan(ZFILE & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
                 If ODPZ < 0 Then
                     RetNum = -1
                     GoTo TransferMtoA
@@ -868,7 +868,7 @@ Module AceUMA
             ' After an outdoor change, selection flags are cleared on every ACE room, including
             ' rooms appended in this run. Rooms with zone record 0 skip the zone part.
             If SYUKI = True Then
-                ODPZ = FileOpenMan(ZFILE & ".ZON", "RAND_RW", 544)
+                ODPZ = FileOpenMan(ZFILE & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
                 If ODPZ < 0 Then
                     RetNum = -1
                     GoTo TransferMtoA
@@ -1442,7 +1442,7 @@ TransferMtoA:
             FileClose()
 
             'ルームデータとゾーンデータの書き込み
-            FileNo1 = FileOpenMan(ZFILE & ".ROM", "RAND_W", 251)
+            FileNo1 = FileOpenMan(ZFILE & ".ROM", "RAND_W", typAcr.RoomConditionRecLength)
             If FileNo1 < 0 Then
                 RetNum = -1
                 GoTo TransferMtoA
@@ -1451,7 +1451,7 @@ TransferMtoA:
             wstr = "APAC-ACE の室データを書き込み中です。" & Chr(13) & "しばらくお待ちください。"
             TRNSMSG(wstr)
 
-            FileNo2 = FileOpenMan(ZFILE & ".ZON", "RAND_W", 544)
+            FileNo2 = FileOpenMan(ZFILE & ".ZON", "RAND_W", typAcz.RoomZoneRecLength)
             If FileNo2 < 0 Then
                 RetNum = -1
                 GoTo TransferMtoA

@@ -32,7 +32,7 @@ Module DCUPrnSub
             Dim lflag As Short
             Dim lrec As Short, Lcnt As Short   'レコード長,レコード数
 
-            lrec = 424
+            lrec = TypAcdcu.DCUInformRecLength
             filen = gblAce.GBL_WorkingDirectory & ".DCU"
             fl = FILOPEN.FileOpenMan(filen, "RAND_R", lrec)
 

@@ -28,7 +28,7 @@ Module FILROM
         GBLDebugTrace.ZZEnt("PutROM")
 
         'ワーキングファイルのオープン
-        Filno = FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_W", 251)
+        Filno = FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_W", typAcr.RoomConditionRecLength)
         ' If the file is busy, this returns -1 without writing.
         If Filno < 0 Then
             Ans = -1

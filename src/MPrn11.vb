@@ -260,12 +260,12 @@ gcp_err:
         K_Qs(4) = 0
         K_LH = 0
 
-        ROMREC = FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        ROMREC = FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
         If ROMREC < 0 Then
             CalcACUSHF = -1
             GoTo gcp_Exit
         End If
-        ZONEREC = FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+        ZONEREC = FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
         If ZONEREC < 0 Then
             CalcACUSHF = -1
             GoTo gcp_Exit
@@ -273,7 +273,7 @@ gcp_err:
 
         ' The record count comes from the file length over the record size of 251 used to open the
         ' file. For example, a 2510-byte file has 10 records.
-        idx = LOF(ROMREC) / 251
+        idx = LOF(ROMREC) / typAcr.RoomConditionRecLength
 
         For k = 1 To idx
             FileGet(ROMREC, Room, k)

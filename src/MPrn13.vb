@@ -2135,15 +2135,15 @@ ERR_RTN:
 		
 		' Record lengths of 251 (ROM) and 544 (ZON) must match the record types read with FileGet.
 		' RecCount below is derived from the 251.
-		FnoRom = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+		FnoRom = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 		If FnoRom < 0 Then
 			rtn = -1
 		Else
-			FnoZon = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+			FnoZon = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
 			If FnoZon < 0 Then
 				rtn = -1
 			Else
-				RecCount = LOF(FnoRom) / 251
+				RecCount = LOF(FnoRom) / typAcr.RoomConditionRecLength
 				For I = 1 To RecCount
 					FileGet(FnoRom, RoomRec, I)
 					' A room counts if it belongs to this system either as DiscrimNo or as

@@ -502,14 +502,14 @@ LocalError:
 		
 		' Handles stay above 0 while open. They are closed and zeroed after the loop, so the
 		' cleanup at LocalERR closes only what is still open.
-		ROMf = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+		ROMf = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 		' ROM
 		If ROMf < 0 Then
 			prc = -1
 			GoTo LocalERR
 		End If
 		
-		ZONEf = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+		ZONEf = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
 		' ZON
 		If ZONEf < 0 Then
 			prc = -1
@@ -518,7 +518,7 @@ LocalError:
 		
 		' ROM records are 251 bytes and ZON records 544, matching the open calls, e.g. a 2510-byte
 		' ROM file gives 10 rooms. Each room's ZoneRecNo is a record number in the ZON file.
-		REC = LOF(ROMf) / 251
+		REC = LOF(ROMf) / typAcr.RoomConditionRecLength
 		For i = 1 To REC
 			FileGet(ROMf, ROOM, i)
 			If DiscrimNo = ROOM.ACN.DiscrimNo Or DiscrimNo = ROOM.ACN.DiscrimNoM Then

@@ -512,10 +512,10 @@ ErrorHandler:
         Next liFileRecNo
 
         '// ファイルオープン
-        liFile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        liFile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 
         '// FileRecNo. の最大値を求める
-        liLastFileRecNo = CShort(LOF(liFile) / 251)
+        liLastFileRecNo = CShort(LOF(liFile) / typAcr.RoomConditionRecLength)
 
         liSetNum = 0
 

@@ -13,7 +13,7 @@ Module SDUPrnSub
         GBLDebugTrace.ZZEnt("ReadSDUDT")
 
         ReadSDUDT = 0
-        FILESIZE = 494
+        FILESIZE = TypAcsdu.SDUInformRecLength
         FileNo = FileOpenMan(GBL_WorkingDirectory & ".SDU", "RAND_R", FILESIZE)
         If FileNo < 0 Then
             ReadSDUDT = -4

@@ -871,13 +871,13 @@ ErrorHandle:
         ACU.Initialize()
 
         ' ﾌｧｲﾙオープン
-        FiNO = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", 464)
+        FiNO = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", typAcu.ACUInformRecLength)
         If FiNO < 0 Then
             rc = -1
             GoTo ACURecGet_Exit
         End If
 
-        MaxNo = LOF(FiNO) / 464
+        MaxNo = LOF(FiNO) / typAcu.ACUInformRecLength
         RecNo = -1
         EmptyNumber = -1
 
@@ -941,13 +941,13 @@ ErrorHandle:
         ACU.Initialize()
 
         ' ﾌｧｲﾙオープン
-        FiNO = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", 464)
+        FiNO = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", typAcu.ACUInformRecLength)
         If FiNO < 0 Then
             rc = -1
             GoTo ACURecGetChk_Exit
         End If
 
-        MaxNo = LOF(FiNO) / 464
+        MaxNo = LOF(FiNO) / typAcu.ACUInformRecLength
 
         RecNo = -1
         For i = 1 To MaxNo
@@ -1326,7 +1326,7 @@ ErrorHandle:
         If (IFILE = 1 Or IFILE = 2) Then
             If FileKind <> 0 And InOut <> 9 Then
                 'ファイルオープン
-                FiNO = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+                FiNO = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
                 If FiNO < 0 Then
                     'ファイルオープン失敗
                     ret = -1
@@ -1366,7 +1366,7 @@ ErrorHandle:
         If (IFILE = 1 Or IFILE = 3) Then
             If FileKind <> 0 And InOut <> 9 Then
                 'ファイルオープン
-                FiNO = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+                FiNO = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
                 If FiNO < 0 Then
                     'ファイルオープン失敗
                     ret = -1

@@ -65,13 +65,13 @@ Module SelectACUSub
 
         ' Records are 464 bytes. The file is opened for read and write because a missing record is
         ' appended here.
-        fn = FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", 464)
+        fn = FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", typAcu.ACUInformRecLength)
         If fn < 0 Then
             ACURead = -1
             GoTo Exit_ACURead
 
         Else
-            MaxRec = LOF(fn) / 464
+            MaxRec = LOF(fn) / typAcu.ACUInformRecLength
             ' A record past the end is created with CRH 90 and a KaisuSeigen default, then written
             ' back so later reads find it.
             If (RecNo <= MaxRec) Then
@@ -128,7 +128,7 @@ ErrorHandle:
         GBLDebugTrace.ZZEnt("ACUWrite")
         '***********************
 
-        fn = FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_W", 464)
+        fn = FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_W", typAcu.ACUInformRecLength)
         If (fn < 0) Then
             ACUWrite = -1
             GoTo Exit_ACUWrite

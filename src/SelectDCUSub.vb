@@ -81,13 +81,13 @@ Module SelectDCUSub
             GoTo DCUReadEnd
         End If
 
-        FILENO = FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_RW", 424)
+        FILENO = FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_RW", TypAcdcu.DCUInformRecLength)
         If FILENO < 0 Then
             DCURead = -1
             GoTo DCUReadEnd
         End If
         ' 424 is the DCU record size in bytes, and every DCU routine here uses the same value.
-        LOOPEND = LOF(FILENO) / 424
+        LOOPEND = LOF(FILENO) / TypAcdcu.DCUInformRecLength
         If RecNo <= LOOPEND Then
             FileGet(FILENO, DCUDATA, RecNo)
         Else
@@ -121,13 +121,13 @@ DCUReadErr:
 
         DCUDATA.Initialize()
 
-        FILENO = FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_RW", 424)
+        FILENO = FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_RW", TypAcdcu.DCUInformRecLength)
         If FILENO < 0 Then
             DCURecGet = -1
             GoTo DCURecGetEnd
         End If
 
-        maxcnt = LOF(FILENO) / 424
+        maxcnt = LOF(FILENO) / TypAcdcu.DCUInformRecLength
         RecNo = -1
         newrecno = -1
         ' The scan does not stop at a match, so if DiscrimNo occurs twice the later record wins.
@@ -175,7 +175,7 @@ DCURecGetErr:
 
         DCUWrite = 0
 
-        FILENO = FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_W", 424)
+        FILENO = FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_W", TypAcdcu.DCUInformRecLength)
 
         If FILENO < 0 Then
             DCUWrite = -1

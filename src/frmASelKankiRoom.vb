@@ -112,7 +112,7 @@ Friend Class frmASelKankiRoom
 
         rm.Initialize()
 
-        FileNo = FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        FileNo = FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 
         If FileNo < 0 Then
             rsts = -1
@@ -120,7 +120,7 @@ Friend Class frmASelKankiRoom
         Else
             ' Record length is 251 bytes, so this is the record count. For example, a 2510-byte
             ' file gives 10 records, read as records 1 to 10.
-            fno = CShort(VB.LOF(FileNo) / 251)    '/* 最初の｢ｷｬﾝｾﾙｷｬﾝｾﾙｷｬﾝｾﾙ ｷｬﾝｾﾙ」を除いたレコード数 */
+            fno = CShort(VB.LOF(FileNo) / typAcr.RoomConditionRecLength)    '/* 最初の｢ｷｬﾝｾﾙｷｬﾝｾﾙｷｬﾝｾﾙ ｷｬﾝｾﾙ」を除いたレコード数 */
 
             ' Sized for every record up front so any row index stays in range. Trimmed to the rows
             ' actually filled once the loop ends.

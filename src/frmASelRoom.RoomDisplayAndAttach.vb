@@ -229,7 +229,7 @@ ErrorHandler:
         CRec.Initialize()
         '== 検索された空調室をオプション条件に追加 ==
         S = GBL_WorkingDirectory & ".ROM"
-        ROOMFILE = FILOPEN.FileOpenMan(S, "RAND_RW", 251) 'フォームヘッダファイルオープン
+        ROOMFILE = FILOPEN.FileOpenMan(S, "RAND_RW", typAcr.RoomConditionRecLength) 'フォームヘッダファイルオープン
         If ROOMFILE < 0 Then
             AttachKankiRoom = -1
             GoTo Exit_Renamed
@@ -290,12 +290,12 @@ ErrorHandler:
         TALBA = TALBA + SELAIRrec.Bala
 
         S = GBL_WorkingDirectory & ".ROM"
-        ROOMFILE = FILOPEN.FileOpenMan(S, "RAND_RW", 251) 'フォームヘッダファイルオープン
+        ROOMFILE = FILOPEN.FileOpenMan(S, "RAND_RW", typAcr.RoomConditionRecLength) 'フォームヘッダファイルオープン
         If ROOMFILE < 0 Then
             AttachKankiRoom = -1
             GoTo Exit_Renamed
         End If
-        ROOMSU = LOF(ROOMFILE) / 251
+        ROOMSU = LOF(ROOMFILE) / typAcr.RoomConditionRecLength
         '
         If SELAIR(arrayno).RecNo > 0 Then
             CRec.ROOM.Kai = "" '6/3追加

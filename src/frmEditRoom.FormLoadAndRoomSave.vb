@@ -359,9 +359,9 @@ ErrorHandler:
 
         wsTmpFilePath = GBL_WorkingDirectory
         wsTmpDirPathfN = wsTmpFilePath & ".ROM"
-        ilRomFileNo = FileOpenMan(wsTmpDirPathfN, "RAND_RW", 251)
+        ilRomFileNo = FileOpenMan(wsTmpDirPathfN, "RAND_RW", typAcr.RoomConditionRecLength)
         wsTmpDirPathfN = wsTmpFilePath & ".ZON"
-        ilZonFileNo = FileOpenMan(wsTmpDirPathfN, "RAND_RW", 544)
+        ilZonFileNo = FileOpenMan(wsTmpDirPathfN, "RAND_RW", typAcz.RoomZoneRecLength)
 
         '2009/11/26
         iERR = AceVSub3.MakeIndex_VentKeitou(typVktbuf, wiVKeiCount, wiVKeiIndexArr)

@@ -84,13 +84,13 @@ Partial Friend Class frmEditRoom
 
         RoomData.Initialize()
         ZoneData.Initialize()
-        slcFil = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        slcFil = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 
         ' The record count is the file length divided by the 251-byte record length used to open
         ' it; for example, a 2510-byte file gives 10 records.
-        imax = LOF(slcFil) / 251
+        imax = LOF(slcFil) / typAcr.RoomConditionRecLength
 
-        zonefil = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+        zonefil = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
 
         kaiCnt = 0
 

@@ -50,7 +50,7 @@ Partial Friend Class frmEditRoom
         '******************************************************************************
         '火気入力データをセット
         '******************************************************************************
-        If piRecNo <= LOF(piRomFileNo) / 251 Then
+        If piRecNo <= LOF(piRomFileNo) / typAcr.RoomConditionRecLength Then
 
             ' The existing ROM record is read only when piRecNo lies within the file length
             ' divided by 251. Past that point the room is new and nothing is read.

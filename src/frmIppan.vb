@@ -397,11 +397,11 @@ Friend Class frmIppan
         Call ROOM.Initialize()
         Call ZONE.Initialize()
 
-        ConditionFp = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
-        ZoneFp = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+        ConditionFp = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
+        ZoneFp = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
         ' The room count comes from the file length at 251 bytes per record. For example, 2510
         ' bytes gives 10 rooms.
-        ReadDataSize = CShort(LOF(ConditionFp) / 251)
+        ReadDataSize = CShort(LOF(ConditionFp) / typAcr.RoomConditionRecLength)
 
         For [iS] = 1 To ReadDataSize
 

@@ -591,7 +591,7 @@ ER_Renamed:
                             strFILENAME = GBL_WorkingDirectory & ".ZON"
                             strMODE = "RAND_RW"
                             ' Zone records are 544 bytes and read and written by ZoneRecNo.
-                            fn = FileOpenMan(strFILENAME, strMODE, 544)
+                            fn = FileOpenMan(strFILENAME, strMODE, typAcz.RoomZoneRecLength)
                             If fn < 0 Then
                                 ERR_Renamed = -1
                                 GoTo PROC_EXIT

@@ -422,7 +422,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
         AppMain.GBLDebugTrace.ZZEnt("GetVRoom")
         '室ファイルのオープン
-        FP = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", 251)
+        FP = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength)
         If FP < 0 Then
             GetVRoom = -1
         Else

@@ -254,7 +254,7 @@ Friend Class frmKPrnSyousai
             W_RMDrec.ROOM.Meisyou = ""
 
             'ＲＭ条件ファイルオープン
-            PVTFileNo = FILOPEN.FileOpenMan((GBL_WorkingDirectory & ".ROM"), "RAND_R", 251)
+            PVTFileNo = FILOPEN.FileOpenMan((GBL_WorkingDirectory & ".ROM"), "RAND_R", typAcr.RoomConditionRecLength)
             'データ読込
             FileGet(PVTFileNo, W_RMDrec, RMDINDEX(J).RecNo)
             ' カレントをクローズする

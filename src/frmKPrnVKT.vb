@@ -92,7 +92,7 @@ Friend Class frmKPrnVKT
         ' array, so raising this needs more field names and matching rows on the form.
         LCNTMAX = 31
         FLG_NEWPAGE = 1
-        m = FileOpenMan(GBL_WorkingDirectory + ".ROM", "RAND_R", 251)
+        m = FileOpenMan(GBL_WorkingDirectory + ".ROM", "RAND_R", typAcr.RoomConditionRecLength)
         For CNT = 1 To PVT_SELCNT
             i = PVT_PRNFLG(CNT) '印刷対象換気設備部材レコード番号取得
             'フォーム名称印字

@@ -633,7 +633,7 @@ L1:
         Keep.Initialize()
 
         dirsym = GBL_WorkingDirectory & ".ROM"
-        filenumb = FILOPEN.FileOpenMan(dirsym, "RAND_RW", 251)
+        filenumb = FILOPEN.FileOpenMan(dirsym, "RAND_RW", typAcr.RoomConditionRecLength)
         If filenumb < 0 Then
             retnum = -1
             spdKSelRoom.ResumeLayout()

@@ -352,7 +352,7 @@ ERR_Renamed:
 
 
         STR = gblAce.GBL_WorkingDirectory & ".ROM"
-        FNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_RW", 251))
+        FNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_RW", typAcr.RoomConditionRecLength))
         If FNO < 0 Then
             ret = -1
         Else
@@ -423,7 +423,7 @@ ERR_Renamed:
 
         STR = gblAce.GBL_WorkingDirectory & ".ROM"
         ' Room records are 251 bytes, the length every open of the .ROM file in this form uses.
-        FNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_RW", 251))
+        FNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_RW", typAcr.RoomConditionRecLength))
         If FNO < 0 Then
             a_LastCond = -1
             spdKSelRoom.ResumeLayout()
@@ -650,7 +650,7 @@ ERR_Renamed:
 
         '-------------- 室リード------------------------------------
         STR = gblAce.GBL_WorkingDirectory & ".ROM"
-        FNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_RW", 251))
+        FNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_RW", typAcr.RoomConditionRecLength))
         If FNO < 0 Then
             ret = -1
             GoTo EXT
@@ -739,7 +739,7 @@ ERR_Renamed:
             ' are reset too. A ZoneRecNo of 0 or less has no zone record to update.
             If RoomRec.VRM.FukaKouryo = 1 Then
                 STR = gblAce.GBL_WorkingDirectory & ".ZON"
-                ZoneFNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_RW", 544))
+                ZoneFNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_RW", typAcz.RoomZoneRecLength))
                 If ZoneFNO < 0 Then
                     ret = -1
                     GoTo EXT
@@ -773,7 +773,7 @@ ERR_Renamed:
 
         '-------------- 室ライト------------------------------------
         STR = gblAce.GBL_WorkingDirectory & ".ROM"
-        FNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_W", 251))
+        FNO = CShort(FILOPEN.FileOpenMan(STR, "RAND_W", typAcr.RoomConditionRecLength))
         If FNO < 0 Then
             ret = -1
         Else
@@ -969,7 +969,7 @@ ERR_Renamed:
         Count = 0
         ROOM.Initialize()
 
-        FNOROOM = CShort(FILOPEN.FileOpenMan(DirROOM, "RAND_R", 251))
+        FNOROOM = CShort(FILOPEN.FileOpenMan(DirROOM, "RAND_R", typAcr.RoomConditionRecLength))
 
         For i = 1 To LOF(FNOVKT) / Len(VKT)
 
@@ -982,7 +982,7 @@ ERR_Renamed:
 
             ' Every room record is read for every system, so the cost grows with systems times
             ' rooms.
-            For j = 1 To LOF(FNOROOM) / 251
+            For j = 1 To LOF(FNOROOM) / typAcr.RoomConditionRecLength
                 ROOM.ROOM.Kigou = ""
                 ROOM.ROOM.Meisyou = ""
                 FileGet(FNOROOM, ROOM, j)

@@ -43,7 +43,7 @@ Partial Friend Class frmMACU
             FileClose() 'ひとまず全てのﾌｧｲﾙを閉じる。
 
             'ACUテーブルファイルオープン
-            wint = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ACU", "RAND_W", 464)
+            wint = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ACU", "RAND_W", typAcu.ACUInformRecLength)
             ' A negative handle means the open failed. All saving is then skipped, including
             ' WriteHEYA and the flag updates, and the form stays open after the message.
             If wint < 0 Then

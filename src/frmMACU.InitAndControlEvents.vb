@@ -191,7 +191,7 @@ Partial Friend Class frmMACU
                         Dim mes As String = "系統に所属する室がありませんので" & Chr(13) & _
                                             "空調機の算定ができません。"
                         MsgBox(mes, MsgBoxStyle.Exclamation, My.Application.Info.ProductName)
-                        filh = FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_W", 464)
+                        filh = FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_W", typAcu.ACUInformRecLength)
                         If filh < 0 Then
                             Init_AceMUnt = -1
                         Else

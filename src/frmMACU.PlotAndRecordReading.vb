@@ -255,12 +255,12 @@ Partial Friend Class frmMACU
 		ReadACUrec = 0
 		LastCond = 0
 
-		f = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", 464)
+		f = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", typAcu.ACUInformRecLength)
 		If f < 0 Then
 			ReadACUrec = -1
 		Else
 			' Records are 464 bytes long, so a 4640-byte file holds 10 records.
-			ACUCOUNT = LOF(f) / 464
+			ACUCOUNT = LOF(f) / typAcu.ACUInformRecLength
 			ACUREC = 0
 			FInit = 0
 			For i = 1 To ACUCOUNT

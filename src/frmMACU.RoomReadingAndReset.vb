@@ -57,14 +57,14 @@ Partial Friend Class frmMACU
         RoomBuf(0).ACV.Qrh = 0
         RoomBuf(0).ACV.Qr = 0
         CalSw = 0
-        FP = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        FP = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
         If FP < 0 Then
             ReadHEYA = -1
         Else
             ' Record count is file length over the 251-byte record size, and records are numbered
             ' from 1.
-            RNMX = CShort(LOF(FP) / 251)
-            FP_ZON = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+            RNMX = CShort(LOF(FP) / typAcr.RoomConditionRecLength)
+            FP_ZON = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
             If FP_ZON < 0 Then
                 ReadHEYA = -1
             Else

@@ -191,7 +191,7 @@ ErrorHandler:
 
         ' The record length 424 must match the size FilePut writes for DCUDATA. A mismatch fails
         ' the write or shifts every record after DCUREC.
-        fileNo = FileOpenMan(DCUFileName, DCUNAME, 424)
+        fileNo = FileOpenMan(DCUFileName, DCUNAME, TypAcdcu.DCUInformRecLength)
 
         If fileNo < 0 Then
             fileErr = -1

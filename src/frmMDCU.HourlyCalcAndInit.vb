@@ -586,7 +586,7 @@ Partial Friend Class frmMDCU
             strPath = GBL_WorkingDirectory & ".DCU"
             ' With no rooms, an initialized record is written back before exiting, so later reads
             ' find defaults.
-            ERRCOD = FILOPEN.FileOpenMan(strPath, "RAND_W", 424)
+            ERRCOD = FILOPEN.FileOpenMan(strPath, "RAND_W", TypAcdcu.DCUInformRecLength)
             If ERRCOD < 0 Then
                 Init_AceMUnt = -1
             Else

@@ -18,13 +18,13 @@ Partial Friend Class frmMDCU
         Dim ii As Short = 0
         On Error GoTo ErrorHandler
         AppMain.GBLDebugTrace.ZZEnt("WriteHEYA")
-        Dim fn As Short = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        Dim fn As Short = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 
         If fn < 0 Then
             ii = -1
         Else
 
-            Dim totalRecord As Short = CShort(LOF(fn) / 251)
+            Dim totalRecord As Short = CShort(LOF(fn) / typAcr.RoomConditionRecLength)
 
             Dim i As Short = 0
             For i = 1 To RoomNum
@@ -525,11 +525,11 @@ ErrorHandler:
         ii = 0
         LastCond = 0
 
-        fn = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_RW", 424)
+        fn = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_RW", TypAcdcu.DCUInformRecLength)
         If fn < 0 Then
             ii = -1
         Else
-            totalRecord = CShort(LOF(fn) / 424)
+            totalRecord = CShort(LOF(fn) / TypAcdcu.DCUInformRecLength)
             DCUREC = 0
             FreeREC = 0
             ' The scan stops at the record for the current system; the first record with DiscrimNo

@@ -58,16 +58,16 @@ Partial Friend Class frmMDCU
 		CalSw = 0
 		
 		'/**** 部屋のレコード数を取得 ****/
-		RoomHand = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+		RoomHand = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 		If RoomHand < 0 Then
 			retCode = -1
 			GoTo ErrResume
 		End If
 		
 		' Record count from file length. A 2510-byte file holds 10 records of 251 bytes.
-		TotalRoomNum = CShort(LOF(RoomHand) / 251)
+		TotalRoomNum = CShort(LOF(RoomHand) / typAcr.RoomConditionRecLength)
 		
-		ZoneHand = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+		ZoneHand = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
 		If ZoneHand < 0 Then
 			retCode = -1
 			GoTo ErrResume

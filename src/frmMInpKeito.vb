@@ -843,7 +843,7 @@ Form_Activate_Err:
 
         filename = gblAce.GBL_WorkingDirectory & ".ROM"
         omode = "RAND_R"
-        reclen = 251
+        reclen = typAcr.RoomConditionRecLength
         fno = FILOPEN.FileOpenMan(filename, omode, reclen)
         ' If either file fails to open, nothing is reset.
         If fno < 0 Then
@@ -851,10 +851,10 @@ Form_Activate_Err:
             Exit Sub
         Else
             ' Room records are 251 bytes, so the count is the file length divided by that.
-            RmRecs = LOF(fno) / 251
+            RmRecs = LOF(fno) / typAcr.RoomConditionRecLength
             filename = gblAce.GBL_WorkingDirectory & ".ZON"
             omode = "RAND_RW"
-            reclen = 544
+            reclen = typAcz.RoomZoneRecLength
             ' ZoneRecs holds the zone file number, not a record count.
             ZoneRecs = FILOPEN.FileOpenMan(filename, omode, reclen)
             If ZoneRecs < 0 Then

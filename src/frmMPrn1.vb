@@ -657,7 +657,7 @@ ReadKeiFCU_ERR:
 		FileName = gblAce.GBL_WorkingDirectory & ".ROM"
 		' The ROM file is opened with a fixed record length of 251. RoomConditionRec must fit that
 		' size for record IRECNO to be read from the right offset.
-		KILENUM = FILOPEN.FileOpenMan(FileName, "RAND_R", 251)
+		KILENUM = FILOPEN.FileOpenMan(FileName, "RAND_R", typAcr.RoomConditionRecLength)
 		If KILENUM < 0 Then
 			ResURN = -1
 			GoTo ReadROOM_END

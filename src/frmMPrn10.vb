@@ -1230,12 +1230,12 @@ ExitPart:
         ANIP = 0
 
         '各室表カウント取得
-        wLen = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", 251)
+        wLen = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength)
         If wLen < 0 Then
             IRC = -2
             GoTo ExitPart
         End If
-        KCNTP = LOF(wLen) / 251
+        KCNTP = LOF(wLen) / typAcr.RoomConditionRecLength
 
         For MaxP = 1 To KCNT
             MaxGG = 0
@@ -1414,13 +1414,13 @@ BreakPart:
         '各室表レコードカウント取得
         Dim ROMIF As Short
 
-        ROMIF = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", 251)
+        ROMIF = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength)
         If ROMIF < 0 Then
             IRC = -2
             Exit Sub
         End If
         Dim KCNTP As Short
-        KCNTP = LOF(ROMIF) / 251
+        KCNTP = LOF(ROMIF) / typAcr.RoomConditionRecLength
 
         For CNT = 1 To KCNTP
 
@@ -1446,7 +1446,7 @@ BreakPart:
 
                 ' The zone file uses 544-byte records. It is opened and closed once per matching
                 ' room, and ZoneRecNo selects the record.
-                ZoneFNO = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", 544)
+                ZoneFNO = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", typAcz.RoomZoneRecLength)
 
                 If ZoneFNO < 0 Then
                     IRC = -3

@@ -848,10 +848,10 @@ EXT:
 
         'ロケット
         fileNumber = 0
-        fileNumber = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", 251) 'ﾕﾆｯﾄ形空調機のﾚｺｰﾄﾞ数
+        fileNumber = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength) 'ﾕﾆｯﾄ形空調機のﾚｺｰﾄﾞ数
         If fileNumber < 0 Then IRC = -2 : GoTo EXT
 
-        MaxRec = LOF(fileNumber) / 251
+        MaxRec = LOF(fileNumber) / typAcr.RoomConditionRecLength
 
         For I = 1 To KCNT
             WCNT = 0
@@ -1025,7 +1025,7 @@ ErrorHandle:
         HCNT = 0
 
         '初期処理
-        fileNumber = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", 251) 'ﾕﾆｯﾄ形空調機のﾚｺｰﾄﾞ数
+        fileNumber = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength) 'ﾕﾆｯﾄ形空調機のﾚｺｰﾄﾞ数
         If fileNumber < 0 Then
 
             IRC = -2
@@ -1035,7 +1035,7 @@ ErrorHandle:
 
         'レコードを順に見て、該当する室を読み込む
 
-        MaxRec = LOF(fileNumber) / 251
+        MaxRec = LOF(fileNumber) / typAcr.RoomConditionRecLength
 
         For RECN = 1 To MaxRec
             PVTROOMC.ROOM.Kai = Space(2)
@@ -1059,7 +1059,7 @@ ErrorHandle:
                 J = 0
                 ' The .ZON file uses 544-byte records and is opened and closed for each matching
                 ' room.
-                fileNumberZ = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", 544) '部屋ﾚｺｰﾄﾞ数
+                fileNumberZ = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_R", typAcz.RoomZoneRecLength) '部屋ﾚｺｰﾄﾞ数
                 If J <> 0 Then IRC = -3 : GoTo EXT
 
                 'ゾーン情報レコードの読込み                                

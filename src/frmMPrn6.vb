@@ -553,11 +553,11 @@ PrnACP9_Exit:
 		'*** 基本データ(ROM) ***
         'ファイルオープン
         Dim uf_name As String = gblAce.GBL_WorkingDirectory & ".ROM"
-		ROMF = FILOPEN.FileOpenMan(uf_name, "RAND_R", 251)                     'RAND_R
+		ROMF = FILOPEN.FileOpenMan(uf_name, "RAND_R", typAcr.RoomConditionRecLength)                     'RAND_R
 		If ROMF < 0 Then
 			IRC = -2
 		Else
-			ROMR = LOF(ROMF) / 251
+			ROMR = LOF(ROMF) / typAcr.RoomConditionRecLength
 			For C1 = 1 To KCNT
 				C2 = 0
 				For CC1 = 1 To ROMR
@@ -867,13 +867,13 @@ ReadACPDT_ERR:
 		
 		'ファイルオープン
         Dim uf_name As String = gblAce.GBL_WorkingDirectory & ".ROM"
-		PKF = FILOPEN.FileOpenMan(uf_name, "RAND_R", 251)
+		PKF = FILOPEN.FileOpenMan(uf_name, "RAND_R", typAcr.RoomConditionRecLength)
 		If PKF < 0 Then
 			IRC = -2
 			Exit Sub
 		End If
 		
-        PRCNT = LOF(PKF) / 251
+        PRCNT = LOF(PKF) / typAcr.RoomConditionRecLength
         For C = 1 To PRCNT
             '室使用データ(ROM)読込
             '初期化
@@ -906,7 +906,7 @@ ReadACPDT_ERR:
                 Dim uf_name3 As String = gblAce.GBL_WorkingDirectory & ".ZON"
 				' The ZON file is opened and closed for every matching room. ZoneRecNo is used as
 				' the record number, with a record length of 544.
-				PRMF = FILOPEN.FileOpenMan(uf_name3, "RAND_R", 544)
+				PRMF = FILOPEN.FileOpenMan(uf_name3, "RAND_R", typAcz.RoomZoneRecLength)
 				If PRMF < 0 Then
 					IRC = -3
 					Exit Sub

@@ -529,7 +529,7 @@ Bye:
 		ROMFILE = 0 'ファイルナンバー
 		
 		errmsg = gblAce.GBL_WorkingDirectory & ".ROM"
-		ROMFILE = FileOpenMan(errmsg, "RAND_R", 251)
+		ROMFILE = FileOpenMan(errmsg, "RAND_R", typAcr.RoomConditionRecLength)
 		
 		If ROMFILE < 0 Then 'ファイルが無い?
 			IRC = -2
@@ -538,7 +538,7 @@ Bye:
 		
 		'ZONファイルオープン
 		errmsg = gblAce.GBL_WorkingDirectory & ".ZON"
-		ZONEFILE = FileOpenMan(errmsg, "RAND_R", 544)
+		ZONEFILE = FileOpenMan(errmsg, "RAND_R", typAcz.RoomZoneRecLength)
 		
 		If ZONEFILE < 0 Then 'ファイルが無い?
 			IRC = -2
@@ -548,7 +548,7 @@ Bye:
 		'//////////////////////////////////////////////////////////////////////////////////////////
 		' ＲＯＭレコードに記録されている件数を調べる
 		'//////////////////////////////////////////////////////////////////////////////////////////
-		ZONEREC = LOF(ROMFILE) / 251
+		ZONEREC = LOF(ROMFILE) / typAcr.RoomConditionRecLength
 		
 		'機器選択系統数分繰り替えし
 		For ii = 1 To KCNT
@@ -877,14 +877,14 @@ ErrorHandler:
 		OATotal = 0
 		
 		errmsg = gblAce.GBL_WorkingDirectory & ".ROM"
-		ROMFILE = FileOpenMan(errmsg, "RAND_R", 251)
+		ROMFILE = FileOpenMan(errmsg, "RAND_R", typAcr.RoomConditionRecLength)
 		
 		If ROMFILE < 0 Then 'ファイルが無い?
 			IRC = -2
 			Exit Sub
 		End If
 		
-		ZONEREC = LOF(ROMFILE) / 251
+		ZONEREC = LOF(ROMFILE) / typAcr.RoomConditionRecLength
 		
 		For ii = 1 To ZONEREC
 			PVTROOMC.ROOM.Kai = Space(2)
@@ -897,7 +897,7 @@ ErrorHandler:
 				
 				errmsg = gblAce.GBL_WorkingDirectory & ".ZON"
 				
-				ZONEFILE = FileOpenMan(errmsg, "RAND_R", 544)
+				ZONEFILE = FileOpenMan(errmsg, "RAND_R", typAcz.RoomZoneRecLength)
 				
 				If ZONEFILE < 0 Then 'ファイルが無い?
 					IRC = -3

@@ -306,14 +306,14 @@ DispRefresh_Exit:
 		ret = 0
 		GBLDebugTrace.ZZEnt("WriteHEYA")
 
-		fnum = FileOpenMan(gblAce.GBL_WorkingDirectory & FNAME, "RAND_RW", 251)
+		fnum = FileOpenMan(gblAce.GBL_WorkingDirectory & FNAME, "RAND_RW", typAcr.RoomConditionRecLength)
 		If fnum < 0 Then
 
 			ret = -1
 		Else
 
 			' Each room record is 251 bytes long.
-			nr = CShort(LOF(fnum) / 251)
+			nr = CShort(LOF(fnum) / typAcr.RoomConditionRecLength)
 			For i = 1 To RoomNum
 
 				ROOMDATA.ROOM.Kai = ""          'ADD 2006/01/26 OAセットで消えないよう

@@ -511,7 +511,7 @@ ErrorHandler:
 
         ' Opened for random-access writing with records of 494 bytes. SDUDATA, as written by
         ' FilePut, must fit in one record.
-        ifilno = FILOPEN.FileOpenMan(filename, "RAND_W", 494)
+        ifilno = FILOPEN.FileOpenMan(filename, "RAND_W", TypAcsdu.SDUInformRecLength)
         ' settings/   .SDU  の作成
 
         If ifilno < 0 Then

@@ -383,7 +383,7 @@ NEXT_N4:
 
 		BufferMaxRecNumber = 0
 		LastCond = 0
-        Dim FileN As Short = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", 494)
+        Dim FileN As Short = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".SDU", "RAND_RW", TypAcsdu.SDUInformRecLength)
 		If FileN < 0 Then
 			BufferMaxRecNumber = - 1
 			GoTo FileOpenError
@@ -391,7 +391,7 @@ NEXT_N4:
 		
         ' Records are 494 bytes, matching the open call; for example, a 1976-byte file holds 4
         ' records.
-        iMax = CShort(LOF(FileN) / 494)
+        iMax = CShort(LOF(FileN) / TypAcsdu.SDUInformRecLength)
         SDUREC = 0
 		NextSpaceREC = 0
 		' The loop stops at the first record matching the current DiscrimNo. The first record with

@@ -42,7 +42,7 @@ Partial Friend Class frmMSDU
         RoomBuf(0).ACV.Qr = 0                    '暖冷房室負荷[kW]
         CalSw = 0
 
-        ROMint = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        ROMint = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 
         If ROMint < 0 Then
             ReadHEYA = -1        'DataFile Error
@@ -50,9 +50,9 @@ Partial Friend Class frmMSDU
 
             ' The ROM file has 251-byte records, so its length gives the number of rooms. The
             ' Short assignment rounds if the length is not an exact multiple.
-            RoomCount = LOF(ROMint) / 251         '処理室数
+            RoomCount = LOF(ROMint) / typAcr.RoomConditionRecLength         '処理室数
 
-            ZON_FileNum = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+            ZON_FileNum = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
             If ZON_FileNum < 0 Then             '544byte/Rec
                 ReadHEYA = -1
             Else

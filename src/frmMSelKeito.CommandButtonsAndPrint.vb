@@ -222,7 +222,7 @@ Partial Friend Class frmMSelKeito
         Dim fp_rom As String = gblAce.GBL_WorkingDirectory & ".ROM"
         ' .rom is read-only with a fixed record length of 251 and is read by record number
         ' RoomRecNo.
-        fn_rom = FileOpenMan(fp_rom, "RAND_R", 251)
+        fn_rom = FileOpenMan(fp_rom, "RAND_R", typAcr.RoomConditionRecLength)
         '読み込みレコード長さ
         For i As Short = 1 To CShort(LOF(fn) / Len(TMPACP))
             FileGet(fn, TMPACP, i)

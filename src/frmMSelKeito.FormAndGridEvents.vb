@@ -883,7 +883,7 @@ ErrorHandler:
 		Room.Initialize()
 		
 		'ROMファイルのEOF
-		rno = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+		rno = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
 		
 		If rno < 0 Then
 			ErrorCode2 = -1
@@ -892,7 +892,7 @@ ErrorHandler:
 		
 		' Records are 251 bytes long, so a 2510-byte file holds 10. CShort rounds to the nearest
 		' whole number, so the file length is expected to be a whole multiple of 251.
-		RecCount = CShort(LOF(rno) / 251)
+		RecCount = CShort(LOF(rno) / typAcr.RoomConditionRecLength)
 		
 		rno2 = 0
 		For r = 1 To RecCount

@@ -170,14 +170,14 @@ ErrorHandler:
         End With
         Call cACUData.Initialize()
         Call rACUData.Initialize()
-        iRec = FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", 464)
+        iRec = FileOpenMan(GBL_WorkingDirectory & ".ACU", "RAND_RW", typAcu.ACUInformRecLength)
         If iRec < 0 Then
             rCnt = -1
             GoTo NextProcess
         End If
         ' The record count must fit in Short; more than 32767 records overflows and goes to
         ' ErrorHandler.
-        iRecs = LOF(iRec) / 464
+        iRecs = LOF(iRec) / typAcu.ACUInformRecLength
         For i = 1 To iRecs
             FileGet(iRec, cACUData, i)
             '20121118 (%99) データコンバード機能　START
@@ -315,12 +315,12 @@ ErrorHandler:
         End With
         Call cDCUData.Initialize()
         Call rDCUData.Initialize()
-        iRec = FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_RW", 424)
+        iRec = FileOpenMan(GBL_WorkingDirectory & ".DCU", "RAND_RW", TypAcdcu.DCUInformRecLength)
         If iRec < 0 Then
             rCnt = -1
             GoTo NextProcess
         End If
-        iRecs = LOF(iRec) / 424
+        iRecs = LOF(iRec) / TypAcdcu.DCUInformRecLength
         For i = 1 To iRecs
             FileGet(iRec, cDCUData, i)
             '20121118 (%99) データコンバード機能　START
@@ -360,12 +360,12 @@ ErrorHandler:
         End With
         Call cDCUData.Initialize()
         Call rDCUData.Initialize()
-        iRec = FileOpenMan(GBL_WorkingDirectory & ".SDU", "RAND_RW", 494)
+        iRec = FileOpenMan(GBL_WorkingDirectory & ".SDU", "RAND_RW", TypAcsdu.SDUInformRecLength)
         If iRec < 0 Then
             rCnt = -1
             GoTo NextProcess
         End If
-        iRecs = LOF(iRec) / 494
+        iRecs = LOF(iRec) / TypAcsdu.SDUInformRecLength
         For i = 1 To iRecs
             FileGet(iRec, cDCUData, i)
             '20121118 (%99) データコンバード機能　START
@@ -473,12 +473,12 @@ ErrorHandler:
         bChange = 0
         Call cRMData.Initialize()
         Call cZOData.Initialize()
-        iRec = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        iRec = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
         If iRec < 0 Then
             rCnt = -1
             GoTo NextProcess
         End If
-        j = LOF(iRec) / 251
+        j = LOF(iRec) / typAcr.RoomConditionRecLength
         For i = 1 To j
             With cRMData
                 .ROOM.Kai = ""
@@ -503,7 +503,7 @@ ErrorHandler:
                     ' Opened per changed room, after the room is already written; if this open
                     ' fails the scan stops with -1 and that room keeps its change without a zone
                     ' reset.
-                    kRec = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+                    kRec = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
                     If kRec < 0 Then
                         rCnt = -1
                         Exit For

@@ -490,13 +490,13 @@ DeleteKEITOU_Err:
         ACV.Initialize()
 
         '空調機ファイルオープン
-        acung = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ACU", "RAND_RW", 464)
+        acung = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ACU", "RAND_RW", typAcu.ACUInformRecLength)
         If acung < 0 Then
             DelACU = -1
         Else
             ' .ACU records are a fixed 464 bytes. A matching record is replaced by a clone of the
             ' blank ACV and marked DiscrimNo -1, keeping its slot.
-            acumax = LOF(acung) / 464
+            acumax = LOF(acung) / typAcu.ACUInformRecLength
             For iacu = 1 To acumax
                 FileGet(acung, ACU, iacu)
                 If ACU.DiscrimNo = KEITOU.DiscrimNo Then
@@ -632,13 +632,13 @@ DelFCU_Err:
         ZONE.Initialize()
 
         '室ファイルオープン
-        ROOMNG = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        ROOMNG = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
         If ROOMNG < 0 Then
             CancelROOM = -1
         Else
             ' .ROM records are 251 bytes and .ZON records 544 bytes; LOF divided by the record
             ' length gives the count, so these numbers must match the record layouts.
-            ROOMMAX = LOF(ROOMNG) / 251
+            ROOMMAX = LOF(ROOMNG) / typAcr.RoomConditionRecLength
 
             '各室読み込み
             For iroom = 1 To ROOMMAX
@@ -667,7 +667,7 @@ DelFCU_Err:
                     FilePut(ROOMNG, ROOM, iroom)
 
                     'ゾーンファイルオープン
-                    ZONENG = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+                    ZONENG = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
                     ' The room record is already written when the zone file fails to open, so that
                     ' room and its zone can be left out of step.
                     If ZONENG < 0 Then
@@ -2047,11 +2047,11 @@ End Function
         '-----------------------------------------------
         ' ファイルオープン
         buff = gblAce.GBL_WorkingDirectory & ".ROM"
-        roomng = FILOPEN.FileOpenMan(buff, "RAND_RW", 251)
+        roomng = FILOPEN.FileOpenMan(buff, "RAND_RW", typAcr.RoomConditionRecLength)
         If roomng < 0 Then
             temp = -1
         Else
-            numroom = LOF(roomng) / 251
+            numroom = LOF(roomng) / typAcr.RoomConditionRecLength
             son_room = 0
             For iroom = 1 To numroom
 

@@ -332,7 +332,7 @@ ErrorHandler:
         rrec.Initialize()
 
         stmp = gblAce.GBL_WorkingDirectory & ".ROM"
-        KeiRec = FILOPEN.FileOpenMan(stmp, "RAND_RW", 251)
+        KeiRec = FILOPEN.FileOpenMan(stmp, "RAND_RW", typAcr.RoomConditionRecLength)
 
         If KeiRec < 0 Then
             ret = -1
@@ -340,7 +340,7 @@ ErrorHandler:
         End If
 
         ' Records are 251 bytes and numbered from 1. For example, a 2510-byte file gives N = 10.
-        N = LOF(KeiRec) / 251
+        N = LOF(KeiRec) / typAcr.RoomConditionRecLength
 
         RetSelRoom = 0
         For i = 1 To N

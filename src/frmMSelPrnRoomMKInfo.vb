@@ -447,7 +447,7 @@ ErrorHandler:
         ' PVTRoom and PVTZone keep the values from the last read.
         If RoomRecNo <> SaveRecNo Then
             'ROOM READ
-            iFileNo = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_R", 251)
+            iFileNo = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength)
 
             If iFileNo < 0 Then
                 RetValue = -1
@@ -462,7 +462,7 @@ ErrorHandler:
             FileClose(iFileNo)
 
             'ZONE READ
-            iFileNo = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_R", 544)
+            iFileNo = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_R", typAcz.RoomZoneRecLength)
 
             If iFileNo < 0 Then
                 RetValue = -1
@@ -987,8 +987,8 @@ ErrorHandler:
         Dim cnt As Integer
         Dim ReCount As Integer
         Dim ifileno As Integer
-        ifileno = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_R", 251)
-        ReCount = CInt(LOF(ifileno) / 251)
+        ifileno = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength)
+        ReCount = CInt(LOF(ifileno) / typAcr.RoomConditionRecLength)
         For cnt = 1 To ReCount
             FileGet(ifileno, ROM, cnt)
         Next cnt

@@ -680,7 +680,7 @@ ErrorHandler:
 
         ' Record lengths 251 and 544 must match the sizes of RoomConditionRec and RoomZoneRec, or
         ' FileGet and FilePut with a record number land at the wrong offset.
-        fd_rom = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        fd_rom = FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
         If fd_rom < 0 Then
             ret = -1
             GoTo EndOfFunction '  ファイルエラー
@@ -764,7 +764,7 @@ ErrorHandler:
         fd_rom = 0
         '// マルチPACの仮済パターンによるゾーン情報のクリアについて
 
-        fd_zon = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+        fd_zon = FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
         If fd_zon < 0 Then
             ret = -1
             GoTo EndOfFunction '  ファイルエラー

@@ -43,7 +43,7 @@ Partial Friend Class frmMSelRoom
         Dim status As Short
         ' Record lengths are 251 bytes for ROM and 544 bytes for ZON. Every open of these files
         ' uses the same values.
-        walkfile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        walkfile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
         If walkfile < 0 Then
             returnVal = -1 : GoTo Keitou_Cancel_Room_Exit
         End If
@@ -58,7 +58,7 @@ Partial Friend Class frmMSelRoom
         FileClose(walkfile)
         walkfile = 0
         '\ZON
-        walkfile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+        walkfile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
         If walkfile < 0 Then
             returnVal = -1 : GoTo Keitou_Cancel_Room_Exit
         End If
@@ -384,12 +384,12 @@ ERROR_TITLE_CLICK:
         Dim intRomRecordCount, intZonCount As Short
         On Error GoTo ErrorHandler
         GBLDebugTrace.ZZEnt("mblIfExistsAreaForACU")
-        mbliRomBaseFile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", 251)
+        mbliRomBaseFile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_RW", typAcr.RoomConditionRecLength)
         If mbliRomBaseFile < 0 Then GoTo mblCopyEnt_Exit
         ' The record count is the file length divided by the record size. For example, 2510 bytes
         ' gives 10 rooms.
-        intRomRecordCount = LOF(mbliRomBaseFile) / 251
-        mbliZonBaseFile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+        intRomRecordCount = LOF(mbliRomBaseFile) / typAcr.RoomConditionRecLength
+        mbliZonBaseFile = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
         If mbliZonBaseFile < 0 Then GoTo mblCopyEnt_Exit
         ' pblExist is set only after both files open. On an open failure it keeps the caller's
         ' value, and the function returns False.
@@ -509,13 +509,13 @@ ERROR_:
         ZoneData.Initialize()
         Dim fileNmb(3) As Short
         ret = 0
-        fileNmb(0) = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_R", 251)
+        fileNmb(0) = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ROM", "RAND_R", typAcr.RoomConditionRecLength)
         If fileNmb(0) < 0 Then
             ret = -1
             Exit Sub
         End If
-        kaisu = LOF(fileNmb(0)) / 251
-        fileNmb(1) = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", 544)
+        kaisu = LOF(fileNmb(0)) / typAcr.RoomConditionRecLength
+        fileNmb(1) = FILOPEN.FileOpenMan(GBL_WorkingDirectory & ".ZON", "RAND_RW", typAcz.RoomZoneRecLength)
         If fileNmb(1) < 0 Then
             FileClose(fileNmb(0))
             ret = -1
