@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Job 34, エアバランス印刷: from the main menu through frmMSelKeito in print mode (印刷選択, 次へ) and
+''' エアバランス印刷: from the main menu through frmMSelKeito in print mode (印刷選択, 次へ) and
 ''' frmPrnSelect to frmAPrn, COReportClass and the preview or the PDF file. The trial offers only
 ''' プレビュー, so the PDF kind is started as frmPrnSelect starts it (gExecPrint of the selection form).
 ''' </summary>

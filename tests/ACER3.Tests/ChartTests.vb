@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Drawing
 
 ''' <summary>
-''' The psychrometric chart (湿り空気線図) of the unit sizing screens (jobs 24, 27, 28): the chart tab
+''' The psychrometric chart (湿り空気線図) of the unit sizing screens: the chart tab
 ''' of frmMACU, frmMDCU and frmMSDU, and 拡大描画, which opens frmMSenzu with the chart and its table
 ''' of state points. Each test starts a new document with one room (room and design conditions,
 ''' persons and outdoor air entered in 各室負荷入力) and leaves the equipment screens closed again.
@@ -173,7 +173,7 @@ Public Class ChartTests
         senzu.Close()
     End Sub
 
-    ' ---- job 24: unit air handler ----
+    ' ---- unit air handler ----
 
     <Fact>
     Public Sub UnitAirHandler_ChartTabAndExtendedChart()
@@ -216,7 +216,7 @@ Public Class ChartTests
             End Sub, calc:=2)
     End Sub
 
-    ' ---- job 27: double coil ----
+    ' ---- double coil ----
 
     <Fact>
     Public Sub DoubleCoil_ChartTabAndExtendedChart()
@@ -232,7 +232,7 @@ Public Class ChartTests
             End Sub)
     End Sub
 
-    ' ---- job 28: desiccant system ----
+    ' ---- desiccant system ----
 
     <Fact>
     Public Sub Desiccant_ChartTabAndExtendedChart()

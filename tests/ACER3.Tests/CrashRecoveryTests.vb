@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 41, crash recovery: at start (frmACE.Load_Initialize) a document left in the Unknown work
+''' Crash recovery: at start (frmACE.Load_Initialize) a document left in the Unknown work
 ''' folder by a run that did not end is offered back ("前回アプリケーションが正常終了しませんでした").
 ''' Each test leaves a document behind as such a run does and starts the main window again.
 ''' </summary>

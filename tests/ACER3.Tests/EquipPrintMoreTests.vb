@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Jobs 29-32, the equipment reports (空調機器印刷) other than the FCU list: the unit air handler,
+''' The equipment reports (空調機器印刷) other than the FCU list: the unit air handler,
 ''' packaged, double coil and desiccant reports. Each document is sized by the program's own
 ''' sizing screens (空調機器算定, as the user does it), then the report is run from the main menu
 ''' through frmMSelPrint, frmMSelKeito (print mode) and frmPrnSelect to the report form, as PDF.
@@ -185,7 +185,7 @@ Public Class EquipPrintMoreTests
         Return EquipPrintTests.PdfPages(file).Single()
     End Function
 
-    ' ---- job 29: the reports of each family ----
+    ' ---- the reports of each family ----
 
     <Fact>
     Public Sub UnitAirHandler_AirVolumes_List_Chart_AndUnitSheet()
@@ -326,7 +326,7 @@ Public Class EquipPrintMoreTests
         Assert.Equal("39.0", EquipPrintTests.Field(p, "DBS"))
     End Sub
 
-    ' ---- job 30: 製造者情報 of a packaged unit, printed on its sheet (158) ----
+    ' ---- 製造者情報 of a packaged unit, printed on its sheet (158) ----
 
     <Fact>
     Public Sub MakerInfo_EnteredForTheUnit_IsPrintedOnItsSheet()
@@ -370,7 +370,7 @@ Public Class EquipPrintMoreTests
         Assert.Contains("製造者Ａ", p)
     End Sub
 
-    ' ---- job 31: rooms to print, only for multi-type and per-room packages ----
+    ' ---- rooms to print, only for multi-type and per-room packages ----
 
     <Fact>
     Public Sub RoomsToPrint_AreRefusedForAUnitPerSystem()
@@ -385,7 +385,7 @@ Public Class EquipPrintMoreTests
             End Sub)
     End Sub
 
-    ' ---- job 32: 空調機記号 of multi-type packages, kept in W.BKN ----
+    ' ---- 空調機記号 of multi-type packages, kept in W.BKN ----
 
     <Fact>
     Public Sub AirConditionerSymbols_OK_WritesTheDocument_CancelKeepsIt()

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Jobs 29-32: the equipment reports (空調機器印刷). The document is set up through the program's own
+''' The equipment reports (空調機器印刷). The document is set up through the program's own
 ''' record writers (rooms, systems, sized units), then the report is run from the main window's button
 ''' through frmMSelPrint, frmMSelKeito (print mode) and frmPrnSelect to the report form, as PDF.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' 空調機器算定 (jobs 22–24, 26–28): the system list, the rooms of a system, the room load
+''' 空調機器算定: the system list, the rooms of a system, the room load
 ''' correction with its dialogs (負荷分担内訳, 設置形), and the unit sizing screens.
 ''' Each test starts a new document with one room entered through 各室負荷入力 and leaves the
 ''' equipment screens closed again.
@@ -148,7 +148,7 @@ Public Class EquipTests
         Return String.Join(" / ", ProgramFixture.Messages.Skip(before))
     End Function
 
-    ' ---- job 22: the system list ----
+    ' ---- the system list ----
 
     <Fact>
     Public Sub SystemList_NewModifyDelete()
@@ -194,7 +194,7 @@ Public Class EquipTests
             End Sub)
     End Sub
 
-    ' ---- jobs 23 and 26: rooms of an FCU system, load correction, 負荷分担内訳, 設置形 ----
+    ' ---- rooms of an FCU system, load correction, 負荷分担内訳, 設置形 ----
 
     <Fact>
     Public Sub FcuRoom_LoadSplit_InstallType_Sizing()
@@ -299,7 +299,7 @@ Public Class EquipTests
             End Sub)
     End Sub
 
-    ' ---- job 24: unit air handler ----
+    ' ---- unit air handler ----
 
     <Fact>
     Public Sub UnitAirHandler_SizedChartAndWritten()
@@ -353,7 +353,7 @@ Public Class EquipTests
             End Sub)
     End Sub
 
-    ' ---- job 27: double coil ----
+    ' ---- double coil ----
 
     <Fact>
     Public Sub DoubleCoil_SizedAndWritten()
@@ -393,7 +393,7 @@ Public Class EquipTests
             End Sub)
     End Sub
 
-    ' ---- job 28: desiccant system ----
+    ' ---- desiccant system ----
 
     <Fact>
     Public Sub Desiccant_ChildSystem_RoomAndSizing()

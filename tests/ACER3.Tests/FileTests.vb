@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 
 ''' <summary>
-''' The File menu of frmACE (jobs 1-11): new, open, save, save as, copy, delete, MECH import,
+''' The File menu of frmACE: new, open, save, save as, copy, delete, MECH import,
 ''' history, exit, margins, printer.
 ''' </summary>
 <Collection("Program")>

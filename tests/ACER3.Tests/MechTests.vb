@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 
 ''' <summary>
-''' MECH documents (jobs 2, 7, 19, 22): a MECH R3 file opened and converted, MECH rooms imported into an open
+''' MECH documents: a MECH R3 file opened and converted, MECH rooms imported into an open
 ''' document, the converted rooms in the ventilation list and the MECH systems in frmMInpKeito.
 ''' The MECH document is made with the program's own writers: the member files of a MECH project (the
 ''' MECH record types TYP_RoomDataRec.RMDTYPE, typMech1.EF4/EF6/EF5, the building and outdoor records as

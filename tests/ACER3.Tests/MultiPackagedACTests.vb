@@ -1,7 +1,7 @@
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' Job 25, multi-unit packaged air conditioners (マルチパッケージ形, EHP, kind 30305, with 外調機併用 →
+''' Multi-unit packaged air conditioners (マルチパッケージ形, EHP, kind 30305, with 外調機併用 →
 ''' 外気処理ユニット(室別)). The room is put into the system through 室の選択 (frmMInpRoom); its
 ''' 詳細設定 opens the indoor unit (frmMACPMIn, row 内部) and the fresh-air unit (frmMACPMGU, row 外気),
 ''' chosen from MASTER\ACPSELMT.ACE; 屋外機の算定 on frmMSelRoom then sizes the outdoor unit (frmMACPMOut)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 25: packaged air conditioners (パッケージ形). A system of kind 3 is made through frmMSelKeito /
+''' Packaged air conditioners (パッケージ形). A system of kind 3 is made through frmMSelKeito /
 ''' frmMInpKeito, a room is given to it on frmMSelRoom (室の選択), and 空調機の算定 opens frmMACPHp
 ''' (air-source heat pump) or frmMACPSui (water-cooled) through ACPInpRoom.AceMPac and AceMPDsp.
 ''' Catalogue: MASTER\ACPSELDT.ACE (P1-xx water-cooled, P3-xx heat pump with compressor indoors).

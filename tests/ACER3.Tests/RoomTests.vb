@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' Jobs 12-16: 物件データの入力 (frmIppan), 各室負荷入力 (frmEditRoom) with 各室条件入力 (frmInpRoom,
+''' 物件データの入力 (frmIppan), 各室負荷入力 (frmEditRoom) with 各室条件入力 (frmInpRoom,
 ''' frmCalcH), 屋外温湿度条件 (frmMIppan, frmCalcODB) and ファイルから読み込み (frmInpRoomFile,
 ''' frmErrorLog), through to the work files W.BKN, W.IPC/W.DRATELIN, W.OND, W.ROM and W.ZON.
 ''' </summary>
@@ -138,7 +138,7 @@ Public Class RoomTests
                                  End Function)
     End Sub
 
-    ' ---- job 12: 物件データの入力 ----
+    ' ---- 物件データの入力 ----
 
     <Fact>
     Public Sub Ippan_Ok_WritesTheProjectFiles_AndTheNewLocationResetsTheOutdoorTemperature()
@@ -219,7 +219,7 @@ Public Class RoomTests
                            End Sub)
     End Sub
 
-    ' ---- job 13: 各室負荷入力 ----
+    ' ---- 各室負荷入力 ----
 
     <Fact>
     Public Sub EditRoom_TypedRoom_OkWritesRomAndZon_AndTheScreenReadsThemBack()
@@ -328,7 +328,7 @@ Public Class RoomTests
         Assert.Contains(log, Function(m) m.Contains("階") AndAlso m.Contains("1F"))
     End Sub
 
-    ' ---- job 14: 各室条件入力 with 参照 (設計用屋内条件選択) ----
+    ' ---- 各室条件入力 with 参照 (設計用屋内条件選択) ----
 
     <Fact>
     Public Sub InpRoom_Reference_PicksTheIndoorConditions_AndOkBringsThemToTheRoomRow()
@@ -394,7 +394,7 @@ Public Class RoomTests
                            End Sub)
     End Sub
 
-    ' ---- job 15: 屋外温湿度条件 ----
+    ' ---- 屋外温湿度条件 ----
 
     <Fact>
     Public Sub OutdoorConditions_TypedDB_RecomputesHumidity_AndEditRoomOkWritesOnd()
@@ -442,7 +442,7 @@ Public Class RoomTests
                            End Sub)
     End Sub
 
-    ' ---- job 16: ファイルから読み込み ----
+    ' ---- ファイルから読み込み ----
 
     <Fact>
     Public Sub ReadFromFile_AddsTheGoodRows_AndListsTheBadOnesInTheErrorLog()

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' Jobs 17-19 continued: the dialogs the ventilation method forms open from their grids and buttons
+''' The dialogs the ventilation method forms open from their grids and buttons
 ''' (frmKankiNo11's reference cells, frmKankiNo6's hood, frmKankiNo3's CO2 pick) and what they hand back.
 ''' </summary>
 <Collection("Program")>

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' Jobs 17-19 continued: the calculation methods of 計算方式 (frmKankiNo1..18) and their reference dialogs.
+''' The ventilation calculation methods of 計算方式 (frmKankiNo1..18) and their reference dialogs.
 ''' </summary>
 <Collection("Program")>
 Public Class VentMethodTests

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Jobs 20 and 21, 換気量計算印刷: from the main window's 印刷 button through 印刷種類選択, the choice
+''' 換気量計算印刷: from the main window's 印刷 button through 印刷種類選択, the choice
 ''' of systems or rooms and frmPrnSelect to the report forms (frmKPrnVKT, frmKPrnSyousai with
 ''' K02..K18), COReportClass and the preview, the PDF file or the printer. Every kind needs a
 ''' default printer: COReportClass.ISEC_CoPrinterReadyCheck refuses all three without one.

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' Jobs 17-19: 換気量計算, the room list (frmKSelRoom), the room conditions (frmKInpRoom) and the
+''' 換気量計算: the room list (frmKSelRoom), the room conditions (frmKInpRoom) and the
 ''' method forms frmKankiNo1..18 with their reference dialogs, through to W.ROM, W.VKT and W.VCL.
 ''' </summary>
 <Collection("Program")>
