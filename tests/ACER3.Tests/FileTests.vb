@@ -9,7 +9,7 @@ Imports System.Reflection
 Public Class FileTests
     Implements IDisposable
 
-    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "jobfile-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "acer3-files-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Directory.CreateDirectory(folder)

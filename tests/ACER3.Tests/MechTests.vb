@@ -12,7 +12,7 @@ Imports System.Reflection
 Public Class MechTests
     Implements IDisposable
 
-    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "jobmech-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "acer3-mech-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Directory.CreateDirectory(folder)

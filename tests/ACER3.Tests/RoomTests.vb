@@ -446,7 +446,7 @@ Public Class RoomTests
 
     <Fact>
     Public Sub ReadFromFile_AddsTheGoodRows_AndListsTheBadOnesInTheErrorLog()
-        Dim csv = IO.Path.Combine(IO.Path.GetTempPath(), "jobroom-rooms.csv")
+        Dim csv = IO.Path.Combine(IO.Path.GetTempPath(), "acer3-rooms.csv")
         Dim room = Function(kai As String, kigou As String, name As String)
                        Dim f As New List(Of String) From {kai, kigou, name, "30", "2.5", "75", "26", "0.0105", "22", "0.0066", "1", "0.2", "6", "25", "150", "0", "0", "0", "0", "0", "0", "0", "0.0014",
                                                           "1000", "1100", "1200", "1100", "200", "200", "200", "200", "900", "100"}
