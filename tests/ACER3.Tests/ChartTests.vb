@@ -66,9 +66,9 @@ Public Class ChartTests
         f.frmACE.EndChildForm()
     End Sub
 
-    ''' <summary>Runs a job on the UI thread from a new document; an error box (DebugTrace.TraceBack)
+    ''' <summary>Runs the action on the UI thread from a new document; an error box (DebugTrace.TraceBack)
     ''' is closed and fails the test.</summary>
-    Private Shared Sub Job(action As Action, Optional calc As Integer = 0)
+    Private Shared Sub InNewDocumentWithRoom(action As Action, Optional calc As Integer = 0)
         ProgramFixture.Run(Sub()
                                Dim errors As New List(Of String)
                                Dim watch As New Timer With {.Interval = 100}
@@ -177,7 +177,7 @@ Public Class ChartTests
 
     <Fact>
     Public Sub UnitAirHandler_ChartTabAndExtendedChart()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 EquipTests.NewSystem("A1", Function(k) k.optKind(1))
                 AssignRoom(f.frmMSelKeito.cmdSYOZOKU)
@@ -193,7 +193,7 @@ Public Class ChartTests
 
     <Fact>
     Public Sub UnitAirHandler_HeatingOnly_ChartAndTableShowHeatingAlone()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 EquipTests.NewSystem("A2", Function(k) k.optKind(1))
                 AssignRoom(f.frmMSelKeito.cmdSYOZOKU)
@@ -220,7 +220,7 @@ Public Class ChartTests
 
     <Fact>
     Public Sub DoubleCoil_ChartTabAndExtendedChart()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 EquipTests.NewSystem("D1", Function(k) k.optDCU)
                 AssignRoom(f.frmMSelKeito.cmdSYOZOKU)
@@ -236,7 +236,7 @@ Public Class ChartTests
 
     <Fact>
     Public Sub Desiccant_ChartTabAndExtendedChart()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 EquipTests.NewSystem("S1", Function(k) k.optSDU)
                 ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
@@ -261,7 +261,7 @@ Public Class ChartTests
     ''' list again, and in the main system list the desiccant list.</summary>
     <Fact>
     Public Sub Desiccant_AfterSizing_RoomAssignmentOpensAgain()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 EquipTests.NewSystem("S2", Function(k) k.optSDU)
                 ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
@@ -290,7 +290,7 @@ Public Class ChartTests
     ''' the first click: the window stays enabled, 暖房 switches the table, and it closes and opens again.</summary>
     <Fact>
     Public Sub UnitAirHandler_ExtendedChartActivatedLate_AnswersClicks()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 EquipTests.NewSystem("A3", Function(k) k.optKind(1))
                 AssignRoom(f.frmMSelKeito.cmdSYOZOKU)

@@ -133,9 +133,9 @@ Public Class EquipPrintMoreTests
         keito.gExecPrint(2)
     End Sub
 
-    ''' <summary>Runs the job on the UI thread; an error box (印刷中にエラー / エラー番号) is closed and
+    ''' <summary>Runs the action on the UI thread; an error box (印刷中にエラー / エラー番号) is closed and
     ''' its text kept, so that a fault fails the test instead of blocking it.</summary>
-    Private Shared Sub Job(action As Action)
+    Private Shared Sub RunFailingOnErrorBoxes(action As Action)
         Dim errors As New List(Of String)
         ProgramFixture.Run(Sub()
                                Dim watch As New Timer With {.Interval = 100}
@@ -190,7 +190,7 @@ Public Class EquipPrintMoreTests
     <Fact>
     Public Sub UnitAirHandler_AirVolumes_List_Chart_AndUnitSheet()
         Dim pages As New List(Of List(Of String))
-        Job(Sub()
+        RunFailingOnErrorBoxes(Sub()
                 SizedUnitDocument()
                 For kind = 1 To 4
                     pages.Add(PrintKind(kind))
@@ -229,7 +229,7 @@ Public Class EquipPrintMoreTests
     <Fact>
     Public Sub Package_AirVolumes_List_AndLoadTotals()
         Dim pages As New List(Of List(Of String))
-        Job(Sub()
+        RunFailingOnErrorBoxes(Sub()
                 SizedPackageDocument()
                 For Each kind In {5, 6, 8}
                     pages.Add(PrintKind(kind))
@@ -256,7 +256,7 @@ Public Class EquipPrintMoreTests
     <Fact>
     Public Sub Package_List_PrintsTheSystemCodeAlone()
         Dim p As List(Of String) = Nothing
-        Job(Sub()
+        RunFailingOnErrorBoxes(Sub()
                 SizedPackageDocument()
                 p = PrintKind(6)
             End Sub)
@@ -267,7 +267,7 @@ Public Class EquipPrintMoreTests
     <Fact>
     Public Sub DoubleCoil_AirVolumes_Chart_AndUnitSheet()
         Dim pages As New List(Of List(Of String))
-        Job(Sub()
+        RunFailingOnErrorBoxes(Sub()
                 SizedDoubleCoilDocument()
                 For kind = 9 To 11
                     pages.Add(PrintKind(kind))
@@ -293,7 +293,7 @@ Public Class EquipPrintMoreTests
     <Fact>
     Public Sub DoubleCoil_Chart_HeatingHeatExchangerOutlet_IsState5()
         Dim p As List(Of String) = Nothing
-        Job(Sub()
+        RunFailingOnErrorBoxes(Sub()
                 SizedDoubleCoilDocument()
                 p = PrintKind(10)
             End Sub)
@@ -307,7 +307,7 @@ Public Class EquipPrintMoreTests
     <Fact>
     Public Sub Desiccant_Chart_AndUnitSheet()
         Dim pages As New List(Of List(Of String))
-        Job(Sub()
+        RunFailingOnErrorBoxes(Sub()
                 SizedDesiccantDocument()
                 For kind = 12 To 13
                     pages.Add(PrintKind(kind))
@@ -331,7 +331,7 @@ Public Class EquipPrintMoreTests
     <Fact>
     Public Sub MakerInfo_EnteredForTheUnit_IsPrintedOnItsSheet()
         Dim file = Pdf("kind158")
-        Job(Sub()
+        RunFailingOnErrorBoxes(Sub()
                 Dim f = ProgramFixture.Forms
                 SizedPackageDocument()
                 Dim keito = SelectFirstSystem(7)
@@ -374,7 +374,7 @@ Public Class EquipPrintMoreTests
 
     <Fact>
     Public Sub RoomsToPrint_AreRefusedForAUnitPerSystem()
-        Job(Sub()
+        RunFailingOnErrorBoxes(Sub()
                 SizedPackageDocument()
                 Dim keito = SelectFirstSystem(7)
                 keito.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
@@ -389,7 +389,7 @@ Public Class EquipPrintMoreTests
 
     <Fact>
     Public Sub AirConditionerSymbols_OK_WritesTheDocument_CancelKeepsIt()
-        Job(Sub()
+        RunFailingOnErrorBoxes(Sub()
                 Dim f = ProgramFixture.Forms
                 SizedPackageDocument()
                 Dim keito = SelectFirstSystem(7)

@@ -118,7 +118,7 @@ Public Class EquipTests
         f.frmACE.EndChildForm()
     End Sub
 
-    Private Shared Sub Job(action As Action)
+    Private Shared Sub InNewDocumentWithRoom(action As Action)
         ProgramFixture.Run(Sub()
                                ' An error box (DebugTrace.TraceBack) is closed and its text kept, so that a
                                ' fault fails the test instead of blocking it.
@@ -152,7 +152,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub SystemList_NewModifyDelete()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("A1", Function(k) k.optKind(1))
                 Dim list = f.frmMSelKeito.spdMSelKeitou_Sheet1
@@ -183,7 +183,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub SystemList_RoomsWithoutASystem_AreRefused()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 f.frmACE._mnuEditAC_0.PerformClick()
                 Dim before = ProgramFixture.Messages.Count
@@ -198,7 +198,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub FcuRoom_LoadSplit_InstallType_Sizing()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("F1", Function(k) k.optKind(13))
                 Dim split As String = Nothing
@@ -244,7 +244,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub FcuRoom_InstallType_WithoutAUnitRow_AsksForTheRow()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("F2", Function(k) k.optKind(13))
                 Dim message As String = Nothing
@@ -263,7 +263,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub RoomList_LeftClick_ChoosesAndCancelsThatRoom()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 ' a second room 1F 102 ROOM2 beside 101
                 ProgramFixture.Click(f.frmACE.cmdFuka)
@@ -303,7 +303,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub UnitAirHandler_SizedChartAndWritten()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("A2", Function(k) k.optKind(1))
                 AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() ProgramFixture.Click(f.frmMInpRoom.cmdOK))
@@ -325,7 +325,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub UnitAirHandler_AirStates_ShowTheirEnthalpies()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 ' the room's air: 26 °C / 0.0105 kg/kg in summer, 22 °C / 0.0065 kg/kg in winter
                 ProgramFixture.Click(f.frmACE.cmdFuka)
@@ -357,7 +357,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub DoubleCoil_SizedAndWritten()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("D1", Function(k) k.optDCU)
                 Assert.Equal(50101, gblAce.GBL_KEITOU.Syukei)
@@ -371,7 +371,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub DoubleCoil_HeatingMixedAir_TakesInTheOutdoorAir()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 ' the room's winter air 22 °C / 0.0065 kg/kg, and outdoor air for 10 persons at 30 m3/h
                 ProgramFixture.Click(f.frmACE.cmdFuka)
@@ -397,7 +397,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub Desiccant_ChildSystem_RoomAndSizing()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("S1", Function(k) k.optSDU)
                 ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)
@@ -426,7 +426,7 @@ Public Class EquipTests
 
     <Fact>
     Public Sub Desiccant_DeleteTheSecondToLastChild_KeepsItsRowSelected()
-        Job(Sub()
+        InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("S1", Function(k) k.optSDU)
                 ProgramFixture.Click(f.frmMSelKeito.cmdSYOZOKU)

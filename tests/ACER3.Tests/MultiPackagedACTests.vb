@@ -131,7 +131,7 @@ Public Class MultiPackagedACTests
         f.frmACE.EndChildForm()
     End Sub
 
-    Private Shared Sub Job(action As Action)
+    Private Shared Sub RunThenCloseScreens(action As Action)
         ProgramFixture.Run(Sub()
                                Try
                                    action()
@@ -143,7 +143,7 @@ Public Class MultiPackagedACTests
 
     <Fact>
     Public Sub IndoorAndFreshAirUnits_ThenOutdoorUnitSizedFromThem_Written()
-        Job(Sub()
+        RunThenCloseScreens(Sub()
                 Dim f = ProgramFixture.Forms
                 OpenRoomsOfMultiSystem(7000)
                 Assert.False(f.frmMSelRoom.cmdGoAC.Enabled)
@@ -202,7 +202,7 @@ Public Class MultiPackagedACTests
 
     <Fact>
     Public Sub IndoorUnitBelowTheOutdoorUnit_OutdoorUnitTakesItsHeightDifference()
-        Job(Sub()
+        RunThenCloseScreens(Sub()
                 Dim f = ProgramFixture.Forms
                 OpenRoomsOfMultiSystem(7000)
                 InputRoom(Sub()
@@ -231,7 +231,7 @@ Public Class MultiPackagedACTests
 
     <Fact>
     Public Sub OutdoorUnit_WaitsUntilEveryUnitOfTheRoomIsConfirmed()
-        Job(Sub()
+        RunThenCloseScreens(Sub()
                 Dim f = ProgramFixture.Forms
                 OpenRoomsOfMultiSystem(7000)
                 ' Only the indoor unit is confirmed; the fresh-air unit of the room is not.
@@ -251,7 +251,7 @@ Public Class MultiPackagedACTests
 
     <Fact>
     Public Sub NoUnitLargeEnough_IndoorAsksBeforeLeaving_OutdoorShowsNoModel()
-        Job(Sub()
+        RunThenCloseScreens(Sub()
                 Dim f = ProgramFixture.Forms
                 ' 95 kW sensible at 14時: indoor Hc ≈ 1.1 × 1.05 × 96 kW, above MI-13 (45 kW); outdoor
                 ' above MO-10 (100 kW).
