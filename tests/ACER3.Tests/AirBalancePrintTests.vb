@@ -9,7 +9,7 @@ Imports System.Text.RegularExpressions
 <Collection("Program")>
 Public Class AirBalancePrintTests
 
-    ' ---- document set-up (as OtherJobsTests: a new document, systems and rooms through the program's writers) ----
+    ' ---- document set-up (as AirBalanceOptionsHelpTests: a new document, systems and rooms through the program's writers) ----
 
     Private Shared Sub NewDocument()
         Assert.Equal(0S, GBL_Appli.NewDocEvent())
@@ -86,7 +86,7 @@ Public Class AirBalancePrintTests
         ProgramFixture.Run(Sub()
                                Try
                                    NewDocument()
-                                   Dim no = OtherJobsTests.PutSystem(1, 20001, "AC-1", 1)
+                                   Dim no = AirBalanceOptionsHelpTests.PutSystem(1, 20001, "AC-1", 1)
                                    PutRoom(1, "101", no, 1000, 200)
                                    Dim keito = SelectFirstSystem()
                                    Assert.Equal("◎", keito.spdMSelKeitou_Sheet1.Cells(0, 6).Text)
@@ -123,11 +123,11 @@ Public Class AirBalancePrintTests
         ProgramFixture.Run(Sub()
                                Try
                                    NewDocument()
-                                   Dim no = OtherJobsTests.PutSystem(1, 20001, "AC-1", 2)
+                                   Dim no = AirBalanceOptionsHelpTests.PutSystem(1, 20001, "AC-1", 2)
                                    PutRoom(1, "101", no, 1000, 200)
                                    PutRoom(2, "102", no, 500, 100, 50)
                                    ' a second system, not marked for print
-                                   Dim other = OtherJobsTests.PutSystem(2, 20002, "AC-2", 1)
+                                   Dim other = AirBalanceOptionsHelpTests.PutSystem(2, 20002, "AC-2", 1)
                                    PutRoom(3, "201", other, 800, 80)
                                    ' エアバランス設定: outdoor air 300 and a balance of 100 for room 101, OK
                                    ProgramFixture.Forms.frmACE._mnuEditAB_0.PerformClick()
@@ -135,8 +135,8 @@ Public Class AirBalancePrintTests
                                    keito.spdMSelKeitou_Sheet1.AddSelection(0, 0, 1, 1)
                                    ProgramFixture.Click(keito.cmdSYOZOKU)
                                    Dim a = ProgramFixture.Forms.frmASelRoom
-                                   OtherJobsTests.TypeInto(a.spdARoom, 0, 4, "300")
-                                   OtherJobsTests.TypeInto(a.spdARoom, 0, 9, "100")
+                                   AirBalanceOptionsHelpTests.TypeInto(a.spdARoom, 0, 4, "300")
+                                   AirBalanceOptionsHelpTests.TypeInto(a.spdARoom, 0, 9, "100")
                                    ProgramFixture.Click(a.cmdOK)
                                    ProgramFixture.Click(keito.cmdCLOSE)
 
@@ -185,7 +185,7 @@ Public Class AirBalancePrintTests
                                Try
                                    NewDocument()
                                    ' a package system; rooms written in reverse order of their symbols
-                                   Dim no = OtherJobsTests.PutSystem(1, 30001, "PAC-1", 15)
+                                   Dim no = AirBalanceOptionsHelpTests.PutSystem(1, 30001, "PAC-1", 15)
                                    For i As Short = 1 To 15
                                        PutRoom(i, "R" & Format(16 - i, "00"), no, 100 * (16 - i), 10)
                                    Next

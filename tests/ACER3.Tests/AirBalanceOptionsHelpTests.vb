@@ -2,7 +2,7 @@
 ''' エアバランス設定と印刷, the options (有効桁, 燃焼器具, 湿り空気線図), the help menu and the trial limits.
 ''' </summary>
 <Collection("Program")>
-Public Class OtherJobsTests
+Public Class AirBalanceOptionsHelpTests
 
     ''' <summary>A new document with the main menu shown, as ﾌｧｲﾙ＋新規作成 leaves it (without its 物件データ dialog).</summary>
     Private Shared Sub NewDocument()
