@@ -74,7 +74,7 @@ Public Class AirBalanceOptionsHelpTests
         Dim rec As typAcr.RoomConditionRec = Nothing
         rec.Initialize()
         Dim fn = FreeFile()
-        FileOpen(fn, If(workFile, gblAce.GBL_WorkingDirectory) & ".ROM", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, 251)
+        FileOpen(fn, If(workFile, gblAce.GBL_WorkingDirectory) & ".ROM", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, typAcr.RoomConditionRecLength)
         Try
             FileGet(fn, rec, recNo)
         Finally

@@ -25,7 +25,7 @@ Public Class CrashRecoveryTests
         Dim rec As typAcr.RoomConditionRec = Nothing
         rec.Initialize()
         Dim fn = FreeFile()
-        FileOpen(fn, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, 251)
+        FileOpen(fn, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, typAcr.RoomConditionRecLength)
         Try
             FileGet(fn, rec, recNo)
         Finally

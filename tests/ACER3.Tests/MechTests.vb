@@ -160,8 +160,8 @@ Public Class MechTests
         Dim n = FreeFile()
         Dim r As typAcr.RoomConditionRec = Nothing
         r.Initialize()
-        FileOpen(n, name, OpenMode.Random, OpenAccess.Read, , 251)
-        For i = 1 To CInt(LOF(n) / 251)
+        FileOpen(n, name, OpenMode.Random, OpenAccess.Read, , typAcr.RoomConditionRecLength)
+        For i = 1 To CInt(LOF(n) / typAcr.RoomConditionRecLength)
             r.ROOM.Meisyou = ""
             FileGet(n, r, i)
             list.Add(r)
@@ -209,7 +209,7 @@ Public Class MechTests
                                Dim z As typAcz.RoomZoneRec = Nothing
                                z.Initialize()
                                Dim n = FreeFile()
-                               FileOpen(n, gblAce.GBL_WorkingDirectory & ".ZON", OpenMode.Random, OpenAccess.Read, , 544)
+                               FileOpen(n, gblAce.GBL_WorkingDirectory & ".ZON", OpenMode.Random, OpenAccess.Read, , typAcz.RoomZoneRecLength)
                                FileGet(n, z, 2)
                                FileClose(n)
                                Assert.Equal(2000, z.Zone(0).qro.qcSH9)
@@ -260,7 +260,7 @@ Public Class MechTests
                                Dim r As typAcr.RoomConditionRec = Nothing
                                r.Initialize()
                                Dim n = FreeFile()
-                               FileOpen(n, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, , , 251)
+                               FileOpen(n, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, , , typAcr.RoomConditionRecLength)
                                FileGet(n, r, 1)
                                r.ACN.DiscrimNo = 2001
                                r.setDataForFilePut()

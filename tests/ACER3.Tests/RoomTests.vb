@@ -75,9 +75,9 @@ Public Class RoomTests
 
     Private Shared Function ReadRooms() As List(Of typAcr.RoomConditionRec)
         Dim list As New List(Of typAcr.RoomConditionRec)
-        Dim fp As Integer = OpenWork(".ROM", 251)
+        Dim fp As Integer = OpenWork(".ROM", typAcr.RoomConditionRecLength)
         Try
-            For i As Integer = 1 To CInt(LOF(fp) / 251)
+            For i As Integer = 1 To CInt(LOF(fp) / typAcr.RoomConditionRecLength)
                 Dim r As New typAcr.RoomConditionRec
                 r.Initialize()
                 FileGet(fp, r, i)
@@ -92,7 +92,7 @@ Public Class RoomTests
     Private Shared Function ReadZone(recNo As Short) As typAcz.RoomZoneRec
         Dim z As New typAcz.RoomZoneRec
         z.Initialize()
-        Dim fp As Integer = OpenWork(".ZON", 544)
+        Dim fp As Integer = OpenWork(".ZON", typAcz.RoomZoneRecLength)
         Try
             FileGet(fp, z, recNo)
         Finally
@@ -102,7 +102,7 @@ Public Class RoomTests
     End Function
 
     Private Shared Sub WriteZone(recNo As Short, z As typAcz.RoomZoneRec)
-        Dim fp As Integer = OpenWork(".ZON", 544)
+        Dim fp As Integer = OpenWork(".ZON", typAcz.RoomZoneRecLength)
         Try
             FilePut(fp, z, recNo)
         Finally
@@ -243,7 +243,7 @@ Public Class RoomTests
                                Assert.Equal(26.0F, rooms(0).RoomIn.RSDB)
                                Assert.Equal(0.0066F, rooms(0).RoomIn.RWX)
                                Assert.Equal(1S, rooms(0).ZoneRecNo)
-                               Assert.Equal(544L, FileLen(gblAce.GBL_WorkingDirectory & ".ZON"))
+                               Assert.Equal(CLng(typAcz.RoomZoneRecLength), FileLen(gblAce.GBL_WorkingDirectory & ".ZON"))
                                Click(ProgramFixture.Forms.frmACE.cmdFuka)
                                f = ProgramFixture.Forms.frmEditRoom
                                sh = f.spdEditRoom_Sheet1

@@ -302,7 +302,7 @@ Public Class VentMethodTests
         Dim rom As New typAcr.RoomConditionRec
         rom.Initialize()
         Dim f As Integer = FreeFile()
-        FileOpen(f, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, 251)
+        FileOpen(f, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, typAcr.RoomConditionRecLength)
         FileGet(f, rom, recNo)
         FileClose(f)
         Return rom

@@ -37,7 +37,7 @@ Public Class VentPrintTests
             rom.VRM.EXKeisan = CInt(rooms(i - 1)(4)) : rom.VRM.EXKettei = rom.VRM.EXKeisan : rom.VRM.Kaisu = 5 : rom.VRM.GAIKI = 20
             rom.ACN.NHITO = 4
             rom.setDataForFilePut()
-            PutRecord(".ROM", rom, 251, i)
+            PutRecord(".ROM", rom, typAcr.RoomConditionRecLength, i)
         Next
         ' As after closing 物件データの入力: the main menu with the document open.
         ProgramFixture.Forms.frmACE.Visible = True

@@ -103,7 +103,7 @@ Public Class VentTests
         rom.Initialize()
         ' VB file numbers belong to the assembly that opens them, so the test opens its own.
         Dim f As Integer = FreeFile()
-        FileOpen(f, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, 251)
+        FileOpen(f, gblAce.GBL_WorkingDirectory & ".ROM", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, typAcr.RoomConditionRecLength)
         FileGet(f, rom, recNo)
         FileClose(f)
         Return rom
