@@ -32,7 +32,7 @@ Public Class PackagedACTests
     ''' starts them.</summary>
     Private Shared Sub NewRoomRecords(ByRef room As typAcr.RoomConditionRec, ByRef zone As typAcz.RoomZoneRec)
         Assert.Equal(0S, GBL_Appli.NewDocEvent())
-        Dim data(76) As String
+        Dim data(RoomFukaInp.cl_FInp_Col_Max_Disp) As String
         room.Initialize()
         zone.Initialize()
         RoomFukaInp.gInitRoomData(room, data, 1)
