@@ -360,7 +360,7 @@ Public Class EquipTests
         InNewDocumentWithRoom(Sub()
                 Dim f = ProgramFixture.Forms
                 NewSystem("D1", Function(k) k.optDCU)
-                Assert.Equal(50101, gblAce.GBL_KEITOU.Syukei)
+                Assert.Equal(TypAcdcu.SYUKEI_DCU, gblAce.GBL_KEITOU.Syukei)
                 AssignRoom(f.frmMSelKeito.cmdSYOZOKU, Sub() ProgramFixture.Click(f.frmMInpRoom.cmdOK))
                 ProgramFixture.Click(f.frmMSelRoom.cmdGoAC)
                 Assert.True(f.frmMDCU.Visible)
