@@ -359,7 +359,7 @@ Public Class VentMethodTests
                   Assert.Equal(2, sel.spdKSelRoom_Sheet1.RowCount)
                   Dim copy = ReadRoom(2)
                   Assert.Equal("102", Trim(copy.ROOM.Kigou))
-                  Assert.Equal(4S, CShort(copy.VRM.KeisanNo))
+                  Assert.Equal(4S, copy.VRM.KeisanNo)
                   Assert.Equal(300, copy.VRM.EXKettei)
                   ' 系統一覧表示: EF-1 carries both rooms
                   Dim shown = ""
@@ -381,7 +381,7 @@ Public Class VentMethodTests
                   SelectListRow(0)
                   ProgramFixture.AnswerMessage(DialogResult.OK)
                   ProgramFixture.Click(sel.cmdDELETE)
-                  Assert.Equal(-1, CInt(ReadRoom(1).Cond))
+                  Assert.Equal(-1S, ReadRoom(1).Cond)
                   ' 閉じる: the system file is rebuilt from the rooms, EF-1 now has none and is emptied
                   ProgramFixture.Click(sel.cmdCLOSE)
                   Dim vkt As New typAcv.VktRec
@@ -389,7 +389,7 @@ Public Class VentMethodTests
                   FileOpen(fn, gblAce.GBL_WorkingDirectory & ".VKT", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, Len(vkt))
                   FileGet(fn, vkt, 1)
                   FileClose(fn)
-                  Assert.Equal(-1S, CShort(vkt.ID))
+                  Assert.Equal(-1S, vkt.ID)
               End Sub)
     End Sub
 

@@ -298,7 +298,7 @@ Public Class VentTests
                                    Click(f.cmdOK)
                                    Dim rom = ReadRoom(1)
                                    Assert.Equal("101", Trim(rom.ROOM.Kigou))
-                                   Assert.Equal(1S, CShort(rom.VRM.KeisanNo))
+                                   Assert.Equal(1S, rom.VRM.KeisanNo)
                                    Assert.Equal(900, rom.VRM.EXKettei)
                                    Dim sel = ProgramFixture.Forms.frmKSelRoom
                                    Assert.Equal(1, sel.spdKSelRoom_Sheet1.RowCount)
