@@ -21,8 +21,7 @@ Public Class EquipPrintTests
         room.ACN.DiscrimNo = discrimNo
         room.ZoneRecNo = recNo
         Dim zone As typAcz.RoomZoneRec = Nothing
-        Dim fi As Short = 0
-        Assert.Equal(0S, SelRoomSub.RdWtRoom(1, 12, fi, recNo, room, zone))
+        Assert.Equal(0S, SelRoomSub.RdWtRoom(1, 12, 0, recNo, room, zone))
     End Sub
 
     ''' <summary>Writes a system record as the sizing leaves it (rooms assigned, sized) and returns its DiscrimNo.</summary>
