@@ -19,8 +19,7 @@ Public Class AirBalanceOptionsHelpTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Answers the next message box with its first button, OK (Mono gives the OK button no DialogResult,
-    ''' so ProgramFixture.AnswerMessage(DialogResult.OK) does not find it).</summary>
+    ''' <summary>Answers the next message box with its first button, OK, and keeps its text.</summary>
     Private Shared Sub AnswerOK()
         ProgramFixture.WhenShown(Function(f)
                                      If Not f.GetType().Name.Contains("MessageBox") Then Return False

@@ -16,8 +16,7 @@ Public Class PackagedACTests
         GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>The next message box is answered OK. (ProgramFixture.AnswerMessage looks for the button by its
-    ''' DialogResult, which Mono's message box leaves unset on its OK button, so the button is found by its text.)</summary>
+    ''' <summary>The next message box is answered OK (the button found by its result or its text) and its text kept.</summary>
     Private Shared Sub AnswerOK()
         ProgramFixture.WhenShown(Function(m)
                                      If Not m.GetType().Name.Contains("MessageBox") Then Return False

@@ -79,7 +79,6 @@ Public Class VentPrintTests
     End Sub
 
     ' The next message box is answered with the button of this text, and its text kept in seen.
-    ' (Mono's Yes/No box gives its No button DialogResult.Cancel, so AnswerMessage(No) finds none.)
     Friend Shared Sub AnswerMessageButton(text As String, Optional seen As List(Of String) = Nothing)
         ProgramFixture.WhenShown(Function(f)
                                      If Not f.GetType().Name.Contains("MessageBox") Then Return False

@@ -48,8 +48,7 @@ Public Class VentTests
 
     ' ---- helpers: act as the user does, through the controls' own events ----
 
-    ''' <summary>The next message box is answered with the button of this caption. (Mono's message box
-    ''' gives its OK and Yes buttons no DialogResult, so ProgramFixture.AnswerMessage finds none.)</summary>
+    ''' <summary>The next message box is answered with the button of this caption.</summary>
     Private Shared Sub Answer(caption As String)
         ProgramFixture.WhenShown(Function(f)
                                      If Not f.GetType().Name.Contains("MessageBox") Then Return False
