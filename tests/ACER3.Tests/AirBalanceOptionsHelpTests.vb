@@ -1,5 +1,5 @@
 ''' <summary>
-''' エアバランス設定と印刷, the options (有効桁, 燃焼器具, 湿り空気線図), the help menu and the trial limits.
+''' エアバランス設定, the options (有効桁, 燃焼器具, 湿り空気線図), the help menu and the trial limits.
 ''' </summary>
 <Collection("Program")>
 Public Class AirBalanceOptionsHelpTests

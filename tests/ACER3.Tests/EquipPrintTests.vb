@@ -38,7 +38,7 @@ Public Class EquipPrintTests
         Return k.DiscrimNo
     End Function
 
-    ''' <summary>A new document with one FCU system (sized or not) and one room with one FCU. Record text is ASCII (Mono writes record text as Latin-1).</summary>
+    ''' <summary>A new document with one FCU system (sized or not) and one room with one FCU. Record text is ASCII.</summary>
     Private Shared Sub SetUpFcuDocument(Optional sized As Boolean = True)
         Assert.Equal(0S, GBL_Appli.NewDocEvent())
         Dim disc As Short = WriteSystem(1, "FCU-1", "FCU SYSTEM", 10101, 1, If(sized, 1S, 0S))

@@ -19,7 +19,7 @@ Public Class MechTests
         ProgramFixture.Run(AddressOf StampProgramVersion)
     End Sub
 
-    ''' <summary>The program's version as Class_Initialize sets it when ACER3.exe is started (see FileTests).</summary>
+    ''' <summary>The program's version as Class_Initialize sets it when ACER3.exe is started (see ProgramFixture).</summary>
     Private Shared Sub StampProgramVersion()
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim field = GetType(Global.ACE_R3.Application).GetField("PVTtheapp", flags)
@@ -152,7 +152,7 @@ Public Class MechTests
         End Try
     End Function
 
-    ''' <summary>The rooms of the open document (W.ROM), as (name, Cond).</summary>
+    ''' <summary>The room records of the open document (W.ROM).</summary>
     Private Shared Function Rooms() As List(Of typAcr.RoomConditionRec)
         Dim list As New List(Of typAcr.RoomConditionRec)
         Dim name = gblAce.GBL_WorkingDirectory & ".ROM"

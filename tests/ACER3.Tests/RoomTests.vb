@@ -52,7 +52,7 @@ Public Class RoomTests
         Return ProgramFixture.Forms.frmEditRoom
     End Function
 
-    ''' <summary>One room in row 1 of the grid: floor, symbol, name, area, height, summer and winter DB/x.</summary>
+    ''' <summary>One room in a row of the grid: floor, symbol, name, area, height, summer and winter DB/x.</summary>
     Private Shared Sub TypeRoom(f As frmEditRoom, row As Integer, kai As String, kigou As String, name As String)
         Dim spd = f.spdEditRoom
         TypeCell(spd, row, RoomFukaInp.cl_FInp_Col_Kai, kai)
