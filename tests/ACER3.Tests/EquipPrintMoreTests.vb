@@ -332,11 +332,10 @@ Public Class EquipPrintMoreTests
     Public Sub MakerInfo_EnteredForTheUnit_IsPrintedOnItsSheet()
         Dim file = Pdf("kind158")
         RunFailingOnErrorBoxes(Sub()
-                Dim f = ProgramFixture.Forms
                 SizedPackageDocument()
                 Dim keito = SelectFirstSystem(7)
                 ProgramFixture.Click(keito.cmdMakerInfo)
-                Dim mk = f.frmMSelPrnRoomMKInfo
+                Dim mk = ProgramFixture.Forms.frmMSelPrnRoomMKInfo
                 Assert.True(mk.Visible)
                 Assert.Equal("P3-03", mk.spdMRoom_Sheet1.Cells(0, 4).Text.Trim())
                 Assert.Equal("0", mk.spdMRoom_Sheet1.Cells(0, 10).Text.Trim())
@@ -390,11 +389,10 @@ Public Class EquipPrintMoreTests
     <Fact>
     Public Sub AirConditionerSymbols_OK_WritesTheDocument_CancelKeepsIt()
         RunFailingOnErrorBoxes(Sub()
-                Dim f = ProgramFixture.Forms
                 SizedPackageDocument()
                 Dim keito = SelectFirstSystem(7)
                 ProgramFixture.Click(keito.cmdACPMKigou)
-                Dim sy = f.frmMSelPrnACPMKigou
+                Dim sy = ProgramFixture.Forms.frmMSelPrnACPMKigou
                 Assert.True(sy.Visible)
                 Assert.False(keito.Visible)
                 Assert.True(sy.optMultiINum1.Checked)
