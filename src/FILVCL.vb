@@ -18,7 +18,7 @@ Module FILVCL
 
         Dim VCLREC As typAcv.VclRec     '   更新先バッファ
 
-        Dim Len_Renamed As Integer
+        Dim RecLen As Integer
         Dim VCLCNT As Integer
         Dim VCLI As Integer
 
@@ -32,9 +32,9 @@ Module FILVCL
         DELVCL = 0
         AppMain.GBLDebugTrace.ZZEnt("DELVCL")
 
-        Len_Renamed = Len(VCLREC)
+        RecLen = Len(VCLREC)
 
-        wFileNO = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".VCL", "RAND_RW", Len_Renamed)
+        wFileNO = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".VCL", "RAND_RW", RecLen)
 
         If (wFileNO < 0) Then
             wRtnCode = -1
@@ -96,7 +96,7 @@ DELVCL_ERR:
 
         Dim VCLREC As typAcv.VclRec     '   更新先バッファ
 
-        Dim Len_Renamed As Integer
+        Dim RecLen As Integer
         Dim VCLCNT As Integer
         Dim VCLI As Integer
         Dim wFileNO As Short
@@ -109,9 +109,9 @@ DELVCL_ERR:
         REDVCL = 0
         AppMain.GBLDebugTrace.ZZEnt("REDVCL")
 
-        Len_Renamed = Len(VCLREC)
+        RecLen = Len(VCLREC)
 
-        wFileNO = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".VCL", "RAND_RW", Len_Renamed)
+        wFileNO = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".VCL", "RAND_RW", RecLen)
 
         If (wFileNO < 0) Then
             wRtnCode = -1
@@ -171,7 +171,7 @@ REDVCL_ERR:
         Dim VCLREC As typAcv.VclRec     '   更新先バッファ
         Dim wRecNum As Short            '   残レコード数
 
-        Dim Len_Renamed As Integer
+        Dim RecLen As Integer
         Dim VCLCNT As Integer
         Dim VCLI As Integer
         Dim VCLJ As Short
@@ -193,9 +193,9 @@ REDVCL_ERR:
             WriteRec(VCLJ).ID = ID
         Next VCLJ
 
-        Len_Renamed = Len(VCLREC)
+        RecLen = Len(VCLREC)
 
-        wFileNO = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".VCL", "RAND_RW", Len_Renamed)
+        wFileNO = FILOPEN.FileOpenMan(gblAce.GBL_WorkingDirectory & ".VCL", "RAND_RW", RecLen)
 
         If (wFileNO < 0) Then
             wRtnCode = -1
