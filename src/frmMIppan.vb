@@ -744,7 +744,7 @@ Recalc_h_Error:
 	''' string for DB, RH, h and x starting at column 0.
 	''' </summary>
 	Private Sub spdSetOnshitudo(ByRef season As Short, ByRef intOutIn As Short)
-		Dim CLIP_Renamed As String
+		Dim CLIP As String
 		Dim i As Short
 		Dim err As Boolean
 		
@@ -760,39 +760,39 @@ Recalc_h_Error:
         If (intOutIn And 1) = 1 Then
             If (season And 1) = 1 Then
                 For i = 1 To 4
-                    CLIP_Renamed = ""
+                    CLIP = ""
                     ' A DB outside -30 to 50 is shown at the nearest bound, but the stored value
                     ' is not changed.
                     If PVT_Mech_PlanCondMan.soDB(i - 1) < -30 Then
-                        CLIP_Renamed = CLIP_Renamed & "-30.0" & vbTab
+                        CLIP = CLIP & "-30.0" & vbTab
                         err = True
                     ElseIf PVT_Mech_PlanCondMan.soDB(i - 1) > 50 Then
-                        CLIP_Renamed = CLIP_Renamed & "50.0" & vbTab
+                        CLIP = CLIP & "50.0" & vbTab
                         err = True
                     Else
-                        CLIP_Renamed = CLIP_Renamed & Strf_.strform(PVT_Mech_PlanCondMan.soDB(i - 1), 5, 1) & vbTab
+                        CLIP = CLIP & Strf_.strform(PVT_Mech_PlanCondMan.soDB(i - 1), 5, 1) & vbTab
                     End If
-                    CLIP_Renamed = CLIP_Renamed & Strf_.strform(PVT_Mech_PlanCondMan.soRH(i - 1), 3, 0) & vbTab
-                    CLIP_Renamed = CLIP_Renamed & Strf_.strform(PVT_Mech_PlanCondMan.soH(i - 1), 6, 1) & vbTab
-                    CLIP_Renamed = CLIP_Renamed & Strf_.strform(PVT_Mech_PlanCondMan.soX(i - 1), 6, 4)
-                    Call AppUtilForDotNet.setSPDClip(spdOnshitudo_Sheet1, i - 1, 0, 1, 4, CLIP_Renamed)
+                    CLIP = CLIP & Strf_.strform(PVT_Mech_PlanCondMan.soRH(i - 1), 3, 0) & vbTab
+                    CLIP = CLIP & Strf_.strform(PVT_Mech_PlanCondMan.soH(i - 1), 6, 1) & vbTab
+                    CLIP = CLIP & Strf_.strform(PVT_Mech_PlanCondMan.soX(i - 1), 6, 4)
+                    Call AppUtilForDotNet.setSPDClip(spdOnshitudo_Sheet1, i - 1, 0, 1, 4, CLIP)
                 Next i
             End If
             If (season And 2) = 2 Then
-                CLIP_Renamed = ""
+                CLIP = ""
                 If PVT_Mech_PlanCondMan.woDB < -30 Then
-                    CLIP_Renamed = CLIP_Renamed & "-30.0" & vbTab
+                    CLIP = CLIP & "-30.0" & vbTab
                     err = True
                 ElseIf PVT_Mech_PlanCondMan.woDB > 50 Then
-                    CLIP_Renamed = CLIP_Renamed & "50.0" & vbTab
+                    CLIP = CLIP & "50.0" & vbTab
                     err = True
                 Else
-                    CLIP_Renamed = CLIP_Renamed & Strf_.strform(PVT_Mech_PlanCondMan.woDB, 5, 1) & vbTab
+                    CLIP = CLIP & Strf_.strform(PVT_Mech_PlanCondMan.woDB, 5, 1) & vbTab
                 End If
-                CLIP_Renamed = CLIP_Renamed & Strf_.strform(PVT_Mech_PlanCondMan.woRH, 3, 0) & vbTab
-                CLIP_Renamed = CLIP_Renamed & Strf_.strform(PVT_Mech_PlanCondMan.woH, 6, 1) & vbTab
-                CLIP_Renamed = CLIP_Renamed & Strf_.strform(PVT_Mech_PlanCondMan.woX, 6, 4)
-                Call AppUtilForDotNet.setSPDClip(spdOnshitudo_Sheet1, 4, 0, 1, 4, CLIP_Renamed)
+                CLIP = CLIP & Strf_.strform(PVT_Mech_PlanCondMan.woRH, 3, 0) & vbTab
+                CLIP = CLIP & Strf_.strform(PVT_Mech_PlanCondMan.woH, 6, 1) & vbTab
+                CLIP = CLIP & Strf_.strform(PVT_Mech_PlanCondMan.woX, 6, 4)
+                Call AppUtilForDotNet.setSPDClip(spdOnshitudo_Sheet1, 4, 0, 1, 4, CLIP)
             End If
         End If
         spdOnshitudo.ResumeLayout()
@@ -825,10 +825,10 @@ spdInitOnshitudo_Error:
 	
 	Public Sub Resize_Renamed()
 		
-		Dim LINE_Renamed As Integer
+		Dim LINE As Integer
 		Dim ClientHeight As Integer
 		Dim ClientWidth As Integer
-		Dim left_Renamed As Integer
+		Dim left As Integer
 		Dim top As Integer
 		
 		On Error GoTo Resize_Renamed_Error
@@ -852,21 +852,21 @@ spdInitOnshitudo_Error:
 			' Centres the panel and leaves room below it for a gap and the button row. With a DPI
 			' factor of 1, an 800 by 600 client and a 594 by 269 panel, left is 103 and top is
 			' (600 - 269 - 8 - 25) / 2 = 149.
-			left_Renamed = CInt((ClientWidth - picSheet.Width) / 2)
+			left = CInt((ClientWidth - picSheet.Width) / 2)
 			top = CInt((ClientHeight - picSheet.Height - DPIUtil.GBL_DPIFactorY * 8 - cmdOK.Height) / 2)
-			picSheet.SetBounds(left_Renamed, top, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
+			picSheet.SetBounds(left, top, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
 			
-			LINE_Renamed = picSheet.Top + picSheet.Height + DPIUtil.GBL_DPIFactorY * 8
+			LINE = picSheet.Top + picSheet.Height + DPIUtil.GBL_DPIFactorY * 8
 			' Cancel sits 8 DPI units in from the panel's right edge, and OK sits 8 units left of
 			' Cancel. With left 103: Cancel X = 103 + 594 - 8 - 73 = 616, and OK X = 616 - 8 - 73
 			' = 535.
-			cmdCANCEL.SetBounds(left_Renamed + picSheet.Width - DPIUtil.GBL_DPIFactorX * 8 - cmdCANCEL.Width, LINE_Renamed, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
-			cmdOK.SetBounds(cmdCANCEL.Left - DPIUtil.GBL_DPIFactorX * 8 - cmdOK.Width, LINE_Renamed, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
+			cmdCANCEL.SetBounds(left + picSheet.Width - DPIUtil.GBL_DPIFactorX * 8 - cmdCANCEL.Width, LINE, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
+			cmdOK.SetBounds(cmdCANCEL.Left - DPIUtil.GBL_DPIFactorX * 8 - cmdOK.Width, LINE, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
 			
 			cmdCANCEL.Visible = True
 			cmdOK.Visible = True
 			
-			Label24.SetBounds(left_Renamed + DPIUtil.GBL_DPIFactorX * 4, LINE_Renamed, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
+			Label24.SetBounds(left + DPIUtil.GBL_DPIFactorX * 4, LINE, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
 		End If
 		
 		GBLDebugTrace.ZZExit("frmMIppan.Resize") 
