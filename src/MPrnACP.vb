@@ -363,7 +363,7 @@ Module MPrnACP
         Dim jj As Short
         Dim wKata1 As String
         Dim wKata2 As String
-        Dim STR_Renamed As String = ""
+        Dim STR As String = ""
 
         With GBLDebugTrace
             .ZZEnt("PrnACP21")
@@ -418,9 +418,9 @@ Module MPrnACP
         Page = Page + 1
         ' Page is ByRef and advances even when gGetIsPrnMKInfo suppresses the page label, so the
         ' caller's numbering stays in step.
-        STR_Renamed = "(" & Strf_.Strf(Page, 2, 0) & "/" & Strf_.Strf(TotalPG, 2, 0) & ")"
+        STR = "(" & Strf_.Strf(Page, 2, 0) & "/" & Strf_.Strf(TotalPG, 2, 0) & ")"
         If (frmMPrn8.gGetIsPrnMKInfo = False) Then
-            STATUS = GBLCoRep.ISEC_CoPrintDataField("Page", STR_Renamed)
+            STATUS = GBLCoRep.ISEC_CoPrintDataField("Page", STR)
         End If
 
         InsData = ACPI.Plan.cK4
@@ -804,7 +804,7 @@ Module MPrnACP
         Dim jj As Short
         Dim wKata1 As String
         Dim wKata2 As String
-        Dim STR_Renamed As String = ""
+        Dim STR As String = ""
         Dim HEATER As Integer
         Dim DCAcpR As Integer '総出力
         Dim TakasaSTART As Integer
@@ -854,9 +854,9 @@ Module MPrnACP
 
         '2015/07/23
         Page = Page + 1
-        STR_Renamed = "(" & Strf_.Strf(Page, 2, 0) & "/" & Strf_.Strf(TotalPG, 2, 0) & ")"
+        STR = "(" & Strf_.Strf(Page, 2, 0) & "/" & Strf_.Strf(TotalPG, 2, 0) & ")"
         If (frmMPrn8.gGetIsPrnMKInfo = False) Then
-            STATUS = GBLCoRep.ISEC_CoPrintDataField("Page", STR_Renamed)
+            STATUS = GBLCoRep.ISEC_CoPrintDataField("Page", STR)
         End If
 
         InsData = ACPI.Plan.cK4

@@ -9,7 +9,7 @@ Module MPrn_Multi_InSide
     Function PrnACPMT26(ByRef ACPMI As typAcp.ACPMInformRec, ByRef ROOM As typAcr.RoomConditionRec, ByRef KEITO As typAck.KeitouInformRec, ByRef MeterCNT As Object, ByRef MeterMax As Object) As Object
         Dim rtn As Short = 0
         Dim rtn1 As Integer
-        Dim W, keisiki1, Kata, STR_Renamed As String
+        Dim W, keisiki1, Kata, STR As String
         Dim AC As Double
 
         GBLDebugTrace.ZZEnt("PrnACPMT26")
@@ -26,10 +26,10 @@ Module MPrn_Multi_InSide
         ' changes the model name printed for every stored Kata, and the Kata 6/7 (and 12/13)
         ' checks below depend on positions.
         Dim Ret As String = RTrim(MidDelim(mlkata, ACPMI.Plan.Kata))
-        MLTKATA(Ret, KATA, STR_Renamed)
+        MLTKATA(Ret, KATA, STR)
         ' The combined model text is cut to 36 characters before trimming, so a long name loses
         ' the bracketed type code first.
-        keisiki1 = Left((KATA & STR_Renamed & " (" & Ret & ")"), 36)
+        keisiki1 = Left((KATA & STR & " (" & Ret & ")"), 36)
         W = Trim(keisiki1)
         rtn = GBLCoRep.ISEC_CoPrintDataField("KEISIKI", W)
 
