@@ -312,20 +312,20 @@ Err_Renamed:
 	
 	Public Sub EditTable(ByRef Col As Integer, ByRef Row As Integer)
         Dim buff As String
-		Dim val_Renamed As Double
+		Dim val As Double
         ' Col and Row are 1-based, one higher than the sheet indexes.
         buff = spdTable_Sheet1.Cells(Row - 1, Col - 1).Text
-		val_Renamed = CDbl(Strf_.ChgVal(buff))
+		val = CDbl(Strf_.ChgVal(buff))
 		
 		' Negative entries are stored as zero.
-		If val_Renamed <= 0 Then val_Renamed = 0
+		If val <= 0 Then val = 0
         Select Case Col
             Case 4, 6
-                val_Renamed = DROUND(val_Renamed, 1000)
+                val = DROUND(val, 1000)
             Case 2, 3
-                val_Renamed = DROUND(val_Renamed, 10)
+                val = DROUND(val, 10)
             Case Else
-                val_Renamed = DROUND(val_Renamed, 1)
+                val = DROUND(val, 1)
         End Select
 
         ' Editing an empty row activates it, adds it to KIKISU and sets DAT4 to 1. It is redrawn
@@ -338,29 +338,29 @@ Err_Renamed:
         End If
         Select Case Col
             Case 2
-                If val_Renamed > 999.9 Then val_Renamed = 999.9
-                wkKEISANREC(Row).DAT5 = val_Renamed
+                If val > 999.9 Then val = 999.9
+                wkKEISANREC(Row).DAT5 = val
 
             Case 3
-                If val_Renamed > 999.9 Then val_Renamed = 999.9
-                wkKEISANREC(Row).DAT6 = val_Renamed
+                If val > 999.9 Then val = 999.9
+                wkKEISANREC(Row).DAT6 = val
 
             Case 4
                 ' The cap matches the three-decimal kW display. The value is stored as whole
                 ' watts.
-                If val_Renamed > 9.999 Then val_Renamed = 9.999
-                val_Renamed = kW_to_W(val_Renamed)
-                wkKEISANREC(Row).DAT3 = CInt(val_Renamed)
+                If val > 9.999 Then val = 9.999
+                val = kW_to_W(val)
+                wkKEISANREC(Row).DAT3 = CInt(val)
             Case 6
-                If val_Renamed > 9.999 Then val_Renamed = 9.999
-                val_Renamed = kW_to_W(val_Renamed)
-                wkKEISANREC(Row).DAT4 = CInt(val_Renamed)
+                If val > 9.999 Then val = 9.999
+                val = kW_to_W(val)
+                wkKEISANREC(Row).DAT4 = CInt(val)
             Case 9
-                wkKEISANREC(Row).DAT8 = val_Renamed
+                wkKEISANREC(Row).DAT8 = val
             Case 11
-                wkKEISANREC(Row).DAT9 = val_Renamed
+                wkKEISANREC(Row).DAT9 = val
             Case 13
-                wkKEISANREC(Row).DAT10 = val_Renamed
+                wkKEISANREC(Row).DAT10 = val
         End Select
         ' Totals and decided volumes depend on every row, so they are recalculated after any edit.
         Call Calc()

@@ -290,7 +290,7 @@ GetqmqhMT_Exit:
 	End Sub
 	
 	Private Sub cboGAS_SelectedIndexChanged(eventSender As Object, eventArgs As EventArgs) Handles cboGAS.SelectedIndexChanged
-		Dim val_Renamed As Short
+		Dim val As Short
 		Dim PrevJikyu As Short
 		' Events fired while the form loads are ignored until FormActivate sets the flag.
 		If FrmActivateFlag = 1 Then
@@ -301,7 +301,7 @@ GetqmqhMT_Exit:
 			If ACPDATA(0).MachineM.GASkind <> (cboGAS.SelectedIndex + 1) Then
 				ACPDATA(0).MachineM.GASkind = cboGAS.SelectedIndex + 1
 				PrevJikyu = 8
-				val_Renamed = ACPKeyInMTO1(PrevJikyu, ACPDATA, gblAcps.ACPNum, ACPSDR, IERR)
+				val = ACPKeyInMTO1(PrevJikyu, ACPDATA, gblAcps.ACPNum, ACPSDR, IERR)
 				lblErrMessage.Text = ""
 			End If
 		End If
@@ -312,7 +312,7 @@ GetqmqhMT_Exit:
 			CboJikyu.Enabled = False
 			If FrmActivateFlag <> 1 Then
 				PrevJikyu = 8
-				val_Renamed = ACPKeyInMTO1(PrevJikyu, ACPDATA, gblAcps.ACPNum, ACPSDR, IERR)
+				val = ACPKeyInMTO1(PrevJikyu, ACPDATA, gblAcps.ACPNum, ACPSDR, IERR)
 			End If
 		Else
 			CboJikyu.Enabled = True
