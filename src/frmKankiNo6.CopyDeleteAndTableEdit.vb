@@ -320,14 +320,14 @@ DisplayMonovalue_err:
     Private Sub DispHood(ByRef ArrayRec As Integer)
         Dim Text As String
         Dim Days As String
-        Dim Msg_Renamed As String
-        Msg_Renamed = CStr(Keh(ArrayRec).DAT3)
+        Dim Msg As String
+        Msg = CStr(Keh(ArrayRec).DAT3)
         ' Digits become full-width, so 125 shows as "１２５".
-        Msg_Renamed = VB.StrConv(Msg_Renamed, VbStrConv.Wide)
+        Msg = VB.StrConv(Msg, VbStrConv.Wide)
         ' Always exactly 7 characters: "ABC" becomes "ABC" plus four spaces, and longer names are
         ' cut.
         Days = VB.Left(Keh(ArrayRec).DAT1 & Space(7), 7)
-        Days = Days & Msg_Renamed
+        Days = Days & Msg
         If Keh(ArrayRec).DAT2 = 1 Then
             Text = "Ⅰ型"
         ElseIf Keh(ArrayRec).DAT2 = 2 Then
