@@ -207,8 +207,8 @@ ErrorHandler:
             Index = 1
             Err_Renamed = False
 
-            Dim WHERE_Renamed As Short
-            WHERE_Renamed = TextBoxNumInvalidRange(sender)
+            Dim WHERE As Short
+            WHERE = TextBoxNumInvalidRange(sender)
 
             ' CSng reads the text at Single precision. Non-numeric text raises an error that jumps
             ' to ErrorHandler, and recalculation is skipped.
@@ -347,8 +347,8 @@ ErrorHandler:
 
             Err_Renamed = False
 
-            Dim WHERE_Renamed As Short
-            WHERE_Renamed = TextBoxNumInvalidRange(sender)
+            Dim WHERE As Short
+            WHERE = TextBoxNumInvalidRange(sender)
 
             psData = CSng(sender.Text)
 
@@ -462,8 +462,8 @@ ErrorHandler:
 
             Err_Renamed = False
 
-            Dim WHERE_Renamed As Short
-            WHERE_Renamed = TextBoxNumInvalidRange(sender)
+            Dim WHERE As Short
+            WHERE = TextBoxNumInvalidRange(sender)
 
             psData = CSng(sender.Text)
 
