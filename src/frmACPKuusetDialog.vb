@@ -65,7 +65,7 @@ Friend Class frmACPKuusetDialog
     '==***********************************************************************************
     Public Sub SetArg(ByRef aKeisiki As Short, ByRef aheater As Short, ByRef akoutei As Single, ByRef ahaikan As Single)
         Dim aKeisiki_Renamed As Short
-        Dim ap_Renamed As Short
+        Dim ap As Short
 
         AppMain.GBLDebugTrace.ZZEnt("SetArg")
 
@@ -90,9 +90,9 @@ Friend Class frmACPKuusetDialog
         txtKoutei.Text = strform(PVT_koutei, 5, 1)
         txtHaikan.Text = strform(PVT_haikan, 3, 0)
 		
-		ap_Renamed = CheckKouteisa(Me, PVT_ACPDATA)
-        If ap_Renamed < 0 Then
-            aKeisiki_Renamed = ap_Renamed
+		ap = CheckKouteisa(Me, PVT_ACPDATA)
+        If ap < 0 Then
+            aKeisiki_Renamed = ap
         End If
 
         ' Only from here on do user edits update PVT_ACPDATA and rerun CheckKouteisa.
