@@ -161,7 +161,7 @@ Module ACPInpRoom
         '
         Dim KijunOA As Short
         '
-        Dim wShort_Renamed As Short
+        Dim wShort As Short
         Dim wMaxQc As Integer
         Dim wMaxQrc, wMaxQrh As Double
         Dim ACPint As Short
@@ -414,17 +414,17 @@ Module ACPInpRoom
         wQrhm = DROUND(wQh)
         wMaxQrc = RoundAce.RoundExtention(CInt(wMaxQrc), 1)
         wQrhm = RoundAce.RoundExtention(CInt(wQrhm), 1)
-        wShort_Renamed = 0
+        wShort = 0
 
-        ' Hc and hh are compared with the previous plan values. Only a change sets wShort_Renamed
+        ' Hc and hh are compared with the previous plan values. Only a change sets wShort
         ' and triggers a new master search, so unchanged loads keep the unit already selected.
         If ACPDATA.Plan.Hc <> wMaxQrc Then
             ACPDATA.Plan.Hc = CInt(wMaxQrc)
-            wShort_Renamed = 1
+            wShort = 1
         End If
         If ACPDATA.Plan.hh <> wQrhm Then
             ACPDATA.Plan.hh = CInt(wQrhm)
-            wShort_Renamed = 1
+            wShort = 1
         End If
         ACPDATA.Plan.OAforGS = wOAGs
         ACPDATA.Plan.OaforGs2 = QA2
@@ -441,7 +441,7 @@ Module ACPInpRoom
         ACPDATA.Plan.Gs = DROUND(wTH + wMaxQrh, 10)
 
         ' // 所要電力変更があるならばＡＣＰマスタを検索する
-        If wShort_Renamed = 1 Then
+        If wShort = 1 Then
 
             ret = SelectAcpSub.SelectACP(ACPDATA, seldt, KijunOA)
             If ret < 0 Then
