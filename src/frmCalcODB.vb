@@ -279,7 +279,7 @@ ErrorHandler:
     End Sub
 
     Private Sub spdDB_EditModeOn(ByVal sender As Object, ByVal eventArgs As System.EventArgs) Handles spdDB.EditModeOn
-        Dim EditingControl_Renamed As Control
+        Dim EditingControl As Control
 
         On Error GoTo ErrorHandler
         '  DynamicCastメソッドはERRを起こすことがあるのでON ERROR文を追加
@@ -287,8 +287,8 @@ ErrorHandler:
         GBLDebugTrace.ZZStart("frmCalcODB.spdDB_EditModeOn")
 
         ' If no editing control exists, setting ImeMode raises an error that the handler traces.
-        EditingControl_Renamed = spdDB.EditingControl
-        EditingControl_Renamed.ImeMode = System.Windows.Forms.ImeMode.Off
+        EditingControl = spdDB.EditingControl
+        EditingControl.ImeMode = System.Windows.Forms.ImeMode.Off
 
         GBLDebugTrace.ZZExit("frmCalcODB.spdDB_EditModeOn")
         Exit Sub
@@ -415,15 +415,15 @@ ErrorHandler:
     End Sub
 
     Private Sub spdPHAI_EditModeOn(ByVal sender As Object, ByVal eventArgs As System.EventArgs) Handles spdPHAI.EditModeOn
-        Dim EditingControl_Renamed As Control
+        Dim EditingControl As Control
 
         On Error GoTo ErrorHandler
         '  DynamicCastメソッドはERRを起こすことがあるのでON ERROR文を追加
 
         GBLDebugTrace.ZZStart("frmCalcODB.spdPHAI_EditModeOn")
 
-        EditingControl_Renamed = spdPHAI.EditingControl
-        EditingControl_Renamed.ImeMode = System.Windows.Forms.ImeMode.Off
+        EditingControl = spdPHAI.EditingControl
+        EditingControl.ImeMode = System.Windows.Forms.ImeMode.Off
 
         GBLDebugTrace.ZZExit("frmCalcODB.spdPHAI_EditModeOn")
         Exit Sub
