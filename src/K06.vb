@@ -377,7 +377,7 @@ Module K06
         Dim wStrCol1(30) As String
         Dim wStrCol2(30) As String
         Dim wStrCol3(30) As String
-        Dim WorkSU_Renamed(10) As Short
+        Dim PageRowCnt(10) As Short
 
         GBLDebugTrace.ZZEnt(FCNAME)
 
@@ -502,9 +502,9 @@ Module K06
         ''項目名の印刷　　　
         Do
 
-            ' First pass only counts rows per page, at most M (32), into WorkSU_Renamed(1..N). It
+            ' First pass only counts rows per page, at most M (32), into PageRowCnt(1..N). It
             ' runs after mDeleteInvisibleRow because it stops at the reduced KIKISU. Keh is read
-            ' from index 1. WorkSU_Renamed has indices up to 10, so N may not exceed 10 pages.
+            ' from index 1. PageRowCnt has indices up to 10, so N may not exceed 10 pages.
             Work1 = I
             N += 1
             Worki = 0
@@ -530,16 +530,16 @@ Module K06
                     ' RecATR 2 row directly after another. Work2 is reset per page, so a page
                     ' with no RecATR 2 row keeps the full count.
                     If (Keh(Work1).RecATR = 1 And Keh(Work1).DAT4 = 0) Or (Keh(Work1).RecATR = 2 And Keh(Work1 - 1).RecATR = 2) Or Work2 = 0 Then
-                        WorkSU_Renamed(N) = WorkSU
+                        PageRowCnt(N) = WorkSU
                     Else
-                        WorkSU_Renamed(N) = Work2
+                        PageRowCnt(N) = Work2
                     End If
 
                     Exit Do
                 End If
             Loop
 
-            I = I + WorkSU_Renamed(N)
+            I = I + PageRowCnt(N)
 
             If I >= KIKISU Then
                 Exit Do
@@ -711,10 +711,10 @@ Module K06
             ' advance K.
             Do While K <= M
 
-                If WorkSU_Renamed(O) > 0 Then
+                If PageRowCnt(O) > 0 Then
 
                     I = I + 1
-                    WorkSU_Renamed(O) = WorkSU_Renamed(O) - 1
+                    PageRowCnt(O) = PageRowCnt(O) - 1
 
                     If Keh(I).RecATR = 1 Then
 
