@@ -35,7 +35,7 @@ Module K06
     '
     ' 備考      :
     '
-    Private Function PrintLine_Renamed(ByRef GCNT As Short, ByRef LINEHABA As Short) As Short
+    Private Function PrintLine(ByRef GCNT As Short, ByRef LINEHABA As Short) As Short
 
         ' Draws a horizontal rule at row GCNT's position across the full width. Each end is inset
         ' by half the line width so the stroke stays within 0 to 17900. Always returns 0; the ISEC
@@ -48,7 +48,7 @@ Module K06
         Dim RtnCod As Short             '戻り値
 
         '' 戻り値をｾｯﾄ
-        PrintLine_Renamed = 0
+        PrintLine = 0
 
         ''線を設定する
         RtnCod = GBLCoRep.ISEC_CoSetLine(0, LINEHABA, 0)
@@ -781,7 +781,7 @@ Module K06
 
                     ElseIf Keh(I).RecATR = 3 Then                   ''
                         'In this case, line after "計"  should be inserting as like "総合計".
-                        PrintLine_Renamed(K - 1, 0)
+                        PrintLine(K - 1, 0)
                         Moji1 = "小        計"
 
                         ''項目名印刷
@@ -801,7 +801,7 @@ Module K06
 
                     ElseIf Keh(I).RecATR = 2 Then                   ''
                         'In this case, line after "計"  should be inserting as like "総合計".
-                        PrintLine_Renamed(K - 1, 0)
+                        PrintLine(K - 1, 0)
                         Moji3 = Keh(I).DAT3
                         ' DAT3 is converted to full-width and joined to DAT1 with a full-width
                         ' space.
@@ -843,7 +843,7 @@ Module K06
                         ' The separator after a RecATR 2 row uses the quality-dependent width and
                         ' is skipped when K is 31 or 32.
                         If K < M - 1 Then
-                            PrintLine_Renamed(K, w1LINEHABA)
+                            PrintLine(K, w1LINEHABA)
                         End If
                         LPPOS1 = 1
                     End If

@@ -169,7 +169,7 @@ Friend Class frmKPrnVKT
                     GoTo Prn_Err
                 End If
 
-                Call PrintLine_Renamed(LCNT)
+                Call PrintLine(LCNT)
                 LCNT = LCNT + 1
                 'プログレスバー表示  件数からページ数算出に変更 2001/02/22
                 AGCNT = AGCNT + 2                                              '改ページ時の改行用
@@ -264,7 +264,7 @@ Friend Class frmKPrnVKT
                 ' If it is skipped, LCNT stays at 30 and the next system's check at the top of the
                 ' loop forces a page break.
                 If LCNTMAX - 1 > LCNT Then
-                    Call PrintLine_Renamed(LCNT)
+                    Call PrintLine(LCNT)
                     LCNT = LCNT + 1
                 End If
             End If
@@ -814,7 +814,7 @@ Prn_Err:
         GBLDebugTrace.ZZExit("PrintFieldNamesSet ")
     End Function
 
-    Private Function PrintLine_Renamed(ByRef GCNT As Short) As Short
+    Private Function PrintLine(ByRef GCNT As Short) As Short
         Const LINETOPMARGIN As Double = 25.5 '開始位置
         Dim LineTop As Integer
         Dim LineLeft As Integer
@@ -822,7 +822,7 @@ Prn_Err:
         Dim LineBottom As Integer
         Dim wRtn As Short
         GBLDebugTrace.ZZEnt("PrintLine")
-        PrintLine_Renamed = 0
+        PrintLine = 0
         LineLeft = 500
         ' Each row moves the line down 5 units, which becomes 500 after scaling. For example, GCNT
         ' 3 gives (25.5+15)*100 = 4050. Top and bottom are equal, so the line is horizontal from
