@@ -556,7 +556,7 @@ L0:
     ' 2008/09/10   SETsw
     ' ＩＤＦ＿ファイル名の自動検索に伴う削除  2009/02/27
     '==============================================
-    Private Sub FileOpen_Renamed(ByRef soldevo As Short)
+    Private Sub FileOpen(ByRef soldevo As Short)
 
         On Error GoTo L0
         AppMain.GBLDebugTrace.ZZEnt("FileOpen")
@@ -633,7 +633,7 @@ L0:
                 End If
                 Cursor = System.Windows.Forms.Cursors.Default
             Else
-                FileOpen_Renamed(2)
+                FileOpen(2)
             End If
         End If
 
@@ -1397,7 +1397,7 @@ L0:
     '==============================================
     Public Sub mnuFileOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileOpen.Click
         AppMain.GBLDebugTrace.ZZStart("frmACE:mnuFileOpen_Click")
-        FileOpen_Renamed(6)
+        FileOpen(6)
     End Sub
     '================ 処理内容 ====================
     'ファイル＋プリンタの設定
@@ -1526,7 +1526,7 @@ L0:
             Case "_NEW"
                 FileNew()
             Case "_OPEN"
-                FileOpen_Renamed(6)
+                FileOpen(6)
             Case "_SAVE"
                 If AppMain.GBLProtectWrapper.Check_Key = True Then
                     FileOverWrite()
