@@ -113,7 +113,7 @@ Friend Class Application
         AppMain.GBLDebugTrace.ZZExit("DeleteDocFileEvent")
     End Sub
 
-    Private Sub Class_Initialize_Renamed()
+    Private Sub Class_Initialize()
 
         PVTtheapp.Initialize()
         PVTtheapp.ProgramHomeDirectory = My.Application.Info.DirectoryPath & "\"
@@ -215,7 +215,7 @@ Friend Class Application
     End Sub
 
     Public Sub New()
-        Class_Initialize_Renamed()
+        Class_Initialize()
     End Sub
 
 

@@ -106,7 +106,7 @@ Class DebugTrace
     ''' <remarks>
     ''' 宣言初期値では初期化されないため（注意）
     ''' </remarks>
-    Private Sub Class_Initialize_Renamed()
+    Private Sub Class_Initialize()
         PVTstackPoint = 0
         PVTCircleFlag = False
     End Sub
@@ -114,7 +114,7 @@ Class DebugTrace
     ''' <summary>コンストラクタ</summary>
     Public Sub New()
         MyBase.New()
-        Class_Initialize_Renamed()
+        Class_Initialize()
     End Sub
 
     ''' <summary>

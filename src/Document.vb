@@ -33,7 +33,7 @@ Friend Class Document
     ''' <summary>
     ''' Leaves the document empty. HaveADataMode False means CloseContents deletes nothing.
     ''' </summary>
-    Private Sub Class_Initialize_Renamed()
+    Private Sub Class_Initialize()
         On Error GoTo ErrorHandler
         Dim loc As String = "Document:Class_Initialize"
         GBLDebugTrace.ZZStart(loc)
@@ -53,7 +53,7 @@ ErrorHandler:
     End Sub
     Public Sub New()
         MyBase.New()
-        Class_Initialize_Renamed()
+        Class_Initialize()
     End Sub
 
 
