@@ -4,7 +4,7 @@
 		MyBase.New()
 		'この呼び出しは Windows フォーム デザイナで必要です。
 		InitializeComponent()
-		Form_Initialize_Renamed()
+		Form_Initialize()
 	End Sub
 	'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
 	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)

@@ -143,7 +143,7 @@ EXIT_FUNCTION:
         Me.Enabled = True
     End Sub
 
-    Private Sub Form_Initialize_Renamed()
+    Private Sub Form_Initialize()
         On Error GoTo CATCH_EXCEPTION
         AppMain.GBLDebugTrace.ZZStart("frmErrorLog:Form_Initialize")
 
