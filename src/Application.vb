@@ -342,20 +342,20 @@ Friend Class Application
         End Get
     End Property
 
-    Public Sub GetPrintMargin(ByRef Top As Short, ByRef Left_Renamed As Short)
+    Public Sub GetPrintMargin(ByRef Top As Short, ByRef Left As Short)
         AppMain.GBLDebugTrace.ZZEnt("GetPrintMargin")
 
         Top = PVTtheapp.topMargin
-        Left_Renamed = PVTtheapp.leftMargin
+        Left = PVTtheapp.leftMargin
 
         Call AppMain.GBLDebugTrace.ZZExit("GetPrintMargin")
     End Sub
 
-    Public Sub SetPrintMargin(ByRef Top As Short, ByRef Left_Renamed As Short)
+    Public Sub SetPrintMargin(ByRef Top As Short, ByRef Left As Short)
         AppMain.GBLDebugTrace.ZZEnt("SetPrintMargin")
 
         PVTtheapp.topMargin = Top
-        PVTtheapp.leftMargin = Left_Renamed
+        PVTtheapp.leftMargin = Left
 
         Call AppMain.GBLDebugTrace.ZZExit("SetPrintMargin")
     End Sub

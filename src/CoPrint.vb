@@ -26,7 +26,7 @@ Module CoPrint
 		GBLDebugTrace.ZZExit("DrawCIRCLE")
 	End Sub
 	
-	Public Sub GetLandscapeMargin(ByRef Top As Short, ByRef Left_Renamed As Short, ByRef comx As Integer, ByRef comy As Integer)
+	Public Sub GetLandscapeMargin(ByRef Top As Short, ByRef Left As Short, ByRef comx As Integer, ByRef comy As Integer)
 		'UPGRADE_WARNING: オブジェクト protect_kf_h の既定プロパティが解決されました。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm' をクリックしてください。
 		'UPGRADE_WARNING: オブジェクト protect_ky_w の既定プロパティが解決されました。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm' をクリックしてください。
 		On Error GoTo GetLandscapeMargin_Err
@@ -39,7 +39,7 @@ Module CoPrint
 			comx = 0
 		End If
 GetLandscapeMargin_Resume: 
-		comy = Left_Renamed * 100
+		comy = Left * 100
 		GBLDebugTrace.ZZExit("GetLandscapeMargin")
 		Exit Sub
 		
