@@ -17,11 +17,11 @@ Partial Friend Class frmMACPMOut
 		Dim DD As Double
 		Dim Icode, N, i, Scan As Short
 		Dim LastCond As Short
-		Dim Error_Renamed As Short
+		Dim Res As Short
 		Dim kataban As String
 
 		Call GBLDebugTrace.ZZEnt("ACPKeyInMTO1")
-		Error_Renamed = 0
+		Res = 0
 		JikyuS = 0
 
 		' MTYPE is the last decimal digit of GASkind, and MTYPE - 1 is the column into GNC and
@@ -93,7 +93,7 @@ Partial Friend Class frmMACPMOut
 		IERR(2) = 0
 		Scan = SelectACPMTK(a_ACPDATA, a_ACPNum, ACPSDR, LastCond)
 		If Scan < 0 Then
-			Error_Renamed = Scan
+			Res = Scan
 		Else
 			' A different model clears the BEFORE box before KatabanComp and the tab decision
 			' below, so tab 3 follows the new model. Clearing it also fires
@@ -138,9 +138,9 @@ Partial Friend Class frmMACPMOut
 
 			lblKataban(0).Text = a_ACPDATA(0).MachineM.Kataban
 		End If
-		ACPKeyInMTO1 = Error_Renamed
+		ACPKeyInMTO1 = Res
 
-		Call GBLDebugTrace.ZZExit("ACPKeyInMTO1 " & CStr(Error_Renamed))
+		Call GBLDebugTrace.ZZExit("ACPKeyInMTO1 " & CStr(Res))
 	End Function
 
 	Private Sub imnVeOkW_Enter(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles imnVeOkW.Enter
@@ -377,10 +377,10 @@ ErrHandler:
     End Sub
 
 	Private Function ACPMTO(ByRef a_ACPDATA() As typAcp.ACPMInformRec, ByRef a_ACPNum As Short, ByRef RNum() As String, ByRef LastCond As Short) As Short
-		Dim Error_Renamed As Short
+		Dim Res As Short
 		Dim Scan, cnt As Short
 
-		Error_Renamed = 0
+		Res = 0
 
 		Call GBLDebugTrace.ZZEnt("ACPMTO")
 
@@ -394,7 +394,7 @@ ErrHandler:
 
 		Scan = SelectACPMTK(a_ACPDATA, a_ACPNum, ACPSDR, LastCond)
 		If Scan < 0 Then
-			Error_Renamed = Scan
+			Res = Scan
 		Else
 			If LastCond = -1 Then
 				a_ACPDATA(0).MachineM.Kataban = "********"
@@ -414,9 +414,9 @@ ErrHandler:
 			End If
 		End If
 
-		ACPMTO = Error_Renamed
+		ACPMTO = Res
 
-		Call GBLDebugTrace.ZZExit("ACPMTO " & CStr(Error_Renamed))
+		Call GBLDebugTrace.ZZExit("ACPMTO " & CStr(Res))
 	End Function
 
 	Private Sub txtPlanK_Enter(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs)
