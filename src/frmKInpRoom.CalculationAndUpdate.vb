@@ -480,14 +480,14 @@ ER_Renamed:
     Private Function Koushin(ByRef Condition As Short) As Short
         Dim tmpZN As typAcz.RoomZoneRec
         tmpZN.Initialize()
-        Dim ERR_Renamed As Short
+        Dim ErrCode As Short
         Dim RET As Short
         Dim fn As Short
         Dim idx As Short
         Dim strFILENAME As String
         Dim strMODE As String
         Dim kigou As String
-        ERR_Renamed = 0
+        ErrCode = 0
         GBLDebugTrace.ZZEnt("Koushin")
         ' 機能説明 ： 常に上書き更新エラーのときは
         '            ファイル単位で復活する(Ver3.7以降)
@@ -534,7 +534,7 @@ ER_Renamed:
                 If ROMREC.VRM.EXKeitouID > 0 Then '#3.03 入力前の旧系統IDがある場合は参照カウントをデクリメントする
                     RET = WriteVKeitou_1(ROMREC.VRM.EXKeitouID, ROMREC.VRM.EXKettei, GBL_VKTINDEX, GBL_VKT)
                     If RET < 0 Then
-                        ERR_Renamed = RET
+                        ErrCode = RET
                         GoTo PROC_EXIT
                     End If
                 End If
@@ -544,7 +544,7 @@ ER_Renamed:
                 Else
                     RET = WriteVKeitou_2(1, EDT.VRM.EXKeitouID, EDT.VRM.EXKettei, EXKigou, EXMeisyou, GBL_VKTINDEX, GBL_NUMVKT, GBL_VKT, Condition)
                     If RET < 0 Then
-                        ERR_Renamed = RET
+                        ErrCode = RET
                         GoTo PROC_EXIT
                     End If
                 End If
@@ -552,7 +552,7 @@ ER_Renamed:
                 If ROMREC.VRM.SAKeitouID > 0 Then '#3.03 入力前の旧系統IDがある場合は参照カウントをデクリメントする
                     RET = WriteVKeitou_1(ROMREC.VRM.SAKeitouID, ROMREC.VRM.SAKettei, GBL_VKTINDEX, GBL_VKT)
                     If RET < 0 Then
-                        ERR_Renamed = RET
+                        ErrCode = RET
                         GoTo PROC_EXIT
                     End If
                 End If
@@ -562,7 +562,7 @@ ER_Renamed:
                 Else
                     RET = WriteVKeitou_2(2, EDT.VRM.SAKeitouID, EDT.VRM.SAKettei, SAKigou, SAMeisyou, GBL_VKTINDEX, GBL_NUMVKT, GBL_VKT, Condition)
                     If RET < 0 Then
-                        ERR_Renamed = RET
+                        ErrCode = RET
                         GoTo PROC_EXIT
 
                     End If
@@ -581,7 +581,7 @@ ER_Renamed:
                 ' A PutROM failure skips the zone, calculation and summary writes and returns its
                 ' code.
                 If RET <> 0 Then
-                    ERR_Renamed = RET
+                    ErrCode = RET
                 Else
                     '項目名 16 => 6
                     If EDT.Cond = 3 Then ' 変更の場合
@@ -593,7 +593,7 @@ ER_Renamed:
                             ' Zone records are 544 bytes and read and written by ZoneRecNo.
                             fn = FileOpenMan(strFILENAME, strMODE, typAcz.RoomZoneRecLength)
                             If fn < 0 Then
-                                ERR_Renamed = -1
+                                ErrCode = -1
                                 GoTo PROC_EXIT
                             End If
                             ' A room with no zone record skips the file write but still has its
@@ -619,7 +619,7 @@ ER_Renamed:
                     If CALCNUM > 0 Then
                         RET = WRTVCL(EDT.VRM.KeisanID, CALCREC, CALCNUM)
                         If RET < 0 Then
-                            ERR_Renamed = RET
+                            ErrCode = RET
                             GoTo PROC_EXIT
 
                         End If
@@ -627,7 +627,7 @@ ER_Renamed:
                     strMODE = "REC="
                     RET = WriteVSL(strMODE, GBL_RMDINDEX(nowrec).RecNo)
                     If RET < 0 Then
-                        ERR_Renamed = RET
+                        ErrCode = RET
                         GoTo PROC_EXIT
                     End If
 
@@ -651,9 +651,9 @@ ER_Renamed:
 
 PROC_EXIT:
 
-        Koushin = ERR_Renamed
+        Koushin = ErrCode
 
-        GBLDebugTrace.ZZExit("Koushin " & CStr(ERR_Renamed))
+        GBLDebugTrace.ZZExit("Koushin " & CStr(ErrCode))
 
     End Function
 
