@@ -196,7 +196,7 @@ ErrorHandler:
         Dim psDB As Single
         Dim RH As Double
         Dim Index As Short
-        Dim Err_Renamed As Boolean
+        Dim ErrFlag As Boolean
         Dim Err1 As String
 
         On Error GoTo ErrorHandler
@@ -205,7 +205,7 @@ ErrorHandler:
         If FrmActivateFlag = 1 Then
 
             Index = 1
-            Err_Renamed = False
+            ErrFlag = False
 
             Dim WHERE As Short
             WHERE = TextBoxNumInvalidRange(sender)
@@ -224,26 +224,26 @@ ErrorHandler:
                         Beep()
                         Err1 = "予冷コイル出口空気の乾球温度の入力範囲は -30 ～ 50 ℃"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         ' After a range error the temperature is reset from AirCond(3, 1).t. A
                         ' failed mblReiboCheck resets it from SDUDATA.Ventirate.t3c instead.
                         psData = AirCond(3, 1).t
                     Else
-                        Err_Renamed = Not mblReiboCheck(SDUDATA, psData, SDUDATA.Ventirate.rh3c, SDUDATA.Ventirate.qhlp, SDUDATA.Ventirate.Qp, SDUDATA.Ventirate.hatsugenC, SDUDATA.Ventirate.t6cDB)
-                        If Err_Renamed = True Then psData = SDUDATA.Ventirate.t3c
+                        ErrFlag = Not mblReiboCheck(SDUDATA, psData, SDUDATA.Ventirate.rh3c, SDUDATA.Ventirate.qhlp, SDUDATA.Ventirate.Qp, SDUDATA.Ventirate.hatsugenC, SDUDATA.Ventirate.t6cDB)
+                        If ErrFlag = True Then psData = SDUDATA.Ventirate.t3c
                     End If
                     SDUDATA.Ventirate.t3c = psData
                 Case sender Is txtRH3c
-                    Err_Renamed = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, psData, SDUDATA.Ventirate.qhlp, SDUDATA.Ventirate.Qp, SDUDATA.Ventirate.hatsugenC, SDUDATA.Ventirate.t6cDB)
-                    If Err_Renamed = True Then psData = SDUDATA.Ventirate.rh3c
+                    ErrFlag = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, psData, SDUDATA.Ventirate.qhlp, SDUDATA.Ventirate.Qp, SDUDATA.Ventirate.hatsugenC, SDUDATA.Ventirate.t6cDB)
+                    If ErrFlag = True Then psData = SDUDATA.Ventirate.rh3c
                     SDUDATA.Ventirate.rh3c = psData
                 Case sender Is txtQhlp
-                    Err_Renamed = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, SDUDATA.Ventirate.rh3c, psData, SDUDATA.Ventirate.Qp, SDUDATA.Ventirate.hatsugenC, SDUDATA.Ventirate.t6cDB)
-                    If Err_Renamed = True Then psData = SDUDATA.Ventirate.qhlp
+                    ErrFlag = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, SDUDATA.Ventirate.rh3c, psData, SDUDATA.Ventirate.Qp, SDUDATA.Ventirate.hatsugenC, SDUDATA.Ventirate.t6cDB)
+                    If ErrFlag = True Then psData = SDUDATA.Ventirate.qhlp
                     SDUDATA.Ventirate.qhlp = psData
                 Case sender Is txtQp
-                    Err_Renamed = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, SDUDATA.Ventirate.rh3c, SDUDATA.Ventirate.qhlp, psData, SDUDATA.Ventirate.hatsugenC, SDUDATA.Ventirate.t6cDB)
-                    If Err_Renamed = True Then psData = SDUDATA.Ventirate.Qp
+                    ErrFlag = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, SDUDATA.Ventirate.rh3c, SDUDATA.Ventirate.qhlp, psData, SDUDATA.Ventirate.hatsugenC, SDUDATA.Ventirate.t6cDB)
+                    If ErrFlag = True Then psData = SDUDATA.Ventirate.Qp
                     SDUDATA.Ventirate.Qp = psData
                 Case sender Is txtQra
                     ' Only the upper bound, the outdoor air total, is checked here.
@@ -251,7 +251,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "還気量の入力範囲は 0 ～ " & SDUDATA.Ventirate.OAtot
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Ventirate.QRA
                     End If
                     SDUDATA.Ventirate.QRA = psData
@@ -263,8 +263,8 @@ ErrorHandler:
                         SDUDATA.Ventirate.raitW = SDUDATA.Ventirate.QRA / SDUDATA.Ventirate.OAtot
                     End If
                 Case sender Is txtHatsugenC
-                    Err_Renamed = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, SDUDATA.Ventirate.rh3c, SDUDATA.Ventirate.qhlp, SDUDATA.Ventirate.Qp, psData, SDUDATA.Ventirate.t6cDB)
-                    If Err_Renamed = True Then psData = SDUDATA.Ventirate.hatsugenC
+                    ErrFlag = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, SDUDATA.Ventirate.rh3c, SDUDATA.Ventirate.qhlp, SDUDATA.Ventirate.Qp, psData, SDUDATA.Ventirate.t6cDB)
+                    If ErrFlag = True Then psData = SDUDATA.Ventirate.hatsugenC
                     SDUDATA.Ventirate.hatsugenC = psData
 
                 Case sender Is txtt3h
@@ -273,7 +273,7 @@ ErrorHandler:
                             Beep()
                             Err1 = "予熱コイル出口空気の乾球温度の入力範囲は -30 ～ 80 ℃"
                             lblErrMessage.Text = Err1
-                            Err_Renamed = True
+                            ErrFlag = True
                             psData = .t
                         Else
                             psDB = psData
@@ -284,22 +284,22 @@ ErrorHandler:
                                 Beep()
                                 Err1 = "予熱コイル出口空気がＲＨ１００％を超えてはいけません。"
                                 lblErrMessage.Text = Err1
-                                Err_Renamed = True
+                                ErrFlag = True
                                 psData = .t
                             Else
-                                Err_Renamed = Not mblDanboCheck(SDUDATA, psData, SDUDATA.Ventirate.raitW, SDUDATA.Ventirate.hatsugenH)
-                                If Err_Renamed = True Then psData = .t
+                                ErrFlag = Not mblDanboCheck(SDUDATA, psData, SDUDATA.Ventirate.raitW, SDUDATA.Ventirate.hatsugenH)
+                                If ErrFlag = True Then psData = .t
                             End If
                         End If
                         SDUDATA.Ventirate.t3h = psData
                     End With
                 Case sender Is txtRaitW
-                    Err_Renamed = Not mblDanboCheck(SDUDATA, SDUDATA.Ventirate.t3h, psData, SDUDATA.Ventirate.hatsugenH)
-                    If Err_Renamed = True Then psData = SDUDATA.Ventirate.raitW
+                    ErrFlag = Not mblDanboCheck(SDUDATA, SDUDATA.Ventirate.t3h, psData, SDUDATA.Ventirate.hatsugenH)
+                    If ErrFlag = True Then psData = SDUDATA.Ventirate.raitW
                     SDUDATA.Ventirate.raitW = psData
                 Case sender Is txtHatsugenH
-                    Err_Renamed = Not mblDanboCheck(SDUDATA, SDUDATA.Ventirate.t3h, SDUDATA.Ventirate.raitW, psData)
-                    If Err_Renamed = True Then
+                    ErrFlag = Not mblDanboCheck(SDUDATA, SDUDATA.Ventirate.t3h, SDUDATA.Ventirate.raitW, psData)
+                    If ErrFlag = True Then
                         psData = SDUDATA.Ventirate.hatsugenH
                     End If
                     SDUDATA.Ventirate.hatsugenH = psData
@@ -308,7 +308,7 @@ ErrorHandler:
 
             ' mblReiboCheck and mblDanboCheck do not clear the label on success, so it is cleared
             ' here.
-            If Err_Renamed = False Then lblErrMessage.Text = ""
+            If ErrFlag = False Then lblErrMessage.Text = ""
 
             ' Recalculation runs after every handled leave, whether or not the entry was rejected.
             Call recalcACU()
@@ -334,7 +334,7 @@ ErrorHandler:
     Private Sub txtDesiccant_Leave(ByVal sender As Object, ByVal EventArgs As System.EventArgs)
 
         Dim psData As Double
-        Dim Err_Renamed As Boolean
+        Dim ErrFlag As Boolean
         Dim Err1 As String
         Dim rtn As Short
 
@@ -345,7 +345,7 @@ ErrorHandler:
 
         If FrmActivateFlag = 1 Then
 
-            Err_Renamed = False
+            ErrFlag = False
 
             Dim WHERE As Short
             WHERE = TextBoxNumInvalidRange(sender)
@@ -359,7 +359,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "デシカントローターの効率（潜熱）（冷房）の入力範囲は 0 ～ 100 ％"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.KoritsuSL
                     Else
                         lblErrMessage.Text = ""
@@ -370,7 +370,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "K4の入力範囲は 1.00 ～ 1.20"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.cK4DRotor
                     Else
                         lblErrMessage.Text = ""
@@ -382,7 +382,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "K5の入力範囲は 0.80 ～ 1.00"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.cK5DRotor
                     Else
                         lblErrMessage.Text = ""
@@ -394,7 +394,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "デシカントローターの効率（潜熱）（暖房）の入力範囲は 0 ～ 100 ％"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.KoritsuWL
                     Else
                         lblErrMessage.Text = ""
@@ -405,7 +405,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "K4の入力範囲は 1.00 ～ 1.20"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.hK4DRotor
                     Else
                         lblErrMessage.Text = ""
@@ -416,7 +416,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "K5の入力範囲は 0.80 ～ 1.00"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.hK5DRotor
                     Else
                         lblErrMessage.Text = ""
@@ -451,7 +451,7 @@ ErrorHandler:
     Private Sub txtRebirth_Leave(ByVal sender As Object, ByVal EventArgs As System.EventArgs)
 
         Dim psData As Double
-        Dim Err_Renamed As Boolean
+        Dim ErrFlag As Boolean
         Dim Err1 As String
         Dim rtn As Short
 
@@ -460,7 +460,7 @@ ErrorHandler:
 
         If FrmActivateFlag = 1 Then
 
-            Err_Renamed = False
+            ErrFlag = False
 
             Dim WHERE As Short
             WHERE = TextBoxNumInvalidRange(sender)
@@ -474,7 +474,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "再生温水の再生コイル入口温度の入力範囲は -99.9 ～ 99.9 "
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.RegHDB
                     Else
                         lblErrMessage.Text = ""
@@ -483,15 +483,15 @@ ErrorHandler:
                 Case sender Is TxtOutOndo
                     ' This value goes through mblReiboCheck, which rejects temperatures above 80
                     ' ℃.
-                    Err_Renamed = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, SDUDATA.Ventirate.rh3c, SDUDATA.Ventirate.qhlp, SDUDATA.Ventirate.Qp, SDUDATA.Ventirate.hatsugenC, psData)
-                    If Err_Renamed = True Then psData = SDUDATA.Ventirate.t6cDB
+                    ErrFlag = Not mblReiboCheck(SDUDATA, SDUDATA.Ventirate.t3c, SDUDATA.Ventirate.rh3c, SDUDATA.Ventirate.qhlp, SDUDATA.Ventirate.Qp, SDUDATA.Ventirate.hatsugenC, psData)
+                    If ErrFlag = True Then psData = SDUDATA.Ventirate.t6cDB
                     SDUDATA.Ventirate.t6cDB = psData
                 Case sender Is TxtRyuryo
                     If psData < 0.0 Or psData > 99999 Then
                         Beep()
                         Err1 = "再生熱流量の入力範囲は 0 ～ 99999"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.RegHQ
                     Else
                         lblErrMessage.Text = ""
@@ -502,7 +502,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "再生熱蒸気量の入力範囲は 0 ～ 99999"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.RegHSteam
                     Else
                         lblErrMessage.Text = ""
@@ -514,7 +514,7 @@ ErrorHandler:
                         Beep()
                         Err1 = "再生温水の利用熱量の入力範囲は 0 ～ 99999"
                         lblErrMessage.Text = Err1
-                        Err_Renamed = True
+                        ErrFlag = True
                         psData = SDUDATA.Capacity.RegHR
                     Else
                         lblErrMessage.Text = ""
