@@ -248,7 +248,7 @@ EXIT_Renamed:
 		' the flag to 1.
 		If FrmActivateFlag <> 1 Then Exit Sub
 		
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		
 		Dim i As Short
 		
@@ -278,7 +278,7 @@ EXIT_Renamed:
 
         Exit Sub
 		
-ERR_Renamed: 
+ERR: 
 		GBLDebugTrace.TraceBack()
 	End Sub
 	Private Sub cboKeisanHoushiki_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboKeisanHoushiki.SelectedIndexChanged
@@ -292,7 +292,7 @@ ERR_Renamed:
 		
 		If FrmActivateFlag = 1 Then
 		
-			On Error GoTo ERR_Renamed
+			On Error GoTo ERR
 		
 			GBLDebugTrace.ZZStart("frmKInpRoom:cboKeisanHoushiki_Click")
 		
@@ -332,7 +332,7 @@ ERR_Renamed:
 
         Exit Sub
 		
-ERR_Renamed: 
+ERR: 
 		GBLDebugTrace.TraceBack()
 		Me.Enabled = True
 	End Sub
@@ -368,7 +368,7 @@ ERR_Renamed:
         '系統記号
 		Dim Index As Short = AppUtilForDotNet.GetCtrlIndex(eventSender)
 		
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		
 		Dim SubIndex As Short
 		Dim LEndex As Short
@@ -448,7 +448,7 @@ ERR_Renamed:
 		
 		Exit Sub
 		
-ERR_Renamed: 
+ERR: 
 		GBLDebugTrace.TraceBack()
 	End Sub
 
@@ -477,7 +477,7 @@ ERR_Renamed:
 		Dim ret As Short
 		Dim Cond As Short
 		
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		
 		GBLDebugTrace.ZZStart("frmKInpRoom:cmdGoKanki_Click")
 		
@@ -489,7 +489,7 @@ ERR_Renamed:
         End If
         Exit Sub
 		
-ERR_Renamed: 
+ERR: 
 		GBLDebugTrace.TraceBack()
 	End Sub
 	Private Sub cmdKOUSIN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdKOUSIN.Click
@@ -498,7 +498,7 @@ ERR_Renamed:
 		Dim ret As Short
 		Dim Cond As Short
 		
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		
 		GBLDebugTrace.ZZStart("frmKInpRoom:cmdKOUSIN_Click")
 		
@@ -544,7 +544,7 @@ ERR_Renamed:
         End If
 		Exit Sub
 		
-ERR_Renamed: 
+ERR: 
 		GBLDebugTrace.TraceBack()
 	End Sub
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
@@ -553,7 +553,7 @@ ERR_Renamed:
 		Dim ret As Short
 		Dim Cond As Short
 		
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		
 		GBLDebugTrace.ZZStart("frmKInpRoom:cmdOK_Click")
 		
@@ -608,7 +608,7 @@ ERR_Renamed:
 		
 		Exit Sub
 		
-ERR_Renamed: 
+ERR: 
 		GBLDebugTrace.TraceBack()
 	End Sub
 	
@@ -617,7 +617,7 @@ ERR_Renamed:
         ' Initialisation runs once. If it fails, the flag stays 0, so the next activation retries
         ' it. MDIEnabled is restored on both paths.
         If FrmActivateFlag = 0 Then
-            On Error GoTo ERR_Renamed
+            On Error GoTo ERR
 
             Dim ret As Short
 
@@ -650,7 +650,7 @@ ERR_Renamed:
         End If
         Exit Sub
 
-ERR_Renamed:
+ERR:
         GBLDebugTrace.TraceBack()
         frmACE.MDIEnabled = True
         Exit Sub

@@ -70,7 +70,7 @@ Friend Class frmKRQc
         ' recalculates.
         If eventSender.Checked Then
             Dim Index As Short = AppUtilForDotNet.GetCtrlIndex(eventSender)
-            On Error GoTo ERR_Renamed
+            On Error GoTo ERR
             GBLDebugTrace.ZZStart("frmKRQc:optdBA_Click")
             Select Case Index
                 Case 0
@@ -87,7 +87,7 @@ Friend Class frmKRQc
                     pline(2.5, 55, 8, 106.5)
             End Select
             Exit Sub
-ERR_Renamed:
+ERR:
             GBLDebugTrace.TraceBack()
         End If
 	End Sub

@@ -78,7 +78,7 @@ Friend Class frmKSelRoom
 #End Region
 
     Private Sub frmKSelRoom_Resize(eventSender As Object, eventArgs As EventArgs) Handles Me.Resize
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:Form_Resize")
         ' Resize events raised while InitializeComponent sets sizes are ignored.
         If IsInitializing Then
@@ -90,7 +90,7 @@ Friend Class frmKSelRoom
         AppMain.GBLDebugTrace.ZZExit("frmKSelRoom:Form_Resize")
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
         AppMain.GBLDebugTrace.ZZExit("frmKSelRoom:Form_Resize")
     End Sub
@@ -143,7 +143,7 @@ ERR_Renamed:
         Dim errstat As Short
 
         ret = 0
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZEnt("EditRoom")
         errstat = FILVSL.WriteVSL("NOWREC=", nowrec)
         If errstat < 0 Then
@@ -164,7 +164,7 @@ EXT:
         AppMain.GBLDebugTrace.ZZExit("EditRoom " + CStr(ret))
         Exit Function
 
-ERR_Renamed:
+ERR:
         Err.Raise(Err.Number, Err.Source, Err.Description)
         EditRoom = ret
     End Function
@@ -257,7 +257,7 @@ ERR_Renamed:
 
         ret = 0
         a_LastCond = 0
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZEnt("SelectMechRoom")
 
         My.Forms.frmACE.MDIEnabled = False
@@ -314,7 +314,7 @@ EXT:
         AppMain.GBLDebugTrace.ZZExit("SelectMechRoom " + CStr(a_LastCond))
         Exit Function
 
-ERR_Renamed:
+ERR:
         Err.Raise(Err.Number, Err.Source, Err.Description)
         SelectMechRoom = ret
     End Function
@@ -332,7 +332,7 @@ ERR_Renamed:
         Dim ret As Short
 
         ret = 0
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZEnt("DispMechRoom")
 
         RoomRec.Initialize()
@@ -391,7 +391,7 @@ EXT:
         AppMain.GBLDebugTrace.ZZExit("DispMechRoom " + CStr(ret))
         Exit Function
 
-ERR_Renamed:
+ERR:
         ret = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ROM")
         If FNO > 0 Then FileClose(FNO)
@@ -417,7 +417,7 @@ ERR_Renamed:
         spdKSelRoom.SuspendLayout()
 
         a_LastCond = 0
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZEnt("ReadHEYA")
         RoomRec.Initialize()
 
@@ -533,7 +533,7 @@ EXT:
         AppMain.GBLDebugTrace.ZZExit("ReadHEYA " + CStr(a_LastCond))
         Exit Sub
 
-ERR_Renamed:
+ERR:
         a_LastCond = -2
         spdKSelRoom.ResumeLayout()
         If FNO > 0 Then FileClose(FNO)
@@ -571,7 +571,7 @@ ERR_Renamed:
         Dim ret As Short
 
         ret = 0
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZEnt("DispKeitou")
         My.Forms.frmACE.MDIEnabled = False
 
@@ -620,7 +620,7 @@ EXT:
         DispKeitou = ret
         AppMain.GBLDebugTrace.ZZExit("DispKeitou " + CStr(ret))
         Exit Function
-ERR_Renamed:
+ERR:
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
 
@@ -642,7 +642,7 @@ ERR_Renamed:
         Dim STR As String
 
         ret = 0
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZEnt("DeleteVRoom")
 
         RoomRec.Initialize()
@@ -787,7 +787,7 @@ EXT:
         AppMain.GBLDebugTrace.ZZExit("DeleteVRoom " + CStr(ret))
         Exit Function
 
-ERR_Renamed:
+ERR:
         ret = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル ROM または VKT")
         Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -795,7 +795,7 @@ ERR_Renamed:
     End Function
 
     Public Sub EndChildForm(ByRef ret As Boolean)
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZEnt("EndChildForm")
 
         If ret Then
@@ -805,7 +805,7 @@ ERR_Renamed:
         AppMain.GBLDebugTrace.ZZExit("EndChildForm")
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
@@ -824,7 +824,7 @@ ERR_Renamed:
         Dim w_Left As Integer
         Dim ret As Short
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
 
         AppMain.GBLDebugTrace.ZZEnt("EndChildForm")
 
@@ -908,7 +908,7 @@ EXT:
         AppMain.GBLDebugTrace.ZZExit("EndChildForm")
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Err.Raise(Err.Number, Err.Source, Err.Description)
 
     End Sub
@@ -945,7 +945,7 @@ ERR_Renamed:
         Dim i As Short
         Dim j As Short
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
 
         DirVKT = gblAce.GBL_WorkingDirectory & ".VKT"
         DirTMP = gblAce.GBL_WorkingDirectory & ".tmp"
@@ -1037,7 +1037,7 @@ EXT:
 
         Exit Sub
 
-ERR_Renamed:
+ERR:
         ' Any error ends the rebuild silently, so closing the form goes ahead either way.
         Resume EXT
 
@@ -1052,7 +1052,7 @@ ERR_Renamed:
         Dim w_KRnow As Short
         Dim GroupID As Short
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:cmdDELETE_Click")
         Dim RecNo As Integer
 
@@ -1141,7 +1141,7 @@ EXT:
         Me.Enabled = True
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
         Me.Enabled = True
         My.Forms.frmACE.MDIEnabled = True
@@ -1154,7 +1154,7 @@ ERR_Renamed:
         Dim SelectNo As Short
         Dim LastCond As Short
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
 
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:cmdInMech_Click")
 
@@ -1167,7 +1167,7 @@ ERR_Renamed:
 EXT:
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
 
     End Sub
@@ -1176,7 +1176,7 @@ ERR_Renamed:
     Private Sub cmdItiran_Click(eventSender As Object, eventArgs As EventArgs) Handles cmdItiran.Click
         Dim Count As Short
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
 
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:cmdItiran_Click")
 
@@ -1185,7 +1185,7 @@ ERR_Renamed:
 EXT:
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
 
 
@@ -1194,7 +1194,7 @@ ERR_Renamed:
     Private Sub cmdNEW_Click(eventSender As Object, eventArgs As EventArgs) Handles cmdNEW.Click
         Dim i As Short
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:cmdNEW_Click")
 
 
@@ -1215,7 +1215,7 @@ ERR_Renamed:
 EXT:
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
     End Sub
 
@@ -1224,7 +1224,7 @@ ERR_Renamed:
         Dim w_SelRow As FarPoint.Win.Spread.Model.CellRange
 
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:cmdOK_Click")
 
         w_SelRow = spdKSelRoom_Sheet1.GetSelection(0)
@@ -1233,7 +1233,7 @@ ERR_Renamed:
 
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
 
     End Sub
@@ -1242,7 +1242,7 @@ ERR_Renamed:
         Dim i As Short
         Dim w_SelRow As CellRange
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
 
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:cmdCOPY_Click")
         My.Forms.frmACE.MDIEnabled = False
@@ -1269,7 +1269,7 @@ ERR_Renamed:
 EXT:
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
 
     End Sub
@@ -1278,7 +1278,7 @@ ERR_Renamed:
 
         Dim i As Short
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:Init")
 
 
@@ -1302,7 +1302,7 @@ ERR_Renamed:
 EXT:
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
 
 
@@ -1317,7 +1317,7 @@ ERR_Renamed:
         Dim w_KRnow As Short
 
         ret = 0
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZEnt("KankiSubMain")
 
         VentErrStat = AceVSub3.MakeIndex_VentKeitou(gblACVind.GBL_VKT, gblACVind.GBL_NUMVKT, gblACVind.GBL_VKTINDEX)
@@ -1382,7 +1382,7 @@ EXT:
         AppMain.GBLDebugTrace.ZZExit("KankiSubMain " + CStr(ret))
         Exit Function
 
-ERR_Renamed:
+ERR:
         Err.Raise(Err.Number, Err.Source, Err.Description)
         KankiSubMain = ret
     End Function
@@ -1418,7 +1418,7 @@ ERR_Renamed:
         ' sortflag(0..13).
         col = eventArgs.Column + 1
         row = eventArgs.Row
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         Call AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:spdKSelRoom_Click")
 
         If eventArgs.ColumnHeader And spdKSelRoom_Sheet1.RowCount > 0 Then
@@ -1501,7 +1501,7 @@ ERR_Renamed:
 EXT:
 
         Exit Sub
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
 
     End Sub
@@ -1511,7 +1511,7 @@ ERR_Renamed:
         Dim i As Short
 
         row = eventArgs.Row
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         Call AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:spdKSelRoom_DblClick")
 
         If Not eventArgs.ColumnHeader Then
@@ -1528,7 +1528,7 @@ EXT:
 
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
     End Sub
 
@@ -1551,7 +1551,7 @@ ERR_Renamed:
 
         row = eventArgs.Row
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom: spdKSelRoom_RightClick ")
 
         If eventArgs.Button = MouseButtons.Right Then
@@ -1576,7 +1576,7 @@ EXT:
 
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
 
     End Sub
@@ -1630,7 +1630,7 @@ ERR_Renamed:
 
     Public Sub FormLoad()
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         AppMain.GBLDebugTrace.ZZStart("frmKSelRoom:Form_Load")
 
         ' DPI scaling is applied once per form instance, so loading the same instance again does
@@ -1669,7 +1669,7 @@ ERR_Renamed:
 
         Exit Sub
 
-ERR_Renamed:
+ERR:
         Call AppMain.GBLDebugTrace.TraceBack()
         AppMain.GBLDebugTrace.ZZExit("frmKSelRoom:Form_Load")
 

@@ -25,7 +25,7 @@ Partial Friend Class frmKankiNo11
     End Sub
 
 	Private Sub frmKankiNo11_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		
 		GBLDebugTrace.ZZStart("frmKankiNo11:Form_Resize")
 		
@@ -37,7 +37,7 @@ Partial Friend Class frmKankiNo11
 
 		Exit Sub
 		
-ERR_Renamed: 
+ERR: 
 		
 		GBLDebugTrace.TraceBack()
 	End Sub
@@ -198,7 +198,7 @@ ERR_Renamed:
 	End Sub
 	
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		
         Dim ii As Short
 		GBLDebugTrace.ZZStart("frmKankiNo11:cmdOK_Click")
@@ -228,13 +228,13 @@ ERR_Renamed:
 		
 		Exit Sub
 		
-ERR_Renamed: 
+ERR: 
 		
 		GBLDebugTrace.TraceBack()
 	End Sub
 	
     Private Sub cmdDELETE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         GBLDebugTrace.ZZStart("frmKankiNo11:cmdDELETE_Click")
 
         Dim ANS As Short
@@ -257,7 +257,7 @@ ERR_Renamed:
         Me.Enabled = True
 
         Exit Sub
-ERR_Renamed:
+ERR:
         GBLDebugTrace.TraceBack()
         Me.Enabled = True
 
@@ -275,7 +275,7 @@ ERR_Renamed:
 		' activation.
 		If FrmActivateFlag = 0 Then 
 			
-			On Error GoTo Err_Renamed
+			On Error GoTo Err
 			
 			GBLDebugTrace.ZZStart("frmKankiNo11:Activate")
 			
@@ -304,7 +304,7 @@ ERR_Renamed:
 			FrmActivateFlag = 1
         End If
 		Exit Sub
-Err_Renamed: 
+Err: 
 		GBLDebugTrace.TraceBack()
         ' The MDI parent is re-enabled on failure as well, so it is not left disabled.
         frmACE.MDIEnabled = True 
@@ -384,7 +384,7 @@ Err_Renamed:
 	
 	Sub FormLoad()
 		
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
 		
         Dim i As Short
         Dim grp As System.Drawing.Graphics()
@@ -481,7 +481,7 @@ Err_Renamed:
 		
 		Exit Sub
 		
-ERR_Renamed:
+ERR:
 		
 		GBLDebugTrace.TraceBack()
 	End Sub

@@ -55,7 +55,7 @@ Friend Class frmKankiNo5
 	
 	Private Sub frmKankiNo5_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
 		
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         GBLDebugTrace.ZZStart("frmKankiNo5:Form_Resize")
         ' 捜した画面分画面再構築
         ' ＩＮＩＴ中は何もしない
@@ -63,7 +63,7 @@ Friend Class frmKankiNo5
         Resize_Renamed()
 		
 		Exit Sub
-ERR_Renamed: 
+ERR: 
         GBLDebugTrace.TraceBack()
 	End Sub
 	
@@ -209,7 +209,7 @@ ERR_Renamed:
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-        On Error GoTo Err_Renamed
+        On Error GoTo Err
         GBLDebugTrace.ZZStart("frmKankiNo5:cmdOK_Click")
         System.Windows.Forms.Application.DoEvents()
 
@@ -227,7 +227,7 @@ ERR_Renamed:
         frmKInpRoom.EndChildForm(True)
         Me.Close()
         Exit Sub
-Err_Renamed: 
+Err: 
         GBLDebugTrace.TraceBack()
     End Sub
 
@@ -246,7 +246,7 @@ Err_Renamed:
         ' Activation can happen many times, but the records are loaded and calculated only once
         ' per form.
         If FrmActivateFlag = 0 Then
-            On Error GoTo Err_Renamed
+            On Error GoTo Err
             GBLDebugTrace.ZZStart("frmKankiNo5:Activate")
 
             ' 部屋レコードの読み込み
@@ -277,7 +277,7 @@ Err_Renamed:
         End If
         Exit Sub
 
-Err_Renamed: 
+Err: 
         GBLDebugTrace.TraceBack()
         ' Re-enable the main window even on failure, so it is not left disabled.
         frmACE.MDIEnabled = True
@@ -330,7 +330,7 @@ Err_Renamed:
     End Sub
 
     Private Sub txtW_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtW.Leave
-        On Error GoTo Err_Renamed
+        On Error GoTo Err
 
         Dim Data As Double
 
@@ -348,7 +348,7 @@ Err_Renamed:
         Call Disp()
         Exit Sub
 
-Err_Renamed: 
+Err: 
         GBLDebugTrace.TraceBack()
     End Sub
     Private Sub txtx_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
@@ -364,7 +364,7 @@ Err_Renamed:
     Private Sub txtx_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim Index As Short = AppUtilForDotNet.GetCtrlIndex(eventSender)
 
-        On Error GoTo Err_Renamed
+        On Error GoTo Err
 
         Dim Data As Double
         Dim Fm As String
@@ -412,7 +412,7 @@ Err_Renamed:
         lblMessage.Text = Fm
         Exit Sub
 
-Err_Renamed: 
+Err: 
         GBLDebugTrace.TraceBack()
     End Sub
 

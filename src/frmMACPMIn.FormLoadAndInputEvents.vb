@@ -11,14 +11,14 @@ Partial Friend Class frmMACPMIn
 
 	Private Sub txtKouteisa_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKouteisa.Enter
 		Dim DSPMSG(2) As Double
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:txtKouteisa_GotFocus")
 
 		DSPMSG(1) = Strf_.MidDelim(CStr(Me.txtKouteisa.Tag), 3)
 		DSPMSG(2) = Strf_.MidDelim(CStr(Me.txtKouteisa.Tag), 4)
 		Call AceMPSubM.dispACPMErrMsg(220, DSPMSG, 0)
 		Exit Sub
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 
@@ -34,7 +34,7 @@ ERR_Renamed:
 		Dim DSPMSG(2) As Double
 		'   ±Ì‚©”Û‚©
 		If FrmActivateFlag <> 1 Then Exit Sub
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:txtKouteisa_LostFocus")
 
 		Dim KOUTEI As Single
@@ -55,7 +55,7 @@ ERR_Renamed:
 EXIT_LOSTFOCUS:
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 	Private Function ACPKeyInMTI2(ByRef ikno As Short, ByRef ERFLG As Short) As Short
@@ -237,7 +237,7 @@ NextSub:
 		Dim strz As String
 		Dim pic_g() As System.Drawing.Graphics
 		Dim unitFont As System.Drawing.Font
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:Form_Load")
 
 		' The control arrays must exist before any of the code below uses picUNIT, pnlMACP or
@@ -376,7 +376,7 @@ NextSub:
 		mDispTwice()
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		If Not unitFont Is Nothing Then unitFont.Dispose()
 		If Not pic_g Is Nothing AndAlso Not pic_g(0) Is Nothing Then pic_g(0).Dispose()
 		Call AppMain.GBLDebugTrace.TraceBack()
@@ -385,7 +385,7 @@ ERR_Renamed:
 
 	Private Sub imnVeP_Enter(ByVal EventSender As System.Object, ByVal EventArgs As System.EventArgs) Handles imnVeP.Enter
 		Dim dmydat(2) As Double
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:imnVeP_GotFocus")
 
 		Call GetLimitsMin(4, dmydat)
@@ -393,7 +393,7 @@ ERR_Renamed:
 
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 	''' <summary>
@@ -409,7 +409,7 @@ ERR_Renamed:
 		'   ±Ì‚©”Û‚©
 		If FrmActivateFlag <> 1 Then Exit Sub
 
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:imnVeP_LostFocus")
 
 		'bO‚ج‚ف
@@ -443,13 +443,13 @@ EXIT_LOSTFOCUS:
 
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 
 	Private Sub imnVeQ_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imnVeQ.Enter
 		Dim dmydat(2) As Double
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:imnVeQ_GotFocus")
 
 		Call GetLimitsMin(3, dmydat)
@@ -457,7 +457,7 @@ ERR_Renamed:
 
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 	Private Sub imnVeQ_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imnVeQ.Leave
@@ -470,7 +470,7 @@ ERR_Renamed:
 
 		'   ±Ì‚©”Û‚©
 		If FrmActivateFlag <> 1 Then Exit Sub
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:imnVeQ_LostFocus")
 
 		'Œڈۆڈو¬’lژw’è’l‚إ‚ ‚é‚©
@@ -500,7 +500,7 @@ EXIT_LOSTFOCUS:
 
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 
@@ -509,7 +509,7 @@ ERR_Renamed:
 		Static bf_index As Short = Me.tabMACPM.SelectedIndex
 
 		If FrmActivateFlag <> 1 Then Exit Sub
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:tabMACPM_Click")
 
 		System.Windows.Forms.Application.DoEvents()
@@ -544,7 +544,7 @@ ERR_Renamed:
 
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 		bf_index = Me.tabMACPM.SelectedIndex
 	End Sub
@@ -552,7 +552,7 @@ ERR_Renamed:
 	Private Sub txtPlanK_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		Dim Index As Short = AppUtilForDotNet.GetCtrlIndex(eventSender)
 		Dim dmyd(2) As Double
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:txtPlanK_GotFocus")
 
 		' Indexes 0 and 2 show message 204, and indexes 1 and 3 show message 205.
@@ -563,7 +563,7 @@ ERR_Renamed:
 		End If
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 	Private Sub txtPlanK_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
@@ -586,7 +586,7 @@ ERR_Renamed:
 		Dim DSPMSG(2) As Double
 		'   ±Ì‚©”Û‚©
 		If FrmActivateFlag <> 1 Then Exit Sub
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZStart("frmMACPMIn:txtPlanK_LostFocus")
 
 		ERRFLG = InputManSub.TextBoxNumInvalidRange(Me.txtPlanK(Index))
@@ -636,7 +636,7 @@ ERR_Renamed:
 EXIT_LOSTFOCUS:
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 	Private Sub UpDown1_DownClick()
@@ -770,7 +770,7 @@ ERR_Renamed:
 	End Sub
 
 	Private Sub cmdKataban_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdKatabanUp.Click, cmdKatabanDown.Click
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZEnt("cmdKataban_Click")
 
 		If sender Is cmdKatabanUp Then
@@ -783,7 +783,7 @@ ERR_Renamed:
 
 		Exit Sub
 
-ERR_Renamed:
+ERR:
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 	''' <summary>

@@ -36,7 +36,7 @@ Partial Friend Class frmMACU
         Dim NF As Short
 
 
-        On Error GoTo Err_Renamed
+        On Error GoTo Err
 
         Call GBLDebugTrace.ZZEnt("ReadHEYA")
 
@@ -280,7 +280,7 @@ Partial Friend Class frmMACU
             End If
         End If
         GoTo Exit_ReadHEYA
-Err_Renamed:
+Err:
         ReadHEYA = -2
         ' The message is replaced with a file-specific one, so error 57 (file) and error 7
         ' (memory) can be told apart, then the error is raised to the caller.

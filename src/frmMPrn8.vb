@@ -522,7 +522,7 @@ PrnCTL_MULTI_Exit:
 
     Public Sub FormActivated()
         'このフォームが Activeになるとパッケージ形印刷処理フォームが起動
-        On Error GoTo ERR_Renamed
+        On Error GoTo ERR
         Dim MPrnStatus As Short
 
 		'ロジック処理
@@ -586,7 +586,7 @@ EXIT_EVENT:
 
 ' Errors raised again by the read helpers land here through PrnCTL and ExecPrint, which have no
 ' handler of their own.
-ERR_Renamed:
+ERR:
         '印刷中にエラー発生
         wmsg = "印刷中にエラーが生じました" & vbCr
         wmsg = wmsg & Err.Description & "(" & Err.Number & ")" & vbCr
@@ -699,7 +699,7 @@ PrnCTL_EXIT:
 		Dim KSETFLG() As Boolean
 		Dim MAXACPNUM As Short
 		'UPGRADE_WARNING: 構造体 PVTACPI の初期化方法を, VB.NET では自分で行う必要があります。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="814DF224-76BD-4BB8-9F46-C24A23FF5D19"' をクリックしてください。
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZEnt("ReadACPDT")
 		
 		ReDim SocoFLG(150)
@@ -880,7 +880,7 @@ ReadACPDT_Exit:
 		Call AppMain.GBLDebugTrace.ZZExit("ReadACPDT " & CStr(ReadACPDT))
 		
 		Exit Function
-ERR_Renamed: 
+ERR: 
 		'UPGRADE_WARNING: オブジェクト ReadACPDT の既定プロパティを解決するには、1 つ以上の割り当てが必要です。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"' をクリックしてください。
 		ReadACPDT = -2
 		Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -894,7 +894,7 @@ ERR_Renamed:
 		Dim sCnt As Short
 		Dim rFlag As Short
 		'UPGRADE_WARNING: 構造体 PVTACPMI の初期化方法を, VB.NET では自分で行う必要があります。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="814DF224-76BD-4BB8-9F46-C24A23FF5D19"' をクリックしてください。
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZEnt("ReadACPMTDT")
 		
 		ReadACPMTDT = 0
@@ -949,7 +949,7 @@ ReadACPMTDT_Exit:
 		
 		Call AppMain.GBLDebugTrace.ZZExit("ReadACPMTDT " & CStr(ReadACPMTDT))
 		Exit Function
-ERR_Renamed: 
+ERR: 
 		'UPGRADE_WARNING: オブジェクト ReadACPMTDT の既定プロパティを解決するには、1 つ以上の割り当てが必要です。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"' をクリックしてください。
 		ReadACPMTDT = -2
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業ファイル ACP")
@@ -961,7 +961,7 @@ ERR_Renamed:
 		Dim RomFileNo, ZonFileNo, i As Short
 		Call AppMain.GBLDebugTrace.ZZEnt("ReadZone")
 
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		pFlag = 0
 		' Room and zone are read only when the room differs from SaveRecNo, the last room read in
 		' this scan. Otherwise PVTRoom and PVTZone from the previous record are reused. Callers
@@ -1017,7 +1017,7 @@ ReadZone_Exit:
 		
 		Call AppMain.GBLDebugTrace.ZZExit("ReadZone " & CStr(ReadZone))
 		Exit Function
-ERR_Renamed: 
+ERR: 
 		'UPGRADE_WARNING: オブジェクト ReadZone の既定プロパティを解決するには、1 つ以上の割り当てが必要です。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"' をクリックしてください。
 		ReadZone = -2
 		Err.Raise(Err.Number, Err.Source, Err.Description)
@@ -1025,7 +1025,7 @@ ERR_Renamed:
 	
 	'UPGRADE_WARNING: Structure KeitouInformRec にはゼロ長の配列を入れることは出来ません。'KEITO' の宣言を確認してください。
 	Private Function ReadACPKei(ByRef KCNT As Short, ByRef KEITO() As typAck.KeitouInformRec) As Short
-		On Error GoTo ERR_Renamed
+		On Error GoTo ERR
 		Call AppMain.GBLDebugTrace.ZZEnt("ReadACPKei")
 
 		Dim dp As Object
@@ -1122,7 +1122,7 @@ ERR_Renamed:
 		Exit Function
 ' The error is raised again with a message naming the work file, so FormActivated's handler shows
 ' it.
-ERR_Renamed: 
+ERR: 
 		'UPGRADE_WARNING: オブジェクト ReadACPKei の既定プロパティを解決するには、1 つ以上の割り当てが必要です。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"' をクリックしてください。
 		ReadACPKei = -2
 		Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業ファイル KEI")

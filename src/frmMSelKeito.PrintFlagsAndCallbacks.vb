@@ -293,14 +293,14 @@ Exit_Renamed:
 	'備考      : なし
 	'=========================================================================
 	Private Sub frmMSelKeito_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
-		On Error GoTo Err_Renamed
+		On Error GoTo Err
 		AppMain.GBLDebugTrace.ZZStart("frmMSelKeito:Form_Resize")
 		'----- 20050509
 		If IsInitializing = True Then Exit Sub
 		
 		Resize_Renamed()
 		Exit Sub
-Err_Renamed: 
+Err: 
 		AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 	

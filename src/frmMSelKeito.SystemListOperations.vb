@@ -285,7 +285,7 @@ Partial Friend Class frmMSelKeito
     '	備　　考：
     '*********************************************************************************
     Private Function ReadKEITOU() As Short
-        On Error GoTo Err_Renamed
+        On Error GoTo Err
         Dim DebugTrace As DebugTrace = AppMain.GBLDebugTrace
         DebugTrace.ZZEnt("ReadKEITOU")
 
@@ -468,7 +468,7 @@ ReadKEITOUExit:
 
 ' The -2 is set, but Err.Raise rethrows with a file-specific message, so callers receive an
 ' exception rather than the return value.
-Err_Renamed:
+Err:
         If Fn > 0 Then FileClose(Fn)
         ReadKEITOU = -2
         Err.Description = FILOPEN.FileErrorMessage(Err.Number, "作業用ファイル KEI")
