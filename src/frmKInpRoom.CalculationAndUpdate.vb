@@ -35,7 +35,7 @@ Partial Friend Class frmKInpRoom
 
     Private Sub frmKInpRoom_Resize(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Me.Resize
         Dim mekey As String
-        On Error GoTo ER_Renamed
+        On Error GoTo ER
         mekey = "frmKInpRoom:Form_Resize"
         GBLDebugTrace.ZZStart(mekey)
 
@@ -46,7 +46,7 @@ Partial Friend Class frmKInpRoom
         'フォームの最大化時に半分しか表示されないバグを対策
         Call Resize_Renamed()
         Exit Sub
-ER_Renamed:
+ER:
         GBLDebugTrace.TraceBack()
     End Sub
 

@@ -660,7 +660,7 @@ ErrorHandler:
 	End Sub
 	Public Sub FormLoad()
 
-		On Error GoTo ErrorHandler_Renamed
+		On Error GoTo ErrorHandler
 
 		GBLDebugTrace.ZZStart("frmKSelPrnKeito:Form_Load")
 		FrmActivateFlag = 0
@@ -709,7 +709,7 @@ ErrorHandler:
 		Exit Sub
 
 		'-----------------------------------------------------------------------------
-ErrorHandler_Renamed:
+ErrorHandler:
 		GBLDebugTrace.TraceBack()
 
 	End Sub
@@ -745,7 +745,7 @@ ErrorHandler_Renamed:
 		row = eventArgs.Row
 
 
-		On Error GoTo ErrorHandler_Renamed
+		On Error GoTo ErrorHandler
 
 		GBLDebugTrace.ZZStart("frmKSelPrnKeito:spdKSelKeitou_Click")
 
@@ -809,13 +809,13 @@ ErrorHandler_Renamed:
 		Exit Sub
 
 		'-----------------------------------------------------------------------------
-ErrorHandler_Renamed:
+ErrorHandler:
 		GBLDebugTrace.TraceBack()
 	End Sub
 
 
 	Private Sub spdKSelKeitou_CellDoubleClick(ByVal sender As Object, ByVal eventArgs As FarPoint.Win.Spread.CellClickEventArgs) Handles spdKSelKeitou.CellDoubleClick
-		On Error GoTo ErrorHandler_Renamed
+		On Error GoTo ErrorHandler
 
 
 		GBLDebugTrace.ZZStart("frmKSelPrnKeito:spdKSelKeitou_DblClick")
@@ -844,7 +844,7 @@ ErrorHandler_Renamed:
 		Exit Sub
 
 		'-----------------------------------------------------------------------------
-ErrorHandler_Renamed:
+ErrorHandler:
 		GBLDebugTrace.TraceBack()
 
 	End Sub
@@ -855,7 +855,7 @@ ErrorHandler_Renamed:
 		row = eventArgs.Row
 
 
-		On Error GoTo ErrorHandler_Renamed
+		On Error GoTo ErrorHandler
 
 		GBLDebugTrace.ZZStart("frmKSelPrnKeitou: spdKSelKeitou_RightClick ")
 
@@ -894,7 +894,7 @@ ErrorHandler_Renamed:
 		Exit Sub
 
 		'-----------------------------------------------------------------------------
-ErrorHandler_Renamed:
+ErrorHandler:
 		GBLDebugTrace.TraceBack()
 
 	End Sub

@@ -40,7 +40,7 @@ Partial Friend Class frmKankiNo17
 	''' </summary>
 	Private Sub txtt_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		Dim Index As Short = AppUtilForDotNet.GetCtrlIndex(eventSender)
-        On Error GoTo ERR_txtt_Renamed
+        On Error GoTo ERR_txtt
 		Dim wt As Single
         Dim strMsg As String
         Dim rULIMIT As Short
@@ -87,7 +87,7 @@ Partial Friend Class frmKankiNo17
 		
 		Exit Sub
 		
-ERR_txtt_Renamed: 
+ERR_txtt: 
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 
@@ -103,7 +103,7 @@ ERR_txtt_Renamed:
     ''' </summary>
     Private Sub txtV_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim Index As Short = AppUtilForDotNet.GetCtrlIndex(eventSender)
-        On Error GoTo ERR_txtV_LostFocus_Renamed
+        On Error GoTo ERR_txtV_LostFocus
         Dim wV As Integer
         Call AppMain.GBLDebugTrace.ZZStart("frmKankiNo11:txtV_LostFocus")
 		wV = CInt(Strf_.ChgVal(txtV(Index).Text))
@@ -134,7 +134,7 @@ ERR_txtt_Renamed:
         txtV(Index).Text = Strf_.strform(wV, 8, 0)
         Exit Sub
 
-ERR_txtV_LostFocus_Renamed:
+ERR_txtV_LostFocus:
         Call AppMain.GBLDebugTrace.TraceBack()
 
     End Sub
@@ -145,7 +145,7 @@ ERR_txtV_LostFocus_Renamed:
 		' while the flag is unset.
 		If FrmActivateFlag <> 1 Then Exit Sub
 		
-		On Error GoTo ERR_spdTable_Change_Renamed
+		On Error GoTo ERR_spdTable_Change
 		Call AppMain.GBLDebugTrace.ZZStart("frmKankiNo11:spdTable_Change")
         ' Only the first four rows are editable inputs.
         If eventArgs.Row < 0 Or eventArgs.Row > 3 Then Exit Sub
@@ -157,7 +157,7 @@ ERR_txtV_LostFocus_Renamed:
 		
 		Exit Sub
 		
-ERR_spdTable_Change_Renamed: 
+ERR_spdTable_Change: 
 		Call AppMain.GBLDebugTrace.TraceBack()
 	End Sub
 
