@@ -625,7 +625,7 @@ LocalError:
 		
 		prc2 = 0
 		
-		On Error GoTo LocalERR_Renamed
+		On Error GoTo LocalError
 		Call AppMain.GBLDebugTrace.ZZEnt("MPrn4_ExecPrint")
 		
 		Call Init_Kessen()
@@ -808,7 +808,7 @@ LocalERR:
 		
 ' LocalERR above is the shared normal exit. This label is the On Error target and passes the error
 ' on.
-LocalERR_Renamed: 
+LocalError: 
 		'----- V4.0.0.0-71
 		Err.Raise(Err.Number, Err.Source, Err.Description)
 		Exit Function
