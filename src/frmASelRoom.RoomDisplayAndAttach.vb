@@ -232,7 +232,7 @@ ErrorHandler:
         ROOMFILE = FILOPEN.FileOpenMan(S, "RAND_RW", typAcr.RoomConditionRecLength) 'フォームヘッダファイルオープン
         If ROOMFILE < 0 Then
             AttachKankiRoom = -1
-            GoTo Exit_Renamed
+            GoTo ProcExit
         End If
 
         CRec.ROOM.Kai = "" '6/3追加
@@ -241,7 +241,7 @@ ErrorHandler:
         FileGet(ROOMFILE, CRec, RecNo)
 
         FileClose(ROOMFILE)
-        ' Zeroing the handle after closing keeps Exit_Renamed from closing it a second time.
+        ' Zeroing the handle after closing keeps ProcExit from closing it a second time.
         ROOMFILE = 0
 
         SELAIRrec.Condition = CRec.Cond
@@ -293,7 +293,7 @@ ErrorHandler:
         ROOMFILE = FILOPEN.FileOpenMan(S, "RAND_RW", typAcr.RoomConditionRecLength) 'フォームヘッダファイルオープン
         If ROOMFILE < 0 Then
             AttachKankiRoom = -1
-            GoTo Exit_Renamed
+            GoTo ProcExit
         End If
         ROOMSU = LOF(ROOMFILE) / typAcr.RoomConditionRecLength
         '
@@ -317,7 +317,7 @@ ErrorHandler:
         CRec.VRM.DiscrimNo = GBL_KEITOU.DiscrimNo
         CRec.setDataForFilePut()
         FilePut(ROOMFILE, CRec, SELAIR(arrayno).RecNo)
-Exit_Renamed:
+ProcExit:
         If ROOMFILE > 0 Then FileClose(ROOMFILE)
         '
         GBLDebugTrace.ZZExit("AttachKankiRoom " + CStr(AttachKankiRoom))

@@ -63,7 +63,7 @@ Partial Friend Class frmEditRoom
         '[参照]ボタンをクリックしたときにダイアログを表示する
         If ofd.ShowDialog() = DialogResult.Cancel Then
             'キャンセルされたときは何もしない
-            GoTo EXIT_Renamed
+            GoTo ProcExit
         ElseIf Err.Number > 0 Then
             GoTo ERROR_Renamed
         End If
@@ -80,7 +80,7 @@ Partial Friend Class frmEditRoom
         End If
         If FileFlg = False Then
             MsgBox("選択されたファイルはcsv形式ではありません。", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Microsoft.VisualBasic.MsgBoxStyle), My.Application.Info.ProductName & "ファイルからの読み込み")
-            GoTo EXIT_Renamed
+            GoTo ProcExit
         End If
         If InpFileName <> "" Then
             GetFileNumber = FreeFile()
@@ -92,7 +92,7 @@ Partial Friend Class frmEditRoom
                 MsgBox("ファイルが空です。", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Microsoft.VisualBasic.MsgBoxStyle), My.Application.Info.ProductName & Me.Text)
                 FileClose(GetFileNumber)
                 GetFileNumber = 0
-                GoTo EXIT_Renamed
+                GoTo ProcExit
             End If
         End If
 
@@ -108,7 +108,7 @@ Partial Friend Class frmEditRoom
 
         ' A return of 9 ends without importing or showing the log.
         If frmInpRoomFile.Get_LastButtom = 9 Then
-            GoTo EXIT_Renamed
+            GoTo ProcExit
         End If
 
         Call frmErrorLog.FormLoad()
@@ -295,7 +295,7 @@ Partial Friend Class frmEditRoom
         Call AppUtilForDotNet.CenterPositionView(frmErrorLog, frmACE)
         frmErrorLog.ShowDialog()
 
-EXIT_Renamed:
+ProcExit:
         FrmActivateFlag = 1
         frmACE.MDIEnabled = True
         Me.Enabled = True

@@ -113,7 +113,7 @@ Partial Friend Class frmKInpRoom
 
             If rtn < 0 Then
                 ret = rtn
-                GoTo EXIT_Renamed
+                GoTo ProcExit
             ElseIf Mid(KeibiKBN, 1, 6) = "NOWREC" Then '通常条件で起動された場合の処理
                 '読み込んだ制御情報よりレコード番号を取得
                 nowrec = CShort(Mid(KeibiKBN, 8))
@@ -127,13 +127,13 @@ Partial Friend Class frmKInpRoom
                         rtn = GetVRoom(gblACVind.GBL_RMDINDEX(nowrec).RecNo, ROMREC)
                         If rtn <> 0 Then
                             ret = rtn
-                            GoTo EXIT_Renamed
+                            GoTo ProcExit
                         Else
                             EDT = ROMREC.Clone
                             rtn = FILVCL.REDVCL(ROMREC.VRM.KeisanID, CALCREC, CALCNUM)
                             If rtn < 0 Then
                                 ret = rtn
-                                GoTo EXIT_Renamed
+                                GoTo ProcExit
                             End If
                         End If
                         spdKRoom.Enabled = True
@@ -141,7 +141,7 @@ Partial Friend Class frmKInpRoom
                         rtn = GetVRoom(gblACVind.GBL_RMDINDEX(nowrec).RecNo, ROMREC)
                         If rtn < 0 Then
                             ret = rtn
-                            GoTo EXIT_Renamed
+                            GoTo ProcExit
                         Else
                             EDT = ROMREC.Clone
                         End If
@@ -168,7 +168,7 @@ Partial Friend Class frmKInpRoom
                 rtn = GetVRoom(gblACVind.GBL_RMDINDEX(COPYINDEX).RecNo, CPYREC)
                 If rtn < 0 Then
                     ret = rtn
-                    GoTo EXIT_Renamed
+                    GoTo ProcExit
                 Else
                     'レコードをコントロールに表示
                     ROMREC = EMPTYROMREC.Clone
@@ -205,7 +205,7 @@ Partial Friend Class frmKInpRoom
                     rtn = FILVCL.REDVCL(CPYREC.VRM.KeisanID, CALCREC, CALCNUM)
                     If rtn < 0 Then
                         ret = rtn
-                        GoTo EXIT_Renamed
+                        GoTo ProcExit
                     End If
                     '複写元データとは計算IDを替える ->この時に計算ファイルは複写する
                     For i = 1 To CALCNUM Step 1
@@ -236,7 +236,7 @@ Partial Friend Class frmKInpRoom
 
 
 ' ret is only set on a failed read, so it stays 0 on success. Failures skip the display step.
-EXIT_Renamed:
+ProcExit:
         KInpRoomSubMain = ret
 
         GBLDebugTrace.ZZExit("KInpRoomSubMain " & CStr(ret))

@@ -153,11 +153,11 @@ Partial Friend Class frmMACPMOut
 		Dtd(1) = 0 : Dtd(2) = ACPSDR.kW(ACPDATA(0).MachineM.ShohiJikyu)
 		Call dispACPMErrMsg(263, Dtd, 1)
 
-Exit_Renamed:
+ProcExit:
 		Exit Sub
 ErrHandler:
 		Call GBLDebugTrace.TraceBack()
-		GoTo Exit_Renamed
+		GoTo ProcExit
 	End Sub
 
     Private Sub imnVeOkW_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles imnVeOkW.Leave
@@ -165,7 +165,7 @@ ErrHandler:
 		Dim Dt As Single
 		Dim Scan, Ret As Short : Dim Dtd(2) As Double
 
-		If FrmActivateFlag <> 1 Then GoTo Exit_Renamed
+		If FrmActivateFlag <> 1 Then GoTo ProcExit
 
 		On Error GoTo ErrHandler
 
@@ -188,18 +188,18 @@ ErrHandler:
 
 		' A change below 0.001 skips recalculation, so simply moving focus does not select the
 		' model again.
-		If Math.Abs(Dt - ACPDATA(0).MachineM.VeOkW) < 1.0E-03 Then GoTo Exit_Renamed
+		If Math.Abs(Dt - ACPDATA(0).MachineM.VeOkW) < 1.0E-03 Then GoTo ProcExit
 		ACPDATA(0).MachineM.VeOkW = Dt
 
 		Ret = ACPKeyInMTO1(5, ACPDATA, gblAcps.ACPNum, ACPSDR, IERR)
 		SetColor_.SetCOLOR(IERR(5), Me.imnVeOkW)
 
-Exit_Renamed:
+ProcExit:
 		Exit Sub
 
 ErrHandler:
 		Call GBLDebugTrace.TraceBack()
-		GoTo Exit_Renamed
+		GoTo ProcExit
     End Sub
 #Region "旧称：IMKEY.ocx - OCX 32 Bit methods"
 	''' <summary>
@@ -323,7 +323,7 @@ ErrHandler:
 		' This is set only on the first call that reaches this line.
 		Static pvtLastPage As Short = tabMACPM.SelectedIndex
 
-		If FrmActivateFlag <> 1 Then GoTo Exit_Renamed
+		If FrmActivateFlag <> 1 Then GoTo ProcExit
 
 		On Error GoTo ErrHandler
 
@@ -368,12 +368,12 @@ ErrHandler:
 		End If
 		lblErrMessage.Text = ""
 
-    Exit_Renamed:
+    ProcExit:
 		Exit Sub
     ErrHandler:
 		Call GBLDebugTrace.TraceBack()
 		pvtLastPage = Me.tabMACPM.SelectedIndex
-    	GoTo Exit_Renamed
+    	GoTo ProcExit
     End Sub
 
 	Private Function ACPMTO(ByRef a_ACPDATA() As typAcp.ACPMInformRec, ByRef a_ACPNum As Short, ByRef RNum() As String, ByRef LastCond As Short) As Short
@@ -432,12 +432,12 @@ ErrHandler:
 			Call dispACPMErrMsg(205, Dtd, 0)
 		End If
 
-	Exit_Renamed:
+	ProcExit:
 		Exit Sub
 
 	ErrHandler:
 		Call GBLDebugTrace.TraceBack()
-		GoTo Exit_Renamed
+		GoTo ProcExit
 	End Sub
 
 	Private Sub txtPlanK_KeyDown(ByVal EventSender As Object, ByVal EventArgs As System.Windows.Forms.KeyEventArgs)
@@ -458,7 +458,7 @@ ErrHandler:
 		Dim Scan, Ret As Short
 		Dim prevValue As Single
 
-		If FrmActivateFlag <> 1 Then GoTo Exit_Renamed
+		If FrmActivateFlag <> 1 Then GoTo ProcExit
 
 		On Error GoTo ErrHandler
 
@@ -492,7 +492,7 @@ ErrHandler:
 				prevValue = ACPDATA(0).Plan.hK5
 		End Select
 
-		If Math.Abs(Dt - prevValue) < 1.0E-03 Then GoTo Exit_Renamed
+		If Math.Abs(Dt - prevValue) < 1.0E-03 Then GoTo ProcExit
 
 		Select Case Index
 			Case 0
@@ -508,12 +508,12 @@ ErrHandler:
 		' Items 1 to 4 carry no range check inside ACPKeyInMTO1. That check happens here.
 		Ret = ACPKeyInMTO1(Index + 1, ACPDATA, gblAcps.ACPNum, ACPSDR, IERR)
 
-	Exit_Renamed:
+	ProcExit:
 		Exit Sub
 
 	ErrHandler:
 		Call GBLDebugTrace.TraceBack()
-		GoTo Exit_Renamed
+		GoTo ProcExit
 	End Sub
 
 	Private Sub picUNIT_Paint(ByVal EventSender As Object, ByVal EventArgs As System.Windows.Forms.PaintEventArgs)
@@ -563,19 +563,19 @@ ErrHandler:
         Dtd(1) = 1 : Dtd(2) = 9
         Call dispACPMErrMsg(265, Dtd, 1)
 
-Exit_Renamed:
+ProcExit:
         Exit Sub
 
 ErrHandler:
         Call GBLDebugTrace.TraceBack()
-        GoTo Exit_Renamed
+        GoTo ProcExit
     End Sub
 
     Private Sub txtDaisuu_Leave(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDaisuu.Leave
         Dim Dt As Short
         Dim Scan, Ret As Short : Dim Dtd(2) As Double
 
-        If FrmActivateFlag <> 1 Then GoTo Exit_Renamed
+        If FrmActivateFlag <> 1 Then GoTo ProcExit
 
         On Error GoTo ErrHandler
 
@@ -590,7 +590,7 @@ ErrHandler:
             Call dispACPMErrMsg(265, Dtd, 1)
         End If
         Dt = CShort(Me.txtDaisuu.Text)
-        If Math.Abs(Dt - ACPDATA(0).Plan.N) < 1.0E-03 Then GoTo Exit_Renamed
+        If Math.Abs(Dt - ACPDATA(0).Plan.N) < 1.0E-03 Then GoTo ProcExit
 
         ACPDATA(0).Plan.N = Dt
         ' This must run before ACPKeyInMTO1, so that the plan data updated for the new unit count
@@ -599,11 +599,11 @@ ErrHandler:
         Ret = ACPKeyInMTO1(9, ACPDATA, gblAcps.ACPNum, ACPSDR, IERR)
         SetColor_.SetCOLOR(IERR(9), txtDaisuu)
 
-Exit_Renamed:
+ProcExit:
         Exit Sub
 ErrHandler:
         Call GBLDebugTrace.TraceBack()
-        GoTo Exit_Renamed
+        GoTo ProcExit
     End Sub
 
     Private Sub txtDaisuu_KeyDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtDaisuu.KeyDown
@@ -617,7 +617,7 @@ ErrHandler:
     End Sub
 	
     Private Sub CboJikyu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CboJikyu.SelectedIndexChanged
-        If FrmActivateFlag <> 1 Then GoTo Exit_Renamed
+        If FrmActivateFlag <> 1 Then GoTo ProcExit
         On Error GoTo ErrHandler
 
         Call GBLDebugTrace.ZZStart("frmMACPMOut:CboJikyu_Click")
@@ -633,11 +633,11 @@ ErrHandler:
             lblErrMessage.Text = ""
         End If
 
-Exit_Renamed:
+ProcExit:
         Exit Sub
 ErrHandler:
         Call GBLDebugTrace.TraceBack()
-        GoTo Exit_Renamed
+        GoTo ProcExit
         
     End Sub
 

@@ -676,20 +676,20 @@ LOOP_EXIT:
 			Me.Refresh()
 			iRtn = Prn_Initialize()
 			' Codes 1 to 4 from Prn_Initialize still continue to ExecPrint.
-			If iRtn > 4 Then GoTo Exit_Renamed
+			If iRtn > 4 Then GoTo ProcExit
 			iRtn = ExecPrint()
 
 			' Codes above 4, including cancel's 9, take the normal exit and are passed to
 			' gDispPreviewOrPDF. Other nonzero codes show the error message instead.
 			If iRtn > 4 Then
-				GoTo Exit_Renamed
+				GoTo ProcExit
 			ElseIf iRtn Then
 				'処理を終える
 				GoTo ExecPrintErr
 			End If
 		End If
 
-Exit_Renamed: 
+ProcExit: 
 		Me.Close()
 		' The document title must match the form chosen in Prn_Initialize, which is also keyed on
 		' GBL_OldStyle.

@@ -83,7 +83,7 @@ Partial Friend Class frmMSelKeito
 		Dim wOpenMode As String = "RAND_RW"
 		Dim wRecordLen As Integer = Len(KeitouRec)
 		slFileNo = FILOPEN.FileOpenMan(wAppDirectory, wOpenMode, wRecordLen)
-		If slFileNo < 0 Then GoTo Exit_Renamed
+		If slFileNo < 0 Then GoTo ProcExit
 		
 		slRecCountMax = LOF(slFileNo) / Len(KeitouRec)
 		For slRecCount = 1 To slRecCountMax
@@ -132,7 +132,7 @@ Partial Friend Class frmMSelKeito
 		Next 
 		PVT_SelRoomNum = 0
 		
-Exit_Renamed: 
+ProcExit: 
 		AppMain.GBLDebugTrace.ZZExit("ClearPrnFlag ")
 	End Sub
 	
