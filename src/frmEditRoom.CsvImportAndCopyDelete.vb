@@ -25,7 +25,7 @@ Partial Friend Class frmEditRoom
         'ファイルから
         'OpenFileDialog クラスのインスタンスを作成
         Dim ofd As New OpenFileDialog
-        On Error GoTo ERROR_Renamed
+        On Error GoTo ErrorHandler
 
         Call GBLDebugTrace.ZZStart("frmEditRoom.spdEditRoom_Change")
 
@@ -65,10 +65,10 @@ Partial Friend Class frmEditRoom
             'キャンセルされたときは何もしない
             GoTo ProcExit
         ElseIf Err.Number > 0 Then
-            GoTo ERROR_Renamed
+            GoTo ErrorHandler
         End If
 
-        On Error GoTo ERROR_Renamed
+        On Error GoTo ErrorHandler
         InpFileName = ofd.FileName
         '拡張子がcsv以外だったら終了
         FileFlg = False
@@ -305,7 +305,7 @@ ProcExit:
         Exit Sub
 
 ' The file is closed only if still open. Errors are only traced, and the log is not shown.
-ERROR_Renamed:
+ErrorHandler:
         Call GBLDebugTrace.TraceBack()
         If GetFileNumber > 0 Then
             FileClose(GetFileNumber)
@@ -322,7 +322,7 @@ ERROR_Renamed:
     ' 返り値    : なし
     '-------------------------------------------------------------------------------
     Private Sub mCalcSetRHx(ByRef plCol As Integer, ByRef plRow As Integer)
-        On Error GoTo ERROR_Renamed
+        On Error GoTo ErrorHandler
 
         Call GBLDebugTrace.ZZStart("frmEditRoom.mCalcSetRHx")
 
@@ -417,7 +417,7 @@ ERROR_Renamed:
         Exit Sub
 
 ' An error here is only traced, so columns 77-82 may be partly updated.
-ERROR_Renamed:
+ErrorHandler:
         Call GBLDebugTrace.TraceBack()
     End Sub
     '-------------------------------------------------------------------------------
@@ -426,7 +426,7 @@ ERROR_Renamed:
     '-------------------------------------------------------------------------------
 
     Private Sub cmdCOPY_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCopy.Click
-        On Error GoTo ERROR_Renamed
+        On Error GoTo ErrorHandler
 
         Call GBLDebugTrace.ZZStart("frmEditRoom.cmdCopy_Click")
 
@@ -434,7 +434,7 @@ ERROR_Renamed:
 
         Exit Sub
 
-ERROR_Renamed:
+ErrorHandler:
         Call GBLDebugTrace.TraceBack()
     End Sub
 
@@ -443,7 +443,7 @@ ERROR_Renamed:
     ' 返り値    : なし
     '-------------------------------------------------------------------------------
     Public Sub CopyLine()
-        On Error GoTo ERROR_Renamed
+        On Error GoTo ErrorHandler
 
         Call GBLDebugTrace.ZZEnt("frmEditRoom.CopyLine")
 
@@ -485,7 +485,7 @@ ERROR_Renamed:
 
         Exit Sub
 
-ERROR_Renamed:
+ErrorHandler:
         Call GBLDebugTrace.TraceBack()
     End Sub
 
@@ -505,7 +505,7 @@ ERROR_Renamed:
         ' Indexed by the 0-based grid row I, not by position in the selection.
         Dim wRMRECNo(1000) As Short
 
-        On Error GoTo ERROR_Renamed
+        On Error GoTo ErrorHandler
 
         Call GBLDebugTrace.ZZStart("frmEditRoom.cmdDelete_Click")
 
@@ -587,7 +587,7 @@ ERROR_Renamed:
 
         Exit Sub
 
-ERROR_Renamed:
+ErrorHandler:
         Call GBLDebugTrace.TraceBack()
     End Sub
 

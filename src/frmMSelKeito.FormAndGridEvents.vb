@@ -143,7 +143,7 @@ FuncEnd:
 	''' </summary>
 	Public Function Activate_Renamed() As Boolean
 		
-		On Error GoTo ERROR_Renamed
+		On Error GoTo ErrorHandler
 		
 		Dim r As Short
 		Dim s As Short
@@ -247,7 +247,7 @@ FuncEnd:
 		
 FuncEnd: 
 		Exit Function
-ERROR_Renamed: 
+ErrorHandler: 
 		AppMain.GBLDebugTrace.TraceBack()
 	End Function
 	
