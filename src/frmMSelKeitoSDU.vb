@@ -1769,7 +1769,7 @@ ErrorHandler:
 	Private Sub GetRoom(ByRef NoRm As Short)
 		Dim iZoneNum As Short
 		Dim errcode As Short
-		Dim GBDkdr As Short
+		Dim Ret As Short
 		Dim iZoneMatch As Short
 		Dim icnt As Short
 		Dim rmdata As typAcr.RoomConditionRec
@@ -1783,10 +1783,10 @@ ErrorHandler:
 		errcode = 0 '2018.11.6
 		
 		'------------------------
-		GBDkdr = SelRoomSub.RdWtRoom(1, 11, iZoneNum, gblAce.GBL_SELROOM(NoRm).RecNo, rmdata, zndata)
+		Ret = SelRoomSub.RdWtRoom(1, 11, iZoneNum, gblAce.GBL_SELROOM(NoRm).RecNo, rmdata, zndata)
 		
-		If GBDkdr < 0 Then
-			errcode = GBDkdr '2018.11.6
+		If Ret < 0 Then
+			errcode = Ret '2018.11.6
 		Else
 			iZoneMatch = 0
 			icnt = 0
