@@ -777,7 +777,7 @@ SelectedRoomACPM_Exit:
         Dim wRet As Short
         Dim i As Short
         Dim wOA(2) As Integer
-        Dim wACPSyurui As Short
+        Dim wFileNo As Short
         Dim bHasOAFlag As Boolean = False
         Dim GArea(4) As Single
 
@@ -788,7 +788,7 @@ SelectedRoomACPM_Exit:
         GBLDebugTrace.ZZEnt("SelectedRoomACP")
 
         ' ROOMデータ読込み
-        ret = SelRoomSub.RdWtRoom(1, 11, wACPSyurui, GBL_SELROOM(NoRm).RecNo, ROOMDATA, ROOMZONE)
+        ret = SelRoomSub.RdWtRoom(1, 11, wFileNo, GBL_SELROOM(NoRm).RecNo, ROOMDATA, ROOMZONE)
         If ret < 0 Then
             SelectedRoomACP = ret                  ' 戻り値設定
             GoTo SelectedRoomACP_Exit
@@ -1058,7 +1058,7 @@ SelectedRoomACPM_Exit:
             End If
 
             ' ROOMデータ更新
-            ret = SelRoomSub.RdWtRoom(1, 12, wACPSyurui, GBL_SELROOM(NoRm).RecNo, ROOMDATA, ROOMZONE)
+            ret = SelRoomSub.RdWtRoom(1, 12, wFileNo, GBL_SELROOM(NoRm).RecNo, ROOMDATA, ROOMZONE)
 
             If ret < 0 Then
                 SelectedRoomACP = ret                  ' 戻り値設定

@@ -1767,7 +1767,7 @@ ErrorHandler:
 	End Sub
 	
 	Private Sub GetRoom(ByRef NoRm As Short)
-		Dim iZoneNum As Short
+		Dim wFileNo As Short
 		Dim errcode As Short
 		Dim Ret As Short
 		Dim iZoneMatch As Short
@@ -1783,7 +1783,7 @@ ErrorHandler:
 		errcode = 0 '2018.11.6
 		
 		'------------------------
-		Ret = SelRoomSub.RdWtRoom(1, 11, iZoneNum, gblAce.GBL_SELROOM(NoRm).RecNo, rmdata, zndata)
+		Ret = SelRoomSub.RdWtRoom(1, 11, wFileNo, gblAce.GBL_SELROOM(NoRm).RecNo, rmdata, zndata)
 		
 		If Ret < 0 Then
 			errcode = Ret '2018.11.6

@@ -795,12 +795,12 @@ ErrorHandler:
 
         Dim err As Short
         Dim retRoom As Short
-        Dim row As Short = Nothing
+        Dim wFileNo As Short = Nothing
 
         err = 0
         ' This loads the room and zone records for the room's file record into ROOMDATA and
         ' ROOMZONE, which PutDispPrnRoomData then reads.
-        retRoom = SelRoomSub.RdWtRoom(1, 11, row, gblAce.GBL_SELROOM(NoRm).RecNo, ROOMDATA, ROOMZONE)
+        retRoom = SelRoomSub.RdWtRoom(1, 11, wFileNo, gblAce.GBL_SELROOM(NoRm).RecNo, ROOMDATA, ROOMZONE)
         If retRoom < 0 Then
             err = retRoom
             GoTo ExitProc
