@@ -121,9 +121,9 @@ Friend Class frmMPrn9
 		Dim TVal As Integer
 		Dim KMD As Single
 		
-		Const BBNM As String = "PrnACP9"
+		Const ProcName As String = "PrnACP9"
 		
-		GBLDebugTrace.ZZEnt((BBNM))
+		GBLDebugTrace.ZZEnt((ProcName))
 		
 		kjgs = 0
 		
@@ -461,7 +461,7 @@ Friend Class frmMPrn9
 			
 Bye: 
 			IRC = KLF
-			GBLDebugTrace.ZZExit((BBNM))
+			GBLDebugTrace.ZZExit((ProcName))
 		End If
 		
 	End Sub
