@@ -58,7 +58,7 @@ Module ACPInpRoom
             ACPNum = 1
             ' ACP新規作成
             If GBL_KEITOU.SenteiFlag = 0 Then
-                ACPDATA(ACPNum).Plan.hour_Renamed = -1
+                ACPDATA(ACPNum).Plan.hour = -1
             End If
             ret = Getqmqh(ACPDATA(ACPNum))
             If ret < 0 Then
@@ -370,12 +370,12 @@ Module ACPInpRoom
         wQrh = wQrh + wQrc(5)
 
         ' The stored peak hour is kept only while the heating total is unchanged and a slot 1 to 4
-        ' was already chosen. AceMPac sets hour_Renamed to -1 when SenteiFlag is 0, which forces
-        ' the search below. hour_Renamed must stay within 1 to 4 because it indexes GBL_qmsyukei
+        ' was already chosen. AceMPac sets hour to -1 when SenteiFlag is 0, which forces
+        ' the search below. hour must stay within 1 to 4 because it indexes GBL_qmsyukei
         ' and wQrc.
-        If ACPDATA.Plan.Qh = wQrh And ACPDATA.Plan.hour_Renamed > 0 Then
+        If ACPDATA.Plan.Qh = wQrh And ACPDATA.Plan.hour > 0 Then
             ' 暖房最大ならばその時刻で採用
-            j = ACPDATA.Plan.hour_Renamed
+            j = ACPDATA.Plan.hour
 
             ' 冷房集計
             wQr = gblAcps.GBL_qmsyukei(j, 1) + wQrc(j)
@@ -394,7 +394,7 @@ Module ACPInpRoom
                     j = rRet
                 End If
             Next rRet
-            ACPDATA.Plan.hour_Renamed = j
+            ACPDATA.Plan.hour = j
         End If
         gblAcps.GBL_MaxQr = KijQc
         ' GBL_MaxQrh leaves out the heating outdoor-air load, while Plan.Qh below includes it.

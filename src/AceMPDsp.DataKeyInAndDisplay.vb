@@ -500,9 +500,9 @@ ACPWrite_1:
         frmMACPin.FrmActivateFlag = 0
 
         '外気温度
-        frmMACPin.cboOAHour.SelectedIndex = ACPDATA.Plan.hour_Renamed - 1
-        frmMACPin.lblCalcOndo(0).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
-        frmMACPin.lblCalcOndo(1).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
+        frmMACPin.cboOAHour.SelectedIndex = ACPDATA.Plan.hour - 1
+        frmMACPin.lblCalcOndo(0).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour - 1), 5, 1)
+        frmMACPin.lblCalcOndo(1).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour - 1), 5, 1)
         frmMACPin.lblCalcOndo(2).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.woDB, 5, 1)
         frmMACPin.lblCalcOndo(3).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.woWB, 5, 1)
         '室内吸込空気温度

@@ -518,7 +518,7 @@ ErrorHandler:
 					Case 21
 						value(21) = ACPDATA.Machine.StkW
 					Case 22
-						value(22) = ACPDATA.Plan.hour_Renamed
+						value(22) = ACPDATA.Plan.hour
 				End Select
 				' Every value read out is rounded with DROUND(..., 1000).
 				value(l) = DROUND(value(l), 1000)
@@ -571,7 +571,7 @@ ErrorHandler:
 					Case 21
 						ACPDATA.Machine.StkW = CSng(value(21))
 					Case 22
-						ACPDATA.Plan.hour_Renamed = CShort(value(22))
+						ACPDATA.Plan.hour = CShort(value(22))
 						
 				End Select
 			Next l
@@ -605,7 +605,7 @@ ErrorHandler:
 			ACPDATA(l).houi = RoomHoui(l)
 			ACPDATA(l).Syurui = GBL_KEITOU.Syukei Mod 100
 			QH = ROOMZONE.Zone(l - 1).qro
-			ACPDATA(l).Plan.hour_Renamed = giGetQcTH(QH, qm)
+			ACPDATA(l).Plan.hour = giGetQcTH(QH, qm)
 			ACPDATA(l).Plan.n = 1
 			ACPDATA(l).Plan.qm = qm
 			ACPDATA(l).Plan.cK4 = 1.05!

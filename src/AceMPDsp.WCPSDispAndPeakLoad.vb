@@ -13,8 +13,8 @@ Partial Module AceMPDsp
         ' crev is held in hundredths, so a stored 85 is formatted as 0.85.
         frmMACPin.lblRev.Text = Strf(ACPDATA.Machine.crev / 100, 4, 2)
         frmMACPin.lblrHc(0).Text = Strf(W_to_kW(ACPDATA.Machine.rHc), 5, 1)
-        ' Plan.hour_Renamed is 1-based and the combo index is 0-based, so hour 1 selects item 0.
-        frmMACPin.cboOAHour.SelectedIndex = ACPDATA.Plan.hour_Renamed - 1
+        ' Plan.hour is 1-based and the combo index is 0-based, so hour 1 selects item 0.
+        frmMACPin.cboOAHour.SelectedIndex = ACPDATA.Plan.hour - 1
 
         '*** 冷却能力表示 ***
         If Left(ACPDATA.Machine.Kataban, 1) = "*" Then

@@ -478,17 +478,17 @@ ACPWriteMTK_1:
         If ACPI.houi <> -1 Then
             With ACPI.Plan
                 If .ZenFlag = 1 Then
-                    ' hour_Renamed is 1-based while the hourly arrays are 0-based. ZenFlag 1 takes
+                    ' hour is 1-based while the hourly arrays are 0-based. ZenFlag 1 takes
                     ' the outdoor state from the unit's own arrays, otherwise it comes from the
                     ' common plan conditions.
-                    .AcCHADB = .tSAC(.hour_Renamed - 1)
-                    .AcCHAh = .hSAC(.hour_Renamed - 1)
-                    ret = CalxWB(.AcCHADB, .xSAC(.hour_Renamed - 1), .AcCHAWB)
+                    .AcCHADB = .tSAC(.hour - 1)
+                    .AcCHAh = .hSAC(.hour - 1)
+                    ret = CalxWB(.AcCHADB, .xSAC(.hour - 1), .AcCHAWB)
                     .AcCHAWB = AROUND(.AcCHAWB, 10)
                 Else
-                    .AcCHADB = Gbl_Mech_PlanCondMan.soDB(.hour_Renamed - 1)
-                    .AcCHAh = Gbl_Mech_PlanCondMan.soH(.hour_Renamed - 1)
-                    .AcCHAWB = Gbl_Mech_PlanCondMan.soWB(.hour_Renamed - 1)
+                    .AcCHADB = Gbl_Mech_PlanCondMan.soDB(.hour - 1)
+                    .AcCHAh = Gbl_Mech_PlanCondMan.soH(.hour - 1)
+                    .AcCHAWB = Gbl_Mech_PlanCondMan.soWB(.hour - 1)
                 End If
 
                 WKI = 0
@@ -499,7 +499,7 @@ ACPWriteMTK_1:
                     WKI = 1
                 Else
                     SBX(1) = ACPI.Plan.AcCHAh
-                    SWX(1) = ACPI.Plan.xSAC(ACPI.Plan.hour_Renamed - 1)
+                    SWX(1) = ACPI.Plan.xSAC(ACPI.Plan.hour - 1)
                     SQX(1) = OAQ(1)
                     SBX(2) = Wrsh
                     SWX(2) = WRSX
@@ -619,19 +619,19 @@ GetDBWBMT_1:
         If ACPI.houi <> -1 Then
             With ACPI.Plan
                 If .ZenFlag = 1 Then
-                    .AcCHADB = .tSAC(.hour_Renamed - 1)
-                    .AcCHAh = .hSAC(.hour_Renamed - 1)
-                    ret = CalxWB(.AcCHADB, .xSAC(.hour_Renamed - 1), .AcCHAWB)
+                    .AcCHADB = .tSAC(.hour - 1)
+                    .AcCHAh = .hSAC(.hour - 1)
+                    ret = CalxWB(.AcCHADB, .xSAC(.hour - 1), .AcCHAWB)
                     .AcCHAWB = AROUND(.AcCHAWB, 10)
                 Else
-                    .AcCHADB = Gbl_Mech_PlanCondMan.soDB(.hour_Renamed - 1)
-                    .AcCHAh = Gbl_Mech_PlanCondMan.soH(.hour_Renamed - 1)
-                    .AcCHAWB = Gbl_Mech_PlanCondMan.soWB(.hour_Renamed - 1)
+                    .AcCHADB = Gbl_Mech_PlanCondMan.soDB(.hour - 1)
+                    .AcCHAh = Gbl_Mech_PlanCondMan.soH(.hour - 1)
+                    .AcCHAWB = Gbl_Mech_PlanCondMan.soWB(.hour - 1)
                 End If
 
                 WKI = 0
-                ACPI.Plan.AcCEDB = Gbl_Mech_PlanCondMan.soDB(ACPI.Plan.hour_Renamed - 1)
-                ACPI.Plan.AcCEWB = Gbl_Mech_PlanCondMan.soWB(ACPI.Plan.hour_Renamed - 1)
+                ACPI.Plan.AcCEDB = Gbl_Mech_PlanCondMan.soDB(ACPI.Plan.hour - 1)
+                ACPI.Plan.AcCEWB = Gbl_Mech_PlanCondMan.soWB(ACPI.Plan.hour - 1)
 
                 If .ZenFlag = 1 Then
                     .AcHHADB = .tSAH
@@ -754,10 +754,10 @@ GetDBWBMT_1:
                 If Rhi < 6 Then '方位
                     .houi = RoomHoui(Rhi)
                     QHZ = ROOMZONE.Zone(Rhi - 1).qro
-                    .Plan.hour_Renamed = AceMPDsp.giGetQcTH(QHZ, qm)
+                    .Plan.hour = AceMPDsp.giGetQcTH(QHZ, qm)
                 Else
                     .houi = CType(IIf(typAck.gblIsMPacGUnitR(gblAce.GBL_KEITOU, 2), 50S, -1), Short)
-                    .Plan.hour_Renamed = 1
+                    .Plan.hour = 1
                     qm = 0
                 End If
                 ACPDATA(Rhi).Plan.n = 1

@@ -239,7 +239,7 @@ gcp_err:
         Resume gcp_Exit
     End Function
 
-    Private Function CalcACUSHF(ByRef DiscrimNo As Short, ByRef hour_Renamed As Short, ByRef SHF As Double) As Short
+    Private Function CalcACUSHF(ByRef DiscrimNo As Short, ByRef hour As Short, ByRef SHF As Double) As Short
         Dim Room As typAcr.RoomConditionRec
         Dim Zone As typAcz.RoomZoneRec
         Dim K_Qs(4) As Integer
@@ -291,14 +291,14 @@ gcp_err:
                         K_Qs(3) = K_Qs(3) + Zone.Zone(0).Qr.qcSH14
                         K_Qs(4) = K_Qs(4) + Zone.Zone(0).Qr.qcSH16
 
-                        K_LH = K_LH + giGetLHByHour(Zone.Zone(0).Qr, hour_Renamed)
+                        K_LH = K_LH + giGetLHByHour(Zone.Zone(0).Qr, hour)
                     Else
                         K_Qs(1) = K_Qs(1) + Zone.Zone(0).Qr.qcSH9
                         K_Qs(2) = K_Qs(2) + Zone.Zone(0).Qr.qcSH12
                         K_Qs(3) = K_Qs(3) + Zone.Zone(0).Qr.qcSH14
                         K_Qs(4) = K_Qs(4) + Zone.Zone(0).Qr.qcSH16
 
-                        K_LH = K_LH + giGetLHByHour(Zone.Zone(0).Qr, hour_Renamed)
+                        K_LH = K_LH + giGetLHByHour(Zone.Zone(0).Qr, hour)
 
                         For l = 1 To 4
                             If Zone.Zone(l).DirectNo > 0 And Zone.Zone(l).UseNo = 0 Then
@@ -306,7 +306,7 @@ gcp_err:
                                 K_Qs(2) = K_Qs(2) + Zone.Zone(l).Qr.qcSH12
                                 K_Qs(3) = K_Qs(3) + Zone.Zone(l).Qr.qcSH14
                                 K_Qs(4) = K_Qs(4) + Zone.Zone(l).Qr.qcSH16
-                                K_LH = K_LH + giGetLHByHour(Zone.Zone(l).Qr, hour_Renamed)
+                                K_LH = K_LH + giGetLHByHour(Zone.Zone(l).Qr, hour)
                             End If
                         Next l
                     End If
@@ -316,7 +316,7 @@ gcp_err:
                     K_Qs(2) = K_Qs(2) + Zone.Zone(1).Qr.qcSH12
                     K_Qs(3) = K_Qs(3) + Zone.Zone(1).Qr.qcSH14
                     K_Qs(4) = K_Qs(4) + Zone.Zone(1).Qr.qcSH16
-                    K_LH = K_LH + giGetLHByHour(Zone.Zone(1).Qr, hour_Renamed)
+                    K_LH = K_LH + giGetLHByHour(Zone.Zone(1).Qr, hour)
                 End If
             End If
         Next k
@@ -327,8 +327,8 @@ gcp_err:
         ROMREC = 0
         ' Hour codes 1 to 4 index K_Qs and correspond to 9, 12, 14 and 16 o'clock. SHF is Qs / (Qs
         ' + LH); for example, 8000 / (8000 + 2000) = 0.800. A total of zero or less gives SHF 1.
-        If K_Qs(hour_Renamed) + K_LH > 0 Then
-            SHF = K_Qs(hour_Renamed) / (K_Qs(hour_Renamed) + K_LH)
+        If K_Qs(hour) + K_LH > 0 Then
+            SHF = K_Qs(hour) / (K_Qs(hour) + K_LH)
         Else
             SHF = 1
         End If

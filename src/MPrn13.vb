@@ -2110,7 +2110,7 @@ ERR_RTN:
 	'''　　機能＆戻値：系統の顕熱比を作業用ファイルから求める
 	'''            戻値 = 0 : 正常   -1 : ファイルオープンエラー
 	'''-------------------------------------------------------------
-	Private Function CalcACUSHF(ByRef DiscrimNo As Short, ByRef hour_Renamed As Short, ByRef SHF As Double) As Short
+	Private Function CalcACUSHF(ByRef DiscrimNo As Short, ByRef hour As Short, ByRef SHF As Double) As Short
 		' Returns 0, or -1 when ROM or ZON cannot be opened. On -1, SHF is left as the caller
 		' passed it.
 		Dim RoomRec As typAcr.RoomConditionRec
@@ -2159,20 +2159,20 @@ ERR_RTN:
 								SH(2) = SH(2) + ZoneRec.Zone(0).Qr.qcSH12
 								SH(3) = SH(3) + ZoneRec.Zone(0).Qr.qcSH14
 								SH(4) = SH(4) + ZoneRec.Zone(0).Qr.qcSH16
-								LH = LH + AceMPDsp.giGetLHByHour(ZoneRec.Zone(0).Qr, hour_Renamed)
+								LH = LH + AceMPDsp.giGetLHByHour(ZoneRec.Zone(0).Qr, hour)
 							Else
 								SH(1) = SH(1) + ZoneRec.Zone(0).Qr.qcSH9
 								SH(2) = SH(2) + ZoneRec.Zone(0).Qr.qcSH12
 								SH(3) = SH(3) + ZoneRec.Zone(0).Qr.qcSH14
 								SH(4) = SH(4) + ZoneRec.Zone(0).Qr.qcSH16
-								LH = LH + AceMPDsp.giGetLHByHour(ZoneRec.Zone(0).Qr, hour_Renamed)
+								LH = LH + AceMPDsp.giGetLHByHour(ZoneRec.Zone(0).Qr, hour)
 								For Z = 1 To 4
 									If ZoneRec.Zone(Z).DirectNo > 0 And ZoneRec.Zone(Z).UseNo = 0 Then
 										SH(1) = SH(1) + ZoneRec.Zone(Z).Qr.qcSH9
 										SH(2) = SH(2) + ZoneRec.Zone(Z).Qr.qcSH12
 										SH(3) = SH(3) + ZoneRec.Zone(Z).Qr.qcSH14
 										SH(4) = SH(4) + ZoneRec.Zone(Z).Qr.qcSH16
-										LH = LH + AceMPDsp.giGetLHByHour(ZoneRec.Zone(Z).Qr, hour_Renamed)
+										LH = LH + AceMPDsp.giGetLHByHour(ZoneRec.Zone(Z).Qr, hour)
 									End If
 								Next
 							End If
@@ -2182,7 +2182,7 @@ ERR_RTN:
 							SH(2) = SH(2) + ZoneRec.Zone(1).Qr.qcSH12
 							SH(3) = SH(3) + ZoneRec.Zone(1).Qr.qcSH14
 							SH(4) = SH(4) + ZoneRec.Zone(1).Qr.qcSH16
-							LH = LH + AceMPDsp.giGetLHByHour(ZoneRec.Zone(1).Qr, hour_Renamed)
+							LH = LH + AceMPDsp.giGetLHByHour(ZoneRec.Zone(1).Qr, hour)
 						End If
 					End If
 				Next
@@ -2194,8 +2194,8 @@ ERR_RTN:
 				' SH(1..4) are the 9, 12, 14 and 16 o'clock sensible loads, the same hour codes
 				' PrnHEAD prints. LH holds only the requested hour. Example: SH = 3000 and LH =
 				' 1000 give 0.75. A total of 0 or less gives 1.
-				If SH(hour_Renamed) + LH > 0 Then
-					SHF = SH(hour_Renamed) / (SH(hour_Renamed) + LH)
+				If SH(hour) + LH > 0 Then
+					SHF = SH(hour) / (SH(hour) + LH)
 				Else
 					SHF = 1
 				End If

@@ -313,7 +313,7 @@ LocalERR:
 		
 		' Codes 1 to 4 stand for the hours 9, 12, 14 and 16, the same codes that index sum(1..4)
 		' in CalcACUSHF. Any other code leaves pHour unassigned.
-		Select Case ACUDATA.Ventirate.hour_Renamed
+		Select Case ACUDATA.Ventirate.hour
 			Case 1
 				pHour = " ９時 "
 			Case 2
@@ -390,7 +390,7 @@ LocalError:
 		Dim ShowKubun As String
 		
 		' SHF feeds both the cooling plot and the SHF field in PrnFOOTN.
-		prc = CalcACUSHF(gblAce.GBL_KEITOU.DiscrimNo, ACUDATA.Ventirate.hour_Renamed, SHF)
+		prc = CalcACUSHF(gblAce.GBL_KEITOU.DiscrimNo, ACUDATA.Ventirate.hour, SHF)
 		If prc <> 0 Then GoTo LocalERR
 		
 		OA = ACUDATA.Ventirate.OAtot + ACUDATA.Ventirate.OArev
@@ -472,9 +472,9 @@ LocalError:
 	''' <summary>
 	''' Adds up the room zones served by DiscrimNo and returns SHF = sensible / (sensible + latent)
 	''' for the given hour, e.g. 8000 and 2000 give 0.8. A total of zero or less gives 1.
-	''' hour_Renamed picks one of sum(1..4). Returns −1 when a work file cannot be opened.
+	''' hour picks one of sum(1..4). Returns −1 when a work file cannot be opened.
 	''' </summary>
-	Private Function CalcACUSHF(ByRef DiscrimNo As Short, ByRef hour_Renamed As Short, ByRef SHF As Double) As Short
+	Private Function CalcACUSHF(ByRef DiscrimNo As Short, ByRef hour As Short, ByRef SHF As Double) As Short
 		
 		Dim sum(4) As Integer
 		Dim sumLH As Integer
@@ -534,13 +534,13 @@ LocalError:
 						sum(3) += ZONE.Zone(0).Qr.qcSH14
 						sum(4) += ZONE.Zone(0).Qr.qcSH16
 						
-						sumLH += giGetLHByHour(ZONE.Zone(0).Qr, hour_Renamed)
+						sumLH += giGetLHByHour(ZONE.Zone(0).Qr, hour)
 					Else 
 						sum(1) += ZONE.Zone(0).Qr.qcSH9
 						sum(2) += ZONE.Zone(0).Qr.qcSH12
 						sum(3) += ZONE.Zone(0).Qr.qcSH14
 						sum(4) += ZONE.Zone(0).Qr.qcSH16
-						sumLH += giGetLHByHour(ZONE.Zone(0).Qr, hour_Renamed)
+						sumLH += giGetLHByHour(ZONE.Zone(0).Qr, hour)
 						
 						Dim j As Short
 						For j = 1 To 4
@@ -549,7 +549,7 @@ LocalError:
 								sum(2) += ZONE.Zone(j).Qr.qcSH12
 								sum(3) += ZONE.Zone(j).Qr.qcSH14
 								sum(4) += ZONE.Zone(j).Qr.qcSH16
-								sumLH += giGetLHByHour(ZONE.Zone(j).Qr, hour_Renamed)
+								sumLH += giGetLHByHour(ZONE.Zone(j).Qr, hour)
 							End If
 						Next 
 					End If
@@ -558,7 +558,7 @@ LocalError:
 					sum(2) += ZONE.Zone(1).Qr.qcSH12
 					sum(3) += ZONE.Zone(1).Qr.qcSH14
 					sum(4) += ZONE.Zone(1).Qr.qcSH16
-					sumLH += giGetLHByHour(ZONE.Zone(1).Qr, hour_Renamed)
+					sumLH += giGetLHByHour(ZONE.Zone(1).Qr, hour)
 				End If
 			End If
 		Next 
@@ -568,8 +568,8 @@ LocalError:
 		ROMf = 0
 		
 		
-		If sum(hour_Renamed) + sumLH > 0 Then
-			SHF = sum(hour_Renamed) / (sum(hour_Renamed) + sumLH)
+		If sum(hour) + sumLH > 0 Then
+			SHF = sum(hour) / (sum(hour) + sumLH)
 		Else 
 			SHF = 1
 		End If

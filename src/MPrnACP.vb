@@ -144,11 +144,11 @@ Module MPrnACP
             YMD = Strf_.Strf(InsData, 4)
             PrnACP23 = GBLCoRep.ISEC_CoPrintDataField("REIBAI", YMD)
 
-            ' hour_Renamed counts from 1 while soDB and soWB are indexed from 0, so hour 1 reads
+            ' hour counts from 1 while soDB and soWB are indexed from 0, so hour 1 reads
             ' element 0. An hour of 0 would index -1 and fail.
-            InsData = Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPI.Plan.hour_Renamed - 1)
+            InsData = Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPI.Plan.hour - 1)
             PrnACP23 = GBLCoRep.ISEC_CoPrintDataField("RD1", Strf_.Strf(InsData, 4, 1))
-            InsData = Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPI.Plan.hour_Renamed - 1)
+            InsData = Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPI.Plan.hour - 1)
             PrnACP23 = GBLCoRep.ISEC_CoPrintDataField("RD2", Strf_.Strf(InsData, 4, 1))
             InsData = Gbl_OND.Gbl_Mech_PlanCondMan.woDB
             PrnACP23 = GBLCoRep.ISEC_CoPrintDataField("RD3", Strf_.Strf(InsData, 4, 1))
@@ -1143,9 +1143,9 @@ Module MPrnACP
         InsData = ACPI.Plan.haikan
         YMD = Strf_.Strf(InsData, 4)
         STATUS = GBLCoRep.ISEC_CoPrintDataField("REIBAI", YMD)
-        InsData = Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPI.Plan.hour_Renamed - 1)
+        InsData = Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPI.Plan.hour - 1)
         STATUS = GBLCoRep.ISEC_CoPrintDataField("RD1", Strf_.Strf(InsData, 4, 1))
-        InsData = Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPI.Plan.hour_Renamed - 1)
+        InsData = Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPI.Plan.hour - 1)
         STATUS = GBLCoRep.ISEC_CoPrintDataField("RD2", Strf_.Strf(InsData, 4, 1))
         ' Here RD3 is woWB and RD4 is woRH with no decimals, while PrnACP23 prints woDB and woWB
         ' in these fields.

@@ -505,11 +505,11 @@ Module MPrn_Multi_OutSide
         RtCode = GBLCoRep.ISEC_CoPrintDataField("KOUTEISAa", PrnStr)
 
         ''''' 外気推定DB
-        TmpD = Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPMI.Plan.hour_Renamed - 1)
+        TmpD = Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPMI.Plan.hour - 1)
         RtCode = GBLCoRep.ISEC_CoPrintDataField("RD1", Strf(TmpD, 4, 1))
 
         ''''' 外気推定WB
-        TmpD = Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPMI.Plan.hour_Renamed - 1)
+        TmpD = Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPMI.Plan.hour - 1)
         RtCode = GBLCoRep.ISEC_CoPrintDataField("RD2", Strf(TmpD, 4, 1))
 
         ''''' 冷房室内DB
@@ -1380,11 +1380,11 @@ Module MPrn_Multi_OutSide
         RtCode = GBLCoRep.ISEC_CoPrintDataField("KOUTEISAa", PrnStr)
 
         ''''' 外気推定DB
-        TmpD = Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPMI.Plan.hour_Renamed - 1)
+        TmpD = Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPMI.Plan.hour - 1)
         RtCode = GBLCoRep.ISEC_CoPrintDataField("RD1", Strf(TmpD, 4, 1))
 
         ''''' 外気推定WB
-        TmpD = Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPMI.Plan.hour_Renamed - 1)
+        TmpD = Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPMI.Plan.hour - 1)
         RtCode = GBLCoRep.ISEC_CoPrintDataField("RD2", Strf(TmpD, 4, 1))
 
         ''''' 冷房室内WB

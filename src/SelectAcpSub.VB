@@ -352,11 +352,11 @@ Module SelectAcpSub
         Calc_ACP_Revise(REVkind, t, REVc(1))
       Case 2 To 4
         '-----   能力計算   ----------------------------------------------------------------
-        Calc_ACPM_REV4(ACPI.Plan.hour_Renamed, REVc(1))
+        Calc_ACPM_REV4(ACPI.Plan.hour, REVc(1))
         If ACPI.Plan.EG = 0 Then
           Calc_ACPM_EHP_REVh1(REVh(1))
         Else
-          Calc_ACPM_REV5(ACPI.Plan.hour_Renamed, REVc(1), REVh(1))
+          Calc_ACPM_REV5(ACPI.Plan.hour, REVc(1), REVh(1))
         End If
         '-----   設計仕様圧入 --------------------------------------------------------------
         Calc_ACPM_REV6(ACPI.Plan.AcCEWB, ACPI.Plan.AcHEDB, REVc(2), REVh(2))

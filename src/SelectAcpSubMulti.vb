@@ -166,14 +166,14 @@ Module SelectAcpSubMulti
     End Sub
 
     ''' <summary>
-    ''' Outdoor cooling rate from the dry-bulb of the plan hour. soDB is read at hour_Renamed - 1,
+    ''' Outdoor cooling rate from the dry-bulb of the plan hour. soDB is read at hour - 1,
     ''' so hours are 1-based. The rate stays 100 up to 35, then drops 1.25 per degree, so 39 gives
     ''' 95.
     ''' </summary>
-    Public Sub Calc_ACPM_REV4(ByRef hour_Renamed As Short, ByRef REVc As Single) '//冷房補正率(Kt25相当)
+    Public Sub Calc_ACPM_REV4(ByRef hour As Short, ByRef REVc As Single) '//冷房補正率(Kt25相当)
         Dim TmpKt2 As Single
 
-        TmpKt2 = Gbl_Mech_PlanCondMan.soDB(hour_Renamed - 1) '//簡易計算用 
+        TmpKt2 = Gbl_Mech_PlanCondMan.soDB(hour - 1) '//簡易計算用 
         If TmpKt2 <= 35 Then
             REVc = 100.0
         Else
@@ -190,10 +190,10 @@ Module SelectAcpSubMulti
     ''' 94.75, rounded to 95. Heating uses woWB: 0.714 per degree below 6 and 0.375 above, so -1
     ''' gives 95.
     ''' </summary>
-    Public Sub Calc_ACPM_REV5(ByRef hour_Renamed As Short, ByRef REVc As Single, ByRef REVh As Single) '//Outlook小
+    Public Sub Calc_ACPM_REV5(ByRef hour As Short, ByRef REVc As Single, ByRef REVh As Single) '//Outlook小
         Dim TmpKt2, WB2 As Single
 
-        TmpKt2 = Gbl_Mech_PlanCondMan.soDB(hour_Renamed - 1) '//簡易計算用
+        TmpKt2 = Gbl_Mech_PlanCondMan.soDB(hour - 1) '//簡易計算用
         WB2 = Gbl_Mech_PlanCondMan.woWB
         If TmpKt2 <= 35 Then
             REVc = 100.0F + (-0.96428573F * (TmpKt2 - 35))
@@ -305,16 +305,16 @@ Module SelectAcpSubMulti
         End If
 
         If ACPI(0).Plan.EG = 0 Then            '//商用機
-            Call Calc_ACPM_REV4(ACPI(0).Plan.hour_Renamed, Acr(1))                        '//冷房補正率(Kt25相当)
+            Call Calc_ACPM_REV4(ACPI(0).Plan.hour, Acr(1))                        '//冷房補正率(Kt25相当)
         Else
             KINDC = 4
-            TmpKt2 = Gbl_Mech_PlanCondMan.soDB(ACPI(0).Plan.hour_Renamed - 1)
+            TmpKt2 = Gbl_Mech_PlanCondMan.soDB(ACPI(0).Plan.hour - 1)
             Call Calc_ACP_Revise(KINDC, TmpKt2, Acr(1))
         End If
         If ACPI(0).Plan.EG = 0 Then            '//商用機
             Call Calc_ACPM_EHP_REVh1(Ahr(1))                                           'Change 2009/04/02
         Else
-            Call Calc_ACPM_REV5(ACPI(0).Plan.hour_Renamed, Acr(0), Ahr(1))
+            Call Calc_ACPM_REV5(ACPI(0).Plan.hour, Acr(0), Ahr(1))
         End If
 
         ' ringCh is reused here; its earlier value was needed only for the default above.
@@ -905,11 +905,11 @@ ErrorHandle:                       '***** エラー時の処理 *****
         Err.Raise(Err.Number, Err.Source, Err.Description)
     End Function
     Public Sub Calc_ACPM_REV_GU(ByRef Plan As typAcp.ACPPlanCondRec, ByRef REVc As Single, ByRef REVh As Single)
-        Dim hour_Renamed As Short
+        Dim hour As Short
         Dim TmpKt2, WB2, WB1, Kt1 As Single
-        hour_Renamed = Plan.hour_Renamed
+        hour = Plan.hour
         With Gbl_Mech_PlanCondMan
-            TmpKt2 = .soDB(hour_Renamed - 1)
+            TmpKt2 = .soDB(hour - 1)
             WB2 = .woWB
         End With
 

@@ -260,16 +260,16 @@ ERR_cboKatashiki2:
 		
 		' Returns when the hour is unchanged, so reselecting the same entry does not rerun the
 		' capacity calculation.
-		If iHour = ACPDATA.Plan.hour_Renamed Then Exit Sub
+		If iHour = ACPDATA.Plan.hour Then Exit Sub
 		
 		
 		'容量を計算する
 		Call RecalGaiki(ACPDATA, iHour, ACPNum)
-		ACPDATA.Plan.hour_Renamed = iHour
+		ACPDATA.Plan.hour = iHour
 		ret = ACPSKeyIn(itype, 2, 22, YK, XK, ACPDATA, ACPSDR, IERR)
 		' 9/2  表示内容が更新される不具合を修正（見た目変更時は再表示を行う）
-		frmMACPin.lblCalcOndo(0).Text = Strf(Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
-		frmMACPin.lblCalcOndo(1).Text = Strf(Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
+		frmMACPin.lblCalcOndo(0).Text = Strf(Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour - 1), 5, 1)
+		frmMACPin.lblCalcOndo(1).Text = Strf(Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour - 1), 5, 1)
 		frmMACPin.lblHc2.Text = strform(W_to_kW(ACPDATA.Plan.Hc), 5, 1)
 		
 		' The first argument of GetDBWB is 3 for IDSP 2 and 4 for every other IDSP.

@@ -295,18 +295,18 @@ ErrorHandler:
 
         frmACE.MDIEnabled = False
 
-        ' The combo is 0-based and hour_Renamed is 1-based. For example, index 0 gives hour 1,
+        ' The combo is 0-based and hour is 1-based. For example, index 0 gives hour 1,
         ' which reads soDB(0) and soWB(0).
         hourIndex = cboOAHour.SelectedIndex + 1
 
         ' データが同じならば処理をスキップさせる
-        If hourIndex = ACPDATA.Plan.hour_Renamed Then
+        If hourIndex = ACPDATA.Plan.hour Then
         Else
-            ACPDATA.Plan.hour_Renamed = hourIndex
+            ACPDATA.Plan.hour = hourIndex
 
             '計算条件の温度を表示
-            lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
-            lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
+            lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour - 1), 5, 1)
+            lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour - 1), 5, 1)
 
             inkno = ACPKeyInMTI3()
 

@@ -85,7 +85,7 @@ Partial Friend Class frmMACPMGU
                 ACPDATAKGU(0).MachineM.VeOkW = 0
                 ACPDATAKGU(0).MachineM.GASshouhiC = 0
                 ACPDATAKGU(0).MachineM.GASshouhiH = 0
-                ACPDATAKGU(0).Plan.hour_Renamed = 0
+                ACPDATAKGU(0).Plan.hour = 0
                 ACPDATAKGU(0).Plan.n = 1
             End If
 
@@ -95,7 +95,7 @@ Partial Friend Class frmMACPMGU
 
             ' An hour of -1 makes GetqmqhMT search rows 1 to 4 for the peak instead of keeping a
             ' stored hour.
-            If GBL_KEITOU.MultiFlag = 0 Then ACPDATAKGU(0).Plan.hour_Renamed = -1
+            If GBL_KEITOU.MultiFlag = 0 Then ACPDATAKGU(0).Plan.hour = -1
 
             sts = GetqmqhMT(ACPDATAKGU(0)) ' 系統Q、h取得
 
@@ -459,12 +459,12 @@ nextroom:
         ' A stored hour is kept only when the stored Qh equals the newly computed per-unit Qh and
         ' the hour is positive. Otherwise the peak row is searched. Plan.n must be nonzero here
         ' and at the qm and Qh divisions below.
-        If a_ACPDATA.Plan.Qh = Round.DROUND(sumqh / a_ACPDATA.Plan.n, 1) And a_ACPDATA.Plan.hour_Renamed > 0 Then
+        If a_ACPDATA.Plan.Qh = Round.DROUND(sumqh / a_ACPDATA.Plan.n, 1) And a_ACPDATA.Plan.hour > 0 Then
             ' メインルームQｈ＝集計機指定時のQh の時
             ' メインルームQｈ＝集計機指定時のQh の時は、指定の時刻Hour の風量とする。
             ' 　これはCAPAから読んできた映し画面でメインルームQｈ＝集計機指定時のQh の時はCPK4,CPK5を変更可能としたため
             ' 　＝＞指定筐体における、系統ピーク風量を求める。
-            hour = a_ACPDATA.Plan.hour_Renamed
+            hour = a_ACPDATA.Plan.hour
             j = GBL_qmsyukei(hour, 1) + sumq(hour)
 
         Else
@@ -479,7 +479,7 @@ nextroom:
                     hour = row
                 End If
             Next row
-            a_ACPDATA.Plan.hour_Renamed = hour
+            a_ACPDATA.Plan.hour = hour
         End If
 
         GBL_MaxQr = qhsum

@@ -74,12 +74,12 @@ ErrorHandler:
     Private Sub ACPDispMTI4(ByRef a_ACPDATA As typAcp.ACPMInformRec)
 
         '処理時間
-        cboOAHour.SelectedIndex = ACPDATA.Plan.hour_Renamed - 1
+        cboOAHour.SelectedIndex = ACPDATA.Plan.hour - 1
 
         ''外気DB
-        lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
+        lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour - 1), 5, 1)
         ''外気SC
-        lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
+        lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour - 1), 5, 1)
         ''室内温度DB
         lblCalcOndo(2).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.woDB, 5, 1)
         ''室内温度SC

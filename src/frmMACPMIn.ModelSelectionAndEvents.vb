@@ -291,12 +291,12 @@ ErrorHandler:
         ' The hour is 1-based, and soDB and soWB are indexed with hour - 1.
         Val1 = cboOAHour.SelectedIndex + 1
 
-        If Val1 <> ACPDATA.Plan.hour_Renamed Then
+        If Val1 <> ACPDATA.Plan.hour Then
 
-            ACPDATA.Plan.hour_Renamed = Val1
+            ACPDATA.Plan.hour = Val1
 
-            lblCalcOndo(0).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
-            lblCalcOndo(1).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
+            lblCalcOndo(0).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour - 1), 5, 1)
+            lblCalcOndo(1).Text = Strf_.Strf(Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour - 1), 5, 1)
             Ect = ACPKeyInMTI3()
         End If
 checkProc:

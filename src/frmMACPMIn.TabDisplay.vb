@@ -59,10 +59,10 @@ ErrorHandler:
     Private Sub ACPDispMTI4(ByRef a_ACPDATA As typAcp.ACPMInformRec) '館内負荷
 
         '明細データをコピー
-        cboOAHour.SelectedIndex = ACPDATA.Plan.hour_Renamed - 1
+        cboOAHour.SelectedIndex = ACPDATA.Plan.hour - 1
         '計算用温度
-        lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour_Renamed - 1), 5, 1) '機外Db t
-        lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour_Renamed - 1), 5, 1) '機外Wb t
+        lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour - 1), 5, 1) '機外Db t
+        lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour - 1), 5, 1) '機外Wb t
         lblCalcOndo(2).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.woDB, 5, 1) '内部 Db t
         lblCalcOndo(3).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.woWB, 5, 1) '内部 Wb t
         Call gDisableDispByCalc(Me, System.Reflection.MethodBase.GetCurrentMethod().Name, ACPDATA.Plan.KeisanKubun, -1)

@@ -76,11 +76,11 @@ Partial Friend Class frmMACPMOut
         txtHaikan.Text = Strf_.strform$(a_ACPDATA(0).Plan.haikan, 3, 0)
 
 		lblKataban(1).Text = a_ACPDATA(0).MachineM.Kataban
-        ' hour_Renamed is one-based (1 to 4 for 9, 12, 14 and 16 o'clock) and indexes both the
+        ' hour is one-based (1 to 4 for 9, 12, 14 and 16 o'clock) and indexes both the
         ' combo and soDB/soWB. A value outside 1 to 4 throws.
-        cboOAHour.SelectedIndex = a_ACPDATA(0).Plan.hour_Renamed - 1
-        lblCalcOndo(0).Text = Strf_.strform$(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(a_ACPDATA(0).Plan.hour_Renamed - 1), 5, 1)
-        lblCalcOndo(1).Text = Strf_.strform$(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(a_ACPDATA(0).Plan.hour_Renamed - 1), 5, 1)
+        cboOAHour.SelectedIndex = a_ACPDATA(0).Plan.hour - 1
+        lblCalcOndo(0).Text = Strf_.strform$(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(a_ACPDATA(0).Plan.hour - 1), 5, 1)
+        lblCalcOndo(1).Text = Strf_.strform$(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(a_ACPDATA(0).Plan.hour - 1), 5, 1)
         lblCalcOndo(2).Text = Strf_.strform$(Gbl_OND.Gbl_Mech_PlanCondMan.woDB, 5, 1)
         lblCalcOndo(3).Text = Strf_.strform$(Gbl_OND.Gbl_Mech_PlanCondMan.woWB, 5, 1)
 

@@ -129,13 +129,13 @@ ErrorHandler:
             '------------------------------------------
             ACPDATA(0).MachineM.GASshouhiC = 0 : ACPDATA(0).MachineM.GASshouhiH = 0
             ' This is set before the MultiFlag check below, which may override it with -1.
-            ACPDATA(0).Plan.hour_Renamed = 0
+            ACPDATA(0).Plan.hour = 0
             ACPDATA(0).Plan.n = 1
         End If
         '追加RMで系統を変更した際の処理
         ACPDATA(0).Plan.EG = GBL_KEITOU.EG
         'UPGRADE_NOTE: オブジェクト GBL_KEITOU.MultiFlag の既定のプロパティを解決できませんでした。 を検出してください。 詳細については、ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"' をクリックしてください。
-        If GBL_KEITOU.MultiFlag = 0 Then ACPDATA(0).Plan.hour_Renamed = -1
+        If GBL_KEITOU.MultiFlag = 0 Then ACPDATA(0).Plan.hour = -1
         iErr = GetqmqhMT(ACPDATA(0))
         If iErr < 0 Then
             iRet = iErr : GoTo procReturn

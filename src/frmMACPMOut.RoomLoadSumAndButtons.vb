@@ -200,8 +200,8 @@ Partial Friend Class frmMACPMOut
 
 		'   ============  各時刻毎の外気負荷最大値 ==============
 
-		If a_ACPDATA.Plan.Qh = Round.DROUND(qhT / a_ACPDATA.Plan.n, 1) And a_ACPDATA.Plan.hour_Renamed > 0 Then
-			m_hour = a_ACPDATA.Plan.hour_Renamed
+		If a_ACPDATA.Plan.Qh = Round.DROUND(qhT / a_ACPDATA.Plan.n, 1) And a_ACPDATA.Plan.hour > 0 Then
+			m_hour = a_ACPDATA.Plan.hour
 			iMaxQm = GBL_qmsyukei(m_hour, 1) + OasDnOA(m_hour)
 
 		Else
@@ -216,7 +216,7 @@ Partial Friend Class frmMACPMOut
 				End If
 
 			Next
-			a_ACPDATA.Plan.hour_Renamed = m_hour
+			a_ACPDATA.Plan.hour = m_hour
 
 		End If
 
@@ -340,11 +340,11 @@ ErrorHandler:
 
 			' The calculation is redone only for a new hour. soDB and soWB are zero-based, so they
 			' are read at hour - 1.
-			If maxhour <> ACPDATA(0).Plan.hour_Renamed Then
-				ACPDATA(0).Plan.hour_Renamed = maxhour
+			If maxhour <> ACPDATA(0).Plan.hour Then
+				ACPDATA(0).Plan.hour = maxhour
 
-				lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA(0).Plan.hour_Renamed - 1), 5, 1)
-				lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA(0).Plan.hour_Renamed - 1), 5, 1)
+				lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA(0).Plan.hour - 1), 5, 1)
+				lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA(0).Plan.hour - 1), 5, 1)
 
 				var = GetqmqhMT(ACPDATA(0))
 

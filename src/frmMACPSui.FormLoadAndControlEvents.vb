@@ -173,23 +173,23 @@ ErrorHandler:
 			
 			' Hour indexes are 1-based: 1 = 9時, 2 = 12時, 3 = 14時, 4 = 16時. Picking the current
 			' hour again skips the recalculation.
-			If ndataindex = ACPDATA.Plan.hour_Renamed Then
+			If ndataindex = ACPDATA.Plan.hour Then
 				Exit Sub
 			End If
 			
-			' RecalGaiki runs while Plan.hour_Renamed still holds the old hour. The new hour is
+			' RecalGaiki runs while Plan.hour still holds the old hour. The new hour is
 			' stored only afterwards.
 			Call RecalGaiki(ACPDATA, ndataindex, ACPNum)
 			
 			'時刻データを再設定
-            ACPDATA.Plan.hour_Renamed = ndataindex
+            ACPDATA.Plan.hour = ndataindex
 			ret = ACPSKeyIn(itype, 2, 22, YK, XK, ACPDATA, ACPSDR, IERR)
 			
 			'計算室温データ表示
-            lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
-            ' hour_Renamed is 1-based while soDB and soWB are read 0-based, hence the - 1 in both
+            lblCalcOndo(0).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soDB(ACPDATA.Plan.hour - 1), 5, 1)
+            ' hour is 1-based while soDB and soWB are read 0-based, hence the - 1 in both
             ' lines. For example, 14時 (3) reads element 2.
-            lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour_Renamed - 1), 5, 1)
+            lblCalcOndo(1).Text = Strf_.Strf(Gbl_OND.Gbl_Mech_PlanCondMan.soWB(ACPDATA.Plan.hour - 1), 5, 1)
 			
 		End If
 		

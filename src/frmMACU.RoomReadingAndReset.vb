@@ -321,7 +321,7 @@ Exit_ReadHEYA:
         ACUDATA.Ventirate.dtc = dtcr
         ACUDATA.Ventirate.dth = dthr
         ACUDATA.Ventirate.Qs = RoomBuf(0).ACV.Qr
-        ACUDATA.Ventirate.hour_Renamed = Maxqn
+        ACUDATA.Ventirate.hour = Maxqn
         For i = 1 To 10
             ACUDATA.AirPicture.AirC(i - 1) = AirCond(i, 1)
         Next i

@@ -51,8 +51,8 @@ Partial Friend Class frmMInpRoom
                         ' implicit conversion to Integer then throws OverflowException. Assigning
                         ' to Integer rounds half to even, so 2501 / 2 gives 1250.
                         qmx = qm(6, i) / grp4dt(3, i)
-                        If ACPI(i).Plan.Qh = qmx And ACPI(i).Plan.hour_Renamed > 0 Then  ' 採用時刻=ピーク ?????????
-                            qmx1 = ACPI(i).Plan.hour_Renamed
+                        If ACPI(i).Plan.Qh = qmx And ACPI(i).Plan.hour > 0 Then  ' 採用時刻=ピーク ?????????
+                            qmx1 = ACPI(i).Plan.hour
                             qmx2 = qm(qmx1, i) + qm((qmx1 + 6), i)
                         Else
                             qmx2 = qm(1, i) + qm(7, i)
@@ -64,14 +64,14 @@ Partial Friend Class frmMInpRoom
                                     qmx1 = j
                                 End If
                             Next
-                            ACPI(i).Plan.hour_Renamed = qmx1
+                            ACPI(i).Plan.hour = qmx1
                         End If
                     Else            ' 各室負荷(G.UNIT Rコールタイプ) MPACG
                         ' For unit 6 the per-hour load comes from the late-bound qmgForGUR entries
                         ' 1 to 4, and entry 5 is the basis for Qh.
                         qmx = qmgForGUR(5) / grp4dt(3, i)
-                        If ACPI(i).Plan.Qh = qmx And ACPI(i).Plan.hour_Renamed > 0 Then ' 採用時刻=ピーク ?????????
-                            qmx1 = ACPI(i).Plan.hour_Renamed
+                        If ACPI(i).Plan.Qh = qmx And ACPI(i).Plan.hour > 0 Then ' 採用時刻=ピーク ?????????
+                            qmx1 = ACPI(i).Plan.hour
                             qmx2 = qmgForGUR(qmx1)
                         Else
                             qmx2 = qmgForGUR(1)
@@ -82,15 +82,15 @@ Partial Friend Class frmMInpRoom
                                     qmx1 = j
                                 End If
                             Next
-                            ACPI(i).Plan.hour_Renamed = qmx1
+                            ACPI(i).Plan.hour = qmx1
                         End If
                     End If
                 Else        '->PVT_IsMPacGUnitR
                     ' Outdoor-air load for unit i sits in qmg column i + 5, so qmg needs at least
                     ' ten columns.
                     qmx = (qm(6, i) + qmg(11, i + 5) + qmg(12, i + 5)) / grp4dt(3, i)
-                    If ACPI(i).Plan.Qh = qmx And ACPI(i).Plan.hour_Renamed > 0 Then ' 採用時刻=ピーク ?????????
-                        qmx1 = ACPI(i).Plan.hour_Renamed
+                    If ACPI(i).Plan.Qh = qmx And ACPI(i).Plan.hour > 0 Then ' 採用時刻=ピーク ?????????
+                        qmx1 = ACPI(i).Plan.hour
                         qmx2 = qm(qmx1, i) + qm(qmx1 + 6, i) + qmg(qmx1, i + 5)
                     Else
                         qmx2 = qm(1, i) + qm(7, i) + qmg(1, i + 5)
@@ -101,7 +101,7 @@ Partial Friend Class frmMInpRoom
                                 qmx1 = j
                             End If
                         Next
-                        ACPI(i).Plan.hour_Renamed = qmx1
+                        ACPI(i).Plan.hour = qmx1
                     End If
                 End If      'End If->PVT_IsMPacGUnitR
                 ' OBJFSK and OBJOBKN are only filled here. They are only read when the same flag
@@ -489,7 +489,7 @@ Partial Friend Class frmMInpRoom
         For i = 1 To MaxG
             ' Only units with SenteiFlag 0 get hour -1 here, and only those same units are
             ' re-selected below.
-            If ROOMZONE.SenteiFlag(i - 1) = 0 Then ACPDATA(i).Plan.hour_Renamed = -1
+            If ROOMZONE.SenteiFlag(i - 1) = 0 Then ACPDATA(i).Plan.hour = -1
         Next
         Call SetACPI(ACPDATA, qm, grp1dt, grp2pdt, grp3dt, grp4dt, Area, qmg)
 

@@ -397,12 +397,12 @@ ComputeACPM_Exit:
         For Gcnt = 1 To MaxG
             ' SenteiFlag is zero-based, so zone 1 reads element 0.
             If ROOMZONE.SenteiFlag(Gcnt - 1) = 0 Then
-                ACPMDATA(Gcnt).Plan.hour_Renamed = -1
+                ACPMDATA(Gcnt).Plan.hour = -1
             End If
         Next
 
         '----- UNIT に該当部分は PVT_IsMPacGUnitR = False なら取得されない -----
-        If PVT_IsMPacGUnitR = True And (ROOMZONE.SenteiFlagGU = 0) Then ACPMDATA(6).Plan.hour_Renamed = -1
+        If PVT_IsMPacGUnitR = True And (ROOMZONE.SenteiFlagGU = 0) Then ACPMDATA(6).Plan.hour = -1
 
 
         Call SetACPIMT(ACPMDATA, qm, grp1dt, grp3dt, grp4dt, Area, qmg)

@@ -44,8 +44,8 @@ Partial Class frmMInpRoom
             ' The previous Qh is compared here, so Qh must not be stored until after this test.
             ' When the heating load is unchanged, the stored design hour is reused instead of
             ' being searched again.
-            If ACPI(i).Plan.Qh = qh And ACPI(i).Plan.hour_Renamed > 0 Then
-                k = ACPI(i).Plan.hour_Renamed
+            If ACPI(i).Plan.Qh = qh And ACPI(i).Plan.hour > 0 Then
+                k = ACPI(i).Plan.hour
                 j = qm(k, i) + qm(k + 6, i) + qmg(k, i + 5)
             Else
                 j = qm(1, i) + qm(7, i) + qmg(1, i + 5)
@@ -58,7 +58,7 @@ Partial Class frmMInpRoom
                     End If
                 Next l
 
-                ACPI(i).Plan.hour_Renamed = k
+                ACPI(i).Plan.hour = k
             End If
 
             ' qmg11 and qmg12 stay 0 unless NaibufukaKoryo = 1.

@@ -537,14 +537,14 @@ Friend Class frmMPrn2
 
 
 			If PAGEG = TotalKcnt Then
-				hour = ACUDATA.Ventirate.hour_Renamed
+				hour = ACUDATA.Ventirate.hour
 
 				' はねの記載を変更
 				If ((IsNaibuMode = False) And (ACUDATA.Capacity.KeisanKubun <> 3) And (PVTKEITO(ISEQ).Syukei <> 20101)) Then
 					If PVTKEITO(ISEQ).ParentNo = 0 Then
-						Call MPrnRoomAirVol.gDrawUnderLine(ACUDATA.Ventirate.hour_Renamed, "TOTAL4")
+						Call MPrnRoomAirVol.gDrawUnderLine(ACUDATA.Ventirate.hour, "TOTAL4")
 					Else
-						Call MPrnRoomAirVol.gDrawUnderLine(ACUDATA.Ventirate.hour_Renamed, "TOTAL2")
+						Call MPrnRoomAirVol.gDrawUnderLine(ACUDATA.Ventirate.hour, "TOTAL2")
 					End If
 				End If
 			End If

@@ -32,7 +32,7 @@ Module typAcp
 
         Dim xi As Single            '部屋条件絶対湿度
         Dim xo As Single            '外気時絶対湿度
-        Dim hour_Renamed As Short   '暖房の時 冷房は１
+        Dim hour As Short   '暖房の時 冷房は１
 
         '2010/11/01
         Dim AcCDB As Single         '冷房ＤＢ
@@ -126,7 +126,7 @@ Module typAcp
 
             res.xi = xi
             res.xo = xo
-            res.hour_Renamed = hour_Renamed
+            res.hour = hour
             '2010/11/01
             res.AcCDB = AcCDB
             res.AcCWB = AcCWB

@@ -183,7 +183,7 @@ Module typAcu
         Dim KouritsuH As Single 'コイル効率
         Dim Kashitsu As Short '可視判定
         Dim KashiKou As Single '可視化判定係数
-        Dim hour_Renamed As Short '連続運転時間
+        Dim hour As Short '連続運転時間
         Dim KaisuSeigen As Short '温湿度制限回数
         Dim GaikiYusen As Short '省外気優先
         Dim RHKotei As Short '加湿絶対温度差
