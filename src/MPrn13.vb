@@ -2371,7 +2371,7 @@ ERR_RTN:
 			
 			tmp = SDUDATA.AirPicture.Airh(4).X
 			rtn = AppMain.GBLCoRep.ISEC_CoPrintDataField("X5H", Strf_.Strf(tmp, 7, 4), 0)
-			Call Aircd.CalxRH(SDUDATA.AirPicture.Airh(0).t, SDUDATA.AirPicture.Airh(0).X, tmp)
+			Call Aircd.CalxRH(SDUDATA.AirPicture.Airh(4).t, SDUDATA.AirPicture.Airh(4).X, tmp)
 			tmp = Int(tmp + 0.5)
 			rtn = AppMain.GBLCoRep.ISEC_CoPrintDataField("RH5H", Strf_.Strf(tmp, 5, 1), 0)
 			tmp = SDUDATA.Ventirate.hatsugenH * SDUDATA.Capacity.hK5DRotor / SDUDATA.Capacity.hK4DRotor / 100

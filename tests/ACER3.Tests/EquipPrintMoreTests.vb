@@ -309,6 +309,18 @@ Public Class EquipPrintMoreTests
         Dim pages As New List(Of List(Of String))
         RunFailingOnErrorBoxes(Sub()
                 SizedDesiccantDocument()
+                ' heating states ① (20 ℃, 0.0050) and ⑤ (30 ℃, 0.0100) in the sized records
+                Dim fn = FreeFile()
+                FileOpen(fn, gblAce.GBL_WorkingDirectory & ".SDU", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, TypAcsdu.SDUInformRecLength)
+                For recNo = 1 To CInt(LOF(fn) \ TypAcsdu.SDUInformRecLength)
+                    Dim rec As New TypAcsdu.SDUInformRec
+                    rec.Initialize()
+                    FileGet(fn, rec, recNo)
+                    rec.AirPicture.Airh(0).t = 20 : rec.AirPicture.Airh(0).X = 0.005
+                    rec.AirPicture.Airh(4).t = 30 : rec.AirPicture.Airh(4).X = 0.01
+                    FilePut(fn, rec, recNo)
+                Next
+                FileClose(fn)
                 For kind = 12 To 13
                     pages.Add(PrintKind(kind))
                 Next
@@ -318,6 +330,9 @@ Public Class EquipPrintMoreTests
         Assert.Equal("S1", EquipPrintTests.Field(p, "A1"))
         Assert.Equal("60.0", EquipPrintTests.Field(p, "T6C"))
         Assert.Equal("温水", EquipPrintTests.Field(p, "XX1"))
+        ' heating state ⑤: its humidity is that of 30 ℃ and 0.0100, not state ①'s
+        Assert.Equal("0.0100", EquipPrintTests.Field(p, "X5H"))
+        Assert.Equal("38.0", EquipPrintTests.Field(p, "RH5H"))
         Assert.Contains("80", p)
         ' 164 機器ごと (frmMPrn14 / SDUPrnSub)
         p = pages(1)
