@@ -2932,7 +2932,7 @@ ErrorHandler:
     ''*   注意      : 座標列のポインタはカウント値を含む形にします。               *
     ''******************************************************************************
     Public Function ISEC_CoPrintPolygon(ByVal pcount As Integer, ByRef XYPTR() As Integer, ByRef wrk As Integer) As Integer
-        ' Draws pcount + 1 points taken from XYPTR, using the stored fill pattern, line style and
+        ' Draws the pcount points taken from XYPTR, using the stored fill pattern, line style and
         ' line width. Errors raise 1026.
         Dim rtn As Short
 
@@ -2948,12 +2948,11 @@ ErrorHandler:
             rtn = -1
         Else
             Try
-                ' VB array bounds are upper bounds, so Points(pcount) has pcount + 1 elements and
-                ' pcount + 1 points are drawn. With pcount = 3, four points are read from XYPTR(0)
-                ' to XYPTR(7). XYPTR therefore needs at least 2 * pcount + 2 values.
-                Dim Points(pcount) As System.Drawing.Point
+                ' VB array bounds are upper bounds, so Points(pcount - 1) holds the pcount points.
+                ' With pcount = 3, three points are read from XYPTR(0) to XYPTR(5).
+                Dim Points(pcount - 1) As System.Drawing.Point
                 Dim wx As Integer
-                For wx = 0 To pcount
+                For wx = 0 To pcount - 1
                     ' XYPTR is laid out as x, y, x, y, so point wx takes XYPTR(2 * wx) and XYPTR(2
                     ' * wx + 1). An index past the end throws IndexOutOfRangeException, which the
                     ' CnException handler does not catch.

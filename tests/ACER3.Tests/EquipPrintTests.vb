@@ -240,4 +240,22 @@ Public Class EquipPrintTests
         Assert.Equal({"7.00", "8.00", "0.88"}, {Field(page, "cSH1"), Field(page, "cTH1"), Field(page, "cSHF1")})
     End Sub
 
+    ' ---- a drawing call of the report class ----
+
+    <Fact>
+    Public Sub Report_Polygon_DrawsTheCountOfPointsGiven()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "ACER3-polygon.pdf")
+        ProgramFixture.Run(Sub()
+                               Dim rep As New COReportClass
+                               Dim wrk As Integer
+                               Assert.Equal(0, rep.ISEC_COINIT(0, 0, 2000, 0, 0, 0, 0, 0, 0, 0, "polygon", file, wrk))
+                               Try
+                                   ' a triangle: three points, six coordinates
+                                   Assert.Equal(0, rep.ISEC_CoPrintPolygon(3, {0, 0, 100, 0, 100, 100}, wrk))
+                               Finally
+                                   rep.ISEC_CoAbort(wrk)
+                               End Try
+                           End Sub)
+    End Sub
+
 End Class
